@@ -1,0 +1,4 @@
+Partial Class MyEditionMain
+    Inherits System.Windows.Forms.Form
+
+End Class

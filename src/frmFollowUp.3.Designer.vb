@@ -1,0 +1,61 @@
+Partial Class frmFollowUp
+    Inherits System.Windows.Forms.Form
+
+
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents lstProdEnquiry As System.Windows.Forms.ListBox
+    Friend WithEvents dtpClosureDate1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblClosureDate As System.Windows.Forms.Label
+    Friend WithEvents btnDeleteFile As System.Windows.Forms.Button
+    Friend WithEvents btnAddFile As System.Windows.Forms.Button
+    Friend WithEvents btnViewFile As System.Windows.Forms.Button
+    Friend WithEvents btnDeleteLinkFile As System.Windows.Forms.Button
+    Friend WithEvents btnAddLinkFile As System.Windows.Forms.Button
+    Friend WithEvents bntViewLinkfile As System.Windows.Forms.Button
+    Friend WithEvents grdFollowupLink As System.Windows.Forms.DataGridView
+    Friend WithEvents chkShowNextDetail As System.Windows.Forms.CheckBox
+    Friend WithEvents grpboxNextFollowupDetails As System.Windows.Forms.GroupBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txtNextFollowupTime As System.Windows.Forms.TextBox
+    Friend WithEvents txtNextFollowupRemarks As System.Windows.Forms.TextBox
+    Friend WithEvents txtNextFollowupDate As System.Windows.Forms.TextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents grdProductDetails As System.Windows.Forms.DataGridView
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents txtAmount As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents contextFollowupMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ChangeEnquiryTypeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChangeClosureTypeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddFollowupDetailsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddAttachmentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddLinkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuFollowupDetail As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmAddFollowupDetail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmEditFollowupDetail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmDeleteFollowupDetail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuAttachment As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmViewAttachFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmAddAttachFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmDeleteAttachFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuLink As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmViewLinkFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmAddLinkFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmDeleteLinkFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtRegion As System.Windows.Forms.TextBox
+    Friend WithEvents lblRegion As System.Windows.Forms.Label
+    Friend WithEvents txtMobile As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents tooltipFollowup As System.Windows.Forms.ToolTip
+    Friend WithEvents grdAttachment As System.Windows.Forms.DataGridView
+    Friend WithEvents lblAttDetails As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents btnDeleteFTP As System.Windows.Forms.Button
+    Friend WithEvents btnAddFTP As System.Windows.Forms.Button
+    Friend WithEvents btnViewFileFTP As System.Windows.Forms.Button
+    Friend WithEvents grdFTP As System.Windows.Forms.DataGridView
+    Friend WithEvents lblFTP As System.Windows.Forms.Label
+End Class

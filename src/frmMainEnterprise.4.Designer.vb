@@ -1,0 +1,4 @@
+Partial Class frmMainEnterprise
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,66 @@
+Partial Class frmSendMail
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnAttachBrowse As System.Windows.Forms.Button
+    Friend WithEvents txtAttachFileBrowse As System.Windows.Forms.TextBox
+    Friend WithEvents btnHTMLFileBrowse As System.Windows.Forms.Button
+    Friend WithEvents txtHtmlFilePath As System.Windows.Forms.TextBox
+    Friend WithEvents rdbtnHTML As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbtnText As System.Windows.Forms.RadioButton
+    Friend WithEvents txtSubject As System.Windows.Forms.TextBox
+    Friend WithEvents lblAttachment As System.Windows.Forms.Label
+    Friend WithEvents btnRemove_ALL_Fromtypeto As System.Windows.Forms.Button
+    Friend WithEvents btnAdd_ALL_Totypeto As System.Windows.Forms.Button
+    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents DateTimePicker2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents ListBox2 As System.Windows.Forms.ListBox
+    Friend WithEvents ListBox3 As System.Windows.Forms.ListBox
+    Friend WithEvents ListBox4 As System.Windows.Forms.ListBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents btnAdd_ALL_ToSourceto As System.Windows.Forms.Button
+    Friend WithEvents btnRemove_ALL_FromSourceto As System.Windows.Forms.Button
+    Friend WithEvents btnAdd_All_CusttypeTo As System.Windows.Forms.Button
+    Friend WithEvents btnRemove_ALL_Custtypeto As System.Windows.Forms.Button
+    Friend WithEvents btnAdd_ALL_RegionTo As System.Windows.Forms.Button
+    Friend WithEvents btnRemove_ALL_RegionTo As System.Windows.Forms.Button
+    Friend WithEvents btnRemove_ALL_ProductTo As System.Windows.Forms.Button
+    Friend WithEvents btnAdd_ALL_ProductTo As System.Windows.Forms.Button
+    Friend WithEvents btnPreview As System.Windows.Forms.Button
+    Friend WithEvents lblSendMsg As System.Windows.Forms.Label
+    Friend WithEvents panelEnqType As System.Windows.Forms.Panel
+    Friend WithEvents panelEnqSource As System.Windows.Forms.Panel
+    Friend WithEvents chkboxAllType As System.Windows.Forms.CheckBox
+    Friend WithEvents chkboxAllSource As System.Windows.Forms.CheckBox
+    Friend WithEvents panelCustType As System.Windows.Forms.Panel
+    Friend WithEvents panelCustRegion As System.Windows.Forms.Panel
+    Friend WithEvents chkboxAllCustType As System.Windows.Forms.CheckBox
+    Friend WithEvents chkboxAllRegion As System.Windows.Forms.CheckBox
+    Friend WithEvents panelProduct As System.Windows.Forms.Panel
+    Friend WithEvents chkboxAllProduct As System.Windows.Forms.CheckBox
+    Friend WithEvents lblTotal As System.Windows.Forms.Label
+    Friend WithEvents lblGtotalCount As System.Windows.Forms.Label
+    Friend WithEvents lblSuccessCount As System.Windows.Forms.Label
+    Friend WithEvents lblFailCount As System.Windows.Forms.Label
+    Friend WithEvents lblGTotal As System.Windows.Forms.Label
+    Friend WithEvents lblSuccess As System.Windows.Forms.Label
+    Friend WithEvents lblFail As System.Windows.Forms.Label
+    Friend WithEvents picContinue As System.Windows.Forms.PictureBox
+    Friend WithEvents lblTypeTextTitle As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lblTitle As System.Windows.Forms.Label
+    Friend WithEvents lblTypeAndRegion As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,49 @@
+Partial Class frmWizard
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tcWizard As System.Windows.Forms.TabControl
+  Friend WithEvents tpIntro As System.Windows.Forms.TabPage
+  Friend WithEvents tpEmployee As System.Windows.Forms.TabPage
+  Friend WithEvents tpTeam As System.Windows.Forms.TabPage
+  Friend WithEvents tpProduct As System.Windows.Forms.TabPage
+  Friend WithEvents tpRegion As System.Windows.Forms.TabPage
+  Friend WithEvents tpFollowup As System.Windows.Forms.TabPage
+  Friend WithEvents tpStatus As System.Windows.Forms.TabPage
+  Friend WithEvents tpFinish As System.Windows.Forms.TabPage
+  Friend WithEvents lblEmployee As System.Windows.Forms.Label
+  Friend WithEvents txtEmployee As System.Windows.Forms.TextBox
+  Friend WithEvents ufteEmp As Infragistics.Win.FormattedLinkLabel.UltraFormattedTextEditor
+  Friend WithEvents btnIntroClose As System.Windows.Forms.Button
+  Friend WithEvents btnNxtEmployee As System.Windows.Forms.Button
+  Friend WithEvents btnSkipEmp As System.Windows.Forms.Button
+  Friend WithEvents btnNextTeam As System.Windows.Forms.Button
+  Friend WithEvents btnIntro As System.Windows.Forms.Button
+  Friend WithEvents ttWizard As System.Windows.Forms.ToolTip
+  Friend WithEvents btnNxtProduct As System.Windows.Forms.Button
+  Friend WithEvents btnPrevEmp As System.Windows.Forms.Button
+  Friend WithEvents btnSkipTeam As System.Windows.Forms.Button
+  Friend WithEvents txtTeam As System.Windows.Forms.TextBox
+  Friend WithEvents cboTM As System.Windows.Forms.ComboBox
+  Friend WithEvents lblOwner As System.Windows.Forms.Label
+  Friend WithEvents lblTeam As System.Windows.Forms.Label
+  Friend WithEvents lblProduct As System.Windows.Forms.Label
+  Friend WithEvents txtProduct As System.Windows.Forms.TextBox
+  Friend WithEvents btnNxtRegion As System.Windows.Forms.Button
+  Friend WithEvents btnPrevTeam As System.Windows.Forms.Button
+  Friend WithEvents btnSkipProduct As System.Windows.Forms.Button
+  Friend WithEvents lblRegion As System.Windows.Forms.Label
+  Friend WithEvents txtRegion As System.Windows.Forms.TextBox
+  Friend WithEvents btnNxtFollwup As System.Windows.Forms.Button
+  Friend WithEvents btnPrevProduct As System.Windows.Forms.Button
+  Friend WithEvents btnSkipRegion As System.Windows.Forms.Button
+  Friend WithEvents lblFollouwpType As System.Windows.Forms.Label
+  Friend WithEvents txtFollowupType As System.Windows.Forms.TextBox
+  Friend WithEvents btnNxtStatus As System.Windows.Forms.Button
+  Friend WithEvents btnPrevRegion As System.Windows.Forms.Button
+  Friend WithEvents btnSkipFT As System.Windows.Forms.Button
+  Friend WithEvents btnNxtFinish As System.Windows.Forms.Button
+  Friend WithEvents btnPrevFT As System.Windows.Forms.Button
+  Friend WithEvents btnSkipStatus As System.Windows.Forms.Button
+  Friend WithEvents txtCancel As System.Windows.Forms.TextBox
+  Friend WithEvents lblCancel As System.Windows.Forms.Label
+End Class
