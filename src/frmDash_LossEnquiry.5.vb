@@ -14,8 +14,6 @@ Partial Public Class frmDash_LossEnquiry
     Inherits System.Windows.Forms.Form
     Implements ITransaction
 
-    Public Property ToDate As Object
-    Public Property wlTeamID As Object
 
     Private Sub cboDateRange_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboDateRange.SelectionChangeCommitted
         Me.Cursor = Cursors.WaitCursor

@@ -68,7 +68,7 @@ Partial Public Class frmDash_NewEnquiryMore
 
     End Sub
 
-    Public Sub wp_Fill()
+    Public Sub wp_Fill() Implements ITransaction.wp_Fill
         Try
             Dim CBL As New ClsConditionBuilder
             Dim dt As New DataTable

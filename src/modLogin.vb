@@ -1,0 +1,4 @@
+Module modLogin
+    Public lg_Edition As Integer
+    Public lg_LicenseType As Integer
+End Module
