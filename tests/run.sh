@@ -10,6 +10,11 @@ RUN=$ROOT/run/test; rm -rf "$RUN"; mkdir -p "$RUN"
 PIDS=""
 cleanup() { for p in $PIDS; do kill "$p" 2>/dev/null; done; }
 trap cleanup EXIT
+# FTP server for the attachment jobs (Debian's python3-pyftpdlib): ftp://127.0.0.1:2121, user eqms/eqms.
+mkdir -p "$RUN/ftp"
+/usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p 2121 -u eqms -P eqms -d "$RUN/ftp" -w >"$RUN/ftp.log" 2>&1 &
+PIDS="$PIDS $!"
+for i in $(seq 50); do (echo >/dev/tcp/127.0.0.1/2121) 2>/dev/null && break; sleep 0.2; done
 XUNIT=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$XUNIT" tests/EQMS.Tests/bin/Debug/EQMS.Tests.dll -xml "$RUN/results.xml" -parallel none | tee "$RUN/xunit.log"
 line=$(grep -E 'Total: [0-9]+' "$RUN/xunit.log" | tail -1)
