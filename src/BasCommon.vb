@@ -16,6 +16,39 @@ Module BasCommon
     Private ws_LicenseTypeName As String
     Public og_License As SpinsoKey.License
     Public gs_SessionID As String
+    ' Other names of the application caption and of the data version, as the screens use them.
+    Public Const gc_ApplicationName As String = sg_ApplicationTitle
+    Public Const Application_Name As String = sg_ApplicationTitle
+    Public Const gc_ProjectName As String = sg_ApplicationTitle
+    Public Const gs_PROGRAMNAME As String = sg_ApplicationTitle
+    Public Const EQMSDataVersion As Integer = clg_DataVersion
+    ' "Registered To" name and address of the licence request (frmLicence), and the demo flag
+    ' that a successful registration clears.
+    Public gs_CompanyName As String
+    Public gs_CompanyAddress As String
+    Public bg_IsDemo As Boolean
+    ''' <summary>
+    ''' One enum for two uses, as VB reads Enumuser and enumUser as one name: the monthly report
+    ''' scopes (module ids 59, 60, 61) and the usrParent ids frmSendMail fills its lists from
+    ''' (customer type 1, source 2, region 8, enquiry type 14).
+    ''' </summary>
+    Public Enum Enumuser
+        CustomerType = 1
+        Source = 2
+        CustomerRegion = 8
+        EnquiryType = 14
+        MyReport = 59
+        TeamReport = 60
+        OrgReport = 61
+    End Enum
+    ''' <summary>
+    ''' frmMyMIS modes: the my, team and organisation MIS modules.
+    ''' </summary>
+    Public Enum ModuleID
+        MyMIS = 40
+        TeamMIS = 51
+        OrgMIS = 54
+    End Enum
     ''' <summary>
     ''' Returns True on the first single quote, double quote, [ or ] found. If none is found, the
     ''' function result stays False.

@@ -23,6 +23,13 @@ Public Class clsLkey
         Premium = 3
     End Enum
 
+    ' frmLicence names the support types eSupportType; the values are those of eAMCType.
+    Enum eSupportType
+        Basic = eAMCType.Basic
+        Standard = eAMCType.Standard
+        Premium = eAMCType.Premium
+    End Enum
+
     Public Function GetDriveSerialNumber(ByVal EditionType As eEdition, ByVal ClientType As eClientType) As String
         Dim ReturnString As String = "E"
 

@@ -310,7 +310,7 @@ Partial Public Class frmEmployee
 #End Region
 
 #Region "Error Provider"
-    Private Sub txtName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtName.TextChanged
         Try
             Me.errProvider.SetError(Me.cboProfile, "")
         Catch ex As Exception
@@ -319,7 +319,7 @@ Partial Public Class frmEmployee
         Me.errProvider.SetError(Me.txtName, "")
     End Sub
 
-    Private Sub txtLogin_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtLogin_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLogin.TextChanged
         Try
             Me.errProvider.SetError(Me.cboProfile, "")
         Catch ex As Exception
@@ -328,7 +328,7 @@ Partial Public Class frmEmployee
         Me.errProvider.SetError(Me.txtLogin, "")
     End Sub
 
-    Private Sub txtPassword_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtPassword_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPassword.TextChanged
         Try
             Me.errProvider.SetError(Me.cboProfile, "")
         Catch ex As Exception
@@ -337,7 +337,7 @@ Partial Public Class frmEmployee
         Me.errProvider.SetError(Me.txtPassword, "")
     End Sub
 
-    Private Sub cboProfile_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboProfile_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboProfile.SelectedIndexChanged
         Try
             Me.errProvider.SetError(Me.cboProfile, "")
         Catch ex As Exception
@@ -345,7 +345,7 @@ Partial Public Class frmEmployee
         End Try
     End Sub
 
-    Private Sub dtpLeavingDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtpLeavingDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpLeavingDate.ValueChanged
         Try
             Me.errProvider.SetError(Me.dtpLeavingDate, "")
         Catch ex As Exception

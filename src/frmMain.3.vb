@@ -159,7 +159,7 @@ Partial Public Class frmMain
     ' Name                  : tsmOrg_OnlineTutorialVideo_Click
     ' Description           : tsmOrg_OnlineTutorialVideo Tool Menu Click
     '--------------------------------------------
-    Private Sub tsmOrg_OnlineTutorialVideo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_OnlineTutorialVideo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmOrg_OnlineTutorialVideo.Click
         Try
             ' The wait cursor covers the time taken to start the browser. It is set back to Arrow
             ' only when wp_ProcessInfo returns normally.
@@ -202,7 +202,7 @@ Partial Public Class frmMain
     ' Name                  : tsmOrg_GettingStarted_Click
     ' Description           : GettingStarted Tool Menu Click
     '--------------------------------------------
-    Private Sub tsmOrg_GettingStarted_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_GettingStarted_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmOrg_GettingStarted.Click
         Dim SSol_Path As String = String.Empty
 
         Try
@@ -227,7 +227,7 @@ Partial Public Class frmMain
     ' Name                  : tsmOrg_Galbetia_Click
     ' Description           : Company Website Menu Click
     '--------------------------------------------
-    Private Sub tsmOrg_Galbetia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_Galbetia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmOrg_Galbetia.Click
         ' The wait cursor is set only while wp_ProcessInfo runs. There is no Try here, so an
         ' exception leaves this method directly.
         Me.Cursor = Cursors.WaitCursor
@@ -238,7 +238,7 @@ Partial Public Class frmMain
     ' Name                  : tsmOrg_GalbetiaEQMS_Click
     ' Description           : EQMS Website Menu Click
     '--------------------------------------------
-    Private Sub tsmOrg_GalbetiaEQMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_GalbetiaEQMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmOrg_GalbetiaEQMS.Click
         Me.Cursor = Cursors.WaitCursor
         wp_ProcessInfo("http://www.vendor.example/EQMS?Source=EQMS_Exe")
         Me.Cursor = Cursors.Arrow
@@ -472,7 +472,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub tsmOrg_Aboutus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_Aboutus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmOrg_Aboutus.Click
         Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")

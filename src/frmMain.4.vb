@@ -90,7 +90,7 @@ Partial Public Class frmMain
     ''' Same single-instance pattern as above. SetFormName is given before Show so the form knows
     ''' which menu opened it.
     ''' </summary>
-    Private Sub tsmMy_UploadEnquiry_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmMy_UploadEnquiry_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmMy_UploadEnquiry.Click
         Try
             If IsNothing(ObjectForm.ObjFrmUploadEnquiry) = True Then
                 ObjectForm.ObjFrmUploadEnquiry = New frmUploadEnquiry
@@ -155,7 +155,7 @@ Partial Public Class frmMain
     ''' Runs the 4→5 step only when the database is exactly at version 4. Lower versions are told
     ''' which step to run first, and version 5 is reported as current. Any other value does nothing.
     ''' </summary>
-    Private Sub tsmUpgradeFrom4To5_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmUpgradeFrom4To5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmUpgradeFrom4To5.Click
         Dim sSQL As String
         Dim iCurrentVersion As Integer
 
@@ -231,7 +231,7 @@ Partial Public Class frmMain
     ''' Single-instance dashboard. An existing window only gets focus; its window state is left
     ''' unchanged.
     ''' </summary>
-    Private Sub tsmiTMRepDashboard_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiTMRepDashboard_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiTMRepDashboard.Click
         Try
             If IsNothing(ObjectForm.objfrmTeamDashboard) = True Then
                 ObjectForm.objfrmTeamDashboard = New frmTeamDashboard
@@ -253,7 +253,7 @@ Partial Public Class frmMain
     ''' frmMonthlyReport is shared by the three monthly report items. The LoadMonthlyReport value
     ''' chooses the my, team or organisation scope.
     ''' </summary>
-    Private Sub tsmiMyMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiMyMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiMyMonthlyReport.Click
         Try
             Dim objfrm As frmMonthlyReport
 
@@ -267,7 +267,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub tsmiTeamMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiTeamMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiTeamMonthlyReport.Click
         Try
             Dim objfrm As frmMonthlyReport
 
@@ -281,7 +281,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub tsmiOrgMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiOrgMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiOrgMonthlyReport.Click
         Try
             Dim objfrm As frmMonthlyReport
 
@@ -301,7 +301,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Single-instance control panel, tracked in ObjectForm and maximised when reopened.
     ''' </summary>
-    Private Sub tsmOrg_ControlPanel_Click_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_ControlPanel_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_ControlPanel.Click
         Try
 
             If IsNothing(ObjectForm.ObjFrmControlPanel) = True Then
@@ -319,7 +319,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub tsmOrg_CurrentDatabaseVersion_Click_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_CurrentDatabaseVersion_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_CurrentDatabaseVersion.Click
         Dim sSQL As String = String.Empty
         Dim davID As Int16 = 0
 
@@ -338,7 +338,7 @@ Partial Public Class frmMain
     ''' Migrations must run in order 1→2→3→4→5. Each upgrade item checks the current version first,
     ''' so running a step twice or skipping one is refused.
     ''' </summary>
-    Private Sub tsmOrg_Upgrade1to2_Click_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_Upgrade1to2_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_Upgrade1to2.Click
         Dim sSQL As String
         Dim iCurrentVersion As Integer
 
@@ -367,7 +367,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Runs only from version 2. At version 1 the user is sent back to the 1→2 step.
     ''' </summary>
-    Private Sub tsmOrg_Upgrade2to3_Click_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_Upgrade2to3_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_Upgrade2to3.Click
         Dim sSQL As String
         Dim iCurrentVersion As Integer
 
@@ -397,7 +397,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Runs only from version 3. At versions 1 and 2 the user is pointed to the earlier step.
     ''' </summary>
-    Private Sub tsmOrg_Upgrade3to4_Click_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_Upgrade3to4_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_Upgrade3to4.Click
         Dim sSQL As String
         Dim iCurrentVersion As Integer
 
@@ -444,7 +444,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Single-instance database creation form, tracked in ObjectForm like the other admin forms.
     ''' </summary>
-    Private Sub tsmiCreateDatabase_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiCreateDatabase_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiCreateDatabase.Click
         Try
 
             If IsNothing(ObjectForm.ObjFrmCreateDatabase) = True Then
@@ -465,7 +465,7 @@ Partial Public Class frmMain
     ''' Quotations use frmQuotationHeader, held in ObjectForm.ObjFrmQuotation so only one is open at
     ''' a time.
     ''' </summary>
-    Private Sub tsmiQuotation_Click_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiQuotation_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiQuotation.Click, tsmQuotation.Click
         Try
             If IsNothing(ObjectForm.ObjFrmQuotation) = True Then
                 ObjectForm.ObjFrmQuotation = New frmQuotationHeader
@@ -481,7 +481,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub tsmiWizard_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiWizard_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiWizard.Click
         Try
             ' Uses the My.Forms default instance. It is not made an MDI child, so it opens as a
             ' separate top-level window. Repeated clicks show the same instance.
@@ -496,7 +496,7 @@ Partial Public Class frmMain
     ''' Opens a new frmForceLogin child on every click. Ending a user's session from there is what
     ''' later trips that user's tmrlogout check.
     ''' </summary>
-    Private Sub tsmiforcelogout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiforcelogout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiforcelogout.Click
         Try
             Dim objfrm As frmForceLogin
 
@@ -514,7 +514,7 @@ Partial Public Class frmMain
     ''' holds. When an administrator ends the session, or another login replaces it, the stored
     ''' value changes and the app shuts down.
     ''' </summary>
-    Private Sub tmrlogout_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tmrlogout_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrlogout.Tick
         Try
 
             Dim sql As String = " SELECT usrSessionID From Employee Where empId = " & CStr(ObjectForm.gl_EmpID)
@@ -541,7 +541,7 @@ Partial Public Class frmMain
     ''' version. For example, from version 3 it takes three clicks to reach 6: 3→4, then 4→5, then
     ''' 5→6. Versions 1 and 2 must first be raised through the earlier menu items.
     ''' </summary>
-    Private Sub tsmupgradedatabase5to6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmupgradedatabase5to6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmupgradedatabase5to6.Click
         Dim sSQL As String
         Dim iCurrentVersion As Integer
 

@@ -3,6 +3,96 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
+    ''' The window's load steps: timers, rights, the title and the session, as frmMainEnterprise does.
+    ''' </summary>
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            tmrReminder.Enabled = True
+            tmrlogout.Enabled = True
+            ' A gl_EmpID of -1 skips the rights check and the session, and shows the Sys Admin items.
+            If gl_EmpID <> -1 Then
+                wp_CheckViewRights()
+            Else
+                tmrlogout.Enabled = False
+                tsmOrg_Zap.Visible = False
+                tsmOrg_UpgradeDataVersion.Visible = True
+                tsmOrg_CurrentDatabaseVersion.Visible = True
+                tsmiSysAdmin.Visible = True
+            End If
+            Me.Text = Product_Name & " - " & Product_Version & " " & Product_Edition & " [" & gl_EmployeeName & "]"
+            If gl_EmpID <> -1 And gs_SessionID = "" Then
+                gs_SessionID = og_License.GetSessionID()
+                wp_updatesessionID()
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Closing the window and the Exit item both end here, in wp_Exit. Its Application.Exit raises
+    ''' Closing again (under Mono without end), so wb_Exiting lets wp_Exit run once.
+    ''' </summary>
+    Private wb_Exiting As Boolean
+    Private Sub frmMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        If wb_Exiting Then Exit Sub
+        wb_Exiting = True
+        wp_Exit()
+    End Sub
+
+    Private Sub frmMain_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    End Sub
+
+    Private Sub tsmExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmExit.Click
+        Me.Close()
+    End Sub
+
+    Private Sub tsmSelfEnquiry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmSelfEnquiry.Click
+        Try
+            If IsNothing(ObjectForm.ObjFrmSelfEnquiry) Then
+                ObjectForm.ObjFrmSelfEnquiry = New frmSelfEnquiry()
+                ObjectForm.ObjFrmSelfEnquiry.MdiParent = Me
+                ObjectForm.ObjFrmSelfEnquiry.Show()
+            Else
+                ObjectForm.ObjFrmSelfEnquiry.Focus()
+                ObjectForm.ObjFrmSelfEnquiry.WindowState = FormWindowState.Maximized
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        End Try
+    End Sub
+
+    Private Sub tsmPromotionCampaign_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmPromotionCampaign.Click
+        Try
+            If IsNothing(ObjectForm.ObjFrmPromotion) Then
+                ObjectForm.ObjFrmPromotion = New frmPromotion()
+                ObjectForm.ObjFrmPromotion.MdiParent = Me
+                ObjectForm.ObjFrmPromotion.Show()
+            Else
+                ObjectForm.ObjFrmPromotion.Focus()
+                ObjectForm.ObjFrmPromotion.WindowState = FormWindowState.Maximized
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        End Try
+    End Sub
+
+    Private Sub tsmColdCall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmColdCall.Click
+        Try
+            If IsNothing(ObjectForm.ObjFrmColdCallFollowUp) Then
+                ObjectForm.ObjFrmColdCallFollowUp = New frmColdCallFollowUp()
+                ObjectForm.ObjFrmColdCallFollowUp.MdiParent = Me
+                ObjectForm.ObjFrmColdCallFollowUp.Show()
+            Else
+                ObjectForm.ObjFrmColdCallFollowUp.Focus()
+                ObjectForm.ObjFrmColdCallFollowUp.WindowState = FormWindowState.Maximized
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Each screen lives as one shared instance in ObjectForm. The first click creates it as an MDI
     ''' child of this window, and later clicks bring that same instance forward and maximise it.
     ''' </summary>

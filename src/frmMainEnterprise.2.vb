@@ -238,7 +238,7 @@ Partial Public Class frmMainEnterprise
                 ' counted from the start of the current minute. For example, a reminder at
                 ' 14:30:00 with the clock at 14:05 gives 1500 seconds, so the interval is
                 ' 1,500,000 ms.
-                ln_DateDiffinSec = DateDiff(DateInterval.Second, ld_Now, ldt_remind)
+                ln_DateDiffinSec = DateDiff(Microsoft.VisualBasic.DateInterval.Second, ld_Now, ldt_remind)
                 ' If there is no later reminder today, or the one found has already passed, the
                 ' timer falls back to checking every two hours (2 × 60 × 60000 = 7,200,000 ms).
                 If ln_DateDiffinSec <= 0 Then

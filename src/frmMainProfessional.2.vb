@@ -2,7 +2,7 @@ Partial Public Class frmMainProfessional
     Inherits System.Windows.Forms.Form
 
 #Region " MDI Events "
-    Private Sub tsmTM_ReAssignEnquiry_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmTM_ReAssignEnquiry_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmTM_ReAssignEnquiry.Click
         Try
             ' This form is not kept in ObjectForm, so every click opens another reassign window.
             ' MdiParent is set before Show so the window opens inside this one.
@@ -19,7 +19,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmOrg_ReAssignEnquiry_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_ReAssignEnquiry_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_ReAssignEnquiry.Click
         Try
             Dim obj As New frmReAssignEnquiry()
             obj.MdiParent = Me
@@ -30,7 +30,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmTM_ReOpenEnquiry_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmTM_ReOpenEnquiry_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmTM_ReOpenEnquiry.Click
         Try
             Dim obj As New frmReOpenEnquiry()
             obj.MdiParent = Me
@@ -42,7 +42,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmOrg_ReOpenEnquiry_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_ReOpenEnquiry_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_ReOpenEnquiry.Click
         Try
             Dim obj As New frmReOpenEnquiry()
             obj.MdiParent = Me
@@ -53,7 +53,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmMy_Reminder_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmMy_Reminder_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmMy_Reminder.Click
         Try
             If IsNothing(ObjectForm.ObjFrmReminder) Then
                 ' No MdiParent is set here, so the reminder form opens as its own top-level
@@ -71,7 +71,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmOrg_Enquiry_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_Enquiry_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_Enquiry.Click
         Try
             ' A new form is created only when the reference is Nothing, so this relies on
             ' ObjectForm.ObjFrmNewEnquiry being set back to Nothing once the form closes;
@@ -92,7 +92,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmOrg_EnquiryHistory_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_EnquiryHistory_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_EnquiryHistory.Click
         Try
             Dim obj As New frmEnquiryHistory()
             obj.MdiParent = Me
@@ -105,7 +105,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmMy_EnquiryHistory_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmMy_EnquiryHistory_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmMy_EnquiryHistory.Click
         Try
             Dim obj As New frmEnquiryHistory()
             obj.MdiParent = Me
@@ -116,7 +116,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmTM_EnquiryHistory_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmTM_EnquiryHistory_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmTM_EnquiryHistory.Click
         Try
             Dim obj As New frmEnquiryHistory()
             obj.MdiParent = Me
@@ -127,7 +127,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmAdhoc_EnquiryHistory_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmAdhoc_EnquiryHistory_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmAdhoc_EnquiryHistory.Click
         Try
             If IsNothing(ObjectForm.ObjFrmAdhocTeamEnquiry) Then
                 ObjectForm.ObjFrmAdhocTeamEnquiry = New frmAdhocTeamEnquiry()
@@ -142,7 +142,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmChangePassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmChangePassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmChangePassword.Click
         Try
             If IsNothing(ObjectForm.ObjFrmChangePassword) Then
                 ObjectForm.ObjFrmChangePassword = New frmChangePassword()
@@ -157,7 +157,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmMy_Profile_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmMy_Profile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmMy_Profile.Click
         Try
             If IsNothing(ObjectForm.ObjFrmMyProfile) Then
                 ObjectForm.ObjFrmMyProfile = New frmMy_Profile()
@@ -172,7 +172,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmMy_UploadEnquiry_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmMy_UploadEnquiry_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmMy_UploadEnquiry.Click
         Try
             If IsNothing(ObjectForm.ObjFrmUploadEnquiry) Then
                 ObjectForm.ObjFrmUploadEnquiry = New frmUploadEnquiry()
@@ -191,7 +191,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmMy_UtilitySMS_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmMy_UtilitySMS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmMy_UtilitySMS.Click
         Try
             ' This is the same form instance the organisation SMS menu uses; the open form keeps
             ' the LoadSMS value of whichever menu created it.
@@ -211,7 +211,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmMy_UtilityEmail_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmMy_UtilityEmail_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmMy_UtilityEmail.Click
         Try
             If IsNothing(ObjectForm.ObjFrmSendMail) Then
                 ObjectForm.ObjFrmSendMail = New frmSendMail()
@@ -227,7 +227,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmMy_ReportsMain_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmMy_ReportsMain_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmMy_ReportsMain.Click
         Try
             Dim obj As New frmMyTeamReports()
             obj.MdiParent = Me
@@ -239,7 +239,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmMy_MIS_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmMy_MIS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmMy_MIS.Click
         Try
             Dim obj As New frmMyMIS()
             obj.MdiParent = Me
@@ -252,7 +252,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmMy_Dashboard_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmMy_Dashboard_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmMy_Dashboard.Click
         Try
             If IsNothing(ObjectForm.ObjFrmMyDashboard) Then
                 ObjectForm.ObjFrmMyDashboard = New frmMy_Dashboard
@@ -267,7 +267,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmTM_TeamReport_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmTM_TeamReport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmTM_TeamReport.Click
         Try
             ' LoadMyReport is left at the form's default here, while the My reports menu passes
             ' 26L.
@@ -279,7 +279,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmTM_TeamMIS_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmTM_TeamMIS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmTM_TeamMIS.Click
         Try
             Dim obj As New frmMyMIS()
             obj.MdiParent = Me
@@ -290,7 +290,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmOrg_Followup_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_Followup_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_Followup.Click
         Try
             If IsNothing(ObjectForm.ObjFrmFollowUp) Then
                 ObjectForm.ObjFrmFollowUp = New frmFollowUp()
@@ -308,7 +308,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmOrg_Report_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_Report_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_Report.Click
         Try
             If IsNothing(ObjectForm.ObjFrmReports) Then
                 ObjectForm.ObjFrmReports = New frmReports()
@@ -323,7 +323,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmOrg_MIS_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_MIS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_MIS.Click
         Try
             Dim obj As New frmMyMIS()
             obj.MdiParent = Me
@@ -334,7 +334,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmOrg_SMS_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_SMS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_SMS.Click
         Try
             ' This handler shares ObjectForm.ObjFrmSendSms with the My SMS menu, and LoadSMS is
             ' set only when the form is created. Whichever menu opens it first fixes the value
@@ -354,7 +354,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmOrg_Email_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_Email_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_Email.Click
         Try
             If IsNothing(ObjectForm.ObjFrmSendMail) Then
                 ObjectForm.ObjFrmSendMail = New frmSendMail()
@@ -372,7 +372,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmOrg_Upload_Parameter_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_Upload_Parameter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_Upload_Parameter.Click
         Try
             If IsNothing(ObjectForm.ObjFrmUploadParameter) Then
                 ObjectForm.ObjFrmUploadParameter = New frmUploadParameter()
@@ -387,7 +387,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmOrg_Upload_Product_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_Upload_Product_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_Upload_Product.Click
         Try
             If IsNothing(ObjectForm.ObjFrmUploadProduct) Then
                 ObjectForm.ObjFrmUploadProduct = New lblWarining()
@@ -402,7 +402,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmOrg_Upload_Customer_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_Upload_Customer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_Upload_Customer.Click
         Try
             If IsNothing(ObjectForm.ObjFrmUploadCustomer) Then
                 ObjectForm.ObjFrmUploadCustomer = New frmUploadCustomer()
@@ -417,7 +417,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmOrg_Upload_Enquiry_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_Upload_Enquiry_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_Upload_Enquiry.Click
         Try
             ' ObjectForm.ObjFrmUploadEnquiry is shared with the My upload menu. This path leaves
             ' SetFormName unset, while the My path sets it only on creation, so an open form keeps
@@ -435,7 +435,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmOrg_Parameter_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_Parameter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_Parameter.Click
         Try
             If IsNothing(ObjectForm.ObjFrmParameter) Then
                 ObjectForm.ObjFrmParameter = New frmParameter()
@@ -450,7 +450,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmOrg_Product_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_Product_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_Product.Click
         Try
             If IsNothing(ObjectForm.ObjFrmProduct) Then
                 ObjectForm.ObjFrmProduct = New frmProduct()
@@ -465,7 +465,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmOrg_Customer_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_Customer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_Customer.Click
         Try
             If IsNothing(ObjectForm.ObjFrmCustomer) Then
                 ObjectForm.ObjFrmCustomer = New frmCustomer()
@@ -480,7 +480,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmOrg_Employee_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_Employee_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_Employee.Click
         Try
             If IsNothing(ObjectForm.ObjFrmEmployee) Then
                 ObjectForm.ObjFrmEmployee = New frmEmployee()

@@ -7,7 +7,7 @@ Partial Public Class frmMainProfessional
     ''' Keeps one shared instance in ObjectForm. A second click brings the open window forward and
     ''' maximizes it instead of creating a duplicate.
     ''' </summary>
-    Private Sub tsmOrg_Team_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_Team_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmOrg_Team.Click
         Try
             If IsNothing(ObjectForm.ObjFrmTeam) = True Then
                 ObjectForm.ObjFrmTeam = New frmTeam
@@ -22,7 +22,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmOrg_Tax_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_Tax_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmOrg_Tax.Click
         Try
             If IsNothing(ObjectForm.ObjFrmTax) = True Then
                 ObjectForm.ObjFrmTax = New frmTax
@@ -54,7 +54,7 @@ Partial Public Class frmMainProfessional
     End Sub
 
 
-    Private Sub tsmiTeamRepDash_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiTeamRepDash_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiTeamRepDash.Click
         Try
             ' Same single-instance rule, but the dashboard keeps its current window state when
             ' refocused.
@@ -74,7 +74,7 @@ Partial Public Class frmMainProfessional
     ''' Opens a new report window on every click, so several can be open side by side. The three
     ''' report items differ only in the LoadMonthlyReport value they pass.
     ''' </summary>
-    Private Sub tsmiMyMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiMyMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiMyMonthlyReport.Click
         Try
             Dim objfrmMonthlyReport As New frmMonthlyReport
             objfrmMonthlyReport.MdiParent = Me
@@ -86,7 +86,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmiTeamMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiTeamMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiTeamMonthlyReport.Click
         Try
             Dim objfrmMonthlyReport As New frmMonthlyReport
             objfrmMonthlyReport.MdiParent = Me
@@ -97,7 +97,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmiOrgMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiOrgMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiOrgMonthlyReport.Click
         Try
             Dim objfrmMonthlyReport As New frmMonthlyReport
             objfrmMonthlyReport.MdiParent = Me
@@ -108,7 +108,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmOrg_ControlPanel_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_ControlPanel_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmOrg_ControlPanel.Click
         Try
             If IsNothing(ObjectForm.ObjFrmControlPanel) = True Then
                 ObjectForm.ObjFrmControlPanel = New frmControlPanel
@@ -123,7 +123,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmOrg_CurrentDatabaseVersion_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_CurrentDatabaseVersion_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmOrg_CurrentDatabaseVersion.Click
         Dim strQuery As String = String.Empty
         Dim iDbVer As Int16 = 0
         Try
@@ -140,7 +140,7 @@ Partial Public Class frmMainProfessional
     ''' Each upgrade item reads the highest davID as the current version and runs wp_StartMigration
     ''' only for the next version. Any version not listed falls through without a message.
     ''' </summary>
-    Private Sub tsmUpgradeDatabaseFrom1To2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmUpgradeDatabaseFrom1To2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmUpgradeDatabaseFrom1To2.Click
         Dim VerID As Integer
         Dim strVER As String
         Try
@@ -169,7 +169,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmUpgradeFrom2To3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmUpgradeFrom2To3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmUpgradeFrom2To3.Click
         Dim VerID As Integer
         Dim strVER As String
         Try
@@ -196,7 +196,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmUpgradeDatabaseFrom3To4_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmUpgradeDatabaseFrom3To4_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmUpgradeDatabaseFrom3To4.Click
         Dim VerID As Integer
         Dim strVER As String
         Try
@@ -224,7 +224,7 @@ Partial Public Class frmMainProfessional
     ''' Moves the database forward by one step per click. From version 3 it runs only step 4, so a
     ''' second click is needed to reach 5.
     ''' </summary>
-    Private Sub tsmUpgradeDatabaseFrom4To5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmUpgradeDatabaseFrom4To5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmUpgradeDatabaseFrom4To5.Click
         Dim VerID As Integer
         Dim strVER As String
         Try
@@ -254,7 +254,7 @@ Partial Public Class frmMainProfessional
     Private Sub tsmiQuotation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
-    Private Sub tsmOrg_CreateDatabase_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_CreateDatabase_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmOrg_CreateDatabase.Click
         Try
             If IsNothing(ObjectForm.ObjFrmCreateDatabase) = True Then
                 ObjectForm.ObjFrmCreateDatabase = New frmCreateDatabase
@@ -269,7 +269,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmiQuotation_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiQuotation_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiQuotation.Click
         Try
             If IsNothing(ObjectForm.ObjFrmQuotation) = True Then
                 ObjectForm.ObjFrmQuotation = New frmQuotationHeader
@@ -284,7 +284,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tsmiWizard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiWizard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiWizard.Click
         Try
             ' The My.Forms default instance is reused while it is open. It is created again after
             ' it has been closed.
@@ -294,7 +294,7 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
-    Private Sub tmrlogout_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tmrlogout_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrlogout.Tick
         Try
             Dim strSql As String
             Dim strSessionID As String
@@ -322,7 +322,7 @@ Partial Public Class frmMainProfessional
     ''' <summary>
     ''' Creates a new window on each click, unlike the ObjectForm-tracked modules.
     ''' </summary>
-    Private Sub tsmiforcelogout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmiforcelogout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiforcelogout.Click
         Try
             Dim ObjFrmForceLogin As New frmForceLogin
             ObjFrmForceLogin.MdiParent = Me
@@ -336,7 +336,7 @@ Partial Public Class frmMainProfessional
     ''' Same one-step rule as the other upgrade items. From 3 or 4 it applies only the next step, so
     ''' reaching 6 can take several clicks.
     ''' </summary>
-    Private Sub tsmupgradedatabase5to6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmupgradedatabase5to6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmupgradedatabase5to6.Click
         Dim VerID As Integer
         Dim strVER As String
         Try

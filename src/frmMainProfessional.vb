@@ -731,7 +731,7 @@ Partial Public Class frmMainProfessional
 
 
     ''Purpose: Self enquiry creation
-    Private Sub tsmMyEnquiry_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub tsmMyEnquiry_Click(sender As System.Object, e As System.EventArgs) Handles tsmMyEnquiry.Click
         Try
             ' Only one self-enquiry form is kept. A second click brings the existing form forward
             ' and maximises it instead of opening another.
@@ -751,7 +751,7 @@ Partial Public Class frmMainProfessional
 
 #Region "My Menu"
 
-    Private Sub tsmMy_Followup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmMy_Followup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmMy_Followup.Click
         Try
 
             ' Single instance, like the self-enquiry form. The mode is set only when the form is
@@ -771,7 +771,7 @@ Partial Public Class frmMainProfessional
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
     End Sub
-    Private Sub tsmMy_Closure_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmMy_Closure_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmMy_Closure.Click
         Try
 
             ' A new closure form opens on every click, so several can be open at once. LoadClosure
@@ -789,7 +789,7 @@ Partial Public Class frmMainProfessional
 
 #Region "Team Manager"
 
-    Private Sub tsmTM_AssignEnquiry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmTM_AssignEnquiry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmTM_AssignEnquiry.Click
         Try
 
             ' The same assignment form serves the team manager and organisation menus. Only the
@@ -802,7 +802,7 @@ Partial Public Class frmMainProfessional
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
     End Sub
-    Private Sub tsmOrg_AssignEnquiry_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub tsmOrg_AssignEnquiry_Click(sender As System.Object, e As System.EventArgs) Handles tsmOrg_AssignEnquiry.Click
         Try
             Dim AssignEnquiry As New frmAssgin
             AssignEnquiry.MdiParent = Me
@@ -814,7 +814,7 @@ Partial Public Class frmMainProfessional
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
     End Sub
-    Private Sub tsmTM_Closure_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmTM_Closure_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmTM_Closure.Click
         Try
 
             Dim MyClosure As New frmEnquiryStatus
@@ -831,7 +831,7 @@ Partial Public Class frmMainProfessional
 #End Region
 
 #Region "Org setup"
-    Private Sub tsmOrg_EnquiryStatus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmOrg_EnquiryStatus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmOrg_EnquiryStatus.Click
         Try
             Dim MyClosure As New frmEnquiryStatus
             MyClosure.MdiParent = Me

@@ -14,7 +14,7 @@ Partial Public Class frmMyNewEnquiry
 #End Region
 
 #Region "Fill Methods"
-    Private Sub frmMyNewEnquiry_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmMyNewEnquiry_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Icon = My.Resources.GalbetiaLogo
             Cursor = Cursors.WaitCursor
@@ -102,7 +102,7 @@ Partial Public Class frmMyNewEnquiry
     ''' Resetting the shared ids and dropping the shared reference to this form means the next
     ''' opening starts with no enquiry or customer selected.
     ''' </summary>
-    Private Sub frmMyNewEnquiry_closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub frmMyNewEnquiry_closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Try
             wl_cusID = 0
             wl_enqID = 0

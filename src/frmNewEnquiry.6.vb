@@ -298,7 +298,7 @@ Partial Public Class frmNewEnquiry
         End Try
     End Sub
 
-    Private Sub frmNewEnquiry_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmNewEnquiry_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
 
 
@@ -437,7 +437,7 @@ Partial Public Class frmNewEnquiry
 
     End Sub
 
-    Private Sub frmNewEnquiry_closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub frmNewEnquiry_closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Try
             ' Clears the form's IDs and the shared form reference, so the next open starts from a
             ' fresh instance.

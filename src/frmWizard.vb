@@ -67,7 +67,7 @@ Partial Public Class frmWizard
     Friend WithEvents rbTeam As System.Windows.Forms.RadioButton
     Friend WithEvents rbNoteam As System.Windows.Forms.RadioButton
 
-    Private Sub frmWizard_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub frmWizard_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Try
             ' Shows the main window again when the wizard closes.
             ow_Main.Show()
