@@ -10,6 +10,12 @@ RUN=$ROOT/run/test; rm -rf "$RUN"; mkdir -p "$RUN"
 PIDS=""
 cleanup() { for p in $PIDS; do kill "$p" 2>/dev/null; done; }
 trap cleanup EXIT
+# SQL Server stand-in on 127.0.0.1:14333, database EQMS loaded from the shipped schema script.
+SQLSRV=stubs/SqlServer/bin/Debug/SqlServer.exe
+mono $SQLSRV --data "$RUN/sqldata" --load EQMS src/DB/EQMS.sql >"$RUN/schema.log" 2>&1 || { cat "$RUN/schema.log"; echo "0 passed, 1 failed"; exit 1; }
+mono $SQLSRV --data "$RUN/sqldata" --port 14333 >"$RUN/sqlserver.log" 2>&1 &
+PIDS="$PIDS $!"
+for i in $(seq 50); do (echo >/dev/tcp/127.0.0.1/14333) 2>/dev/null && break; sleep 0.2; done
 # FTP server for the attachment jobs (Debian's python3-pyftpdlib): ftp://127.0.0.1:2121, user eqms/eqms.
 mkdir -p "$RUN/ftp"
 /usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p 2121 -u eqms -P eqms -d "$RUN/ftp" -w >"$RUN/ftp.log" 2>&1 &

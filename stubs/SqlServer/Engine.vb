@@ -1,0 +1,376 @@
+' Stand-in for Microsoft SQL Server (stubs/SqlServer): one client session - current database
+' (one SQLite file per database), transactions, and the statements that are not plain SQL
+' (USE, SET, BEGIN TRAN, CREATE/DROP DATABASE, BACKUP, RESTORE, DDL with SQL Server types).
+Imports System.Globalization
+
+''' <summary>What one statement produced, in order.</summary>
+Public Class Outcome
+    Public Kind As String            ' "rows", "count", "done", "env", "error"
+    Public Result As StatementResult
+    Public Count As Long
+    Public CurCmd As Integer
+    Public EnvType As Integer
+    Public EnvNew As String
+    Public EnvOld As String
+    Public Message As String
+End Class
+
+Public Class Session
+    Implements IDisposable
+    Public DataFolder As String
+    Public DbName As String = "master"
+    Public LoginDb As String = "master"
+    Public Db As SqliteDb
+    Public NoCount As Boolean
+    Public TranCount As Integer
+    Private dateCols As HashSet(Of String)
+    Private Shared ReadOnly FileLock As New Object
+    Public Shared Trace As Boolean = Environment.GetEnvironmentVariable("SQLSTANDIN_TRACE") = "1"
+
+    Public Sub New(dataFolder As String)
+        Me.DataFolder = dataFolder
+        Directory.CreateDirectory(dataFolder)
+    End Sub
+
+    Public Function DbPath(name As String) As String
+        Return Path.Combine(DataFolder, name & ".db")
+    End Function
+
+    ''' <summary>Opens a database (master is created on demand, others must exist).</summary>
+    Public Sub OpenDatabase(name As String)
+        Dim p = DbPath(name)
+        If Not File.Exists(p) AndAlso Not name.Equals("master", StringComparison.OrdinalIgnoreCase) Then
+            Throw New SqlStandInException("Cannot open database """ & name & """ requested by the login. The login failed.")
+        End If
+        Dim nd As New SqliteDb(p)
+        If Db IsNot Nothing Then Db.Dispose()
+        Db = nd
+        DbName = name
+        dateCols = Nothing
+        TranCount = 0
+    End Sub
+
+    ''' <summary>Connection-pool reset: roll back, forget SET options, back to the login database.</summary>
+    Public Sub Reset(keepTran As Boolean)
+        If Not keepTran AndAlso Db IsNot Nothing AndAlso Db.InTransaction Then
+            Try : Db.Run("ROLLBACK", Nothing) : Catch : End Try
+            TranCount = 0
+        End If
+        NoCount = False
+        If Not DbName.Equals(LoginDb, StringComparison.OrdinalIgnoreCase) Then OpenDatabase(LoginDb)
+    End Sub
+
+    Private Function DateColumns() As HashSet(Of String)
+        If dateCols Is Nothing Then
+            dateCols = New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+            For Each v In Db.Column("SELECT p.name FROM sqlite_master m JOIN pragma_table_info(m.name) p WHERE m.type = 'table' AND (lower(p.type) LIKE '%date%')")
+                dateCols.Add(CStr(v))
+            Next
+        End If
+        Return dateCols
+    End Function
+
+    ''' <summary>Runs a T-SQL batch; stops at the first error (reported as the last outcome).</summary>
+    Public Function Execute(sql As String, params As Dictionary(Of String, Object)) As List(Of Outcome)
+        Dim outs As New List(Of Outcome)
+        Try
+            For Each stmt In SplitStatements(Tokenize(sql))
+                ExecuteStatement(stmt, params, outs)
+            Next
+        Catch ex As SqlStandInException
+            outs.Add(New Outcome With {.Kind = "error", .Message = ex.Message})
+        Catch ex As Exception
+            outs.Add(New Outcome With {.Kind = "error", .Message = ex.Message})
+        End Try
+        Return outs
+    End Function
+
+    Private Sub Done(outs As List(Of Outcome), Optional count As Long = -1, Optional curCmd As Integer = 0)
+        outs.Add(New Outcome With {.Kind = If(count >= 0 AndAlso Not NoCount, "count", "done"), .Count = Math.Max(count, 0), .CurCmd = curCmd})
+    End Sub
+
+    Private Function Ctx() As Context
+        Return New Context With {.DateColumns = DateColumns(), .DbName = DbName, .TranCount = TranCount}
+    End Function
+
+    Private Function NameAt(toks As List(Of Node), i As Integer) As String
+        If i >= toks.Count Then Throw New SqlStandInException("Incorrect syntax: a name is missing.")
+        Return toks(i).Text
+    End Function
+
+    Private Function StringAfter(toks As List(Of Node), word As String) As String
+        Dim i = toks.FindIndex(Function(x) x.IsWord(word))
+        Dim s = If(i < 0, -1, toks.FindIndex(i, Function(x) x.Kind = "s"c))
+        If s < 0 Then Throw New SqlStandInException("Incorrect syntax: " & word & " = N'path' expected.")
+        Return toks(s).Text
+    End Function
+
+    Private Sub ExecuteStatement(toks As List(Of Node), params As Dictionary(Of String, Object), outs As List(Of Outcome))
+        Dim w0 = If(toks(0).Kind = "w"c, toks(0).Text.ToUpperInvariant(), "")
+        Dim w1 = If(toks.Count > 1 AndAlso toks(1).Kind = "w"c, toks(1).Text.ToUpperInvariant(), "")
+        Select Case w0
+            Case "USE"
+                Dim name = NameAt(toks, 1)
+                Dim old = DbName
+                If Db.InTransaction Then Db.Run("COMMIT", Nothing)
+                OpenDatabase(name)
+                outs.Add(New Outcome With {.Kind = "env", .EnvType = 1, .EnvNew = name, .EnvOld = old})
+                Done(outs)
+            Case "SET"
+                If w1 = "NOCOUNT" Then NoCount = toks.Count > 2 AndAlso toks(2).IsWord("ON")
+                Done(outs) ' IDENTITY_INSERT, DATEFORMAT, ANSI_* ... : nothing to do in SQLite
+            Case "BEGIN"
+                If w1 <> "" AndAlso w1 <> "TRAN" AndAlso w1 <> "TRANSACTION" Then Throw New SqlStandInException("BEGIN ... END blocks are not supported by the SQL Server stand-in.")
+                BeginTran(outs) : Done(outs)
+            Case "COMMIT"
+                CommitTran(outs) : Done(outs)
+            Case "ROLLBACK"
+                RollbackTran(outs) : Done(outs)
+            Case "SAVE"
+                Db.Run("SAVEPOINT """ & NameAt(toks, 2) & """", Nothing) : Done(outs)
+            Case "CREATE"
+                If w1 = "DATABASE" Then
+                    Dim p = DbPath(NameAt(toks, 2))
+                    SyncLock FileLock
+                        If File.Exists(p) Then Throw New SqlStandInException("Database '" & NameAt(toks, 2) & "' already exists. Choose a different database name.")
+                        Using d As New SqliteDb(p)
+                            d.Run("PRAGMA user_version = 1", Nothing)
+                        End Using
+                    End SyncLock
+                    Done(outs)
+                ElseIf w1 = "TABLE" Then
+                    Dim nested = Nest(toks)
+                    StripFileGroups(nested)
+                    Dim c = Ctx()
+                    Db.Run(TranslateCreateTable(nested, c), Nothing)
+                    Dim gi = nested.FindIndex(Function(x) x.Kind = "g"c)
+                    dateCols = Nothing
+                    DateTriggers(nested(gi - 1).Text)
+                    Done(outs)
+                Else
+                    Dim nested = Nest(toks)
+                    RemoveWords(nested, "CLUSTERED", "NONCLUSTERED")
+                    StripFileGroups(nested)
+                    RemoveDbo(nested)
+                    Dim wi = nested.FindIndex(Function(x) x.IsWord("WITH"))
+                    If w1 <> "VIEW" AndAlso wi > 0 AndAlso wi + 1 < nested.Count AndAlso nested(wi + 1).Kind = "g"c Then nested.RemoveRange(wi, 2)
+                    RewriteExpr(nested, Ctx())
+                    Db.Run(Render(nested), Nothing)
+                    Done(outs)
+                End If
+            Case "DROP"
+                If w1 = "DATABASE" Then
+                    Dim name = NameAt(toks, 2)
+                    If name.Equals(DbName, StringComparison.OrdinalIgnoreCase) Then Throw New SqlStandInException("Cannot drop database """ & name & """ because it is currently in use.")
+                    If Not File.Exists(DbPath(name)) Then Throw New SqlStandInException("Cannot drop the database '" & name & "', because it does not exist.")
+                    File.Delete(DbPath(name))
+                Else
+                    Dim nested = Nest(toks)
+                    RemoveDbo(nested)
+                    Db.Run(Render(nested), Nothing)
+                    dateCols = Nothing
+                End If
+                Done(outs)
+            Case "ALTER"
+                AlterTable(Nest(toks))
+                Done(outs)
+            Case "TRUNCATE"
+                Dim nested = Nest(toks)
+                RemoveDbo(nested)
+                Db.Run("DELETE FROM " & Render(nested.GetRange(2, nested.Count - 2)), Nothing)
+                Done(outs)
+            Case "BACKUP"
+                Backup(NameAt(toks, 2), StringAfter(toks, "DISK"))
+                Done(outs)
+            Case "RESTORE"
+                If w1 = "VERIFYONLY" Then
+                    CheckBackupFile(StringAfter(toks, "DISK"))
+                Else
+                    Restore(NameAt(toks, 2), StringAfter(toks, "DISK"))
+                End If
+                Done(outs)
+            Case "PRINT", "DECLARE", "EXEC", "EXECUTE", "IF", "WHILE", "GO"
+                Throw New SqlStandInException("'" & toks(0).Text & "' is not supported by the SQL Server stand-in.")
+            Case Else
+                Dim nested = Nest(toks)
+                If w0 = "INSERT" AndAlso Not nested(1).IsWord("INTO") Then nested.Insert(1, New Node("w"c, "INTO"))
+                If w0 = "DELETE" AndAlso nested.Count > 1 AndAlso Not nested(1).IsWord("FROM") Then nested.Insert(1, New Node("w"c, "FROM"))
+                SysDatabases(nested)
+                RewriteExpr(nested, Ctx())
+                Dim sql = Render(nested)
+                If Trace Then Console.Error.WriteLine("SQL> " & sql)
+                For Each r In Db.Run(sql, params)
+                    If r.IsQuery Then
+                        outs.Add(New Outcome With {.Kind = "rows", .Result = r})
+                        Done(outs, r.Rows.Count, &HC1)
+                    Else
+                        Done(outs, Math.Max(r.Changes, 0), If(w0 = "INSERT", &HC3, If(w0 = "DELETE", &HC4, &HC5)))
+                    End If
+                Next
+        End Select
+    End Sub
+
+    ' ---- transactions ----
+    Public Sub BeginTran(outs As List(Of Outcome))
+        If TranCount = 0 OrElse Not Db.InTransaction Then
+            Db.Run("BEGIN IMMEDIATE", Nothing)
+            TranCount = 1
+            outs.Add(New Outcome With {.Kind = "env", .EnvType = 8, .EnvNew = "tx"})
+        Else
+            TranCount += 1
+        End If
+    End Sub
+
+    Public Sub CommitTran(outs As List(Of Outcome))
+        If TranCount = 0 OrElse Not Db.InTransaction Then TranCount = 0 : Throw New SqlStandInException("The COMMIT TRANSACTION request has no corresponding BEGIN TRANSACTION.")
+        TranCount -= 1
+        If TranCount = 0 Then
+            Db.Run("COMMIT", Nothing)
+            outs.Add(New Outcome With {.Kind = "env", .EnvType = 9, .EnvOld = "tx"})
+        End If
+    End Sub
+
+    Public Sub RollbackTran(outs As List(Of Outcome), Optional savepoint As String = Nothing)
+        If savepoint <> "" Then Db.Run("ROLLBACK TO """ & savepoint & """", Nothing) : Return
+        If TranCount = 0 OrElse Not Db.InTransaction Then TranCount = 0 : Throw New SqlStandInException("The ROLLBACK TRANSACTION request has no corresponding BEGIN TRANSACTION.")
+        TranCount = 0
+        Db.Run("ROLLBACK", Nothing)
+        outs.Add(New Outcome With {.Kind = "env", .EnvType = 10, .EnvOld = "tx"})
+    End Sub
+
+    ' ---- DDL helpers ----
+
+    ''' <summary>Values written to DATETIME columns are stored as 'yyyy-MM-dd HH:mm:ss' (triggers call tsql_dt).</summary>
+    Private Sub DateTriggers(table As String)
+        Dim cols As New List(Of String)
+        For Each r In Db.Run("SELECT name, type FROM pragma_table_info('" & table.Replace("'", "''") & "')", Nothing)
+            For Each row In r.Rows
+                If CStr(row(1)).ToLowerInvariant().Contains("date") Then cols.Add("""" & CStr(row(0)) & """")
+            Next
+        Next
+        Dim q = """" & table & """"
+        Db.Run("DROP TRIGGER IF EXISTS ""tsql_dt_" & table & "_i""; DROP TRIGGER IF EXISTS ""tsql_dt_" & table & "_u""", Nothing)
+        If cols.Count = 0 Then Return
+        Dim sets = String.Join(", ", cols.ConvertAll(Function(c) c & " = tsql_dt(" & c & ")"))
+        Db.Run("CREATE TRIGGER ""tsql_dt_" & table & "_i"" AFTER INSERT ON " & q & " BEGIN UPDATE " & q & " SET " & sets & " WHERE rowid = NEW.rowid; END", Nothing)
+        Db.Run("CREATE TRIGGER ""tsql_dt_" & table & "_u"" AFTER UPDATE OF " & String.Join(", ", cols) & " ON " & q & " BEGIN UPDATE " & q & " SET " & sets & " WHERE rowid = NEW.rowid; END", Nothing)
+    End Sub
+
+    ''' <summary>ALTER TABLE t ADD c type [, c2 type] / DROP COLUMN c; ALTER COLUMN and ADD CONSTRAINT are ignored.</summary>
+    Private Sub AlterTable(nested As List(Of Node))
+        RemoveDbo(nested)
+        If nested.Count < 4 OrElse Not nested(1).IsWord("TABLE") Then Throw New SqlStandInException("Only ALTER TABLE is supported by the SQL Server stand-in.")
+        Dim table = nested(2).Text
+        Dim rest = nested.GetRange(3, nested.Count - 3)
+        If rest(0).IsWord("ADD") AndAlso Not (rest.Count > 1 AndAlso rest(1).IsWord("CONSTRAINT", "PRIMARY", "FOREIGN", "UNIQUE", "CHECK")) Then
+            Dim g = Node.Group(rest.GetRange(1, rest.Count - 1))
+            For Each colDef In Args(g)
+                If colDef.Count > 0 AndAlso colDef(0).IsWord("COLUMN") Then colDef.RemoveAt(0)
+                ' reuse the CREATE TABLE column translation on a one-column table definition
+                Dim fake As New List(Of Node) From {New Node("w"c, "CREATE"), New Node("w"c, "TABLE"), New Node("q"c, table), Node.Group(colDef)}
+                Dim created = TranslateCreateTable(fake, Ctx())
+                Dim colSql = created.Substring(created.IndexOf("("c) + 1)
+                colSql = colSql.Substring(0, colSql.Length - 1)
+                Db.Run("ALTER TABLE """ & table & """ ADD COLUMN " & colSql, Nothing)
+            Next
+            dateCols = Nothing
+            DateTriggers(table)
+        ElseIf rest(0).IsWord("DROP") AndAlso rest.Count > 1 AndAlso rest(1).IsWord("COLUMN") Then
+            For Each c In Args(Node.Group(rest.GetRange(2, rest.Count - 2)))
+                Db.Run("ALTER TABLE """ & table & """ DROP COLUMN " & Render(c), Nothing)
+            Next
+            dateCols = Nothing
+            DateTriggers(table)
+        End If
+        ' ALTER COLUMN / ADD CONSTRAINT / DROP CONSTRAINT: SQLite columns take any type; nothing to do
+    End Sub
+
+    ' ---- databases ----
+
+    ''' <summary>sys.databases / master..sysdatabases are answered from the data folder's files.</summary>
+    Private Sub SysDatabases(nested As List(Of Node))
+        Dim found = False
+        For i = 0 To nested.Count - 1
+            If i >= nested.Count Then Exit For
+            Dim t = nested(i)
+            If t.Kind = "g"c Then SysDatabases(t.Items) : Continue For
+            If t.IsWord("sys") AndAlso i + 2 < nested.Count AndAlso nested(i + 1).IsOp(".") AndAlso nested(i + 2).IsWord("databases") Then
+                nested.RemoveRange(i, 2) : nested(i).Text = "temp.tsql_databases" : found = True
+            ElseIf t.IsWord("sysdatabases", "databases") AndAlso (i = 0 OrElse Not nested(i - 1).IsOp(".")) AndAlso i > 0 AndAlso nested(i - 1).IsWord("FROM", "JOIN") Then
+                t.Text = "temp.tsql_databases" : found = True
+            End If
+        Next
+        If Not found Then Return
+        Db.Run("CREATE TEMP TABLE IF NOT EXISTS tsql_databases (name TEXT COLLATE NOCASE, database_id INTEGER, dbid INTEGER); DELETE FROM temp.tsql_databases", Nothing)
+        Dim id = 0
+        For Each f In Directory.GetFiles(DataFolder, "*.db").OrderBy(Function(x) x)
+            id += 1
+            Dim p As New Dictionary(Of String, Object) From {{"@n", Path.GetFileNameWithoutExtension(f)}, {"@i", CLng(id)}}
+            Db.Run("INSERT INTO temp.tsql_databases VALUES (@n, @i, @i)", p)
+        Next
+    End Sub
+
+    Private Sub Backup(name As String, target As String)
+        If Not File.Exists(DbPath(name)) Then Throw New SqlStandInException("Database '" & name & "' does not exist. Make sure that the name is entered correctly.")
+        Dim dir = Path.GetDirectoryName(Path.GetFullPath(target))
+        If Not Directory.Exists(dir) Then Throw New SqlStandInException("Cannot open backup device '" & target & "'. Operating system error 3(The system cannot find the path specified.).")
+        If File.Exists(target) Then File.Delete(target)
+        Using d As New SqliteDb(DbPath(name))
+            d.Run("VACUUM INTO '" & target.Replace("'", "''") & "'", Nothing)
+        End Using
+    End Sub
+
+    Private Sub CheckBackupFile(source As String)
+        If Not File.Exists(source) Then Throw New SqlStandInException("Cannot open backup device '" & source & "'. Operating system error 2(The system cannot find the file specified.).")
+        Dim head(15) As Byte
+        Using fs = File.OpenRead(source)
+            fs.Read(head, 0, 16)
+        End Using
+        If Encoding.ASCII.GetString(head, 0, 15) <> "SQLite format 3" Then Throw New SqlStandInException("The media family on device '" & source & "' is incorrectly formed. SQL Server cannot process this media family.")
+    End Sub
+
+    ''' <summary>Replaces every table of the database with the backup's (works while others are connected).</summary>
+    Private Sub Restore(name As String, source As String)
+        CheckBackupFile(source)
+        Dim p = DbPath(name)
+        If Not File.Exists(p) Then File.Copy(source, p) : Return
+        Dim target = If(name.Equals(DbName, StringComparison.OrdinalIgnoreCase), Db, New SqliteDb(p))
+        Try
+            If target.InTransaction Then Throw New SqlStandInException("RESTORE DATABASE cannot run inside a transaction.")
+            target.Run("ATTACH DATABASE '" & source.Replace("'", "''") & "' AS bak", Nothing)
+            Try
+                target.Run("BEGIN IMMEDIATE", Nothing)
+                Try
+                    For Each t In target.Column("SELECT name FROM main.sqlite_master WHERE type = 'table' AND name NOT LIKE 'sqlite_%'")
+                        target.Run("DROP TABLE main.""" & CStr(t) & """", Nothing)
+                    Next
+                    For Each r In target.Run("SELECT name, sql FROM bak.sqlite_master WHERE type = 'table' AND name NOT LIKE 'sqlite_%'", Nothing)
+                        For Each row In r.Rows
+                            target.Run(CStr(row(1)), Nothing)
+                            target.Run("INSERT INTO main.""" & CStr(row(0)) & """ SELECT * FROM bak.""" & CStr(row(0)) & """", Nothing)
+                        Next
+                    Next
+                    For Each s In target.Column("SELECT sql FROM bak.sqlite_master WHERE type IN ('index', 'trigger', 'view') AND sql IS NOT NULL")
+                        target.Run(CStr(s), Nothing)
+                    Next
+                    If target.Column("SELECT count(*) FROM bak.sqlite_master WHERE name = 'sqlite_sequence'")(0) > 0 Then
+                        target.Run("DELETE FROM main.sqlite_sequence; INSERT INTO main.sqlite_sequence SELECT * FROM bak.sqlite_sequence", Nothing)
+                    End If
+                    target.Run("COMMIT", Nothing)
+                Catch
+                    target.Run("ROLLBACK", Nothing)
+                    Throw
+                End Try
+            Finally
+                target.Run("DETACH DATABASE bak", Nothing)
+            End Try
+        Finally
+            If target IsNot Db Then target.Dispose()
+        End Try
+        dateCols = Nothing
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Db IsNot Nothing Then Db.Dispose()
+    End Sub
+End Class
