@@ -1,6 +1,7 @@
 Partial Public Class frmNewEnquiry
     Inherits System.Windows.Forms.Form
     Implements ITransaction
+    Private bw_Add, bw_Modify, bw_Delete As Boolean
 
 #Region "Date Retrieve Business logic Functions"
 

@@ -439,7 +439,14 @@ Partial Public Class MyEditionMain
 #End Region
 
 #Region "Exit"
+    ''' <summary>
+    ''' Application.Exit raises Closing again (under Mono without end), and Closing calls this, so
+    ''' wb_Exiting lets it run once.
+    ''' </summary>
+    Private wb_Exiting As Boolean
     Private Sub wp_Exit()
+        If wb_Exiting Then Exit Sub
+        wb_Exiting = True
         Dim rand As System.Random = New System.Random
         Try
             Me.Cursor = Cursors.WaitCursor

@@ -4,7 +4,7 @@
 ''' that form closes unless reset.
 ''' </summary>
 Module ObjectForm
-    Public ObjFrmRegister As frmRegisterTo
+    Public ObjFrmRegister As frmRegister
     Public ObjFrmParameter As frmParameter
     Public ObjFrmEmployee As frmEmployee
     Public ObjFrmTeam As frmTeam

@@ -1,6 +1,6 @@
 Public Class frmDMSControlPanel : Implements EQMS.IMaster
     Dim ws_DMSPath As String
-    Dim objCB As New EQMS.clsDMS
+    Dim objCB As New EQMS.Customer
 
     Private Function wf_Isvalid() As Boolean Implements EQMS.IMaster.wf_Isvalid
 

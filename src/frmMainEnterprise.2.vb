@@ -255,7 +255,14 @@ Partial Public Class frmMainEnterprise
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Application.Exit raises Closing again (under Mono without end), and Closing calls this, so
+    ''' wb_Exiting lets it run once.
+    ''' </summary>
+    Private wb_Exiting As Boolean
     Private Sub wp_Exit()
+        If wb_Exiting Then Exit Sub
+        wb_Exiting = True
         Dim mb_result As Boolean
         Dim ln_CustNo As Integer
         Dim r_obj As New Random

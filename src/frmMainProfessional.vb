@@ -4,6 +4,52 @@ Imports System.IO
 Partial Public Class frmMainProfessional
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' The window's load steps, as frmMain does them: the logout timer, rights, the title and the
+    ''' session. (This window has no reminder handler, so tmrReminder stays off.)
+    ''' </summary>
+    Private Sub frmMainProfessional_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            tmrlogout.Enabled = True
+            ' A gl_EmpID of -1 skips the rights check and the session, and shows the Sys Admin items.
+            If gl_EmpID <> -1 Then
+                wp_CheckViewRights()
+            Else
+                tmrlogout.Enabled = False
+                tsmZap.Visible = False
+                tsmUpgradeDatabase.Visible = True
+                tsmiSysAdmin.Visible = True
+            End If
+            Me.Text = Product_Name & " - " & Product_Version & " " & Product_Edition & " [" & gl_EmployeeName & "]"
+            If gl_EmpID <> -1 And gs_SessionID = "" Then
+                gs_SessionID = og_License.GetSessionID()
+                wp_updatesessionID()
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' This window has no wp_Exit (no backup step): closing clears the session and ends the
+    ''' program. Application.Exit raises Closing again, so wb_Exiting lets it run once.
+    ''' </summary>
+    Private wb_Exiting As Boolean
+    Private Sub frmMainProfessional_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        If wb_Exiting Then Exit Sub
+        wb_Exiting = True
+        Try
+            If tmrlogout.Enabled Then wp_DeletesessionID()
+            Application.Exit()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        End Try
+    End Sub
+
+    Private Sub tsmExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmExit.Click
+        Me.Close()
+    End Sub
+
 #Region "Backup"
     ''' <summary>
     ''' Archives the whole EQMS_DMS folder under DMSPath into one .bup file inside a folder per

@@ -1,6 +1,9 @@
 Partial Public Class frmMyNewEnquiry
     Inherits System.Windows.Forms.Form
     Implements ITransaction
+    Private ll_RemindEnqID As Long = 0
+    Dim wl_enqNumber As Long
+    Dim wb_FTPEnable As Boolean
 
 #Region "Public Property"
     Public Property Remind_EnquiryNo() As Long

@@ -1,6 +1,8 @@
 Partial Public Class frmWizard
     Inherits System.Windows.Forms.Form
     Implements ITransaction
+    Private OTrans As New clsDataStore.Access.Transaction
+    Private odt_Employee As DataTable
 
     Private Sub btnNxtProduct_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNxtProduct.Click
 

@@ -1,0 +1,337 @@
+' Tests of the Product, Customer and Tax masters (frmProduct, frmCustomer, frmTax): each form is
+' opened, its fields filled and its own toolbar buttons / grid handler / IMaster members run
+' against the database: a new row is saved, edited, an empty or duplicate name is refused, a row
+' in use is not deleted and an unused row is.
+' They need the shared setup (EQMS.ini pointing at the SQL Server stand-in, and a sign-in with a
+' profile holding the add/edit/delete rights of modules 4, 5 and 6) to have run first.
+' The program's controls and modules are Friend, so the tests reach them by name (Controls.Find,
+' ToolStrip items, reflection); message boxes are answered by DialogAnswerer.
+Imports System.Reflection
+Imports System.Threading
+Imports System.Windows.Forms
+Imports Xunit
+
+<Collection("Database")>
+Public Class MasterFormsTests
+
+    Public Sub New()
+        TestSetup.RunOnUiThread(Sub()
+                                    TestSetup.SignIn()
+                                    TestSetup.CloseForms()
+                                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ProductMaster_SavesEditsRefusesAndDeletes()
+        RunOnUiThread(
+            Sub()
+                Dim name As String = "UT Product " & Stamp()
+                Using f As Form = NewForm("frmProduct"), dlg As New DialogAnswerer
+                    f.Show()
+                    Application.DoEvents()
+
+                    ' An empty name is refused and nothing is written.
+                    Assert.False(Master(f).wf_Isvalid())
+                    Assert.NotEqual("", ErrorOf(f, "txtName"))
+
+                    ' Save a new row.
+                    Box(f, "txtName").Text = name
+                    Box(f, "txtCode").Text = "C-1"
+                    Box(f, "txtDescription").Text = "O'Brien's widget"
+                    Box(f, "txtPrice").Text = "12.5"
+                    Press(f, "btnSave")
+                    Dim id As Long = CLng(Scalar("SELECT prodID FROM Product WHERE prodName = '" & name & "'"))
+                    Assert.Equal("O'Brien's widget", Scalar("SELECT prodDescription FROM Product WHERE prodID = " & id))
+                    Assert.Equal(12.5, CDbl(Scalar("SELECT prodPrice FROM Product WHERE prodID = " & id)))
+                    Assert.True(CBool(Scalar("SELECT prodIsActive FROM Product WHERE prodID = " & id)))
+
+                    ' The same name again is refused.
+                    Box(f, "txtName").Text = name
+                    Assert.False(Master(f).wf_Isvalid())
+                    Master(f).wp_Clear()
+
+                    ' Pick it in the grid, edit and save.
+                    SelectGridRow(f, "grdProduct", id)
+                    Assert.Equal(name, Box(f, "txtName").Text)
+                    Box(f, "txtPrice").Text = "20"
+                    Check(f, "chkIsActive").Checked = False
+                    Press(f, "btnSave")
+                    Assert.Equal(20.0, CDbl(Scalar("SELECT prodPrice FROM Product WHERE prodID = " & id)))
+                    Assert.False(CBool(Scalar("SELECT prodIsActive FROM Product WHERE prodID = " & id)))
+                    Assert.Equal(1L, CLng(Scalar("SELECT COUNT(1) FROM Product WHERE prodName = '" & name & "'")))
+
+                    ' A product on an enquiry is not deleted; once unused it is.
+                    Dim useID As Long = Insert("INSERT INTO EnquiryProduct(enqID, prodID, epQuantity, epRate, epAmount) VALUES(0, " & id & ", 1, 1, 1)")
+                    Try
+                        SelectGridRow(f, "grdProduct", id)
+                        Press(f, "btnDelete")
+                        Assert.Equal(1L, CLng(Scalar("SELECT COUNT(1) FROM Product WHERE prodID = " & id)))
+                        Assert.Contains(dlg.Seen, Function(t) t.Contains("Cannot Delete"))
+                    Finally
+                        Execute("DeleteStatement", "DELETE FROM EnquiryProduct WHERE epID = " & useID)
+                    End Try
+                    SelectGridRow(f, "grdProduct", id)
+                    Press(f, "btnDelete")
+                    Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM Product WHERE prodID = " & id)))
+                    f.Close()
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CustomerMaster_SavesEditsRefusesAndDeletes()
+        RunOnUiThread(
+            Sub()
+                Dim name As String = "UT Customer " & Stamp()
+                Dim typeID As Long = Insert("INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(1, 'UT Type " & Stamp() & "', 1)")
+                Try
+                    Using f As Form = NewForm("frmCustomer"), dlg As New DialogAnswerer
+                        f.Show()
+                        Application.DoEvents()
+
+                        Box(f, "txtName").Text = "   "
+                        Press(f, "btnSave")
+                        Assert.NotEqual("", ErrorOf(f, "txtName"))
+
+                        Box(f, "txtName").Text = name
+                        Box(f, "txtContactPerson").Text = "Ann"
+                        Box(f, "txtMobileNo").Text = "9800000001"
+                        Box(f, "txtEmail").Text = "ann@example.com"
+                        PickValue(Combo(f, "cboCustType"), typeID)
+                        Press(f, "btnSave")
+                        Dim id As Long = CLng(Scalar("SELECT cusID FROM Customer WHERE cusName = '" & name & "'"))
+                        Assert.Equal(typeID, CLng(Scalar("SELECT cusType_usrcID FROM Customer WHERE cusID = " & id)))
+                        Assert.Equal(0L, CLng(Scalar("SELECT cusRegion_usrcID FROM Customer WHERE cusID = " & id)))
+                        Assert.Equal("9800000001", Scalar("SELECT cusMobileNo FROM Customer WHERE cusID = " & id))
+
+                        Box(f, "txtName").Text = name
+                        Assert.False(Master(f).wf_Isvalid())
+                        Master(f).wp_Clear()
+
+                        SelectGridRow(f, "grdCustomer", id)
+                        Assert.Equal("Ann", Box(f, "txtContactPerson").Text)
+                        Assert.Equal(CInt(typeID), CInt(Combo(f, "cboCustType").SelectedValue))
+                        Box(f, "txtContactPerson").Text = "Bob"
+                        Press(f, "btnSave")
+                        Assert.Equal("Bob", Scalar("SELECT cusContactPerson FROM Customer WHERE cusID = " & id))
+
+                        Dim enqID As Long = Insert("INSERT INTO Enquiry(cusID, enqName) VALUES(" & id & ", 'UT')")
+                        Try
+                            SelectGridRow(f, "grdCustomer", id)
+                            Press(f, "btnDelete")
+                            Assert.Equal(1L, CLng(Scalar("SELECT COUNT(1) FROM Customer WHERE cusID = " & id)))
+                        Finally
+                            Execute("DeleteStatement", "DELETE FROM Enquiry WHERE enqID = " & enqID)
+                        End Try
+                        SelectGridRow(f, "grdCustomer", id)
+                        Press(f, "btnDelete")
+                        Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM Customer WHERE cusID = " & id)))
+                        f.Close()
+                    End Using
+                Finally
+                    Execute("DeleteStatement", "DELETE FROM usrChild WHERE usrcID = " & typeID)
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TaxMaster_SavesEditsRefusesAndDeletes()
+        RunOnUiThread(
+            Sub()
+                Dim name As String = "UT Tax " & Stamp()
+                Using f As Form = NewForm("frmTax"), dlg As New DialogAnswerer
+                    f.Show()
+                    Application.DoEvents()
+
+                    Assert.False(Master(f).wf_Isvalid())
+
+                    Box(f, "txtName").Text = name
+                    Box(f, "txtPercentage").Text = "abc"
+                    Assert.False(Master(f).wf_Isvalid())
+                    Box(f, "txtPercentage").Text = "12.5"
+                    Radio(f, "rdoDeduct").Checked = True
+                    Press(f, "btnSave")
+                    Dim id As Long = CLng(Scalar("SELECT taxID FROM Tax WHERE taxName = '" & name & "'"))
+                    Assert.Equal(12.5, CDbl(Scalar("SELECT taxPercentage FROM Tax WHERE taxID = " & id)))
+                    Assert.False(CBool(Scalar("SELECT taxAddDeduct FROM Tax WHERE taxID = " & id)))
+                    Assert.True(CBool(Scalar("SELECT taxIsActive FROM Tax WHERE taxID = " & id)))
+
+                    Box(f, "txtName").Text = name
+                    Assert.False(Master(f).wf_Isvalid())
+                    Master(f).wp_Clear()
+
+                    SelectGridRow(f, "grdTax", id)
+                    Assert.True(Radio(f, "rdoDeduct").Checked)
+                    Box(f, "txtPercentage").Text = "0"
+                    Box(f, "txtAmount").Text = "50"
+                    Radio(f, "rdoAdd").Checked = True
+                    Press(f, "btnSave")
+                    Assert.Equal(50.0, CDbl(Scalar("SELECT taxAmount FROM Tax WHERE taxID = " & id)))
+                    Assert.True(CBool(Scalar("SELECT taxAddDeduct FROM Tax WHERE taxID = " & id)))
+
+                    Dim useID As Long = Insert("INSERT INTO QuotationTax(qhID, taxID, qtaxTaxableAmount, qtaxPercentage, qtaxAmount) VALUES(0, " & id & ", 0, 0, 50)")
+                    Try
+                        SelectGridRow(f, "grdTax", id)
+                        Press(f, "btnDelete")
+                        Assert.Equal(1L, CLng(Scalar("SELECT COUNT(1) FROM Tax WHERE taxID = " & id)))
+                    Finally
+                        Execute("DeleteStatement", "DELETE FROM QuotationTax WHERE qtaxID = " & useID)
+                    End Try
+                    SelectGridRow(f, "grdTax", id)
+                    Press(f, "btnDelete")
+                    Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM Tax WHERE taxID = " & id)))
+                    f.Close()
+                End Using
+            End Sub)
+    End Sub
+
+#Region "Helpers"
+
+    Private Shared Function Stamp() As String
+        Return Guid.NewGuid().ToString("N").Substring(0, 8)
+    End Function
+
+    ''' <summary>Runs the body on its own STA thread (forms and message boxes need one).</summary>
+    Private Shared Sub RunOnUiThread(ByVal body As Action)
+        Dim failure As Exception = Nothing
+        Dim t As New Thread(Sub()
+                                Try
+                                    body()
+                                Catch ex As Exception
+                                    failure = ex
+                                End Try
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        t.Join()
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    ''' <summary>
+    ''' Creates the program's form by name, so this file compiles before the forms join EQMS.vbproj.
+    ''' </summary>
+    Private Shared Function NewForm(ByVal name As String) As Form
+        Return CType(Activator.CreateInstance(GetType(EQMS.IMaster).Assembly.GetType("EQMS." & name, True)), Form)
+    End Function
+
+    Private Shared Function Master(ByVal f As Form) As EQMS.IMaster
+        Return CType(f, EQMS.IMaster)
+    End Function
+
+    Private Shared Function Find(ByVal f As Form, ByVal name As String) As Control
+        Dim found() As Control = f.Controls.Find(name, True)
+        Assert.True(found.Length > 0, "control " & name & " not found")
+        Return found(0)
+    End Function
+
+    Private Shared Function Box(ByVal f As Form, ByVal name As String) As TextBox
+        Return CType(Find(f, name), TextBox)
+    End Function
+
+    Private Shared Function Check(ByVal f As Form, ByVal name As String) As CheckBox
+        Return CType(Find(f, name), CheckBox)
+    End Function
+
+    Private Shared Function Radio(ByVal f As Form, ByVal name As String) As RadioButton
+        Return CType(Find(f, name), RadioButton)
+    End Function
+
+    Private Shared Function Combo(ByVal f As Form, ByVal name As String) As ComboBox
+        Return CType(Find(f, name), ComboBox)
+    End Function
+
+    ''' <summary>Selects the list item whose value (usrcID) is id.</summary>
+    Private Shared Sub PickValue(ByVal cbo As ComboBox, ByVal id As Long)
+        For i As Integer = 0 To cbo.Items.Count - 1
+            If CLng(CType(cbo.Items(i), DataRowView)(cbo.ValueMember)) = id Then
+                cbo.SelectedIndex = i
+                Return
+            End If
+        Next
+        Throw New Exception("value " & id & " not in " & cbo.Name)
+    End Sub
+
+    ''' <summary>Clicks a TlStrip button (New, Save, Delete, Close) as the user would.</summary>
+    Private Shared Sub Press(ByVal f As Form, ByVal name As String)
+        Dim item As ToolStripItem = CType(Find(f, "TlStrip"), ToolStrip).Items(name)
+        Assert.True(item.Enabled, name & " is disabled (rights of the signed-in profile?)")
+        item.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function ErrorOf(ByVal f As Form, ByVal name As String) As String
+        Dim ep As ErrorProvider = CType(f.GetType().GetProperty("errProvider", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(f, Nothing), ErrorProvider)
+        Return ep.GetError(Find(f, name))
+    End Function
+
+    ''' <summary>Makes the grid row holding the id (hidden column 0) current and runs the form's CellClick handler.</summary>
+    Private Shared Sub SelectGridRow(ByVal f As Form, ByVal gridName As String, ByVal id As Long)
+        Dim grid As DataGridView = CType(Find(f, gridName), DataGridView)
+        For Each row As DataGridViewRow In grid.Rows
+            If CLng(row.Cells(0).Value) = id Then
+                grid.CurrentCell = row.Cells(1)
+                f.GetType().GetMethod(gridName & "_CellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, New Object() {grid, New DataGridViewCellEventArgs(1, row.Index)})
+                Application.DoEvents()
+                Return
+            End If
+        Next
+        Throw New Exception("row " & id & " not in " & gridName)
+    End Sub
+
+    ''' <summary>Calls a Shared member of the program's data layer (clsDataStore.Access), which is Friend to the tests.</summary>
+    Private Shared Function Execute(ByVal member As String, ByVal sql As String) As Object
+        Dim access As Type = GetType(EQMS.IMaster).Assembly.GetType("EQMS.clsDataStore+Access", True)
+        Dim m As MethodInfo = access.GetMethod(member, BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic, Nothing, New Type() {GetType(String)}, Nothing)
+        Return m.Invoke(Nothing, New Object() {sql})
+    End Function
+
+    Private Shared Function Scalar(ByVal sql As String) As Object
+        Return Execute("GetSingleValue", sql)
+    End Function
+
+    Private Shared Function Insert(ByVal sql As String) As Long
+        Return CLng(Execute("InsertStatement", sql))
+    End Function
+
+    ''' <summary>
+    ''' While alive, answers every modal dialog (MsgBox, MessageBox) with Yes/OK and records its
+    ''' caption and texts in Seen. Under Mono the message box is a Form run by ShowDialog, so a
+    ''' UI-thread timer sees it in Application.OpenForms.
+    ''' </summary>
+    Private NotInheritable Class DialogAnswerer
+        Implements IDisposable
+
+        Public ReadOnly Seen As New List(Of String)
+        Private ReadOnly wt_Timer As New System.Windows.Forms.Timer With {.Interval = 50}
+
+        Public Sub New()
+            AddHandler wt_Timer.Tick, AddressOf Tick
+            wt_Timer.Start()
+        End Sub
+
+        Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
+            Dim open As New List(Of Form)
+            For Each frm As Form In Application.OpenForms
+                open.Add(frm)
+            Next
+            For Each frm As Form In open
+                If frm.Modal Then
+                    Dim text As String = frm.Text
+                    For Each fi As FieldInfo In frm.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+                        If fi.FieldType Is GetType(String) Then text &= " | " & CStr(fi.GetValue(frm))
+                    Next
+                    Seen.Add(text)
+                    frm.DialogResult = DialogResult.Yes
+                End If
+            Next
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            wt_Timer.Stop()
+            wt_Timer.Dispose()
+        End Sub
+    End Class
+
+#End Region
+
+End Class
