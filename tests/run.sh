@@ -5,7 +5,7 @@ set -u
 cd "$(dirname "$0")/.."
 ROOT=$PWD
 export MONO_IOMAP=all
-dotnet build EQMS.slnx -nologo -v q -clp:ErrorsOnly || { echo "0 passed, 1 failed"; exit 1; }
+flock /tmp/eqms-build.lock dotnet build EQMS.slnx -nologo -v q -clp:ErrorsOnly || { echo "0 passed, 1 failed"; exit 1; }
 RUN=$ROOT/run/test; rm -rf "$RUN"; mkdir -p "$RUN"
 PIDS=""
 cleanup() { for p in $PIDS; do kill "$p" 2>/dev/null; done; }
