@@ -112,7 +112,10 @@ Public Class frmQuotationDetail
     Public Sub wp_Retrieve() Implements ITransaction.wp_Retrieve
         Try
             Dim ldr_Row As DataRow = dt_QuotDetail.Rows.Find(wl_QDStaticID)
-            cboProduct.SelectedValue = ldr_Row("ProdID")
+            ' Matched by number: the line's ProdID and the list's prodID may differ in type.
+            For li_Index As Integer = 0 To cboProduct.Items.Count - 1
+                If CLng(CType(cboProduct.Items(li_Index), DataRowView)("prodID")) = CLng(ldr_Row("ProdID")) Then cboProduct.SelectedIndex = li_Index
+            Next
             txtDescription.Text = ldr_Row("ProdDescription") & ""
             txtUnit.Text = ldr_Row("qdUnit") & ""
             txtQty.Text = ldr_Row("Qty") & ""
