@@ -253,6 +253,7 @@ Partial Public Class MyEditionMain
                         If IsNothing(ObjFrmFollowUp) = True Then
                             ObjFrmFollowUp = New frmFollowUp
                             ObjFrmFollowUp.MdiParent = Me
+                            ObjFrmFollowUp.LoadFolloup = 38
                             ObjFrmFollowUp.Show()
                         Else
                             ObjFrmFollowUp.Focus()
@@ -266,6 +267,7 @@ Partial Public Class MyEditionMain
                         If IsNothing(ObjFrmEnquiryStatus) = True Then
                             ObjFrmEnquiryStatus = New frmEnquiryStatus
                             ObjFrmEnquiryStatus.MdiParent = Me
+                            ObjFrmEnquiryStatus.LoadClosure = 39
                             ObjFrmEnquiryStatus.Show()
                         Else
                             ObjFrmEnquiryStatus.Focus()

@@ -359,8 +359,8 @@ Partial Public Class frmAdhocTeamEnquiry
             wb_FTP_Unable = FTPEnable
             Call wp_CreateTreeView()
             Call wp_Fill()
-            grdProductDetails.DataSource = dt_ProductDetail
-            grdOrderProduct.DataSource = dt_OrderProductDetail
+            ' The product and order grids are bound in wp_GiveHeaderName once their tables have
+            ' columns: Mono's DataGridView makes its columns only when DataSource is set.
 
             ' This starts the amount at 0, the same value wp_Retrieve shows for a missing amount.
             txtAmount.Text = 0

@@ -420,6 +420,7 @@ Partial Public Class frmAdhocTeamEnquiry
                      " EnquiryProduct.epRate AS [Rate], EnquiryProduct.epAmount AS [Amount] FROM Product INNER JOIN EnquiryProduct " & _
                      "ON Product.prodID = EnquiryProduct.prodID WHERE 1 <> 1"
             clsDataStore.Access.FillStatement(ls_Sql, dt_ProductDetail)
+            grdProductDetails.DataSource = dt_ProductDetail
             wp_AddTableStylesToProduct()
 
             ls_Sql = "SELECT Product.prodName AS [Product Name], OrderProduct.opQuantity AS [Quantity], " & _

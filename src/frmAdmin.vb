@@ -172,10 +172,8 @@ Public Class frmAdmin
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Try
             If wf_Isvalid() Then
-                'Delete the original EQMS.INI file
-                File.Delete(sl_ApplicationPath & "\" & "EQMS.ini")
-
-                'Write INI default settings
+                'Write INI default settings; the other keys ([App] Edition, [SqlServer], licence
+                ' keys) stay, so the next start still finds them.
                 ls_DbPath = Me.txtDbPath.Text
                 If Not ls_DbPath = "" Then
                     INIReadWrite.INIWrite(sl_INIPath, "App", "Path", ls_DbPath)

@@ -527,7 +527,7 @@ Public Class frmAssgin
             End If
             ' Remembers the clicked enquiry for More Details. It is reset to 0 by wp_Clear, and
             ' More Details then refuses to open.
-            wl_enqID = CInt(Me.grdAssginEnquiry.Item("EnqID", grdAssginEnquiry.CurrentRow.Index).Value)
+            wl_enqID = CInt(Me.grdAssginEnquiry.CurrentRow.Cells("EnqID").Value)
             ErrAssignEnquiry.SetError(grdAssginEnquiry, "")
 
             Me.Cursor = Cursors.Arrow

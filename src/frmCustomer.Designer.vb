@@ -503,7 +503,7 @@ Partial Class frmCustomer
         Me.lblProDet.AutoSize = True
         Me.lblProDet.Font = New System.Drawing.Font("Verdana", 20.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblProDet.ForeColor = System.Drawing.Color.FromArgb(CType(CType(176, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(103, Byte), Integer))
-        Me.lblProDet.Location = New System.Drawing.Point(155, 11)
+        Me.lblProDet.Location = New System.Drawing.Point(175, 11)
         Me.lblProDet.Name = "lblProDet"
         Me.lblProDet.Size = New System.Drawing.Size(107, 32)
         Me.lblProDet.TabIndex = 670

@@ -16,8 +16,8 @@ Partial Public Class frmEnquiryHistory
             Me.Cursor = Cursors.WaitCursor
             ' The FTP setting is read once at load and kept for the life of the form.
             wb_FTP_Unable = BasCommon.FTPEnable
-            grdProductDetails.DataSource = dt_ProductDetail
-            grdOrderProduct.DataSource = dt_OrderProductDetail
+            ' The product and order grids are bound in wp_GiveHeaderName once their tables have
+            ' columns: Mono's DataGridView makes its columns only when DataSource is set.
             ' The amount box starts at 0 before any enquiry is picked.
             txtAmount.Text = 0
 

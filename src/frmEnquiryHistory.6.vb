@@ -27,6 +27,7 @@ Partial Public Class frmEnquiryHistory
                "WHERE 1 <> 1"
 
             Call clsDataStore.Access.FillStatement(ls_SQL, dt_ProductDetail)
+            grdProductDetails.DataSource = dt_ProductDetail
             Call wp_AddTableStylesToProduct()
 
             ls_SQL = "SELECT Product.prodName AS [Product Name], OrderProduct.opQuantity AS [Quantity]," & _

@@ -294,9 +294,9 @@ Partial Public Class frmFTPControlPanel
             Dim ftpReq As FtpWebRequest
             ftpReq = CType(WebRequest.Create(DirPath), FtpWebRequest)
             ftpReq.Credentials = New NetworkCredential(suserid, spwd)
-            ' The path is treated as present only if the PWD request succeeds; any exception
-            ' returns False.
-            ftpReq.Method = "PWD"
+            ' The path is treated as present only if listing it succeeds; any exception returns
+            ' False. (PWD proved nothing where the client sends it without changing to the path.)
+            ftpReq.Method = "NLST"
 
             'Making the actual request by GetResponse() method
             ftpResp = CType(ftpReq.GetResponse(), FtpWebResponse)
@@ -319,8 +319,10 @@ Partial Public Class frmFTPControlPanel
             spwd = objCB.Password
             surl = objCB.URL
             If suserid <> "Not Defined" And spwd <> "Not Defined" And surl <> "Not Defined" Then
-                If Directory.Exists("C:\Temp\EQMS_DMS") = False Then
-                    Directory.CreateDirectory("C:\Temp\EQMS_DMS")
+                ' Folder calls take the path as the platform writes it (modUtility.wf_LocalPath);
+                ' the file calls below map the backslashes themselves.
+                If Directory.Exists(wf_LocalPath("C:\Temp\EQMS_DMS")) = False Then
+                    Directory.CreateDirectory(wf_LocalPath("C:\Temp\EQMS_DMS"))
                 End If
                 'Creating FtpWebRequest object with download file path and casting to FtpWebRequest
                 Dim ftpReq As FtpWebRequest = CType(WebRequest.Create(surl & "/EQMS_DMS/DMSTemp/" & ls_ViewFileName), FtpWebRequest)

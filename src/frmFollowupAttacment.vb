@@ -195,7 +195,8 @@ Public Class frmFollowupAttacment
         Dim lr_newrow As DataRow = dt_FollowUpAttachment.NewRow
         Dim ll_RowsAffected As Long
         Dim lt_transaction As New clsDataStore.Access.Transaction
-        Dim ls_FileName = Split(txtFileName.Text, "\")
+        ' The file name is the part after the last separator ("\" on Windows, "/" under Mono).
+        Dim ls_FileName = Split(txtFileName.Text, Path.DirectorySeparatorChar)
         Dim ls_FileAttach As Integer = ls_FileName.GetUpperBound(0)
         Cursor = Cursors.WaitCursor
         Try
@@ -323,7 +324,7 @@ Public Class frmFollowupAttacment
             Dim ls_FileName As String()
             Dim i_FileAttach As Integer
 
-            ls_FileName = Split(ls_FileFrom, "\")
+            ls_FileName = Split(ls_FileFrom, Path.DirectorySeparatorChar)
             i_FileAttach = ls_FileName.GetUpperBound(0)
 
             File.Copy(ls_FileFrom, FilePath & "\" & ls_FileName(i_FileAttach))

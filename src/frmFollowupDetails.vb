@@ -346,14 +346,18 @@ Public Class frmFollowupDetails
         Try
             Dim dr As DataRow = dt_FollowUpDeatil.Rows.Find(wl_enqId)
             dtpFupDate.Text = dr.Item("fupDate")
-            dtpFupTime.Text = dr.Item("fupTime")
-            cboFupType.SelectedValue = dr.Item("fupType_usrcID")
+            ' The times ("22:16") are read as DateTimePicker.Text reads them on .NET (DateTime.Parse,
+            ' today at that time); Mono's Text parses only the picker's own format ("HH:mm tt").
+            dtpFupTime.Value = DateTime.Parse(dr.Item("fupTime"))
+            ' The ids are Int64 in the detail table and Int32 in the lists; Mono's SelectedValue
+            ' matches only the same type (.NET converts), so they are given as Int32.
+            cboFupType.SelectedValue = CInt(dr.Item("fupType_usrcID"))
             txtFupRemarks.Text = dr.Item("fupRemarks")
             dtpNextFupDate.Value = dr.Item("fupNextDate")
-            dtpNextFupTime.Text = dr.Item("fupNextTime")
+            dtpNextFupTime.Value = DateTime.Parse(dr.Item("fupNextTime"))
             txtNextFupRemarks.Text = dr.Item("fupNextRemarks")
             chkRemindme.Checked = dr.Item("enqIsReminderNeeded")
-            cboRemindBefore.SelectedValue = dr.Item("enqRemindBefore_syscID")
+            cboRemindBefore.SelectedValue = CInt(dr.Item("enqRemindBefore_syscID"))
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")

@@ -1,20 +1,20 @@
 ''' <summary>
 ''' Sign-in window, the program's first form. Load sets the edition from EQMS.ini and builds the
-''' licence, admin-form and main-window objects; OK checks the login against Employee and goes on
+''' licence and main-window objects; OK checks the login against Employee and goes on
 ''' to the licence notice (modStart.wp_ShowStart); Cancel ends the program.
 ''' </summary>
 Public Class frmLogin
 
     ''' <summary>
-    ''' lg_Edition is set first, because gp_SetLicenseObject, wp_EditionINISettings and
-    ''' wp_SetMDIEdition all read it.
+    ''' lg_Edition is set first, because gp_SetLicenseObject and wp_SetMDIEdition read it. The
+    ''' admin form (wp_EditionINISettings) is left to the INI Settings menus, which make it only
+    ''' while ObjFrmAdmin is Nothing.
     ''' </summary>
     Private Sub frmLogin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ObjectForm.ObjFrmLogin = Me
             lg_Edition = CInt(Val(wf_ReadINI_Edition()))
             gp_SetLicenseObject()
-            wp_EditionINISettings()
             wp_SetMDIEdition()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")

@@ -404,4 +404,168 @@ Partial Public Class frmMainProfessional
         End Try
     End Sub
 
+#Region "Items this window had no code for (the same items' handlers in frmMain)"
+    Private Sub tsmProfileRights_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmProfileRights.Click
+        Try
+            If IsNothing(ObjectForm.ObjFrmProfileRights) = True Then
+                ObjectForm.ObjFrmProfileRights = New frmProfileRights
+                ObjectForm.ObjFrmProfileRights.MdiParent = Me
+                ObjectForm.ObjFrmProfileRights.Show()
+            Else
+                ObjectForm.ObjFrmProfileRights.Focus()
+                ObjectForm.ObjFrmProfileRights.WindowState = FormWindowState.Maximized
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "EQMS")
+        End Try
+    End Sub
+
+    Private Sub tsmRegisterTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmRegisterTo.Click
+        Try
+            frmRegister.MdiParent = ow_Main
+            frmRegister.Show()
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "EQMS")
+        End Try
+    End Sub
+
+    Private Sub tsmINISettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmINISettings.Click
+        Try
+            If IsNothing(ObjFrmAdmin) Then
+                wp_EditionINISettings()
+                ObjFrmAdmin.MdiParent = Me
+                ObjFrmAdmin.Show()
+            Else
+                ObjFrmAdmin.Focus()
+                ObjFrmAdmin.WindowState = FormWindowState.Normal
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "EQMS")
+        End Try
+    End Sub
+
+    Private Sub tsmAttachmentBackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmAttachmentBackup.Click
+        Try
+            wp_DMSBackup()
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "EQMS")
+        End Try
+    End Sub
+
+    Private Sub tsmAttachmentRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmAttachmentRestore.Click
+        Try
+            wp_DMS_Restore()
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "EQMS")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Backs the attachments up into the saved backup folder; when that folder does not exist it
+    ''' asks for one first and saves it in the Backup settings row.
+    ''' </summary>
+    Private Function wp_DMSBackup() As Boolean
+        Dim ls_BackupPath As String = BackupPath
+        Try
+            If Not IO.Directory.Exists(ls_BackupPath) Then
+                If (MessageBox.Show("DMS path not set." & vbCrLf & _
+                                    "To continue with backup please select a Backup Path" & vbCrLf & vbCrLf & _
+                                    "Do you wish to continue ?", "DMS path not defined", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes) Then
+                    Dim folderDlg As New System.Windows.Forms.FolderBrowserDialog
+                    folderDlg.ShowDialog()
+                    ls_BackupPath = folderDlg.SelectedPath
+                    If ls_BackupPath <> "" Then
+                        clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscYesNo1 = " & ClsValueParser.BooleanValue(True) & _
+                                                            " WHERE sspID = " & eSystemSettingsParent.Backup)
+                        clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscText1 = '" & ls_BackupPath.Replace("'", "''") & "'" & _
+                                                            " WHERE sspID = " & CStr(eSystemSettingsParent.Backup))
+                        BackupPath = ls_BackupPath
+                        wp_DMSBackup(ls_BackupPath)
+                    Else
+                        MsgBox("Please set the DMS Backup Path.", MsgBoxStyle.Exclamation, "Invalid Folder Selection")
+                        Return False
+                    End If
+                End If
+            Else
+                wp_DMSBackup(ls_BackupPath)
+                Return True
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        End Try
+    End Function
+
+    Private Sub tsmwwwspinsocom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmwwwspinsocom.Click
+        wp_ProcessInfo("http://www.vendor.example?Source=EQMS_Exe")
+    End Sub
+
+    Private Sub tsmwwwspinsocomEQMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmwwwspinsocomEQMS.Click
+        wp_ProcessInfo("http://www.vendor.example/EQMS?Source=EQMS_Exe")
+    End Sub
+
+    Private Sub tsmOnlineTutorialVideo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmOnlineTutorialVideo.Click
+        wp_ProcessInfo("http://www.vendor.example/EQMS/Video/Index.htm")
+    End Sub
+
+    Private Sub tsmGettingStarted_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmGettingStarted.Click
+        If IO.File.Exists(sl_ApplicationPath & "\Help\Getting started-EQMS.doc") Then
+            wp_ProcessInfo(sl_ApplicationPath & "\Help\Getting started-EQMS.doc")
+        Else
+            MsgBox("Specified file not found", MsgBoxStyle.Critical, "EQMS")
+        End If
+    End Sub
+
+    ''' <summary>Opens a web address or a document in its default program.</summary>
+    Private Sub wp_ProcessInfo(ByVal ProcessName As String)
+        Try
+            Process.Start(New ProcessStartInfo(ProcessName) With {.UseShellExecute = True})
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        End Try
+    End Sub
+
+    Private Sub tmrReminder_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrReminder.Tick
+        wp_ShowReminder()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the reminder screen when follow-ups are due (wp_FollowupCount). Otherwise it rearms
+    ''' the timer to fire at a reminder later today, or after two hours if none is ahead.
+    ''' </summary>
+    Private Sub wp_ShowReminder()
+        Dim lm_ToDayDate As Date = Now.ToShortTimeString
+        Dim lm_secondsdiff As Long
+        Dim lm_clsCondCollection As New ClsConditionBuilder
+        Try
+            If wp_FollowupCount() > 0 Then
+                If IsNothing(ObjectForm.ObjFrmReminder) Then
+                    ObjectForm.ObjFrmReminder = New frmReminder()
+                    ObjectForm.ObjFrmReminder.Show()
+                Else
+                    ObjectForm.ObjFrmReminder.Focus()
+                    ObjectForm.ObjFrmReminder.WindowState = FormWindowState.Normal
+                End If
+            Else
+                tmrReminder.Enabled = False
+                lm_clsCondCollection.BaseQuery = "SELECT top 1 " & ClsFieldParser.FormatTimeField("Enquiry.enqRemindOn", ClsFieldParser.TimeFormat.hhmm, ":") & " as RemindMeOn  FROM Enquiry "
+                lm_clsCondCollection.Add(ClsFieldParser.FormatTimeField("Enquiry.enqRemindOn", ClsFieldParser.TimeFormat.hhmmss, ":"), ClsConditionBuilder.ComparisionOperator.GreaterThan, ClsConditionBuilder.DataType.DateType, Now.ToShortTimeString(), Nothing, False)
+                lm_clsCondCollection.Add(ClsFieldParser.FormatDateField("Enquiry.enqRemindOn", ClsFieldParser.dateformat.yyyyMMdd, "-"), ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, False)
+                lm_clsCondCollection.Add("Enquiry.enqIsReminderNeeded", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.BooleanType, True, Nothing, True)
+                lm_clsCondCollection.Add("Enquiry.empID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, gl_EmpID, Nothing, True)
+                lm_clsCondCollection.Add("Enquiry.enqStatus_syscID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, 0, Nothing, True)
+                lm_secondsdiff = DateDiff(DateInterval.Second, lm_ToDayDate, CDate(clsDataStore.Access.GetSingleValue(lm_clsCondCollection.GetQuery())))
+                If lm_secondsdiff <= 0 Then
+                    tmrReminder.Interval = 2 * 60 * 60 * 1000 '2hours
+                Else
+                    tmrReminder.Interval = CInt(lm_secondsdiff * 1000)
+                End If
+                tmrReminder.Enabled = True
+            End If
+        Catch ex As Exception
+            tmrReminder.Enabled = False
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        End Try
+    End Sub
+#End Region
+
 End Class

@@ -5,11 +5,12 @@ Partial Public Class frmMainProfessional
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' The window's load steps, as frmMain does them: the logout timer, rights, the title and the
-    ''' session. (This window has no reminder handler, so tmrReminder stays off.)
+    ''' The window's load steps, as frmMain does them: the timers, rights, the title and the
+    ''' session.
     ''' </summary>
     Private Sub frmMainProfessional_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
+            tmrReminder.Enabled = True
             tmrlogout.Enabled = True
             ' A gl_EmpID of -1 skips the rights check and the session, and shows the Sys Admin items.
             If gl_EmpID <> -1 Then

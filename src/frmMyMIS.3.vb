@@ -315,6 +315,13 @@ Partial Public Class frmMyMIS
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub
+    ''' <summary>
+    ''' A date set on a picker (on load and by the quick dates) checks its box, as the Windows
+    ''' picker does; Mono's DateTimePicker leaves it unchecked, and the range would be ignored.
+    ''' </summary>
+    Private Sub dtpDate_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpFromDate.ValueChanged, dtpToDate.ValueChanged
+        CType(sender, DateTimePicker).Checked = True
+    End Sub
     Private Sub btnZoom_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnZoom.Click
         Me.Cursor = Cursors.WaitCursor
         Dim ls_NodeKey As String

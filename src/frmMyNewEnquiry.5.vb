@@ -185,7 +185,7 @@ Partial Public Class frmMyNewEnquiry
                 ElseIf wl_enqID > 0 Then
                     Dim ls_Name As String = grdAttachment.CurrentRow.Cells("eaFileName").Value
                     Dim ls_Path As String = wf_PathInFolder(BasCommon.DMSPath + "\EQMS_DMS\Enquiry\" + CStr(wl_enqID), ls_Name)
-                    If Not System.IO.Directory.Exists("C:\Temp\EQMS_DMS") Then System.IO.Directory.CreateDirectory("C:\Temp\EQMS_DMS")
+                    If Not System.IO.Directory.Exists(wf_LocalPath("C:\Temp\EQMS_DMS")) Then System.IO.Directory.CreateDirectory(wf_LocalPath("C:\Temp\EQMS_DMS"))
                     Dim ls_Local As String = wf_PathInFolder("C:\Temp\EQMS_DMS", ls_Name)
                     ' Once a file has been copied to the temporary folder, later views open that
                     ' copy. File.Copy without overwrite would throw if the copy already existed,
@@ -263,7 +263,7 @@ Partial Public Class frmMyNewEnquiry
             ' All three settings must differ from the literal "Not Defined" before any FTP request
             ' is made.
             If FTPUserID <> "Not Defined" And FTPPassword <> "Not Defined" And FTPURL <> "Not Defined" Then
-                If Not System.IO.Directory.Exists("C:\Temp\EQMS_DMS") Then System.IO.Directory.CreateDirectory("C:\Temp\EQMS_DMS")
+                If Not System.IO.Directory.Exists(wf_LocalPath("C:\Temp\EQMS_DMS")) Then System.IO.Directory.CreateDirectory(wf_LocalPath("C:\Temp\EQMS_DMS"))
                 Dim ls_Local As String = wf_PathInFolder("C:\Temp\EQMS_DMS", ViewFileName)
                 ' An existing temporary copy is opened as it is and is never downloaded again, so
                 ' later server changes are not seen.
@@ -400,8 +400,9 @@ Partial Public Class frmMyNewEnquiry
     ''' </summary>
     Private Function wf_PathInFolder(ByVal BaseDir As String, ByVal FileName As String) As String
         ' The base is normalised to end in exactly one separator. Without it,
-        ' "C:\Temp\EQMS_DMSX\a" would pass the prefix test for "C:\Temp\EQMS_DMS".
-        Dim ls_Base As String = Path.GetFullPath(BaseDir).TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar
+        ' "C:\Temp\EQMS_DMSX\a" would pass the prefix test for "C:\Temp\EQMS_DMS". wf_LocalPath
+        ' gives the folder the same separators the combined path gets where "/" separates (Mono).
+        Dim ls_Base As String = Path.GetFullPath(wf_LocalPath(BaseDir)).TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar
         Dim ls_Full As String = Path.GetFullPath(Path.Combine(ls_Base, FileName))
         ' The comparison ignores case because Windows paths are case-insensitive.
         If Not ls_Full.StartsWith(ls_Base, StringComparison.OrdinalIgnoreCase) Then

@@ -488,10 +488,9 @@ Partial Public Class frmMyTeam
             wp_CheckRightsOnLoad()
             wp_CreateTreeView()
             wp_Fill()
-            ' The grids are bound once here to the shared tables. Later loads fill or clear these
-            ' same table objects, so the grids follow them without being rebound.
-            grdProductDetails.DataSource = dt_ProductDetail
-            grdOrderProduct.DataSource = dt_OrderProductDetail
+            ' The product and order grids are bound in wp_GiveHeaderName once their tables have
+            ' columns: Mono's DataGridView makes its columns only when DataSource is set. Later
+            ' loads fill or clear these same table objects, so the grids follow them.
             txtAmount.Text = 0
 
             UltraDockManager1.ControlPanes(0).Pinned = True

@@ -372,6 +372,7 @@ Partial Public Class frmMyTeam
                         " EnquiryProduct.epRate AS [Rate], EnquiryProduct.epAmount AS [Amount] FROM Product INNER JOIN EnquiryProduct ON Product.prodID = EnquiryProduct.prodID WHERE 1 <> 1"
 
             clsDataStore.Access.FillStatement(ls_SQL, dt_ProductDetail)
+            grdProductDetails.DataSource = dt_ProductDetail
             ' The product grid columns are styled by index in the order Product Name, Quantity,
             ' Rate, Amount.
             wp_AddTableStylesToProduct()

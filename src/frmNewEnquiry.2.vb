@@ -389,9 +389,10 @@ Partial Public Class frmNewEnquiry
 
                 ' C:\Temp\EQMS_DMS is the same temp folder the FTP view uses. A copy there is
                 ' found by file name alone. A file already present under that name is opened as it
-                ' is, whichever enquiry it came from.
-                If Not System.IO.Directory.Exists("C:\Temp\EQMS_DMS") Then
-                    System.IO.Directory.CreateDirectory("C:\Temp\EQMS_DMS")
+                ' is, whichever enquiry it came from. wf_LocalPath names the folder the file calls
+                ' below reach where "/" separates (Mono, MONO_IOMAP).
+                If Not System.IO.Directory.Exists(wf_LocalPath("C:\Temp\EQMS_DMS")) Then
+                    System.IO.Directory.CreateDirectory(wf_LocalPath("C:\Temp\EQMS_DMS"))
                 End If
 
                 'Check if the file is already exist in the temp folder.

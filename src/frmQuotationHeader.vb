@@ -416,7 +416,7 @@ Public Class frmQuotationHeader
             Else
                 lblDisplay.Text = ldt_Data.Rows(0)("qhName")
             End If
-            dtpQuotationDate.Text = ldt_Data.Rows(0)("qhDate")
+            dtpQuotationDate.Value = ldt_Data.Rows(0)("qhDate")
 
             ls_SQL = "SELECT QuotationDetails_1.qdID as qdid,QuotationDetails_1.prodID, Product.prodName,QuotationDetails_1.qdDescription AS ProdDescription, QuotationDetails_1.qdUnit, QuotationDetails_1.qdQty as Qty, " & _
                       "QuotationDetails_1.qdRate as Rate, QuotationDetails_1.qdAmount as Amount" & _

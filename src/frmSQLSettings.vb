@@ -199,10 +199,8 @@ Public Class frmSQLSettings
 
             If wf_Isvalid() = True Then
 
-                'Delete contents of Existing ini file and write credentials to file
-
-                System.IO.File.Delete(sl_ApplicationPath + "\EQMS.ini")
-
+                ' Write credentials to the ini file; its other sections ([App] Edition, licence
+                ' keys) stay, so the next start still finds them.
                 INIWrite(sl_INIPath, "SqlServer", "Server", txtServer.Text)
                 INIWrite(sl_INIPath, "SqlServer", "DatabaseName", txtdbname.Text)
                 INIWrite(sl_INIPath, "SqlServer", "UserID", txtuserid.Text)

@@ -67,6 +67,17 @@ Partial Public Class frmSendMail
     End Sub
 
     ''' <summary>
+    ''' Each step removes the shown page after inserting the next one. .NET then shows the page
+    ''' that takes its place; Mono's TabControl keeps it selected but hidden, so it is selected
+    ''' afresh here.
+    ''' </summary>
+    Private Sub tabcontrolMail_ControlRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.ControlEventArgs) Handles tabcontrolMail.ControlRemoved
+        Dim li_Index As Integer = tabcontrolMail.SelectedIndex
+        tabcontrolMail.SelectedIndex = -1
+        tabcontrolMail.SelectedIndex = li_Index
+    End Sub
+
+    ''' <summary>
     ''' Releases the shared reference in ObjectForm. This also runs when the form is closed by the
     ''' window's own close box, not only by the Close button.
     ''' </summary>

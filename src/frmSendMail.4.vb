@@ -284,6 +284,18 @@ Partial Public Class frmSendMail
         End With
     End Sub
 
+    ''' <summary>
+    ''' Status stays DBNull until a row is sent. .NET shows no image for it; Mono's image cell
+    ''' throws while painting (and the paint error ends the program), so no image is handed over
+    ''' here.
+    ''' </summary>
+    Private Sub grdSendMailCustomer_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs) Handles grdSendMailCustomer.CellFormatting
+        If IsDBNull(e.Value) Then
+            e.Value = Nothing
+            e.FormattingApplied = True
+        End If
+    End Sub
+
     Private Sub wp_SendMail()
 
         ' A single Outlook Application instance creates every message in the loop.

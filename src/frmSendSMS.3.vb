@@ -286,6 +286,18 @@ Partial Public Class frmSendSMS
         End With
     End Sub
 
+    ''' <summary>
+    ''' Status stays DBNull until a row is sent. .NET shows no image for it; Mono's image cell
+    ''' throws while painting (and the paint error ends the program), so no image is handed over
+    ''' here.
+    ''' </summary>
+    Private Sub grdSendSMSCustomer_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs) Handles grdSendSMSCustomer.CellFormatting
+        If IsDBNull(e.Value) Then
+            e.Value = Nothing
+            e.FormattingApplied = True
+        End If
+    End Sub
+
     Private Sub wp_SendSMS()
         Dim ls_SMSUrl As String
         Dim ls_UserName As String

@@ -62,6 +62,17 @@ Partial Public Class frmSendSMS
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Each step removes the shown page after inserting the next one. .NET then shows the page
+    ''' that takes its place; Mono's TabControl keeps it selected but hidden, so it is selected
+    ''' afresh here.
+    ''' </summary>
+    Private Sub tabcontrolSms_ControlRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.ControlEventArgs) Handles tabcontrolSms.ControlRemoved
+        Dim li_Index As Integer = tabcontrolSms.SelectedIndex
+        tabcontrolSms.SelectedIndex = -1
+        tabcontrolSms.SelectedIndex = li_Index
+    End Sub
+
     Private Sub txtSMSContain_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSMSContain.LostFocus
         ' Whenever the message box loses focus, focus goes to the Next button.
         Me.btnTypetxtNext.Focus()

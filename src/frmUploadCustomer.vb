@@ -488,7 +488,9 @@ NEXTITERATION:
         Dim Lstr_Destipath As String
         Dim Lstr_DestinationFilePath As String
         Try
-            Lstr_Destipath = "C:\Temp\EQMS"
+            ' As the platform writes it (modUtility.wf_LocalPath): the folder, Exists and Delete
+            ' calls below do not turn the backslashes themselves.
+            Lstr_Destipath = wf_LocalPath("C:\Temp\EQMS")
 
             If (System.IO.Directory.Exists(Lstr_Destipath)) = False Then
                 System.IO.Directory.CreateDirectory(Lstr_Destipath)

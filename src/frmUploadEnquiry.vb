@@ -854,7 +854,9 @@ Public Class frmUploadEnquiry
     Private Sub btnuploadformat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnuploadformat.Click
         Cursor = Cursors.WaitCursor
         Try
-            Dim Path As String = "C:\Temp\EQMS"
+            ' As the platform writes it (modUtility.wf_LocalPath): the folder, Exists and Delete
+            ' calls below do not turn the backslashes themselves.
+            Dim Path As String = wf_LocalPath("C:\Temp\EQMS")
             If System.IO.Directory.Exists(Path) = False Then
                 System.IO.Directory.CreateDirectory(Path)
             End If

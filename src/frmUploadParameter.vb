@@ -427,7 +427,9 @@ Public Class frmUploadParameter
         Try
             Dim sourcePath As String = ""
             Dim destPath As String = ""
-            sourcePath = "C:\Temp\EQMS"
+            ' As the platform writes it (modUtility.wf_LocalPath): the folder, Exists and Delete
+            ' calls below do not turn the backslashes themselves.
+            sourcePath = wf_LocalPath("C:\Temp\EQMS")
             If Not System.IO.Directory.Exists(sourcePath) Then
                 System.IO.Directory.CreateDirectory(sourcePath)
             End If

@@ -13,9 +13,10 @@ Public Class frmEnqAttachment
     Dim odt_EnqAttachment As New DataTable
     Dim odt_EnqFTP As New DataTable
     ''' <summary>
-    ''' Parent ID whose usrChild rows are listed as document types.
+    ''' Parent ID whose usrChild rows are listed as document types: Document Type (9), where the
+    ''' "+" button (eUsrParent.AttachmentType) adds them.
     ''' </summary>
-    Private Const AttType As Long = 13
+    Private Const AttType As Long = eUsrParent.AttachmentType
 
     Public Property StaticID() As Long
         Get

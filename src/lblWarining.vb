@@ -482,7 +482,9 @@ Public Class lblWarining
             Dim Str_sampupfilepath As String
             Dim Excel_PathBackUp As String
 
-            Str_sampupfilepath = "C:\Temp\EQMS"
+            ' As the platform writes it (modUtility.wf_LocalPath): the folder, Exists and Delete
+            ' calls below do not turn the backslashes themselves.
+            Str_sampupfilepath = wf_LocalPath("C:\Temp\EQMS")
 
             'First Time when He Opens The Application the Folder temp will not be there so Only first Time
             If Not Directory.Exists(Str_sampupfilepath) Then

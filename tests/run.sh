@@ -22,7 +22,7 @@ mkdir -p "$RUN/ftp"
 PIDS="$PIDS $!"
 for i in $(seq 50); do (echo >/dev/tcp/127.0.0.1/2121) 2>/dev/null && break; sleep 0.2; done
 XUNIT=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
-xvfb-run -a -s "-screen 0 1280x1024x24" mono "$XUNIT" tests/EQMS.Tests/bin/Debug/EQMS.Tests.dll -xml "$RUN/results.xml" -parallel none ${XUNIT_ARGS:-} | tee "$RUN/xunit.log"
+xvfb-run -a -s "-screen 0 1280x1024x24" timeout -k 10 "${XUNIT_TIMEOUT:-1500}" mono "$XUNIT" tests/EQMS.Tests/bin/Debug/EQMS.Tests.dll -xml "$RUN/results.xml" -parallel none ${XUNIT_ARGS:-} | tee "$RUN/xunit.log"
 line=$(grep -E 'Total: [0-9]+' "$RUN/xunit.log" | tail -1)
 total=$(echo "$line" | sed -E 's/.*Total: ([0-9]+).*/\1/')
 errors=$(echo "$line" | sed -E 's/.*Errors: ([0-9]+).*/\1/')

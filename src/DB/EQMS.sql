@@ -133,7 +133,15 @@ CREATE TABLE Followup (
     fupRemarks     NVARCHAR(255) NULL,
     fupNextDate    DATETIME NULL,
     fupNextTime    DATETIME NULL,                    -- time of day only
-    fupNextRemarks NVARCHAR(255) NULL
+    fupNextRemarks NVARCHAR(255) NULL,
+    THEMPLOYEE     INT NULL                          -- read only by frmEmployee's delete check
+);
+GO
+
+-- Read only by frmEmployee's delete check (an employee named as a trainer is kept).
+CREATE TABLE AccountDetails (
+    AccID       INT IDENTITY(1,1) PRIMARY KEY,
+    AcctTrainer INT NULL
 );
 GO
 

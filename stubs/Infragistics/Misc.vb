@@ -146,7 +146,9 @@ Namespace Infragistics.Win.Misc
 
         Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
             MyBase.OnMouseClick(e)
-            If e.Y < HeaderHeight AndAlso HeaderClickAction <> GroupBoxHeaderClickAction.Select Then
+            ' A click on the expansion indicator (the "+"/"-" drawn at the header's right) toggles
+            ' whatever HeaderClickAction says; that only rules clicks on the rest of the header.
+            If e.Y < HeaderHeight AndAlso (HeaderClickAction <> GroupBoxHeaderClickAction.Select OrElse e.X >= Width - 22) Then
                 Expanded = Not Expanded
             End If
         End Sub

@@ -2,8 +2,9 @@
 ' Infragistics.Win.UltraWinScrollBar (Infragistics NetAdvantage for Windows Forms schedule
 ' controls). Written from the EQMS callers (frmMy_Dashboard). UltraCalendarInfo keeps the active
 ' day and the appointments; UltraDayView lists the active day's appointments (a click on one
-' selects it); UltraMonthViewMulti shows the active month, moves it with PerformAction (raising
-' BeforeMonthScroll when the month changes) and makes a clicked day the active day.
+' selects it); UltraMonthViewMulti shows the active month (raising BeforeMonthScroll for it at
+' EndInit or when first shown), moves it with PerformAction (raising BeforeMonthScroll when the
+' month changes) and makes a clicked day the active day.
 Imports System.ComponentModel
 Imports System.Windows.Forms
 Imports Infragistics.Win.UltraWinSchedule.MonthViewMulti
@@ -298,7 +299,7 @@ Namespace Infragistics.Win.UltraWinSchedule
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        Public Overridable Sub EndInit() Implements ISupportInitialize.EndInit
             Invalidate()
         End Sub
     End Class
@@ -390,6 +391,28 @@ Namespace Infragistics.Win.UltraWinSchedule
 
         Public Sub New()
         End Sub
+
+        ''' <summary>
+        ''' The first month is set when the designer ends the control's initialisation (before the
+        ''' form's Load), else when it is first shown: BeforeMonthScroll is raised for it.
+        ''' </summary>
+        Public Overrides Sub EndInit()
+            MyBase.EndInit()
+            SetFirstMonth()
+        End Sub
+
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            SetFirstMonth()
+        End Sub
+
+        Private Sub SetFirstMonth()
+            If Not mFirstShown Then
+                mFirstShown = True
+                RaiseEvent BeforeMonthScroll(Me, New BeforeMonthScrollEventArgs(New Month(New Date(CalendarInfo.ActiveDay.Date.Year, CalendarInfo.ActiveDay.Date.Month, 1))))
+            End If
+        End Sub
+        Private mFirstShown As Boolean
 
         ''' <summary>Moves the active day by a month or a week; BeforeMonthScroll is raised first when the month changes.</summary>
         Public Function PerformAction(action As MonthViewMultiAction) As Boolean

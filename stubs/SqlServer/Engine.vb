@@ -180,13 +180,14 @@ Public Class Session
                 Db.Run("DELETE FROM " & Render(nested.GetRange(2, nested.Count - 2)), Nothing)
                 Done(outs)
             Case "BACKUP"
-                Backup(NameAt(toks, 2), StringAfter(toks, "DISK"))
+                ' A Windows path (the program's backslashes) names the same file here.
+                Backup(NameAt(toks, 2), StringAfter(toks, "DISK").Replace("\"c, Path.DirectorySeparatorChar))
                 Done(outs)
             Case "RESTORE"
                 If w1 = "VERIFYONLY" Then
-                    CheckBackupFile(StringAfter(toks, "DISK"))
+                    CheckBackupFile(StringAfter(toks, "DISK").Replace("\"c, Path.DirectorySeparatorChar))
                 Else
-                    Restore(NameAt(toks, 2), StringAfter(toks, "DISK"))
+                    Restore(NameAt(toks, 2), StringAfter(toks, "DISK").Replace("\"c, Path.DirectorySeparatorChar))
                 End If
                 Done(outs)
             Case "PRINT", "DECLARE", "EXEC", "EXECUTE", "IF", "WHILE", "GO"
@@ -201,6 +202,7 @@ Public Class Session
                 If Trace Then Console.Error.WriteLine("SQL> " & sql)
                 For Each r In Db.Run(sql, params)
                     If r.IsQuery Then
+                        If r.Rows.Count = 0 Then AggregateTypes(nested, r)
                         outs.Add(New Outcome With {.Kind = "rows", .Result = r})
                         Done(outs, r.Rows.Count, &HC1)
                     Else
@@ -208,6 +210,21 @@ Public Class Session
                     End If
                 Next
         End Select
+    End Sub
+
+    ''' <summary>With no rows SQLite gives no type for an expression column: COUNT(...) is int and
+    ''' SUM/AVG(...) float, as SQL Server would describe them.</summary>
+    Private Sub AggregateTypes(nested As List(Of Node), r As StatementResult)
+        Dim s = nested.FindIndex(Function(x) x.IsWord("SELECT"))
+        If s < 0 Then Return
+        Dim f = nested.FindIndex(s, Function(x) x.IsWord("FROM"))
+        Dim items = Args(Node.Group(nested.GetRange(s + 1, If(f < 0, nested.Count, f) - s - 1)))
+        If items.Count <> r.DeclTypes.Count Then Return
+        For i = 0 To items.Count - 1
+            If r.DeclTypes(i) <> "" OrElse items(i).Count < 2 OrElse items(i)(1).Kind <> "g"c Then Continue For
+            If items(i)(0).IsWord("COUNT") Then r.DeclTypes(i) = "int"
+            If items(i)(0).IsWord("SUM", "AVG") Then r.DeclTypes(i) = "float"
+        Next
     End Sub
 
     ' ---- transactions ----

@@ -97,6 +97,11 @@ Public Module SqliteNative
     <DllImport("sqlite3", CallingConvention:=CallingConvention.Cdecl)>
     Public Function sqlite3_bind_null(stmt As IntPtr, i As Integer) As Integer
     End Function
+    <UnmanagedFunctionPointer(CallingConvention.Cdecl)>
+    Public Delegate Function SqlCollation(arg As IntPtr, n1 As Integer, s1 As IntPtr, n2 As Integer, s2 As IntPtr) As Integer
+    <DllImport("sqlite3", CallingConvention:=CallingConvention.Cdecl, CharSet:=CharSet.Ansi)>
+    Public Function sqlite3_create_collation(db As IntPtr, name As String, eTextRep As Integer, pArg As IntPtr, xCompare As SqlCollation) As Integer
+    End Function
     <DllImport("sqlite3", CallingConvention:=CallingConvention.Cdecl, CharSet:=CharSet.Ansi)>
     Public Function sqlite3_create_function_v2(db As IntPtr, name As String, nArg As Integer, eTextRep As Integer, pApp As IntPtr,
                                                xFunc As SqlFunc, xStep As IntPtr, xFinal As IntPtr, xDestroy As IntPtr) As Integer

@@ -22,7 +22,18 @@ Public Module TSqlFunctions
         Add(db, "tsql_right", 2, AddressOf FnRight)
         Add(db, "tsql_charindex", 2, AddressOf FnCharIndex)
         Add(db, "tsql_charindex", 3, AddressOf FnCharIndex)
+        ' SQL Server's default collation ignores case and trailing blanks ('bob' = 'bob '): the
+        ' NOCASE text columns compare the same way (UTF-16LE, the encoding sqlite3_open16 creates).
+        sqlite3_create_collation(db, "NOCASE", 2, IntPtr.Zero, NoCase)
     End Sub
+
+    Private ReadOnly NoCase As SqlCollation = AddressOf CompareNoCase
+
+    Private Function CompareNoCase(arg As IntPtr, n1 As Integer, s1 As IntPtr, n2 As Integer, s2 As IntPtr) As Integer
+        Dim a = If(n1 = 0, "", Marshal.PtrToStringUni(s1, n1 \ 2)).TrimEnd(" "c).ToLowerInvariant()
+        Dim b = If(n2 = 0, "", Marshal.PtrToStringUni(s2, n2 \ 2)).TrimEnd(" "c).ToLowerInvariant()
+        Return String.CompareOrdinal(a, b)
+    End Function
 
     Private Sub Add(db As IntPtr, name As String, n As Integer, f As Action(Of Object(), IntPtr))
         Dim d As SqlFunc = Sub(ctx As IntPtr, argc As Integer, argv As IntPtr)

@@ -632,8 +632,9 @@ Public Class TdsConnection
         Next
     End Sub
 
-    ''' <summary>Unnamed expressions come back without a name (SqlClient then calls them Column1, ...).</summary>
-    Private Shared ReadOnly ExprName As New System.Text.RegularExpressions.Regex("^[\d\s+\-*/%.]+$")
+    ''' <summary>Unnamed expressions come back without a name (SqlClient then calls them Column1, ...);
+    ''' an alias with no digit, such as [%], keeps its name.</summary>
+    Private Shared ReadOnly ExprName As New System.Text.RegularExpressions.Regex("^(?=.*\d)[\d\s+\-*/%.]+$")
 
     Private Function ColumnName(name As String) As String
         If name Is Nothing Then Return ""

@@ -299,8 +299,27 @@ Public Module Translator
             If t.Kind = "s"c Then NormaliseDateLiteral(nodes, i, ctx)
             i += 1
         End While
+        UnionNumbers(nodes)
         RewriteTop(nodes)
         RewritePlus(nodes)
+    End Sub
+
+    Private ReadOnly Digits As New Regex("^-?\d+$")
+
+    ''' <summary>In a UNION, a digits-only string in a select list ('0' beside an INT column) takes
+    ''' the number type, as SQL Server converts it; so it sorts and compares as a number.</summary>
+    Private Sub UnionNumbers(nodes As List(Of Node))
+        If Not nodes.Exists(Function(x) x.IsWord("UNION")) Then Return
+        Dim inList = False, start = False
+        For i = 0 To nodes.Count - 1
+            Dim t = nodes(i)
+            If t.IsWord("SELECT") Then inList = True : start = True : Continue For
+            If t.IsWord("FROM", "UNION") Then inList = False
+            If Not inList OrElse (start AndAlso t.IsWord("DISTINCT", "ALL")) Then Continue For
+            If t.IsOp(",") Then start = True : Continue For
+            If start AndAlso t.Kind = "s"c AndAlso Digits.IsMatch(t.Text) AndAlso (i + 1 = nodes.Count OrElse nodes(i + 1).IsOp(",") OrElse nodes(i + 1).IsWord("FROM", "AS", "UNION")) Then t.Kind = "n"c
+            start = False
+        Next
     End Sub
 
     Private ReadOnly DateLiteral As New Regex("^\s*\d{4}[-/.]\d{1,2}[-/.]\d{1,2}(\s+\d{1,2}:\d{2}(:\d{2}(\.\d+)?)?(\s*[AaPp][Mm])?)?\s*$")

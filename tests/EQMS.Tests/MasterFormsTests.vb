@@ -1,11 +1,10 @@
-' Tests of the Product, Customer and Tax masters (frmProduct, frmCustomer, frmTax): each form is
-' opened, its fields filled and its own toolbar buttons / grid handler / IMaster members run
-' against the database: a new row is saved, edited, an empty or duplicate name is refused, a row
-' in use is not deleted and an unused row is.
-' They need the shared setup (EQMS.ini pointing at the SQL Server stand-in, and a sign-in with a
-' profile holding the add/edit/delete rights of modules 4, 5 and 6) to have run first.
-' The program's controls and modules are Friend, so the tests reach them by name (Controls.Find,
-' ToolStrip items, reflection); message boxes are answered by DialogAnswerer.
+' Tests of the Product, Customer and Tax masters (J17, J18, J21: frmProduct, frmCustomer, frmTax):
+' each form is opened from Organization > Master of the Enterprise main window (the administrator
+' signed in, MasterJobTests.OpenMain), its fields filled and its own toolbar buttons / grid handler /
+' IMaster members run against the database: a new row is saved, edited, an empty or duplicate name
+' is refused, a row in use is not deleted and an unused row is.
+' The tests reach the controls by name (Controls.Find, ToolStrip items, reflection); message boxes
+' are answered by TestSetup.DialogAnswerer.
 Imports System.Reflection
 Imports System.Threading
 Imports System.Windows.Forms
@@ -14,19 +13,12 @@ Imports Xunit
 <Collection("Database")>
 Public Class MasterFormsTests
 
-    Public Sub New()
-        TestSetup.RunOnUiThread(Sub()
-                                    TestSetup.SignIn()
-                                    TestSetup.CloseForms()
-                                End Sub)
-    End Sub
-
     <Fact>
     Public Sub ProductMaster_SavesEditsRefusesAndDeletes()
         RunOnUiThread(
             Sub()
                 Dim name As String = "UT Product " & Stamp()
-                Using f As Form = NewForm("frmProduct"), dlg As New DialogAnswerer
+                Using f As Form = FromMenu("tsmOrg_Product"), dlg As New DialogAnswerer
                     f.Show()
                     Application.DoEvents()
 
@@ -75,6 +67,7 @@ Public Class MasterFormsTests
                     Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM Product WHERE prodID = " & id)))
                     f.Close()
                 End Using
+                MasterJobTests.Forget()
             End Sub)
     End Sub
 
@@ -85,7 +78,7 @@ Public Class MasterFormsTests
                 Dim name As String = "UT Customer " & Stamp()
                 Dim typeID As Long = Insert("INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(1, 'UT Type " & Stamp() & "', 1)")
                 Try
-                    Using f As Form = NewForm("frmCustomer"), dlg As New DialogAnswerer
+                    Using f As Form = FromMenu("tsmOrg_Customer"), dlg As New DialogAnswerer
                         f.Show()
                         Application.DoEvents()
 
@@ -130,6 +123,7 @@ Public Class MasterFormsTests
                     End Using
                 Finally
                     Execute("DeleteStatement", "DELETE FROM usrChild WHERE usrcID = " & typeID)
+                    MasterJobTests.Forget()
                 End Try
             End Sub)
     End Sub
@@ -139,7 +133,7 @@ Public Class MasterFormsTests
         RunOnUiThread(
             Sub()
                 Dim name As String = "UT Tax " & Stamp()
-                Using f As Form = NewForm("frmTax"), dlg As New DialogAnswerer
+                Using f As Form = FromMenu("tsmOrg_Tax"), dlg As New DialogAnswerer
                     f.Show()
                     Application.DoEvents()
 
@@ -182,6 +176,7 @@ Public Class MasterFormsTests
                     Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM Tax WHERE taxID = " & id)))
                     f.Close()
                 End Using
+                MasterJobTests.Forget()
             End Sub)
     End Sub
 
@@ -191,27 +186,9 @@ Public Class MasterFormsTests
         Return Guid.NewGuid().ToString("N").Substring(0, 8)
     End Function
 
-    ''' <summary>Runs the body on its own STA thread (forms and message boxes need one).</summary>
-    Private Shared Sub RunOnUiThread(ByVal body As Action)
-        Dim failure As Exception = Nothing
-        Dim t As New Thread(Sub()
-                                Try
-                                    body()
-                                Catch ex As Exception
-                                    failure = ex
-                                End Try
-                            End Sub)
-        t.SetApartmentState(ApartmentState.STA)
-        t.Start()
-        t.Join()
-        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
-    End Sub
-
-    ''' <summary>
-    ''' Creates the program's form by name, so this file compiles before the forms join EQMS.vbproj.
-    ''' </summary>
-    Private Shared Function NewForm(ByVal name As String) As Form
-        Return CType(Activator.CreateInstance(GetType(EQMS.IMaster).Assembly.GetType("EQMS." & name, True)), Form)
+    ''' <summary>Organization > Master > the item: the screen it opens in the main window.</summary>
+    Private Shared Function FromMenu(ByVal item As String) As Form
+        Return MasterJobTests.Open(Of Form)(MasterJobTests.OpenMain(), item)
     End Function
 
     Private Shared Function Master(ByVal f As Form) As EQMS.IMaster
@@ -292,45 +269,6 @@ Public Class MasterFormsTests
     Private Shared Function Insert(ByVal sql As String) As Long
         Return CLng(Execute("InsertStatement", sql))
     End Function
-
-    ''' <summary>
-    ''' While alive, answers every modal dialog (MsgBox, MessageBox) with Yes/OK and records its
-    ''' caption and texts in Seen. Under Mono the message box is a Form run by ShowDialog, so a
-    ''' UI-thread timer sees it in Application.OpenForms.
-    ''' </summary>
-    Private NotInheritable Class DialogAnswerer
-        Implements IDisposable
-
-        Public ReadOnly Seen As New List(Of String)
-        Private ReadOnly wt_Timer As New System.Windows.Forms.Timer With {.Interval = 50}
-
-        Public Sub New()
-            AddHandler wt_Timer.Tick, AddressOf Tick
-            wt_Timer.Start()
-        End Sub
-
-        Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
-            Dim open As New List(Of Form)
-            For Each frm As Form In Application.OpenForms
-                open.Add(frm)
-            Next
-            For Each frm As Form In open
-                If frm.Modal Then
-                    Dim text As String = frm.Text
-                    For Each fi As FieldInfo In frm.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
-                        If fi.FieldType Is GetType(String) Then text &= " | " & CStr(fi.GetValue(frm))
-                    Next
-                    Seen.Add(text)
-                    frm.DialogResult = DialogResult.Yes
-                End If
-            Next
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            wt_Timer.Stop()
-            wt_Timer.Dispose()
-        End Sub
-    End Class
 
 #End Region
 

@@ -23,7 +23,6 @@ Public Class StartTests
                     Assert.Equal("Admin", ObjectForm.gl_EmployeeName)
                     Assert.Equal(4, modLogin.lg_Edition)
                     Assert.IsType(Of frmMainEnterprise)(BasCommon.ow_Main)
-                    Assert.IsType(Of frmSQLSettings)(BasCommon.ObjFrmAdmin)
                     Assert.Equal(CStr(GetType(frmLogin).Assembly.GetName().Version.Major), BasCommon.gs_MajorVer)
                     Assert.Equal("Enterprise", BasCommon.Product_Edition)
                     Assert.Equal("http://127.0.0.1:1/sms", BasCommon.SMSURL)

@@ -1,0 +1,273 @@
+' The administration jobs of the Enterprise window (edition 4), each from its menu item as a user
+' runs it: INI / SQL settings (J32), backup and restore (J33), force logout (J37), the data-version
+' steps (J38), Registered To (J39), Help (J40) and Exit (J41); then the branches they rest on.
+' Create Database (J34) is AdminPiecesTests'.
+Imports System.Linq
+Imports System.Windows.Forms
+Imports EQMS
+
+<Collection("Database")>
+Public Class AdminJobTests
+
+    <Fact>
+    Public Sub J32_IniSettings_VerifiesTheServer_AndSaveKeepsTheEditionForTheNextStart()
+        RunOnUiThread(
+            Sub()
+                Try
+                    Dim main As frmMainEnterprise = CType(OpenMainWindow(), frmMainEnterprise)
+                    Using dlg As New DialogAnswerer
+                        main.tsmINISettings.PerformClick()
+                        Dim settings As frmSQLSettings = Assert.IsType(Of frmSQLSettings)(BasCommon.ObjFrmAdmin)
+                        Assert.True(settings.Visible)
+                        Assert.Equal("127.0.0.1,14333", settings.txtServer.Text)
+                        Assert.Equal("x", settings.txtpwd.Text)
+
+                        settings.btnVerify.PerformClick()
+                        Assert.Contains(dlg.Seen, Function(t) t.Contains("SQL Connection ...  OK"))
+
+                        settings.txtuserid.Text = "eqms"
+                        settings.btnSave.PerformClick()
+                        Assert.Contains(dlg.Seen, Function(t) t.Contains("Record Saved !"))
+                    End Using
+                    Assert.Equal("eqms", wf_ReadINI_SQLUserID())
+                    Assert.Equal("x", wf_ReadINI_SQLPassword())
+                    Assert.Equal("4", wf_ReadINI_Edition())
+                Finally
+                    TestSetup.CloseForms()
+                    TestSetup.WriteIni()
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J33_BackupAndRestore_OfTheDataAndTheAttachments()
+        Dim ls_Root As String = Path.Combine(Path.GetTempPath(), "eqms-j33-" & Guid.NewGuid().ToString("N").Substring(0, 8))
+        Dim ls_Backup As String = Path.Combine(ls_Root, "backup")
+        Dim ls_Quote As String = Path.Combine(ls_Root, "dms", "EQMS_DMS", "Enquiry", "1", "quote.txt")
+        Dim saved As DataTable = wf_FillStatement("SELECT sspID, sscYesNo1, sscText1 FROM SystemSettingsChild WHERE sspID IN (?, ?)", 2, 5)
+        Directory.CreateDirectory(ls_Backup)
+        Directory.CreateDirectory(Path.GetDirectoryName(ls_Quote))
+        File.WriteAllText(ls_Quote, "v1")
+        ' The backup folder and the attachment folder as the control panel saves them.
+        wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscYesNo1 = ?, sscText1 = ? WHERE sspID = ?", True, ls_Backup, 5)
+        wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscText1 = ? WHERE sspID = ?", Path.Combine(ls_Root, "dms"), 2)
+        RunOnUiThread(
+            Sub()
+                Try
+                    Dim main As frmMainEnterprise = CType(OpenMainWindow(), frmMainEnterprise)
+                    Using dlg As New DialogAnswerer
+                        main.tsmBackUP.PerformClick()
+                        main.tsmAttachmentBackup.PerformClick()
+                        Assert.Equal(2, dlg.Seen.Where(Function(t) t.Contains("Backup done Successfully")).Count())
+                        ' Both go into the month folder under the backup folder.
+                        Dim bak As String = Directory.GetFiles(ls_Backup, "*.bak", SearchOption.AllDirectories).Single()
+                        Dim bup As String = Directory.GetFiles(ls_Backup, "EQMS_DMS_*.bup", SearchOption.AllDirectories).Single()
+                        Assert.StartsWith(Format(Date.Today, "MMMM"), Path.GetFileName(Path.GetDirectoryName(bak)))
+
+                        File.WriteAllText(ls_Quote, "v2")
+                        File.WriteAllText(Path.Combine(ls_Root, "dms", "EQMS_DMS", "extra.txt"), "later")
+                        wf_ExecuteStatement("INSERT INTO Enquiry (enqDate, empID, enqName, enqStatus_syscID) VALUES (?, 1, ?, 0)", Date.Today, "UT J33 after backup")
+
+                        dlg.FileName = bup
+                        main.tsmAttachmentRestore.PerformClick()
+                        Assert.Contains(dlg.Seen, Function(t) t.Contains("File restoration successful"))
+                        Assert.Equal("v1", File.ReadAllText(ls_Quote))
+                        Assert.False(File.Exists(Path.Combine(ls_Root, "dms", "EQMS_DMS", "extra.txt")))
+
+                        ' Restore is hidden in this window (its Load); frmMain's and MyEditionMain's
+                        ' Restore items call this same wp_Restore.
+                        dlg.FileName = bak
+                        modRestore.wp_Restore()
+                        Assert.Contains(dlg.Seen, Function(t) t.Contains("Restore done Successfully"))
+                        Assert.Equal(0, wf_FillStatement("SELECT enqID FROM Enquiry WHERE enqName = ?", "UT J33 after backup").Rows.Count)
+                    End Using
+                Finally
+                    TestSetup.CloseForms()
+                    wf_ExecuteStatement("DELETE FROM Enquiry WHERE enqName = ?", "UT J33 after backup")
+                    For Each row As DataRow In saved.Rows
+                        wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscYesNo1 = ?, sscText1 = ? WHERE sspID = ?", row("sscYesNo1"), row("sscText1"), row("sspID"))
+                    Next
+                    Directory.Delete(ls_Root, True)
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J37_ForceLogout_ClearsTheSession_AndThatWindowEnds()
+        RunOnUiThread(
+            Sub()
+                Try
+                    Dim main As frmMainEnterprise = CType(OpenMainWindow(), frmMainEnterprise)
+                    Assert.Equal(BasCommon.gs_SessionID, Session(1))
+                    Using dlg As New DialogAnswerer
+                        main.tsmiforcelogout.PerformClick()
+                        Dim force As frmForceLogin = main.MdiChildren.OfType(Of frmForceLogin)().Single()
+                        Dim admin As DataGridViewRow = force.grdforcelogin.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("empName").Value) = "Admin")
+                        admin.Cells("Islogout").Value = True
+                        force.tsbSave.PerformClick()
+                        Assert.Equal("", Session(1))
+                        Assert.DoesNotContain(force.grdforcelogin.Rows.Cast(Of DataGridViewRow)(), Function(r) CStr(r.Cells("empName").Value) = "Admin")
+
+                        ' The signed-out window's own session check, on its next tick.
+                        main.tmrlogout.Interval = 100
+                        Dim until As Date = Now.AddSeconds(10)
+                        Do While Not main.IsDisposed AndAlso Now < until
+                            Application.DoEvents()
+                        Loop
+                        Assert.Contains(dlg.Seen, Function(t) t.Contains("You login has been terminated"))
+                        Assert.True(main.IsDisposed)
+                    End Using
+                Finally
+                    TestSetup.CloseForms()
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J38_DataVersion_ShowsTheVersion_AndUpgradesOneStepAtATime()
+        Dim saved As DataTable = wf_FillStatement("SELECT davID, davDate, davDetail FROM DataVersion WHERE davID > ?", 1)
+        RunOnUiThread(
+            Sub()
+                Try
+                    Dim main As frmMainEnterprise = CType(OpenMainWindow(), frmMainEnterprise)
+                    ' Sys Admin is the special login's (gl_EmpID -1) menu: an administrator has none.
+                    Assert.False(main.tsmiSysAdmin.Visible)
+                    Using dlg As New DialogAnswerer
+                        main.tsmCurrentDataVersion.PerformClick()
+                        Assert.Contains(dlg.Seen, Function(t) t.Contains("Current Data Version : 6"))
+
+                        wf_ExecuteStatement("DELETE FROM DataVersion WHERE davID > ?", 5)
+                        main.tsmupgradedatabase5to6.PerformClick()
+                        Assert.Equal(6, MaxVersion())
+                        main.tsmupgradedatabase5to6.PerformClick()
+                        Assert.Contains(dlg.Seen, Function(t) t.Contains("Data version is already updated."))
+
+                        wf_ExecuteStatement("DELETE FROM DataVersion WHERE davID > ?", 1)
+                        main.tsmUpgradeFrom2To3.PerformClick()
+                        Assert.Contains(dlg.Seen, Function(t) t.Contains("Please first migrate From 1 To 2"))
+                        Assert.Equal(1, MaxVersion())
+                        main.tsmUpgradeDatabaseFrom1To2.PerformClick()
+                        main.tsmUpgradeFrom2To3.PerformClick()
+                        Assert.Equal(3, MaxVersion())
+                    End Using
+                Finally
+                    TestSetup.CloseForms()
+                    wf_ExecuteStatement("DELETE FROM DataVersion WHERE davID > ?", 1)
+                    For Each row As DataRow In saved.Rows
+                        wf_ExecuteStatement("INSERT INTO DataVersion (davID, davDate, davDetail) VALUES (?, ?, ?)", row("davID"), row("davDate"), row("davDetail"))
+                    Next
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J39_RegisteredTo_ShowsTheRefusedLicence()
+        RunOnUiThread(
+            Sub()
+                Try
+                    Dim main As frmMainEnterprise = CType(OpenMainWindow(), frmMainEnterprise)
+                    main.tsmRegisterTo.PerformClick()
+                    Dim register As frmRegister = main.MdiChildren.OfType(Of frmRegister)().Single()
+                    Assert.StartsWith("Enterprise", register.txtEdition.Text)
+                    Assert.Equal("None", register.txtLicenseType.Text)
+                    Assert.EndsWith("(Expired)", register.txtExpiryDate.Text)
+                    Assert.Equal("0", register.txtNoOfUsers.Text)
+                Finally
+                    TestSetup.CloseForms()
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J40_Help_WithNothingToOpenThem_ShowsTheMessages()
+        RunOnUiThread(
+            Sub()
+                Try
+                    Dim main As frmMainEnterprise = CType(OpenMainWindow(), frmMainEnterprise)
+                    Using dlg As New DialogAnswerer
+                        main.tsmGettingStarted.PerformClick()
+                        Assert.Contains(dlg.Seen, Function(t) t.Contains("Specified file not found"))
+                        ' No browser here: Process.Start fails and wp_ProcessInfo reports it.
+                        main.tsmwwwspinsocom.PerformClick()
+                        main.tsmwwwspinsocomEQMS.PerformClick()
+                        main.tsmOnlineTutorialVideo.PerformClick()
+                        Assert.Equal(4, dlg.Seen.Count)
+                        Assert.True(main.Visible)
+                    End Using
+                Finally
+                    TestSetup.CloseForms()
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J41_Exit_ClearsTheSession_AndEndsTheProgramOnce()
+        RunOnUiThread(
+            Sub()
+                Try
+                    Dim main As frmMainEnterprise = CType(OpenMainWindow(), frmMainEnterprise)
+                    Assert.NotEqual("", Session(1))
+                    Using dlg As New DialogAnswerer
+                        main.tsmExit.PerformClick()
+                        Application.DoEvents()
+                        ' The unlicensed copy's vendor page: one attempt, although Application.Exit
+                        ' closes the window again (Closing → wp_Exit).
+                        Assert.Equal(1, dlg.Seen.Count)
+                    End Using
+                    Assert.Equal("", Session(1))
+                    Assert.True(main.IsDisposed)
+                    Assert.Equal(0, Application.OpenForms.Count)
+                Finally
+                    TestSetup.CloseForms()
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Session_ClearingKeepsALaterSignInsSession()
+        Dim saved As Long = ObjectForm.gl_EmpID
+        Try
+            ObjectForm.gl_EmpID = 1
+            BasCommon.gs_SessionID = "UT-A"
+            wp_updatesessionID()
+            Assert.Equal("UT-A", Session(1))
+            ' The same login signed in elsewhere.
+            wf_ExecuteStatement("UPDATE Employee SET usrSessionID = ? WHERE empID = ?", "UT-B", 1)
+            wp_DeletesessionID()
+            Assert.Equal("UT-B", Session(1))
+            Assert.Equal("", BasCommon.gs_SessionID)
+        Finally
+            wf_ExecuteStatement("UPDATE Employee SET usrSessionID = ? WHERE empID = ?", "", 1)
+            ObjectForm.gl_EmpID = saved
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SqlSettings_VerifyReportsAWrongServer()
+        RunOnUiThread(
+            Sub()
+                TestSetup.WriteIni()
+                Try
+                    Using dlg As New DialogAnswerer
+                        Dim settings As New frmSQLSettings
+                        settings.Show()
+                        settings.txtServer.Text = "127.0.0.1,1"
+                        settings.btnVerify.PerformClick()
+                        Assert.Contains(dlg.Seen, Function(t) t.Contains("SQL Connection ...   Not OK"))
+                    End Using
+                Finally
+                    TestSetup.CloseForms()
+                End Try
+            End Sub)
+    End Sub
+
+    Private Shared Function Session(ByVal EmpID As Long) As String
+        Dim value As Object = wf_FillStatement("SELECT usrSessionID FROM Employee WHERE empID = ?", EmpID).Rows(0)(0)
+        Return If(IsDBNull(value), "", CStr(value))
+    End Function
+
+    Private Shared Function MaxVersion() As Integer
+        Return CInt(wf_FillStatement("SELECT MAX(davID) FROM DataVersion").Rows(0)(0))
+    End Function
+
+End Class

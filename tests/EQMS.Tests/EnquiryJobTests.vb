@@ -1,0 +1,575 @@
+' The enquiry jobs (issue 13 part 1) run from frmMainEnterprise's menus as a user would: J2 enquiry
+' entry on both screens, My > Enquiry / Lead (frmMyNewEnquiry) and Organization > Enquiry / Lead
+' (frmNewEnquiry): a customer picked (frmEnquiryCustomer), two product lines
+' (frmEnquiryProductDetail), a DMS attachment (frmEnqAttachment) and a link (frmEnqLink), saved,
+' found by Search, edited, the attachment opened, deleted; J3 follow-up (frmFollowUp): a follow-up
+' with a next date and Remind me added, edited and deleted (frmFollowupDetails), enquiry type and
+' closure date changed (frmChangeEnquiryType, frmChangeClosureDate), an attachment and a link
+' added (frmFollowupAttacment, frmFollowupLink); then the rules they rest on. The DMS settings are
+' the control panel's rows (SystemSettingsChild), read at sign-in; each test makes its own rows
+' with a unique stamp and puts the settings back.
+Imports System.Linq
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Infragistics.Win.UltraWinTabControl
+Imports Xunit
+Imports EQMS
+
+<Collection("Database")>
+Public Class EnquiryJobTests
+
+    <Fact>
+    Public Sub J2_MyEnquiry_SavedWithCustomerLinesAttachmentLink_Searched_Edited_Opened_Deleted()
+        RunEnquiryJob(Of frmMyNewEnquiry)("tsmMyEnquiry", "grdMyEnquiry")
+    End Sub
+
+    <Fact>
+    Public Sub J2_OrganizationEnquiry_SavedWithCustomerLinesAttachmentLink_Searched_Edited_Opened_Deleted()
+        RunEnquiryJob(Of frmNewEnquiry)("tsmOrg_Enquiry", "grdNewEnquiry")
+    End Sub
+
+    <Fact>
+    Public Sub J3_FollowUp_AddedEditedDeleted_TypeAndClosureChanged_AttachmentAndLinkAdded()
+        Dim s As String = Stamp()
+        Dim data As New Seed(s)
+        WithDms(data,
+            Sub()
+                RunOnUiThread(
+                    Sub()
+                        Dim enqID As Integer = data.Enquiry("UT Fup " & s, data.TypeA)
+                        Dim main As Form = OpenMainWindow()
+                        Dim fu As frmFollowUp = Open(Of frmFollowUp)(main, "tsmMy_Followup")
+                        Using dlg As New DialogAnswerer
+                            ' The enquiry is due (next follow-up today), so it is in the pending list.
+                            ClickRow(fu, fu.grdEnquiry, "grdEnquiry_CellClick", enqID)
+                            Assert.Equal("UT Fup " & s, fu.txtName.Text)
+
+                            ' Add: a call, next follow-up tomorrow 10:30 with Remind me 1 hour before.
+                            Dim nextDate As Date = Today.AddDays(1)
+                            Drive(Of frmFollowupDetails)(dlg,
+                                Sub(d)
+                                    d.cboFupType.SelectedValue = data.CallType
+                                    d.txtFupRemarks.Text = "asked for a demo"
+                                    d.dtpNextFupDate.Value = nextDate
+                                    d.dtpNextFupTime.Value = Today.AddHours(10.5)
+                                    d.txtNextFupRemarks.Text = "demo visit"
+                                    d.chkRemindme.Checked = True
+                                    d.cboRemindBefore.SelectedValue = CInt(RemindBefore.OneHour)
+                                    d.btnSave.PerformClick()
+                                End Sub)
+                            fu.btnFupAdd.PerformClick()
+                            Application.DoEvents()
+                            Dim fupID As Integer = CInt(Scalar("SELECT fupID FROM Followup WHERE enqID = ?", enqID))
+                            Assert.Equal(data.CallType, CInt(Scalar("SELECT fupType_usrcID FROM Followup WHERE fupID = ?", fupID)))
+                            Assert.Equal(nextDate, CDate(Scalar("SELECT enqNextFupDate FROM Enquiry WHERE enqID = ?", enqID)))
+                            Assert.True(CBool(Scalar("SELECT enqIsReminderNeeded FROM Enquiry WHERE enqID = ?", enqID)))
+                            Assert.Equal(nextDate.AddHours(9.5), CDate(Scalar("SELECT enqRemindOn FROM Enquiry WHERE enqID = ?", enqID)))
+
+                            ' Not due any more, it is listed under Show All; Edit shows the saved values.
+                            fu.ChkShowAll.Checked = True
+                            Application.DoEvents()
+                            ClickRow(fu, fu.grdEnquiry, "grdEnquiry_CellClick", enqID)
+                            CurrentRow(fu.grdFollowUp, 0)
+                            Dim shownType As Object = Nothing, shownTime As Date, shownBefore As Object = Nothing
+                            Drive(Of frmFollowupDetails)(dlg,
+                                Sub(d)
+                                    shownType = d.cboFupType.SelectedValue
+                                    shownTime = d.dtpNextFupTime.Value
+                                    shownBefore = d.cboRemindBefore.SelectedValue
+                                    d.cboFupType.SelectedValue = data.VisitType
+                                    d.txtFupRemarks.Text = "demo booked"
+                                    d.btnSave.PerformClick()
+                                End Sub)
+                            fu.btnFupEdit.PerformClick()
+                            Application.DoEvents()
+                            Assert.Equal(data.CallType, CInt(shownType))
+                            Assert.Equal(New TimeSpan(10, 30, 0), shownTime.TimeOfDay)
+                            Assert.Equal(CInt(RemindBefore.OneHour), CInt(shownBefore))
+                            Assert.Equal(data.VisitType, CInt(Scalar("SELECT fupType_usrcID FROM Followup WHERE fupID = ?", fupID)))
+                            Assert.Equal("demo booked", Scalar("SELECT fupRemarks FROM Followup WHERE fupID = ?", fupID))
+
+                            ' The grid's context menu: enquiry type, closure date, attachment, link.
+                            ClickRow(fu, fu.grdEnquiry, "grdEnquiry_CellClick", enqID)
+                            Drive(Of frmChangeEnquiryType)(dlg,
+                                Sub(d)
+                                    d.cboEnquiryType.SelectedValue = data.TypeB
+                                    d.btnSave.PerformClick()
+                                End Sub)
+                            fu.ChangeEnquiryTypeToolStripMenuItem.PerformClick()
+                            Application.DoEvents()
+                            Assert.Equal(data.TypeB, CInt(Scalar("SELECT enqType_usrcID FROM Enquiry WHERE enqID = ?", enqID)))
+
+                            ClickRow(fu, fu.grdEnquiry, "grdEnquiry_CellClick", enqID)
+                            Dim closure As Date = Today.AddDays(20)
+                            Drive(Of frmChangeClosureDate)(dlg,
+                                Sub(d)
+                                    d.dtpClosureDate.Value = closure
+                                    d.btnSave.PerformClick()
+                                End Sub)
+                            fu.ChangeClosureTypeToolStripMenuItem.PerformClick()
+                            Application.DoEvents()
+                            Assert.Equal(closure, CDate(Scalar("SELECT enqClosureDate FROM Enquiry WHERE enqID = ?", enqID)))
+
+                            Dim file As String = data.File("quote")
+                            Drive(Of frmFollowupAttacment)(dlg,
+                                Sub(d)
+                                    d.txtFileName.Text = file
+                                    d.cboAttachmentType.SelectedValue = data.DocType
+                                    d.btnSave.PerformClick()
+                                End Sub)
+                            fu.AddAttachmentToolStripMenuItem.PerformClick()
+                            Application.DoEvents()
+                            ' Stored under its file name and copied into the enquiry's DMS folder.
+                            Assert.Equal(data.DocType, CInt(Scalar("SELECT eaType_usrcID FROM EnquiryAttachment WHERE enqID = ? AND eaFileName = ?", enqID, Path.GetFileName(file))))
+                            Assert.True(IO.File.Exists(data.DmsFile(enqID, file)))
+
+                            Drive(Of frmFollowupLink)(dlg,
+                                Sub(d)
+                                    d.txtFilePath.Text = "http://www.example.test/spec-" & s
+                                    d.btnOK.PerformClick()
+                                End Sub)
+                            fu.AddLinkToolStripMenuItem.PerformClick()
+                            Application.DoEvents()
+                            Assert.Equal("spec-" & s, Scalar("SELECT elFileName FROM EnquiryLink WHERE enqID = ?", enqID))
+
+                            ' Delete the follow-up.
+                            CurrentRow(fu.grdFollowUp, 0)
+                            fu.btnFupDelete.PerformClick()
+                            Application.DoEvents()
+                            Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM Followup WHERE enqID = ?", enqID)))
+                        End Using
+                        Forget()
+                    End Sub)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EnquirySave_RefusedWithoutName_AndAtTheTrialLimit_LineRefusedWithoutProduct()
+        Dim s As String = Stamp()
+        Dim data As New Seed(s)
+        WithDms(data,
+            Sub()
+                WithFewEnquiries(
+                    Sub()
+                        RunOnUiThread(
+                            Sub()
+                                Dim main As Form = OpenMainWindow()
+                                Dim screens As Form() = {Open(Of frmMyNewEnquiry)(main, "tsmMyEnquiry"), Open(Of frmNewEnquiry)(main, "tsmOrg_Enquiry")}
+                                For Each f As Form In screens
+                                    Using dlg As New DialogAnswerer
+                                        ' The name is the one required field: refused and marked, nothing saved.
+                                        Box(f, "txtName").Text = ""
+                                        Box(f, "txtRemarks").Text = "UT Nameless " & s
+                                        Press(f, "btnSave")
+                                        Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM Enquiry")))
+                                        Assert.Equal("Enter a Name", CType(Field(f, "ErrNewEnquiry"), ErrorProvider).GetError(Box(f, "txtName")))
+
+                                        ' A product line needs a product: Ok keeps the dialog open, no line is added.
+                                        Dim stayed As Boolean = False
+                                        Drive(Of frmEnquiryProductDetail)(dlg,
+                                            Sub(p)
+                                                p.btnSave.PerformClick()
+                                                stayed = p.Visible
+                                                p.btnClose.PerformClick()
+                                            End Sub)
+                                        Press(f, "btnProdAdd")
+                                        Assert.True(stayed)
+                                        Assert.Equal(0, CType(Field(f, "dt_EnqProdDetail"), DataTable).Rows.Count)
+                                    End Using
+                                Next
+
+                                ' The trial licence refuses the enquiry after log_DataLock of them.
+                                For i As Integer = 1 To CInt(log_DataLock)
+                                    data.Enquiry("UT Fill " & s, 0)
+                                Next
+                                Using dlg As New DialogAnswerer
+                                    Box(screens(0), "txtName").Text = "UT Eleventh " & s
+                                    Press(screens(0), "btnSave")
+                                    Assert.Contains(dlg.Seen, Function(t) t.Contains("maximum limit of 10 trial entries"))
+                                End Using
+                                Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM Enquiry WHERE enqName = ?", "UT Eleventh " & s)))
+                                Forget()
+                            End Sub)
+                    End Sub)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EnquiryDelete_RefusedOnceBookedLostOrCancelled()
+        Dim s As String = Stamp()
+        Dim data As New Seed(s)
+        WithDms(data,
+            Sub()
+                RunOnUiThread(
+                    Sub()
+                        Dim enqID As Integer = data.Enquiry("UT Booked " & s, 0)
+                        wf_ExecuteStatement("UPDATE Enquiry SET enqStatus_syscID = 1 WHERE enqID = ?", enqID)
+                        Dim main As Form = OpenMainWindow()
+                        Dim f As frmMyNewEnquiry = Open(Of frmMyNewEnquiry)(main, "tsmMyEnquiry")
+                        Using dlg As New DialogAnswerer
+                            f.txtEnquiryNo.Text = CStr(enqID)
+                            Invoke(f, "txtEnquiryNo_KeyPress", f.txtEnquiryNo, New KeyPressEventArgs(ChrW(Keys.Enter)))
+                            Assert.Equal("UT Booked " & s, f.txtName.Text)
+                            Press(f, "btnDelete")
+                            Assert.Contains(dlg.Seen, Function(t) t.Contains("already Booked/Lost/Cancelled"))
+                        End Using
+                        Assert.Equal(1L, CLng(Scalar("SELECT COUNT(1) FROM Enquiry WHERE enqID = ?", enqID)))
+                        Forget()
+                    End Sub)
+            End Sub)
+    End Sub
+
+#Region "J2 path"
+
+    ''' <summary>
+    ''' The J2 path through the screen the menu item opens (both have the same controls, each its
+    ''' own code): customer, two lines, attachment and link, Save; Search by name; a click on the
+    ''' row loads it, edited and saved; the saved attachment viewed (copied to the local view
+    ''' folder, C:\Temp\EQMS_DMS, then opened); Delete with the user's Yes.
+    ''' </summary>
+    Private Shared Sub RunEnquiryJob(Of T As Form)(ByVal MenuItem As String, ByVal GridName As String)
+        Dim s As String = Stamp()
+        Dim data As New Seed(s)
+        WithDms(data,
+            Sub()
+                WithFewEnquiries(
+                    Sub()
+                        RunOnUiThread(
+                            Sub()
+                                Dim main As Form = OpenMainWindow()
+                                Dim f As Form = Open(Of T)(main, MenuItem)
+                                Dim grid As DataGridView = CType(Field(f, GridName), DataGridView)
+                                Dim file As String = data.File("brochure")
+                                Using dlg As New DialogAnswerer
+                                    Drive(Of frmEnquiryCustomer)(dlg,
+                                        Sub(c)
+                                            c.cboName.SelectedValue = data.Customer
+                                            Invoke(c, "cboName_SelectionChangeCommitted", c.cboName, EventArgs.Empty)
+                                            c.btnSave.PerformClick()
+                                        End Sub)
+                                    Press(f, "btnCustOpen")
+                                    Assert.Equal("UT Cus " & s, Box(f, "txtName").Text)
+                                    AddLine(dlg, f, data.ProductA, "2")
+                                    AddLine(dlg, f, data.ProductB, "1")
+                                    Assert.Equal("450", Box(f, "txtAmount").Text)
+
+                                    Drive(Of frmEnqAttachment)(dlg,
+                                        Sub(a)
+                                            a.txtFileName.Text = file
+                                            a.cboAttachmentType.SelectedValue = data.DocType
+                                            a.txtAttachRemarks.Text = "brochure"
+                                            a.btnOK.PerformClick()
+                                        End Sub)
+                                    Press(f, "btnAddFile")
+                                    Drive(Of frmEnqLink)(dlg,
+                                        Sub(l)
+                                            l.txtFilePath.Text = "http://www.example.test/site-" & s
+                                            l.btnOK.PerformClick()
+                                        End Sub)
+                                    Press(f, "btnAddLink")
+                                    Press(f, "btnSave")
+
+                                    Dim enqID As Integer = CInt(Scalar("SELECT enqID FROM Enquiry WHERE enqName = ?", "UT Cus " & s))
+                                    Assert.Equal(data.Customer, CInt(Scalar("SELECT cusID FROM Enquiry WHERE enqID = ?", enqID)))
+                                    Assert.Equal(450.0, CDbl(Scalar("SELECT SUM(epAmount) FROM EnquiryProduct WHERE enqID = ?", enqID)))
+                                    Assert.Equal(2L, CLng(Scalar("SELECT COUNT(1) FROM EnquiryProduct WHERE enqID = ?", enqID)))
+                                    Assert.Equal(data.DocType, CInt(Scalar("SELECT eaType_usrcID FROM EnquiryAttachment WHERE enqID = ? AND eaFileName = ?", enqID, Path.GetFileName(file))))
+                                    Assert.True(IO.File.Exists(data.DmsFile(enqID, file)))
+                                    Assert.Equal("site-" & s, Scalar("SELECT elFileName FROM EnquiryLink WHERE enqID = ?", enqID))
+
+                                    ' Search by part of the name lists only this enquiry.
+                                    Box(f, "txtSName").Text = "Cus " & s
+                                    Press(f, "btnSerach")
+                                    Assert.Equal(New Integer() {enqID}, grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CInt(r.Cells(0).Value)).ToArray())
+
+                                    ' Edited.
+                                    Press(f, "btnSerach")
+                                    ClickRow(f, grid, GridName & "_CellClick", enqID)
+                                    Box(f, "txtRemarks").Text = "call back friday"
+                                    Press(f, "btnSave")
+                                    Assert.Equal("call back friday", Scalar("SELECT enqRemarks FROM Enquiry WHERE enqID = ?", enqID))
+                                    Assert.Equal(2L, CLng(Scalar("SELECT COUNT(1) FROM EnquiryProduct WHERE enqID = ?", enqID)))
+
+                                    ' Opened: the saved file is fetched from the DMS folder into the view folder.
+                                    Press(f, "btnSerach")
+                                    ClickRow(f, grid, GridName & "_CellClick", enqID)
+                                    Dim viewDir As String = Path.Combine(data.Dir, "view")
+                                    Directory.CreateDirectory(viewDir)
+                                    Dim cwd As String = Environment.CurrentDirectory
+                                    Environment.CurrentDirectory = viewDir
+                                    Try
+                                        Dim attachments As DataGridView = CType(Field(f, "grdAttachment"), DataGridView)
+                                        ShowTabOf(attachments)
+                                        CurrentRow(attachments, 0)
+                                        Press(f, "btnViewFile")
+                                    Finally
+                                        Environment.CurrentDirectory = cwd
+                                    End Try
+                                    Assert.Equal("UT brochure " & s, IO.File.ReadAllText(Path.Combine(viewDir, "C:", "Temp", "EQMS_DMS", Path.GetFileName(file))))
+
+                                    ' Deleted with its lines, attachment, link and DMS folder.
+                                    Press(f, "btnSerach")
+                                    ClickRow(f, grid, GridName & "_CellClick", enqID)
+                                    Press(f, "btnDelete")
+                                    Assert.Contains(dlg.Seen, Function(m) m.Contains("Are you sure you want to Delete"))
+                                    Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM Enquiry WHERE enqID = ?", enqID)))
+                                    Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM EnquiryProduct WHERE enqID = ?", enqID)))
+                                    Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM EnquiryAttachment WHERE enqID = ?", enqID)))
+                                    Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM EnquiryLink WHERE enqID = ?", enqID)))
+                                    Assert.False(Directory.Exists(Path.GetDirectoryName(data.DmsFile(enqID, file))))
+                                End Using
+                                Forget()
+                            End Sub)
+                    End Sub)
+            End Sub)
+    End Sub
+
+    ''' <summary>Product Details > Add: the product picked (its price fills Rate), Qty typed, Ok.</summary>
+    Private Shared Sub AddLine(ByVal Dlg As DialogAnswerer, ByVal F As Form, ByVal ProdID As Integer, ByVal Qty As String)
+        Drive(Of frmEnquiryProductDetail)(Dlg,
+            Sub(p)
+                p.cboProduct.SelectedValue = ProdID
+                Invoke(p, "cboProduct_SelectionChangeCommitted", p.cboProduct, EventArgs.Empty)
+                p.txtQty.Text = Qty
+                p.btnSave.PerformClick()
+            End Sub)
+        Press(F, "btnProdAdd")
+    End Sub
+
+#End Region
+
+#Region "Helpers"
+
+    ''' <summary>
+    ''' The master rows a test uses, each named with the stamp: follow-up, enquiry and document
+    ''' types, two products (100 and 250), a customer, and a folder for the DMS and the files.
+    ''' </summary>
+    Private NotInheritable Class Seed
+        Public ReadOnly S As String
+        Public ReadOnly Dir As String
+        Public CallType, VisitType, TypeA, TypeB, DocType, ProductA, ProductB, Customer As Integer
+
+        Public Sub New(ByVal Stamp As String)
+            S = Stamp
+            Dir = Path.Combine(Path.GetTempPath(), "eqms-enq-" & Stamp)
+            Directory.CreateDirectory(Path.Combine(Dir, "dms"))
+        End Sub
+
+        Public Sub Create()
+            CallType = Child(4, "UT Call " & S)
+            VisitType = Child(4, "UT Visit " & S)
+            TypeA = Child(14, "UT Sales " & S)
+            TypeB = Child(14, "UT Service " & S)
+            DocType = Child(9, "UT Doc " & S)
+            wf_ExecuteStatement("INSERT INTO Product (prodName, prodPrice, prodIsActive) VALUES (?, ?, ?)", "UT Prod A " & S, 100, 1)
+            wf_ExecuteStatement("INSERT INTO Product (prodName, prodPrice, prodIsActive) VALUES (?, ?, ?)", "UT Prod B " & S, 250, 1)
+            ProductA = CInt(Scalar("SELECT prodID FROM Product WHERE prodName = ?", "UT Prod A " & S))
+            ProductB = CInt(Scalar("SELECT prodID FROM Product WHERE prodName = ?", "UT Prod B " & S))
+            wf_ExecuteStatement("INSERT INTO Customer (cusName, cusAddress, cusContactPerson, cusEmail, cusIsActive) VALUES (?, ?, ?, ?, ?)",
+                                "UT Cus " & S, "1 Main St", "Ann", "ann@example.test", 1)
+            Customer = CInt(Scalar("SELECT cusID FROM Customer WHERE cusName = ?", "UT Cus " & S))
+        End Sub
+
+        Private Function Child(ByVal Parent As Integer, ByVal Name As String) As Integer
+            wf_ExecuteStatement("INSERT INTO usrChild (usrpID, usrcName, usrcIsActive) VALUES (?, ?, ?)", Parent, Name, 1)
+            Return CInt(Scalar("SELECT usrcID FROM usrChild WHERE usrpID = ? AND usrcName = ?", Parent, Name))
+        End Function
+
+        ''' <summary>An open enquiry of the administrator, due for follow-up today.</summary>
+        Public Function Enquiry(ByVal Name As String, ByVal TypeID As Integer) As Integer
+            wf_ExecuteStatement("INSERT INTO Enquiry (enqDate, enqTime, enqName, empID, enqStatus_syscID, enqType_usrcID, enqNextFupDate, enqNextFupTime) VALUES (?, ?, ?, ?, ?, ?, ?, ?)",
+                                Today, Today.AddHours(9), Name, 1, 0, TypeID, Today, Today.AddHours(9))
+            Return CInt(Scalar("SELECT MAX(enqID) FROM Enquiry WHERE enqName = ?", Name))
+        End Function
+
+        ''' <summary>A file to attach, "UT name stamp" inside.</summary>
+        Public Function File(ByVal Name As String) As String
+            Dim p As String = Path.Combine(Dir, Name & "-" & S & ".txt")
+            IO.File.WriteAllText(p, "UT " & Name & " " & S)
+            Return p
+        End Function
+
+        ''' <summary>Where the program files an attachment: DMSPath\EQMS_DMS\Enquiry\id\name.</summary>
+        Public Function DmsFile(ByVal EnqID As Integer, ByVal File As String) As String
+            Return Path.Combine(Dir, "dms", "EQMS_DMS", "Enquiry", CStr(EnqID), Path.GetFileName(File))
+        End Function
+
+        ''' <summary>Removes what the test made (the enquiries named with the stamp and their rows).</summary>
+        Public Sub Remove()
+            For Each r As DataRow In wf_FillStatement("SELECT enqID FROM Enquiry WHERE enqName LIKE ?", "UT % " & S).Rows
+                For Each t As String In New String() {"Followup", "EnquiryProduct", "EnquiryAttachment", "EnquiryLink", "Enquiry"}
+                    wf_ExecuteStatement("DELETE FROM " & t & " WHERE enqID = ?", r(0))
+                Next
+            Next
+            wf_ExecuteStatement("DELETE FROM usrChild WHERE usrcName LIKE ?", "UT % " & S)
+            wf_ExecuteStatement("DELETE FROM Product WHERE prodName LIKE ?", "UT % " & S)
+            wf_ExecuteStatement("DELETE FROM Customer WHERE cusName = ?", "UT Cus " & S)
+            Try
+                Directory.Delete(Dir, True)
+            Catch ex As IOException
+            End Try
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' Runs Body with the seed rows made and DMS (attachments) and links enabled in the control
+    ''' panel's rows (sspID 1 flags, sspID 2 the DMS folder), which the sign-in loads; the rows are
+    ''' put back and the seed removed afterwards. The INI is written first, so every statement goes
+    ''' to the test database.
+    ''' </summary>
+    Private Shared Sub WithDms(ByVal Data As Seed, ByVal Body As Action)
+        WriteIni()
+        Dim kept As DataTable = wf_FillStatement("SELECT sspID, sscYesNo1, sscYesNo3, sscText1 FROM SystemSettingsChild WHERE sspID IN (1, 2)")
+        Try
+            Data.Create()
+            wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscYesNo1 = 1, sscYesNo3 = 1 WHERE sspID = 1")
+            wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscText1 = ? WHERE sspID = 2", Path.Combine(Data.Dir, "dms"))
+            Body()
+        Finally
+            For Each r As DataRow In kept.Rows
+                wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscYesNo1 = ?, sscYesNo3 = ?, sscText1 = ? WHERE sspID = ?", r(1), r(2), r(3), r(0))
+            Next
+            Data.Remove()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The trial licence refuses an enquiry save once Enquiry holds log_DataLock rows, counting
+    ''' every row: the rows other tests left are set aside while Body runs and put back after.
+    ''' </summary>
+    Private Shared Sub WithFewEnquiries(ByVal Body As Action)
+        Dim kept As DataTable = wf_FillStatement("SELECT * FROM Enquiry")
+        wf_ExecuteStatement("DELETE FROM Enquiry")
+        Try
+            Body()
+        Finally
+            wf_ExecuteStatement("DELETE FROM Enquiry WHERE enqName LIKE ?", "UT Fill %")
+            Dim cols As String() = kept.Columns.Cast(Of DataColumn)().Select(Function(c) c.ColumnName).ToArray()
+            For Each r As DataRow In kept.Rows
+                wf_ExecuteStatement("INSERT INTO Enquiry (" & String.Join(", ", cols) & ") VALUES (" & String.Join(", ", cols.Select(Function(c) "?")) & ")", r.ItemArray)
+            Next
+        End Try
+    End Sub
+
+    Private Shared Function Stamp() As String
+        Return Guid.NewGuid().ToString("N").Substring(0, 8)
+    End Function
+
+    Private Shared Function Scalar(ByVal Sql As String, ByVal ParamArray Values() As Object) As Object
+        Return wf_FillStatement(Sql, Values).Rows(0)(0)
+    End Function
+
+    ''' <summary>Clicks the main window's menu item and returns the screen it opened.</summary>
+    Private Shared Function Open(Of T As Form)(ByVal Main As Form, ByVal Item As String) As T
+        Dim mi As ToolStripMenuItem = Menu(Main.MainMenuStrip.Items, Item)
+        Assert.NotNull(mi)
+        Assert.True(mi.Enabled, Item & " is disabled")
+        mi.PerformClick()
+        Application.DoEvents()
+        Return Main.MdiChildren.OfType(Of T)().Single()
+    End Function
+
+    Private Shared Function Menu(ByVal Items As ToolStripItemCollection, ByVal Name As String) As ToolStripMenuItem
+        For Each mi As ToolStripMenuItem In Items.OfType(Of ToolStripMenuItem)()
+            If mi.Name = Name Then Return mi
+            Dim found As ToolStripMenuItem = Menu(mi.DropDownItems, Name)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>A control (a WithEvents property) or a plain field of the screen, by name.</summary>
+    Private Shared Function Field(ByVal F As Object, ByVal Name As String) As Object
+        Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.IgnoreCase
+        Dim pi As PropertyInfo = F.GetType().GetProperty(Name, Flags)
+        If pi IsNot Nothing Then Return pi.GetValue(F, Nothing)
+        Return F.GetType().GetField(Name, Flags).GetValue(F)
+    End Function
+
+    Private Shared Function Box(ByVal F As Form, ByVal Name As String) As TextBox
+        Return CType(Field(F, Name), TextBox)
+    End Function
+
+    ''' <summary>
+    ''' Presses a screen's button as the user would: a toolbar button, or a button whose tab is
+    ''' first brought to the front (a button on a hidden tab page cannot be clicked).
+    ''' </summary>
+    Private Shared Sub Press(ByVal F As Form, ByVal Name As String)
+        Dim c As Object = Field(F, Name)
+        If TypeOf c Is ToolStripItem Then
+            Assert.True(CType(c, ToolStripItem).Enabled, Name & " is disabled")
+            CType(c, ToolStripItem).PerformClick()
+        Else
+            Dim b As Button = CType(c, Button)
+            ShowTabOf(b)
+            b.PerformClick()
+        End If
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the control as the user gets to it: its tab page brought to the front, its collapsed
+    ''' group box (the Search box) expanded.
+    ''' </summary>
+    Private Shared Sub ShowTabOf(ByVal C As Control)
+        Dim p As Control = C.Parent
+        While p IsNot Nothing
+            Dim tabs As UltraTabControl = TryCast(p.Parent, UltraTabControl)
+            If tabs IsNot Nothing Then
+                For Each t As UltraTab In tabs.Tabs
+                    If t.TabPage Is p Then t.Selected = True
+                Next
+            End If
+            If TypeOf p Is Infragistics.Win.Misc.UltraExpandableGroupBox Then CType(p, Infragistics.Win.Misc.UltraExpandableGroupBox).Expanded = True
+            p = p.Parent
+        End While
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub Invoke(ByVal F As Object, ByVal Handler As String, ByVal ParamArray Args() As Object)
+        F.GetType().GetMethod(Handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(F, Args)
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub CurrentRow(ByVal Grid As DataGridView, ByVal Index As Integer)
+        Grid.CurrentCell = Grid.Rows(Index).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+    End Sub
+
+    ''' <summary>Makes the grid row whose column 0 holds the id current and runs the form's CellClick handler.</summary>
+    Private Shared Sub ClickRow(ByVal F As Form, ByVal Grid As DataGridView, ByVal Handler As String, ByVal ID As Integer)
+        For Each row As DataGridViewRow In Grid.Rows
+            If CLng(row.Cells(0).Value) = ID Then
+                CurrentRow(Grid, row.Index)
+                Invoke(F, Handler, Grid, New DataGridViewCellEventArgs(1, row.Index))
+                Return
+            End If
+        Next
+        Throw New Exception("row " & ID & " not in " & Grid.Name)
+    End Sub
+
+    ''' <summary>The dialogs Drive handled; closed from ShowDialog, they are disposed by Forget.</summary>
+    Private Shared ReadOnly wo_Dialogs As New List(Of Form)
+
+    ''' <summary>The next T the screen shows with ShowDialog is filled and closed by Body.</summary>
+    Private Shared Sub Drive(Of T As Form)(ByVal Dlg As DialogAnswerer, ByVal Body As Action(Of T))
+        Dlg.Handlers(GetType(T)) = Sub(f)
+                                       wo_Dialogs.Add(f)
+                                       Body(CType(f, T))
+                                   End Sub
+    End Sub
+
+    ''' <summary>Closes every window (and the dialogs shown) and clears the screens ObjectForm still holds.</summary>
+    Private Shared Sub Forget()
+        For Each d As Form In wo_Dialogs
+            d.Dispose()
+        Next
+        wo_Dialogs.Clear()
+        CloseForms()
+        For Each fi As FieldInfo In GetType(ObjectForm).GetFields(BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
+            If TypeOf fi.GetValue(Nothing) Is Form AndAlso CType(fi.GetValue(Nothing), Form).IsDisposed Then fi.SetValue(Nothing, Nothing)
+        Next
+    End Sub
+
+#End Region
+
+End Class

@@ -1,0 +1,374 @@
+' The enquiry-flow jobs run from frmMainEnterprise's menus (edition 4): closure (J4), assign (J5),
+' re-assign (J6), re-open (J7), quotation (J8) and the follow-up reminder (J9), and the rules they
+' rest on. Each test signs in (TestSetup.OpenMainWindow), makes its own rows, clicks the menu item
+' and works the screen through its own controls and handlers; modal sub-screens are filled by
+' DialogAnswerer.Handlers, message boxes answered by the DialogAnswerer.
+Imports System.Linq
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports EQMS
+Imports Xunit
+
+Public Class FlowJobTests
+
+    <Fact>
+    Public Sub J4_Closure_ClosesAnOpenEnquiryAsLost()
+        TestSetup.RunOnUiThread(
+            Sub()
+                Dim main As frmMainEnterprise = OpenMain()
+                Dim s As String = Stamp()
+                Dim enqID As Long = NewEnquiry("FJ Closure " & s, 1)
+                Dim reasonID As Long = NewID("usrChild", "usrcID", "INSERT INTO usrChild (usrpID, usrcName, usrcIsActive) VALUES (?, ?, ?)", 6, "FJ Lost " & s, 1)
+                Using dlg As New TestSetup.DialogAnswerer
+                    dlg.Handlers(GetType(frmUpdateEnquiry)) =
+                        Sub(f)
+                            Dim u As frmUpdateEnquiry = CType(f, frmUpdateEnquiry)
+                            Pick(u.cboStatus, 2)
+                            Pick(u.cboReason, reasonID)
+                            u.txtRemarks.Text = "went elsewhere"
+                            u.btnSave.PerformClick()
+                        End Sub
+                    Dim st As frmEnquiryStatus = Open(Of frmEnquiryStatus)(main.tsmOrg_EnquiryStatus)
+                    Assert.True(RowOf(st.grdOpenEnquiry, 0, enqID) >= 0)
+                    st.uegbEC.Expanded = True
+                    st.txtSEnqNo.Text = CStr(enqID)
+                    st.btnSearchEC.PerformClick()
+                    Assert.Equal(1, st.grdOpenEnquiry.Rows.Count)
+                    ClickRow(st, st.grdOpenEnquiry, "grdOpenEnquiry_CellClick", RowOf(st.grdOpenEnquiry, 0, enqID))
+                    st.btnUpadate.PerformClick()
+                    Assert.Equal(-1, RowOf(st.grdOpenEnquiry, 0, enqID))
+                    Assert.Contains(dlg.Seen, Function(t) t.Contains("is closed as Lost"))
+                End Using
+                Assert.Equal(2L, CLng(Value("SELECT enqStatus_syscID FROM Enquiry WHERE enqID = ?", enqID)))
+                Assert.Equal(reasonID, CLng(Value("SELECT enqReason_usrcID FROM Enquiry WHERE enqID = ?", enqID)))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J5_Assign_AssignsATickedEnquiryFoundBySearch()
+        TestSetup.RunOnUiThread(
+            Sub()
+                Dim main As frmMainEnterprise = OpenMain()
+                Dim s As String = Stamp()
+                Dim enqID As Long = NewEnquiry("FJ Assign " & s, 0)
+                Dim empID As Long = NewEmployee("FJ Emp " & s)
+                Using dlg As New TestSetup.DialogAnswerer
+                    Dim shown As String = Nothing
+                    dlg.Handlers(GetType(frmAssignEnquiryMoreDetail)) =
+                        Sub(f)
+                            shown = CType(f, frmAssignEnquiryMoreDetail).txtName.Text
+                            CType(f, frmAssignEnquiryMoreDetail).btnClose.PerformClick()
+                        End Sub
+                    Dim a As frmAssgin = Open(Of frmAssgin)(main.tsmOrg_AssignEnquiry)
+                    ' Search rebinds the grid: its columns come back under the query's names.
+                    a.ultragrpSearch.Expanded = True
+                    a.txtCusName.Text = "FJ Assign " & s
+                    a.btnSearch.PerformClick()
+                    Assert.Equal(1, a.grdAssginEnquiry.Rows.Count)
+                    Dim row As Integer = RowOf(a.grdAssginEnquiry, 1, enqID)
+                    ClickRow(a, a.grdAssginEnquiry, "grdAssginEnquiry_CellClick", row)
+                    Assert.Empty(dlg.Seen)
+                    a.MoreDetailsToolStripMenuItem.PerformClick()
+                    Assert.Equal("FJ Assign " & s, shown)
+                    a.grdAssginEnquiry.Rows(row).Cells(0).Value = True
+                    Pick(a.cboEmployee, empID)
+                    Invoke(a, "cboEmployee_SelectionChangeCommitted")
+                    a.btnSave.PerformClick()
+                    Assert.Equal(-1, RowOf(a.grdAssginEnquiry, 1, enqID))
+                End Using
+                Assert.Equal(empID, CLng(Value("SELECT empID FROM Enquiry WHERE enqID = ?", enqID)))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J6_ReAssign_MovesTheEnquiryAndWritesItsHistory()
+        TestSetup.RunOnUiThread(
+            Sub()
+                Dim main As frmMainEnterprise = OpenMain()
+                Dim s As String = Stamp()
+                Dim fromID As Long = NewEmployee("FJ From " & s)
+                Dim toID As Long = NewEmployee("FJ To " & s)
+                Dim enqID As Long = NewEnquiry("FJ ReAssign " & s, fromID)
+                Using dlg As New TestSetup.DialogAnswerer
+                    Dim r As frmReAssignEnquiry = Open(Of frmReAssignEnquiry)(main.tsmOrg_ReAssignEnquiry)
+                    Pick(r.cboEmpolyeeFrom, fromID)
+                    Invoke(r, "cboEmpolyeeFrom_SelectionChangeCommitted")
+                    r.grdEnquiry.Rows(RowOf(r.grdEnquiry, 1, enqID)).Cells("Select").Value = True
+                    Pick(r.cboEmployeeTo, toID)
+                    r.txtReason.Text = "on leave"
+                    r.btnSave.PerformClick()
+                    Assert.Contains(dlg.Seen, Function(t) t.Contains("Re Assign From  FJ From " & s & "  To  FJ To " & s))
+                    Assert.Equal(-1, RowOf(r.grdEnquiry, 1, enqID))
+                End Using
+                Assert.Equal(toID, CLng(Value("SELECT empID FROM Enquiry WHERE enqID = ?", enqID)))
+                Assert.Equal(1L, CLng(Value("SELECT COUNT(*) FROM EnquiryReassignHistory WHERE enqID = ? AND empID_From = ? AND empID_To = ? AND erhReason = ?", enqID, fromID, toID, "on leave")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J7_ReOpen_ReopensABookedEnquiry()
+        TestSetup.RunOnUiThread(
+            Sub()
+                Dim main As frmMainEnterprise = OpenMain()
+                Dim enqID As Long = NewBooking("FJ ReOpen " & Stamp())
+                Using dlg As New TestSetup.DialogAnswerer
+                    Dim r As frmReOpenEnquiry = Open(Of frmReOpenEnquiry)(main.tsmOrg_ReOpenEnquiry)
+                    r.txtEnquiryNo.Text = CStr(enqID)
+                    r.btnEnquiryNo.PerformClick()
+                    r.btnSave.PerformClick()
+                    Assert.Contains(dlg.Seen, Function(t) t.Contains("Enquiry No. " & enqID & "  Is Re Open"))
+                End Using
+                Assert.Equal(0L, CLng(Value("SELECT enqStatus_syscID FROM Enquiry WHERE enqID = ?", enqID)))
+                Assert.Equal(0.0, CDbl(Value("SELECT enqBookedAmount FROM Enquiry WHERE enqID = ?", enqID)))
+                Assert.Equal(0L, CLng(Value("SELECT COUNT(*) FROM OrderProduct WHERE enqID = ?", enqID)))
+            End Sub)
+    End Sub
+
+    ''' <summary>An open enquiry is not found for re-opening, and one re-opened meanwhile (after it
+    ''' was found) is refused at Save and left as it is.</summary>
+    <Fact>
+    Public Sub J7_ReOpen_OfAnOpenEnquiry_IsRefused()
+        TestSetup.RunOnUiThread(
+            Sub()
+                Dim main As frmMainEnterprise = OpenMain()
+                Dim s As String = Stamp()
+                Dim openID As Long = NewEnquiry("FJ Open " & s, 1)
+                Dim enqID As Long = NewBooking("FJ Refused " & s)
+                Using dlg As New TestSetup.DialogAnswerer
+                    Dim r As frmReOpenEnquiry = Open(Of frmReOpenEnquiry)(main.tsmOrg_ReOpenEnquiry)
+                    r.txtEnquiryNo.Text = CStr(openID)
+                    r.btnEnquiryNo.PerformClick()
+                    Assert.Contains(dlg.Seen, Function(t) t.Contains("Cannot Find Enquiry No."))
+                    r.txtEnquiryNo.Text = CStr(enqID)
+                    r.btnEnquiryNo.PerformClick()
+                    wf_ExecuteStatement("UPDATE Enquiry SET enqStatus_syscID = 0 WHERE enqID = ?", enqID)
+                    r.btnSave.PerformClick()
+                    Assert.Contains(dlg.Seen, Function(t) t.Contains("Sorry! Enquiry is already opened."))
+                End Using
+                Assert.Equal(500.0, CDbl(Value("SELECT enqBookedAmount FROM Enquiry WHERE enqID = ?", enqID)))
+                Assert.Equal(1L, CLng(Value("SELECT COUNT(*) FROM OrderProduct WHERE enqID = ?", enqID)))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J8_Quotation_SavesLinesTaxAndTerms_ReopensAndShowsIt()
+        TestSetup.RunOnUiThread(
+            Sub()
+                Dim main As frmMainEnterprise = OpenMain()
+                Dim s As String = Stamp()
+                Dim enqID As Long = NewEnquiry("FJ Quote " & s, 1)
+                Dim gadget As Long = NewID("Product", "prodID", "INSERT INTO Product (prodName, prodDescription, prodPrice, prodIsActive) VALUES (?, ?, ?, ?)", "FJ Gadget " & s, "A gadget", 250, 1)
+                Dim widget As Long = NewID("Product", "prodID", "INSERT INTO Product (prodName, prodDescription, prodPrice, prodIsActive) VALUES (?, ?, ?, ?)", "FJ Widget " & s, "A widget", 100, 1)
+                Dim taxID As Long = NewID("Tax", "taxID", "INSERT INTO Tax (taxName, taxPercentage, taxAddDeduct, taxAmount, taxIsActive) VALUES (?, ?, ?, ?, ?)", "FJ VAT " & s, 10, 1, 0, 1)
+                wf_ExecuteStatement("INSERT INTO EnquiryProduct (enqID, prodID, epQuantity, epRate, epAmount) VALUES (?, ?, ?, ?, ?)", enqID, gadget, 4, 250, 1000)
+                Dim report As String = Nothing
+                Using dlg As New TestSetup.DialogAnswerer
+                    dlg.Handlers(GetType(frmQuotationDetail)) =
+                        Sub(f)
+                            Dim d As frmQuotationDetail = CType(f, frmQuotationDetail)
+                            Pick(d.cboProduct, widget)
+                            Invoke(d, "cboProduct_SelectionChangeCommitted")
+                            d.txtQty.Text = "3"
+                            d.btnSave.PerformClick()
+                        End Sub
+                    dlg.Handlers(GetType(frmQuotationTax)) =
+                        Sub(f)
+                            Dim t As frmQuotationTax = CType(f, frmQuotationTax)
+                            Pick(t.cboTax, taxID)
+                            Invoke(t, "cboTax_SelectionChangeCommitted")
+                            t.btnSave.PerformClick()
+                            t.btnClose.PerformClick()
+                        End Sub
+                    dlg.Handlers(GetType(frmQuotationTerms)) =
+                        Sub(f)
+                            Dim t As frmQuotationTerms = CType(f, frmQuotationTerms)
+                            t.txtTermsCondition.Text = "Delivery within 2 weeks"
+                            t.btnSave.PerformClick()
+                            t.btnExit.PerformClick()
+                        End Sub
+                    dlg.Handlers(GetType(frmReport)) =
+                        Sub(f)
+                            report = CType(f, frmReport).txtReport.Text
+                            CType(f, frmReport).btnPrint.PerformClick()
+                            CType(f, frmReport).btnClose.PerformClick()
+                        End Sub
+
+                    Dim q As frmQuotationHeader = Open(Of frmQuotationHeader)(main.tsmQuotation)
+                    Pick(q.cboEnquiryNo, enqID)
+                    Invoke(q, "cboEnquiryNo_SelectionChangeCommitted")
+                    q.btnAdd.PerformClick()
+                    q.btnAddTax.PerformClick()
+                    q.btnTermConds.PerformClick()
+                    Assert.Equal("1430", q.txtBilledAmount.Text)
+                    q.btnSave.PerformClick()
+                    Dim qhID As Long = CLng(Value("SELECT MAX(qhID) FROM QuotationHeader WHERE enqID = ?", enqID))
+                    Assert.Contains(dlg.Seen, Function(t) t.Contains("Quotation No." & qhID & " Saved !"))
+
+                    ' The saved quotation, chosen in the list, comes back with its lines; Print shows it.
+                    ClickRow(q, q.grdQuotationHeader, "grdQuotationHeader_CellClick", RowOf(q.grdQuotationHeader, 0, qhID))
+                    Assert.Equal(2, q.grdQuotationDetail.Rows.Count)
+                    Assert.Equal("1430", q.txtBilledAmount.Text)
+                    q.btnPrint.PerformClick()
+                End Using
+                Assert.Equal(1430.0, CDbl(Value("SELECT qhNetAmount FROM QuotationHeader WHERE enqID = ?", enqID)))
+                Assert.Equal(1300.0, CDbl(Value("SELECT SUM(qdAmount) FROM QuotationDetails d INNER JOIN QuotationHeader h ON d.qhID = h.qhID WHERE h.enqID = ?", enqID)))
+                Assert.Equal(130.0, CDbl(Value("SELECT SUM(qtaxAmount) FROM QuotationTax t INNER JOIN QuotationHeader h ON t.qhID = h.qhID WHERE h.enqID = ?", enqID)))
+                Assert.Equal(1L, CLng(Value("SELECT COUNT(*) FROM QuotationTerms t INNER JOIN QuotationHeader h ON t.qhID = h.qhID WHERE h.enqID = ?", enqID)))
+                Assert.Contains("FJ Widget " & s, report)
+                Assert.Contains("Delivery within 2 weeks", report)
+                Assert.Matches("Net Amount\s+1430\.00", report)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J9_Reminder_RaisedByTheMainTimer_OpensTheEnquiry()
+        TestSetup.RunOnUiThread(
+            Sub()
+                Dim enqID As Long = NewEnquiry("FJ Remind " & Stamp(), 1)
+                Due(enqID, Now.AddMinutes(-1))
+                Dim main As frmMainEnterprise = OpenMain()
+                Using dlg As New TestSetup.DialogAnswerer
+                    Dim until As Date = Now.AddSeconds(20)
+                    While ObjectForm.ObjFrmReminder Is Nothing AndAlso Now < until
+                        Application.DoEvents()
+                        Threading.Thread.Sleep(50)
+                    End While
+                    Dim r As frmReminder = CType(ObjectForm.ObjFrmReminder, frmReminder)
+                    Assert.NotNull(r)
+                    ClickRow(r, r.grdReminder, "grdReminder_CellClick", RowOf(r.grdReminder, 0, enqID))
+                    r.tsmEnquiry.PerformClick()
+                    Application.DoEvents()
+                    Assert.True(r.IsDisposed OrElse Not r.Visible)
+                    Assert.Equal(CStr(enqID), CType(ObjectForm.ObjFrmMyNewEnquiry, frmMyNewEnquiry).txtEnquiryNo.Text)
+                    Assert.True(main.tmrReminder.Enabled)
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>Snooze moves the reminder on (10 minutes; Tomorrow is 08:00 next day) and takes it
+    ''' off the list; Dismiss turns the reminder off.</summary>
+    <Fact>
+    Public Sub J9_Reminder_SnoozeMovesIt_DismissTurnsItOff()
+        TestSetup.RunOnUiThread(
+            Sub()
+                Dim main As frmMainEnterprise = OpenMain()
+                Dim s As String = Stamp()
+                Dim tenID As Long = NewEnquiry("FJ Snooze10 " & s, 1)
+                Dim tomorrowID As Long = NewEnquiry("FJ SnoozeTmr " & s, 1)
+                Dim offID As Long = NewEnquiry("FJ Dismiss " & s, 1)
+                Due(tenID, Now.AddMinutes(-2))
+                Due(tomorrowID, Now.AddDays(-1))
+                Due(offID, Now.AddMinutes(-3))
+                Using dlg As New TestSetup.DialogAnswerer
+                    Dim r As frmReminder = Open(Of frmReminder)(main.tsmMy_Reminder)
+                    Dim before As Date = Now
+                    ClickRow(r, r.grdReminder, "grdReminder_CellClick", RowOf(r.grdReminder, 0, tenID))
+                    r.tsm10Min.PerformClick()
+                    ClickRow(r, r.grdReminder, "grdReminder_CellClick", RowOf(r.grdReminder, 0, tomorrowID))
+                    r.tsmTomorrow.PerformClick()
+                    ClickRow(r, r.grdReminder, "grdReminder_CellClick", RowOf(r.grdReminder, 0, offID))
+                    r.tsmDonotRemind.PerformClick()
+                    Assert.Empty(dlg.Seen)
+                    For Each id As Long In New Long() {tenID, tomorrowID, offID}
+                        Assert.Equal(-1, RowOf(r.grdReminder, 0, id))
+                    Next
+                    Dim ten As Date = CDate(Value("SELECT enqRemindOn FROM Enquiry WHERE enqID = ?", tenID))
+                    Assert.InRange(ten, before.Date.AddHours(before.Hour).AddMinutes(before.Minute + 10), before.AddMinutes(11))
+                    Assert.Equal(Today.AddDays(1).AddHours(8), CDate(Value("SELECT enqRemindOn FROM Enquiry WHERE enqID = ?", tomorrowID)))
+                    Assert.False(CBool(Value("SELECT enqIsReminderNeeded FROM Enquiry WHERE enqID = ?", offID)))
+                    r.btnRefresh.PerformClick()
+                    Assert.Equal(-1, RowOf(r.grdReminder, 0, tenID))
+                End Using
+            End Sub)
+    End Sub
+
+#Region "Helpers"
+    Private Shared Function OpenMain() As frmMainEnterprise
+        Dim main As Form = TestSetup.OpenMainWindow()
+        Assert.IsType(Of frmMainEnterprise)(main)
+        Return CType(main, frmMainEnterprise)
+    End Function
+
+    ''' <summary>Clicks the menu item and returns the screen it opened.</summary>
+    Private Shared Function Open(Of T As Form)(ByVal Item As ToolStripMenuItem) As T
+        Assert.True(Item.Available AndAlso Item.Enabled, Item.Name & " is not offered")
+        Item.PerformClick()
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    Private Shared Function Stamp() As String
+        Return Now.ToString("HHmmssfff") & CStr(New Random().Next(1000))
+    End Function
+
+    Private Shared Function NewID(ByVal Table As String, ByVal Key As String, ByVal Sql As String, ByVal ParamArray Values() As Object) As Long
+        wf_ExecuteStatement(Sql, Values)
+        Return CLng(wf_FillStatement("SELECT MAX(" & Key & ") FROM " & Table).Rows(0)(0))
+    End Function
+
+    Private Shared Function NewEnquiry(ByVal Name As String, ByVal EmpID As Long) As Long
+        Return NewID("Enquiry", "enqID", "INSERT INTO Enquiry (enqDate, enqTime, empID, enqName, enqAddress, enqStatus_syscID) VALUES (?, ?, ?, ?, ?, 0)",
+                     Format(Today, "yyyy-MM-dd"), Format(Now, "yyyy-MM-dd HH:mm:ss"), EmpID, Name, "1 High St")
+    End Function
+
+    Private Shared Function NewEmployee(ByVal Name As String) As Long
+        Return NewID("Employee", "empID", "INSERT INTO Employee (empName, empLoginID, empPassword, profID, empIsActive) VALUES (?, ?, ?, ?, ?)", Name, Name, "x", 1, 1)
+    End Function
+
+    ''' <summary>An admin's enquiry closed as Booked (500) with one ordered product.</summary>
+    Private Shared Function NewBooking(ByVal Name As String) As Long
+        Dim id As Long = NewEnquiry(Name, 1)
+        wf_ExecuteStatement("UPDATE Enquiry SET enqStatus_syscID = 1, enqStatusDate = ?, enqBookedAmount = 500 WHERE enqID = ?", Format(Today, "yyyy-MM-dd"), id)
+        wf_ExecuteStatement("INSERT INTO OrderProduct (enqID, prodID, opQuantity, opRate, opAmount) VALUES (?, ?, ?, ?, ?)", id, 1, 1, 500, 500)
+        Return id
+    End Function
+
+    ''' <summary>A next follow-up with the reminder on, due at RemindOn (as frmFollowupDetails writes it).</summary>
+    Private Shared Sub Due(ByVal EnqID As Long, ByVal RemindOn As Date)
+        wf_ExecuteStatement("UPDATE Enquiry SET enqNextFupDate = ?, enqNextFupTime = ?, enqNextFupRemarks = ?, enqIsReminderNeeded = 1, enqRemindBefore_syscID = 8, enqRemindOn = ? WHERE enqID = ?",
+                            Format(RemindOn, "yyyy-MM-dd"), Format(RemindOn, "yyyy-MM-dd HH:mm:00"), "call back", Format(RemindOn, "yyyy-MM-dd HH:mm:00"), EnqID)
+    End Sub
+
+    Private Shared Function Value(ByVal Sql As String, ByVal ParamArray Values() As Object) As Object
+        Return wf_FillStatement(Sql, Values).Rows(0)(0)
+    End Function
+
+    ''' <summary>Selects the list item whose value is Value (numbers compared as numbers).</summary>
+    Private Shared Sub Pick(ByVal Box As ComboBox, ByVal Value As Long)
+        For i As Integer = 0 To Box.Items.Count - 1
+            Box.SelectedIndex = i
+            If CLng(Box.SelectedValue) = Value Then
+                Application.DoEvents()
+                Return
+            End If
+        Next
+        Throw New Exception(Box.Name & " does not list " & Value)
+    End Sub
+
+    ''' <summary>The grid row whose cell Column holds Value, or -1.</summary>
+    Private Shared Function RowOf(ByVal Grid As DataGridView, ByVal Column As Integer, ByVal Value As Long) As Integer
+        For Each row As DataGridViewRow In Grid.Rows
+            If Not IsDBNull(row.Cells(Column).Value) AndAlso row.Cells(Column).Value IsNot Nothing AndAlso CLng(row.Cells(Column).Value) = Value Then Return row.Index
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>Makes the row current and runs the screen's CellClick handler for it.</summary>
+    Private Shared Sub ClickRow(ByVal Screen As Form, ByVal Grid As DataGridView, ByVal Handler As String, ByVal Row As Integer)
+        Assert.True(Row >= 0, Grid.Name & " does not list the row")
+        Dim col As Integer = Grid.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index
+        Grid.CurrentCell = Grid.Rows(Row).Cells(col)
+        Screen.GetType().GetMethod(Handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public) _
+            .Invoke(Screen, New Object() {Grid, New DataGridViewCellEventArgs(col, Row)})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Runs the screen's own event handler (one the control raises on a user's choice).</summary>
+    Private Shared Sub Invoke(ByVal Screen As Form, ByVal Handler As String)
+        Screen.GetType().GetMethod(Handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public) _
+            .Invoke(Screen, New Object() {Screen, EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+#End Region
+
+End Class

@@ -1,0 +1,480 @@
+' The report jobs (issue 15 part 2) run from frmMainEnterprise's menus on enquiries the test
+' enters in the columns the program writes: J23 My / Team reports (frmMyTeamReports) and the
+' Organisation report (frmReports), J24 enquiry history (frmEnquiryHistory, frmAdhocTeamEnquiry),
+' J25 MIS (frmMyMIS, frmMISZoom), J26 dashboards (frmMy_Dashboard, frmTeamDashboard), J27 the
+' monthly report (frmMonthlyReport); then the rules they rest on (a quick date's range, export).
+' Each test makes its own employee / team / enquiries with a unique stamp, so rows that other tests
+' leave for the administrator do not matter.
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Infragistics.Win.UltraWinGrid
+Imports Xunit
+Imports EQMS
+
+<Collection("Database")>
+Public Class ReportJobTests
+
+    <Fact>
+    Public Sub J23_MyAndTeamReport_ListTheEnteredEnquiries()
+        RunOnUiThread(
+            Sub()
+                Dim d As Entered = Enter()
+                Dim main As Form = OpenMain()
+                Using dlg As New DialogAnswerer
+                    ' My > Reports > Report: the signed-in employee's enquiries of this month.
+                    Dim myRep As frmMyTeamReports = Open(Of frmMyTeamReports)(main, "tsmMy_ReportsMain")
+                    SelectNode(myRep.tvReports, "EQMS\Enquiry\List")
+                    Dim names As List(Of String) = Column(myRep.ultragrdReports, "Customer Name")
+                    Assert.Contains(d.Name & " mine", names)
+                    Assert.DoesNotContain(d.Name & " member", names)
+                    Assert.DoesNotContain(d.Name & " old", names)
+                    myRep.Close()
+
+                    ' Team Manager > Reports > Team Report: the team member's and the leader's own.
+                    Dim team As frmMyTeamReports = Open(Of frmMyTeamReports)(main, "tsmTM_TeamReport")
+                    SelectNode(team.tvReports, "EQMS\Team\Enquiry\List")
+                    names = Column(team.ultragrdReports, "Customer Name")
+                    Assert.Contains(d.Name & " member", names)
+                    Assert.Contains(d.Name & " mine", names)
+                    Dim i As Integer = names.IndexOf(d.Name & " member")
+                    Assert.Equal(d.Name & " emp", CStr(team.ultragrdReports.Rows(i).Cells("Employee").Value))
+                    Assert.Equal("RJ Team " & d.Stamp, CStr(team.ultragrdReports.Rows(i).Cells("Team").Value))
+                    Assert.Empty(dlg.Seen)
+                End Using
+                Forget()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J23_OrganisationReport_ListsEveryEmployeesEnquiries()
+        RunOnUiThread(
+            Sub()
+                Dim d As Entered = Enter()
+                Dim main As Form = OpenMain()
+                Using dlg As New DialogAnswerer
+                    Dim org As frmReports = Open(Of frmReports)(main, "tsmOrg_Report")
+                    SelectNode(org.tvReports, "EQMS\Enquiry List")
+                    Dim names As List(Of String) = Column(org.ultragrdReports, "Customer Name")
+                    Assert.Contains(d.Name & " mine", names)
+                    Assert.Contains(d.Name & " member", names)
+                    Assert.DoesNotContain(d.Name & " old", names)
+                    SelectNode(org.tvReports, "EQMS\Status")
+                    names = Column(org.ultragrdReports, "Customer Name")
+                    Assert.Contains(d.Name & " member", names)
+                    Assert.Equal("Lost", CStr(org.ultragrdReports.Rows(names.IndexOf(d.Name & " member")).Cells("Status").Value))
+                    Assert.DoesNotContain(d.Name & " mine", names)
+                    Assert.Empty(dlg.Seen)
+                End Using
+                Forget()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J24_EnquiryHistory_ListsAndShowsTheEnquiry_AndAdhocTeam()
+        RunOnUiThread(
+            Sub()
+                Dim d As Entered = Enter()
+                Dim main As Form = OpenMain()
+                Using dlg As New DialogAnswerer
+                    ' Organization > Reports > Enquiry History: every enquiry; a click shows its details.
+                    Dim hist As frmEnquiryHistory = Open(Of frmEnquiryHistory)(main, "tsmOrg_EnquiryHistory")
+                    Dim row As Integer = RowOf(hist.grdEnquiry, 4, d.Name & " member")
+                    Assert.True(row >= 0)
+                    ClickCell(hist.grdEnquiry, row)
+                    Assert.Equal(d.Name & " member", hist.txtName.Text)
+                    Assert.Equal(2, hist.grdProductDetails.Rows.Count)
+                    Assert.Equal("RJ Pump " & d.Stamp, CStr(hist.grdProductDetails(0, 0).Value))
+                    hist.Close()
+
+                    ' My > Reports > Enquiry History: only the signed-in employee's.
+                    hist = Open(Of frmEnquiryHistory)(main, "tsmMy_EnquiryHistory")
+                    Assert.True(RowOf(hist.grdEnquiry, 4, d.Name & " mine") >= 0)
+                    Assert.True(RowOf(hist.grdEnquiry, 4, d.Name & " member") < 0)
+                    hist.Close()
+
+                    ' Adhoc > Reports > Enquiry History: the adhoc team's open enquiries.
+                    Dim adhoc As frmAdhocTeamEnquiry = Open(Of frmAdhocTeamEnquiry)(main, "tsmAdhoc_EnquiryHistory")
+                    Dim node As TreeNode = Find(adhoc.tvMyAdhocTeam.Nodes, Function(n) CStr(n.Tag) = "T" & d.AdhocTeamID)
+                    Assert.NotNull(node)
+                    adhoc.tvMyAdhocTeam.SelectedNode = node
+                    Application.DoEvents()
+                    Assert.True(RowOf(adhoc.grdEnquiry, 4, d.Name & " adhoc") >= 0)
+                    Assert.Empty(dlg.Seen)
+                End Using
+                Forget()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J25_MyMIS_ChartsThisMonthsEnquiries_AndZoomExportsThem()
+        RunOnUiThread(
+            Sub()
+                Dim d As Entered = Enter()
+                Dim main As Form = OpenMain()
+                Dim png As String = Path.Combine(Path.GetTempPath(), "RJ_MIS_" & d.Stamp & ".png")
+                Dim mis As frmMyMIS
+                Dim chart As DataTable
+                Using dlg As New DialogAnswerer
+                    mis = Open(Of frmMyMIS)(main, "tsmMy_MIS")
+                    SelectNode(mis.tvMIS, "My MIS\Enquiry\Source Wise")
+                    ' The screen opens with Status <<All>> and this month's range: today's enquiry
+                    ' counts, last month's does not.
+                    Assert.Equal("<<All>>", mis.cboStatus.Text)
+                    chart = CType(Ctl(Of Infragistics.Win.UltraWinChart.UltraChart)(mis, "ucMIS").DataSource, DataTable)
+                    Assert.Equal(1L, CLng(chart.Select("Source = 'RJ Src " & d.Stamp & "'").Single()("Count")))
+                    Assert.Empty(dlg.Seen)
+                End Using
+
+                ' Zoom shows the same data; its Export saves the chart as a PNG (the save dialog is
+                ' answered with the file name, message boxes with OK).
+                Dim zoomed As DataTable = Nothing
+                Dim zoom As frmMISZoom = Nothing
+                Dim seen As New List(Of String)
+                Using boxes As New Timer With {.Interval = 50}, t As New Timer With {.Interval = 50}
+                    AddHandler boxes.Tick,
+                        Sub()
+                            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                If f.Modal AndAlso f.GetType().Name = "MessageBoxForm" AndAlso f.DialogResult = DialogResult.None Then
+                                    seen.Add(MessageText(f))
+                                    f.DialogResult = DialogResult.OK
+                                End If
+                            Next
+                        End Sub
+                    AddHandler t.Tick,
+                        Sub()
+                            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                If TypeOf f Is frmMISZoom AndAlso f.Visible AndAlso zoomed Is Nothing Then
+                                    Dim z As frmMISZoom = CType(f, frmMISZoom)
+                                    zoom = z
+                                    zoomed = CType(Ctl(Of Infragistics.Win.UltraWinChart.UltraChart)(z, "ucMIS").DataSource, DataTable)
+                                    SaveAs(z.sfd_MIS, png)
+                                    z.tsbExport.PerformClick()
+                                    z.Close()
+                                End If
+                            Next
+                        End Sub
+                    boxes.Start()
+                    t.Start()
+                    mis.btnZoom.PerformClick()
+                End Using
+                ' A dialog is not disposed by its closing (the screen leaves it to the finalizer).
+                zoom.Dispose()
+                Assert.Same(chart, zoomed)
+                Assert.True(File.Exists(png))
+                Assert.Contains(seen, Function(s) s.Contains("MIS Save Sucessfully") AndAlso s.Contains(png))
+                File.Delete(png)
+                Forget()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J26_Dashboards_CountTheEnteredEnquiries()
+        RunOnUiThread(
+            Sub()
+                Dim main As Form = OpenMain()
+                Using dlg As New DialogAnswerer
+                    ' My Dashboard: this month's new enquiries "count/amount" grow by the one entered.
+                    Dim dash As frmMy_Dashboard = Open(Of frmMy_Dashboard)(main, "tsmMy_Dashboard")
+                    Dim before() As String = dash.txtNew.Text.Split("/"c)
+                    dash.Close()
+                    Dim d As Entered = Enter()
+                    dash = Open(Of frmMy_Dashboard)(main, "tsmMy_Dashboard")
+                    Dim after() As String = dash.txtNew.Text.Split("/"c)
+                    Assert.Equal(CLng(before(0)) + 1, CLng(after(0)))
+                    Assert.Equal(CDbl(before(1)) + 450, CDbl(after(1)))
+                    Dim types As DataTable = CType(Ctl(Of Infragistics.Win.UltraWinChart.UltraChart)(dash, "ucOpenEnq").DataSource, DataTable)
+                    ' Open by type: the open enquiries of this month and last month.
+                    Assert.Equal(2L, CLng(types.Select("usrcName = 'RJ Type " & d.Stamp & "'").Single()("Count")))
+                    dash.Close()
+
+                    ' Team Manager > Reports > Dashboard: the member's open enquiries and this month's new ones.
+                    Dim team As frmTeamDashboard = Open(Of frmTeamDashboard)(main, "tsmiTeamRepDash")
+                    Dim openRows As DataTable = CType(team.grdEmpWiseOpenEnq.DataSource, DataTable)
+                    Dim member As DataRow = openRows.Select("Employee = '" & d.Name & " emp'").Single()
+                    Assert.Equal(1L, CLng(member("Count")))
+                    Assert.Equal(450.0, CDbl(member("Amount")))
+                    Assert.Equal("Total", CStr(openRows.Rows(openRows.Rows.Count - 1)("Employee")))
+                    Dim recent As DataTable = CType(team.grdRecentEnquiry.DataSource, DataTable)
+                    Assert.Equal(2L, CLng(recent.Select("Employee = '" & d.Name & " emp'").Single()("Count")))
+                    Assert.Empty(dlg.Seen)
+                End Using
+                Forget()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J27_TeamMonthlyReport_SumsTheTeamsMonth()
+        RunOnUiThread(
+            Sub()
+                Dim d As Entered = Enter()
+                Dim main As Form = OpenMain()
+                Using dlg As New DialogAnswerer
+                    Dim rep As frmMonthlyReport = Open(Of frmMonthlyReport)(main, "tsmiTeamMonthlyReport")
+                    rep.cboTeam.SelectedIndex = rep.cboTeam.FindStringExact("RJ Team " & d.Stamp)
+                    Assert.Equal(CLng(d.TeamID), CLng(rep.cboTeam.SelectedValue))
+                    rep.btnShow.PerformClick()
+                    Application.DoEvents()
+                    Dim g As UltraGrid = rep.ugMonthlyReport
+                    Assert.Equal(1, g.Rows.Count)
+                    Assert.Equal(MonthName(Today.Month) & Today.Year, CStr(g.Rows(0).Cells("Month").Value))
+                    ' This month: the member's open and lost enquiries are new; one of them lost.
+                    Assert.Equal(2.0, CDbl(g.Rows(0).Cells("New Count").Value))
+                    Assert.Equal(900.0, CDbl(g.Rows(0).Cells("New Amount").Value))
+                    Assert.Equal(1.0, CDbl(g.Rows(0).Cells("Lost Count").Value))
+                    Assert.Equal(0.0, CDbl(g.Rows(0).Cells("Booked Count").Value))
+                    Assert.Empty(dlg.Seen)
+                End Using
+                Forget()
+            End Sub)
+    End Sub
+
+    ''' <summary>A quick date sets the range the query uses: Last Month shows last month's enquiry
+    ''' and not today's; All drops the range.</summary>
+    <Fact>
+    Public Sub QuickDates_SetTheRangeOfTheQuery()
+        RunOnUiThread(
+            Sub()
+                Dim d As Entered = Enter()
+                Dim main As Form = OpenMain()
+                Using dlg As New DialogAnswerer
+                    Dim myRep As frmMyTeamReports = Open(Of frmMyTeamReports)(main, "tsmMy_ReportsMain")
+                    SelectNode(myRep.tvReports, "EQMS\Enquiry\List")
+                    myRep.tsmiLastMonth.PerformClick()
+                    Dim from As Date, [to] As Date
+                    modLogin.wp_GetLastMonthDate(from, [to])
+                    Assert.Equal(from, myRep.dtpFromDate.Value.Date)
+                    Dim names As List(Of String) = Column(myRep.ultragrdReports, "Customer Name")
+                    Assert.Contains(d.Name & " old", names)
+                    Assert.DoesNotContain(d.Name & " mine", names)
+                    myRep.tsmiAll.PerformClick()
+                    names = Column(myRep.ultragrdReports, "Customer Name")
+                    Assert.Contains(d.Name & " old", names)
+                    Assert.Contains(d.Name & " mine", names)
+                    Assert.Empty(dlg.Seen)
+                End Using
+                Forget()
+            End Sub)
+    End Sub
+
+    ''' <summary>Export To Excel writes the grid to a workbook in C:\Temp\EQMS (report and monthly
+    ''' report); the file holds the rows shown.</summary>
+    <Fact>
+    Public Sub ExportToExcel_WritesTheShownRows()
+        RunOnUiThread(
+            Sub()
+                Dim d As Entered = Enter()
+                Dim main As Form = OpenMain()
+                Using dlg As New DialogAnswerer
+                    Dim org As frmReports = Open(Of frmReports)(main, "tsmOrg_Report")
+                    SelectNode(org.tvReports, "EQMS\Enquiry List")
+                    Dim file As String = Exported(dlg, Sub() org.tsbExportToExcel.PerformClick())
+                    Assert.Contains("EQMS_Enquiry List_", file)
+                    Assert.Contains(d.Name & " member", Text(file))
+                    org.Close()
+
+                    Dim rep As frmMonthlyReport = Open(Of frmMonthlyReport)(main, "tsmiOrgMonthlyReport")
+                    file = Exported(dlg, Sub() rep.tsbExportToExcel.PerformClick())
+                    Assert.Contains("EQMS_Monthly Report_", file)
+                    Assert.Contains(MonthName(Today.Month) & Today.Year, Text(file))
+                End Using
+                Forget()
+            End Sub)
+    End Sub
+
+#Region "Helpers"
+    Private Class Entered
+        Public Stamp As String
+        Public Name As String
+        Public TeamID As Long
+        Public AdhocTeamID As Long
+    End Class
+
+    ''' <summary>
+    ''' Enters, as the program writes them: employee "&lt;Name&gt; emp" in a new team led by the
+    ''' administrator; the administrator's open enquiry "&lt;Name&gt; mine" today (source, type and two
+    ''' product lines) and another a month ago ("old"); the member's lost enquiry "member" today and an
+    ''' open one ("mopen"); and an adhoc team (reported to the administrator) whose member has the open
+    ''' enquiry "adhoc".
+    ''' </summary>
+    Private Shared Function Enter() As Entered
+        Dim d As New Entered With {.Stamp = Guid.NewGuid().ToString("N").Substring(0, 8)}
+        d.Name = "RJ " & d.Stamp
+        Dim src As Long = NewID("usrChild", "usrcID", "INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(2, ?, 1)", "RJ Src " & d.Stamp)
+        Dim typ As Long = NewID("usrChild", "usrcID", "INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(14, ?, 1)", "RJ Type " & d.Stamp)
+        Dim pump As Long = NewID("Product", "prodID", "INSERT INTO Product(prodName, prodPrice, prodIsActive) VALUES(?, 100, 1)", "RJ Pump " & d.Stamp)
+        Dim motor As Long = NewID("Product", "prodID", "INSERT INTO Product(prodName, prodPrice, prodIsActive) VALUES(?, 250, 1)", "RJ Motor " & d.Stamp)
+        Dim emp As Long = NewID("Employee", "empID", "INSERT INTO Employee(empName, empLoginID, empPassword, profID, empIsActive, usrSessionID) VALUES(?, 'x', 'x', 1, 1, '')", d.Name & " emp")
+        d.TeamID = NewID("Team", "tID", "INSERT INTO Team(tName, empID, tCreatedDate, tIsActive) VALUES(?, 1, '2020-01-01', 1)", "RJ Team " & d.Stamp)
+        wf_ExecuteStatement("INSERT INTO TeamEmployee(tID, empID) VALUES(?, ?)", d.TeamID, emp)
+        Dim adhocEmp As Long = NewID("Employee", "empID", "INSERT INTO Employee(empName, empLoginID, empPassword, profID, empIsActive, usrSessionID) VALUES(?, 'x', 'x', 1, 1, '')", d.Name & " adhoc emp")
+        d.AdhocTeamID = NewID("Team", "tID", "INSERT INTO Team(tName, empID, tCreatedDate, tIsActive) VALUES(?, ?, '2020-01-01', 1)", "RJ Adhoc " & d.Stamp, adhocEmp)
+        wf_ExecuteStatement("INSERT INTO AdhocTeam(attReportingTo_EmpID, tID) VALUES(1, ?)", d.AdhocTeamID)
+
+        Dim ymd As String = Format(Today, "yyyy-MM-dd")
+        Dim mine As Long = Enquiry(d.Name & " mine", 1, ymd, 0, src, typ)
+        wf_ExecuteStatement("INSERT INTO EnquiryProduct(enqID, prodID, epQuantity, epRate, epAmount) VALUES(?, ?, 2, 100, 200)", mine, pump)
+        wf_ExecuteStatement("INSERT INTO EnquiryProduct(enqID, prodID, epQuantity, epRate, epAmount) VALUES(?, ?, 1, 250, 250)", mine, motor)
+        wf_ExecuteStatement("INSERT INTO FollowUp(enqID, empID, fupDate, fupTime, fupType_usrcID, fupRemarks, fupNextDate, fupNextTime, fupNextRemarks) VALUES(?, 1, ?, '10:45', 0, 'First call', ?, '11:00', 'Call back')", mine, ymd, ymd)
+        Enquiry(d.Name & " old", 1, Format(Today.AddMonths(-1), "yyyy-MM-dd"), 0, src, typ)
+        Dim member As Long = Enquiry(d.Name & " member", emp, ymd, 2, src, typ)
+        wf_ExecuteStatement("INSERT INTO EnquiryProduct(enqID, prodID, epQuantity, epRate, epAmount) VALUES(?, ?, 2, 100, 200)", member, pump)
+        wf_ExecuteStatement("INSERT INTO EnquiryProduct(enqID, prodID, epQuantity, epRate, epAmount) VALUES(?, ?, 1, 250, 250)", member, motor)
+        Enquiry(d.Name & " mopen", emp, ymd, 0, 0, 0)
+        Enquiry(d.Name & " adhoc", adhocEmp, ymd, 0, 0, 0)
+        Return d
+    End Function
+
+    ''' <summary>An enquiry of 450 as frmMyNewEnquiry writes it; a status other than 0 is closed today
+    ''' as frmUpdateEnquiry writes it.</summary>
+    Private Shared Function Enquiry(ByVal Name As String, ByVal EmpID As Long, ByVal EnqDate As String, ByVal Status As Integer, ByVal Source As Long, ByVal Type As Long) As Long
+        Dim id As Long = NewID("Enquiry", "enqID", "INSERT INTO Enquiry(enqDate, enqTime, CusId, enqSource_usrcID, enqPriority_usrcID, promID, enqRefferredBy, enqRemarks, enqname, enqcontactperson, enqaddress, enqtelephone, enqMoblie, enqemail, enqwebsite, enqamount, enqCustType_usrcID, enqRegion_usrcID, enqAttendedBy, empid, enqNextFupDate, enqNextFupTime, enqNextFupRemarks, enqType_usrcID) VALUES(?, '10:30', 0, ?, 0, 0, '', '', ?, 'Asha', 'Main Road', '111', '999', 'a@b.test', '', 450, 0, 0, '', ?, ?, '11:00', 'Call back', ?)",
+                                  EnqDate, Source, Name, EmpID, Format(Today.AddDays(1), "yyyy-MM-dd"), Type)
+        If Status <> 0 Then wf_ExecuteStatement("UPDATE Enquiry SET enqStatus_syscID = ?, enqStatusDate = ?, enqStatusRemarks = '' WHERE enqID = ?", Status, Format(Today, "yyyy-MM-dd"), id)
+        Return id
+    End Function
+
+    Private Shared Function NewID(ByVal Table As String, ByVal Key As String, ByVal Sql As String, ByVal ParamArray Values() As Object) As Long
+        wf_ExecuteStatement(Sql, Values)
+        Return CLng(wf_FillStatement("SELECT MAX(" & Key & ") FROM " & Table).Rows(0)(0))
+    End Function
+
+    ''' <summary>Signs in and takes the notice's I Agree route with a follow-up type in UsrChild, so
+    ''' the route ends at the main window.</summary>
+    Private Shared Function OpenMain() As Form
+        Forget()
+        BasCommon.gs_SessionID = ""
+        wf_ExecuteStatement("INSERT INTO usrChild (usrpID, usrcName, usrcIsActive) VALUES (?, ?, ?)", 4, "RJ Call", 1)
+        Try
+            Using dlg As New DialogAnswerer
+                TestSetup.OpenBehindNotice(TestSetup.SignIn())
+            End Using
+        Finally
+            wf_ExecuteStatement("DELETE FROM usrChild WHERE usrpID = ? AND usrcName = ?", 4, "RJ Call")
+        End Try
+        Assert.IsType(Of frmMainEnterprise)(BasCommon.ow_Main)
+        Return BasCommon.ow_Main
+    End Function
+
+    ''' <summary>Clicks the main window's menu item and returns the screen it opened.</summary>
+    Private Shared Function Open(Of T As Form)(ByVal Main As Form, ByVal Item As String) As T
+        Dim mi As ToolStripMenuItem = Menu(Main.MainMenuStrip.Items, Item)
+        Assert.NotNull(mi)
+        Assert.True(mi.Available, Item & " is not offered")
+        mi.PerformClick()
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    Private Shared Function Menu(ByVal Items As ToolStripItemCollection, ByVal Name As String) As ToolStripMenuItem
+        For Each mi As ToolStripMenuItem In Items.OfType(Of ToolStripMenuItem)()
+            If mi.Name = Name Then Return mi
+            Dim found As ToolStripMenuItem = Menu(mi.DropDownItems, Name)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Disposes the windows and forgets the screens ObjectForm still holds from them.</summary>
+    Private Shared Sub Forget()
+        TestSetup.CloseForms()
+        For Each fi As FieldInfo In GetType(ObjectForm).GetFields(BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
+            If TypeOf fi.GetValue(Nothing) Is Form AndAlso CType(fi.GetValue(Nothing), Form).IsDisposed Then fi.SetValue(Nothing, Nothing)
+        Next
+    End Sub
+
+    Private Shared Sub SelectNode(ByVal Tree As TreeView, ByVal Path As String)
+        Dim node As TreeNode = Find(Tree.Nodes, Function(n) n.FullPath = Path)
+        Assert.NotNull(node)
+        Tree.SelectedNode = node
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Find(ByVal Nodes As TreeNodeCollection, ByVal Match As Func(Of TreeNode, Boolean)) As TreeNode
+        For Each n As TreeNode In Nodes
+            If Match(n) Then Return n
+            Dim found As TreeNode = Find(n.Nodes, Match)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    Private Shared Function Column(ByVal Grid As UltraGrid, ByVal Key As String) As List(Of String)
+        Dim list As New List(Of String)
+        For i As Integer = 0 To Grid.Rows.Count - 1
+            list.Add(CStr(Grid.Rows(i).Cells(Key).Value))
+        Next
+        Return list
+    End Function
+
+    Private Shared Function RowOf(ByVal Grid As DataGridView, ByVal Col As Integer, ByVal Value As String) As Integer
+        For i As Integer = 0 To Grid.Rows.Count - 1
+            If CStr(Grid(Col, i).Value) = Value Then Return i
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>A click on the row's first cell, raised through the grid.</summary>
+    Private Shared Sub ClickCell(ByVal Grid As DataGridView, ByVal Row As Integer)
+        Grid.CurrentCell = Grid(0, Row)
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Grid, New Object() {New DataGridViewCellEventArgs(0, Row)})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>The string fields of a message box form (its message among them).</summary>
+    Private Shared Function MessageText(ByVal Box As Form) As String
+        Return String.Join(" | ", Box.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public) _
+            .Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) CStr(fi.GetValue(Box))))
+    End Function
+
+    Private Shared Function Ctl(Of T As Control)(ByVal Parent As Control, ByVal Name As String) As T
+        Return CType(Parent.Controls.Find(Name, True)(0), T)
+    End Function
+
+    ''' <summary>
+    ''' Answers the save dialog (Mono's file dialog) with FileName once it shows, in FileName's
+    ''' folder; should it stay open, cancels it, so the run never waits on it.
+    ''' </summary>
+    Private Shared Sub SaveAs(ByVal Dialog As SaveFileDialog, ByVal FileName As String)
+        Dim field = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Dialog)
+        Dim pressed As Boolean = False
+        Dim t As New Timer With {.Interval = 100}
+        Dialog.InitialDirectory = Path.GetDirectoryName(FileName)
+        AddHandler t.Tick,
+            Sub()
+                Dim box As Control = CType(field("fileNameComboBox"), Control)
+                If box Is Nothing OrElse Not box.Visible Then
+                    If pressed Then t.Stop() : t.Dispose()
+                    Return
+                End If
+                If pressed Then
+                    CType(field("cancelButton"), Button).PerformClick()
+                    Return
+                End If
+                pressed = True
+                box.Text = Path.GetFileName(FileName)
+                CType(field("openSaveButton"), Button).PerformClick()
+            End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>Runs the export and returns the file its message names (written, not empty).</summary>
+    Private Shared Function Exported(ByVal Dlg As DialogAnswerer, ByVal Export As Action) As String
+        Dim seen As Integer = Dlg.Seen.Count
+        Export()
+        Application.DoEvents()
+        Dim msg As String = Dlg.Seen.Skip(seen).First(Function(s) s.Contains("Data exported to Excel"))
+        Dim start As Integer = msg.IndexOf("Filename: ") + 10
+        ' The message names the Windows path; on Linux its backslashes are slashes.
+        Dim file As String = modUtility.wf_LocalPath(msg.Substring(start, msg.IndexOf(".xls", start) + 4 - start))
+        Assert.True(System.IO.File.Exists(file), file)
+        Assert.True(New FileInfo(file).Length > 0)
+        Return file
+    End Function
+
+    ''' <summary>The workbook's bytes as Latin-1 text (BIFF keeps ASCII strings as bytes).</summary>
+    Private Shared Function Text(ByVal File As String) As String
+        Return System.Text.Encoding.GetEncoding(28591).GetString(System.IO.File.ReadAllBytes(File))
+    End Function
+#End Region
+
+End Class
