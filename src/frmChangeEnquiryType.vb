@@ -127,11 +127,11 @@ Public Class frmChangeEnquiryType : Implements ITransaction
                     ObjectForm.ObjFrmParameter.Show()
                     ' Preselects the category parent so a new entry lands in the list this dialog
                     ' shows.
-                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.EnquiryType
+                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.EnquiryType)
                     ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
                 Else
                     ObjectForm.ObjFrmParameter.Focus()
-                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.EnquiryType
+                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.EnquiryType)
                     ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
                 End If
             End If

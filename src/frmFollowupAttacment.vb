@@ -163,11 +163,11 @@ Public Class frmFollowupAttacment
                     ObjectForm.ObjFrmParameter = New frmParameter
                     ObjectForm.ObjFrmParameter.MdiParent = ow_Main
                     ObjectForm.ObjFrmParameter.Show()
-                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.AttachmentType
+                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.AttachmentType)
                     ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
                 Else
                     ObjectForm.ObjFrmParameter.Focus()
-                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.AttachmentType
+                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.AttachmentType)
                     ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
                 End If
             End If

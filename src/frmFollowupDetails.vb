@@ -546,11 +546,11 @@ Public Class frmFollowupDetails
                     ObjectForm.ObjFrmParameter = New frmParameter
                     ObjectForm.ObjFrmParameter.MdiParent = ow_Main
                     ObjectForm.ObjFrmParameter.Show()
-                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = modLogin.eUsrParent.FollowupType
+                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(modLogin.eUsrParent.FollowupType)
                     ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
                 Else
                     ObjectForm.ObjFrmParameter.Focus()
-                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = modLogin.eUsrParent.FollowupType
+                    ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(modLogin.eUsrParent.FollowupType)
                     ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
 
                 End If

@@ -394,11 +394,11 @@ Partial Public Class frmMyNewEnquiry
                 ObjectForm.ObjFrmParameter = New frmParameter
                 ObjectForm.ObjFrmParameter.MdiParent = BasCommon.ow_Main
                 ObjectForm.ObjFrmParameter.Show()
-                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Region
+                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Region)
                 ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
             Else
                 ObjectForm.ObjFrmParameter.Focus()
-                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Region
+                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Region)
                 ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
             End If
 
@@ -423,11 +423,11 @@ Partial Public Class frmMyNewEnquiry
                 ObjectForm.ObjFrmParameter = New frmParameter
                 ObjectForm.ObjFrmParameter.MdiParent = BasCommon.ow_Main
                 ObjectForm.ObjFrmParameter.Show()
-                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.CustomerType
+                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.CustomerType)
                 ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
             Else
                 ObjectForm.ObjFrmParameter.Focus()
-                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.CustomerType
+                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.CustomerType)
                 ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
             End If
 
@@ -450,11 +450,11 @@ Partial Public Class frmMyNewEnquiry
                 ObjectForm.ObjFrmParameter = New frmParameter
                 ObjectForm.ObjFrmParameter.MdiParent = BasCommon.ow_Main
                 ObjectForm.ObjFrmParameter.Show()
-                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Source
+                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Source)
                 ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
             Else
                 ObjectForm.ObjFrmParameter.Focus()
-                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Source
+                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Source)
                 ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
             End If
 
@@ -477,11 +477,11 @@ Partial Public Class frmMyNewEnquiry
                 ObjectForm.ObjFrmParameter = New frmParameter
                 ObjectForm.ObjFrmParameter.MdiParent = BasCommon.ow_Main
                 ObjectForm.ObjFrmParameter.Show()
-                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Priority
+                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Priority)
                 ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
             Else
                 ObjectForm.ObjFrmParameter.Focus()
-                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Priority
+                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Priority)
                 ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
             End If
 

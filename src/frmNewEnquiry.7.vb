@@ -221,11 +221,11 @@ Partial Public Class frmNewEnquiry
                 ObjectForm.ObjFrmParameter = New frmParameter
                 ObjectForm.ObjFrmParameter.MdiParent = ow_Main
                 ObjectForm.ObjFrmParameter.Show()
-                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.CustomerType
+                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.CustomerType)
                 ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
             Else
                 ObjectForm.ObjFrmParameter.Focus()
-                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.CustomerType
+                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.CustomerType)
                 ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
             End If
         Catch ex As Exception
@@ -249,11 +249,11 @@ Partial Public Class frmNewEnquiry
                 ObjectForm.ObjFrmParameter = New frmParameter
                 ObjectForm.ObjFrmParameter.MdiParent = ow_Main
                 ObjectForm.ObjFrmParameter.Show()
-                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Region
+                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Region)
                 ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
             Else
                 ObjectForm.ObjFrmParameter.Focus()
-                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Region
+                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Region)
                 ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
             End If
         Catch ex As Exception
@@ -275,11 +275,11 @@ Partial Public Class frmNewEnquiry
                 ObjectForm.ObjFrmParameter = New frmParameter
                 ObjectForm.ObjFrmParameter.MdiParent = ow_Main
                 ObjectForm.ObjFrmParameter.Show()
-                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Source
+                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Source)
                 ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
             Else
                 ObjectForm.ObjFrmParameter.Focus()
-                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Source
+                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Source)
                 ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
             End If
         Catch ex As Exception
@@ -301,11 +301,11 @@ Partial Public Class frmNewEnquiry
                 ObjectForm.ObjFrmParameter = New frmParameter
                 ObjectForm.ObjFrmParameter.MdiParent = ow_Main
                 ObjectForm.ObjFrmParameter.Show()
-                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Priority
+                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Priority)
                 ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
             Else
                 ObjectForm.ObjFrmParameter.Focus()
-                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.Priority
+                ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.Priority)
                 ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
             End If
         Catch ex As Exception

@@ -253,11 +253,11 @@ Public Class frmEnqAttachment
                     ObjFrmParameter.Show()
                     ' Preselects the attachment-type category so a new document type can be
                     ' entered directly.
-                    ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.AttachmentType
+                    ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.AttachmentType)
                     ObjFrmParameter.TxtParameterName.Focus()
                 Else
                     ObjFrmParameter.Focus()
-                    ObjFrmParameter.cboParaType.SelectedValue = eUsrParent.AttachmentType
+                    ObjFrmParameter.cboParaType.SelectedValue = CInt(eUsrParent.AttachmentType)
                     ObjFrmParameter.TxtParameterName.Focus()
                 End If
             End If
