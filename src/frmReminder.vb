@@ -671,8 +671,8 @@ Public Class frmReminder
             End If
 
             ls_SqlUpdate = ""
-            ' The date part is always today. Minute and hour codes add to the current time, so at
-            ' 10:15 code 30 gives today's date followed by 10:45 in short-time format.
+            ' The date part is today, or tomorrow when the added time passes midnight. Minute and hour
+            ' codes add to the current time, so at 10:15 code 30 gives today's date followed by 10:45.
             wd_RemindDate = Format(Now.Date, "yyyy-MM-dd")
 
             Select Case SnoozeValue
@@ -680,22 +680,22 @@ Public Class frmReminder
                 Case 5
                     ldt_date = CDate(Now.ToShortTimeString)
                     ldt_date = ldt_date.AddMinutes(5)
-                    wd_RemindDate = wd_RemindDate & " " & FormatDateTime(ldt_date, DateFormat.ShortTime)
+                    wd_RemindDate = Format(Now.Date.AddDays(ldt_date.Day - 1), "yyyy-MM-dd") & " " & FormatDateTime(ldt_date, DateFormat.ShortTime)
 
                 Case 10
                     ldt_date = CDate(Now.ToShortTimeString)
                     ldt_date = ldt_date.AddMinutes(10)
-                    wd_RemindDate = wd_RemindDate & " " & FormatDateTime(ldt_date, DateFormat.ShortTime)
+                    wd_RemindDate = Format(Now.Date.AddDays(ldt_date.Day - 1), "yyyy-MM-dd") & " " & FormatDateTime(ldt_date, DateFormat.ShortTime)
 
                 Case 30
                     ldt_date = CDate(Now.ToShortTimeString)
                     ldt_date = ldt_date.AddMinutes(30)
-                    wd_RemindDate = wd_RemindDate & " " & FormatDateTime(ldt_date, DateFormat.ShortTime)
+                    wd_RemindDate = Format(Now.Date.AddDays(ldt_date.Day - 1), "yyyy-MM-dd") & " " & FormatDateTime(ldt_date, DateFormat.ShortTime)
 
                 Case 1
                     ldt_date = CDate(Now.ToShortTimeString)
                     ldt_date = ldt_date.AddHours(1)
-                    wd_RemindDate = wd_RemindDate & " " & FormatDateTime(ldt_date, DateFormat.ShortTime)
+                    wd_RemindDate = Format(Now.Date.AddDays(ldt_date.Day - 1), "yyyy-MM-dd") & " " & FormatDateTime(ldt_date, DateFormat.ShortTime)
                 Case 0
                     ' Code 0 ignores the current time and sets the next day at 08:00.
                     ldt_date = CDate("08:00")
@@ -738,19 +738,19 @@ Public Class frmReminder
                 Case 5
                     ldt_date = CDate(Now.ToShortTimeString)
                     ldt_date = ldt_date.AddMinutes(5)
-                    wd_RemindDate = wd_RemindDate & " " & FormatDateTime(ldt_date, DateFormat.ShortTime)
+                    wd_RemindDate = Format(Now.Date.AddDays(ldt_date.Day - 1), "yyyy-MM-dd") & " " & FormatDateTime(ldt_date, DateFormat.ShortTime)
                 Case 10
                     ldt_date = CDate(Now.ToShortTimeString)
                     ldt_date = ldt_date.AddMinutes(10)
-                    wd_RemindDate = wd_RemindDate & " " & FormatDateTime(ldt_date, DateFormat.ShortTime)
+                    wd_RemindDate = Format(Now.Date.AddDays(ldt_date.Day - 1), "yyyy-MM-dd") & " " & FormatDateTime(ldt_date, DateFormat.ShortTime)
                 Case 30
                     ldt_date = CDate(Now.ToShortTimeString)
                     ldt_date = ldt_date.AddMinutes(30)
-                    wd_RemindDate = wd_RemindDate & " " & FormatDateTime(ldt_date, DateFormat.ShortTime)
+                    wd_RemindDate = Format(Now.Date.AddDays(ldt_date.Day - 1), "yyyy-MM-dd") & " " & FormatDateTime(ldt_date, DateFormat.ShortTime)
                 Case 1
                     ldt_date = CDate(Now.ToShortTimeString)
                     ldt_date = ldt_date.AddHours(1)
-                    wd_RemindDate = wd_RemindDate & " " & FormatDateTime(ldt_date, DateFormat.ShortTime)
+                    wd_RemindDate = Format(Now.Date.AddDays(ldt_date.Day - 1), "yyyy-MM-dd") & " " & FormatDateTime(ldt_date, DateFormat.ShortTime)
                 Case 0
                     ldt_date = CDate("08:00")
                     wd_RemindDate = Format(DateAdd(DateInterval.Day, 1, Now.Date), "yyyy-MM-dd") & " " & FormatDateTime(ldt_date, DateFormat.ShortTime)
