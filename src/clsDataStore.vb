@@ -23,7 +23,7 @@ Public Class clsDataStore
     ''' SQL Server: Data Source=Server;Initial Catalog=DatabaseName;User ID=UserID;Password=...
     ''' (Integrated Security when no user is set). Access: the Jet provider on the .mdb file.
     ''' </summary>
-    Private Shared Function wf_ConnectionString() As String
+    Friend Shared Function wf_ConnectionString() As String
         Dim lo_Sql As SqlConnectionStringBuilder
         Dim ls_User As String
         Dim ls_Password As String

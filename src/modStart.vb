@@ -168,27 +168,20 @@ Module modStart
     End Function
 
     ''' <summary>
-    ''' The engine and database clsDataStore uses (it offers no parameters): SQL Server with the
-    ''' INI's server, database, user and password (its parameters are named, so each ? becomes
-    ''' @p0, @p1, ...), else the Access file under [App] Path (OleDb takes ? in order).
+    ''' A command on clsDataStore's engine and connection (it offers no parameters): SQL Server's
+    ''' parameters are named, so each ? becomes @p0, @p1, ...; OleDb takes ? in order.
     ''' </summary>
     Private Function wf_NewCommand(ByVal Sql As String, ByVal Values() As Object) As DbCommand
         Dim lo_Command As DbCommand
         Dim lo_Parameter As DbParameter
 
         If clsDataStore.wf_IsSQLServer() Then
-            Dim lo_Builder As New SqlConnectionStringBuilder
-            lo_Builder.DataSource = wf_ReadINI_SQLServer()
-            lo_Builder.InitialCatalog = wf_ReadINI_SQLDBName()
-            lo_Builder.UserID = wf_ReadINI_SQLUserID()
-            lo_Builder.Password = wf_ReadINI_SQLPassword()
             For li_Index As Integer = 0 To Values.Length - 1
                 Sql = Replace(Sql, "?", "@p" & li_Index, 1, 1)
             Next
-            lo_Command = New SqlCommand(Sql, New SqlConnection(lo_Builder.ConnectionString))
+            lo_Command = New SqlCommand(Sql, New SqlConnection(clsDataStore.wf_ConnectionString()))
         Else
-            lo_Command = New OleDbCommand(Sql, New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & _
-                                                                    wf_ReadINI_DBPath() & "\db\EQMS.mdb"))
+            lo_Command = New OleDbCommand(Sql, New OleDbConnection(clsDataStore.wf_ConnectionString()))
         End If
         For li_Index As Integer = 0 To Values.Length - 1
             lo_Parameter = lo_Command.CreateParameter()
