@@ -610,6 +610,12 @@ Partial Public Class frmMain
                         Else
                             tsmOrg_EnquiryHistory.Enabled = False
                         End If
+                    Case Is = Enquiry_SMS
+                        If viewRights = True Then
+                            tsmOrg_SMS.Enabled = True
+                        Else
+                            tsmOrg_SMS.Enabled = False
+                        End If
                     Case Is = Enquiry_Email
                         If viewRights = True Then
                             tsmOrg_Email.Enabled = True

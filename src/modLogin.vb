@@ -55,6 +55,7 @@ Module modLogin
     Public Const Enquiry_AttachRestore As Long = 32
     Public Const Enquiry_Upload_Parameter As Long = 33
     Public Const Enquiry_EnquiryHistory As Long = 34
+    Public Const Enquiry_SMS As Long = 35
     Public Const Enquiry_Email As Long = 36
     Public Const Enquiry_My_Followup As Long = 38
     Public Const Enquiry_My_Closure As Long = 39

@@ -17,7 +17,7 @@ Public Class WindowTests
     ''' error box, and the sampled items open the screen their handler names.
     ''' </summary>
     <Theory>
-    <InlineData(1, "frmMain", "tsmMyEnquiry:frmMyNewEnquiry tsmOrg_Profile:frmProfileRights tsmOrg_INISetting:frmSQLSettings tsmRegisteredTo:frmRegister tsmOrg_CreateDatabase:frmCreateDatabase")>
+    <InlineData(1, "frmMain", "tsmMyEnquiry:frmMyNewEnquiry tsmOrg_Profile:frmProfileRights tsmOrg_INISetting:frmSQLSettings tsmRegisteredTo:frmRegister tsmOrg_CreateDatabase:frmCreateDatabase tsmOrg_SMS:frmSendSMS")>
     <InlineData(2, "frmMain", "tsmOrg_Enquiry:frmNewEnquiry tsmiforcelogout:frmForceLogin")>
     <InlineData(3, "frmMainProfessional", "tsmProfileRights:frmProfileRights tsmRegisterTo:frmRegister tsmINISettings:frmSQLSettings tsmOrg_Tax:frmTax tsmMy_Dashboard:frmMy_Dashboard")>
     <InlineData(7, "frmMainProfessional", "tsmOrg_Customer:frmCustomer tsmiTeamRepDash:frmTeamDashboard")>
