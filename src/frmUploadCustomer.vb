@@ -496,10 +496,10 @@ NEXTITERATION:
                 System.IO.Directory.CreateDirectory(Lstr_Destipath)
             End If
 
-            Lstr_DestinationFilePath = Lstr_Destipath + "\Cusotmer Format.xls"
+            Lstr_DestinationFilePath = wf_LocalPath(Lstr_Destipath + "\Cusotmer Format.xls")
 
             If System.IO.File.Exists(Lstr_DestinationFilePath) Then
-                System.IO.File.Delete(Lstr_Destipath + "\Cusotmer Format.xls")
+                System.IO.File.Delete(Lstr_DestinationFilePath)
                 System.IO.File.Copy(modConnection.sl_ApplicationPath + "\Excel Upload Formats\Cusotmer Format.xls", Lstr_Destipath + "\Cusotmer Format.xls")
             Else
                 System.IO.File.Copy(modConnection.sl_ApplicationPath + "\Excel Upload Formats\Cusotmer Format.xls", Lstr_Destipath + "\Cusotmer Format.xls")

@@ -860,9 +860,9 @@ Public Class frmUploadEnquiry
             If System.IO.Directory.Exists(Path) = False Then
                 System.IO.Directory.CreateDirectory(Path)
             End If
-            Dim Filepath As String = Path & "\Enquiry Format.xls"
+            Dim Filepath As String = wf_LocalPath(Path & "\Enquiry Format.xls")
             If File.Exists(Filepath) = True Then
-                IO.File.Delete(Path & "\Enquiry Format.xls")
+                IO.File.Delete(Filepath)
                 IO.File.Copy(sl_ApplicationPath & "\" & "Excel Upload Formats" & "\" & "Enquiry Format.xls", Path & "\Enquiry Format.xls")
             Else
                 IO.File.Copy(sl_ApplicationPath & "\" & "Excel Upload Formats" & "\" & "Enquiry Format.xls", Path & "\Enquiry Format.xls")

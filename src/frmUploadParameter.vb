@@ -433,9 +433,9 @@ Public Class frmUploadParameter
             If Not System.IO.Directory.Exists(sourcePath) Then
                 System.IO.Directory.CreateDirectory(sourcePath)
             End If
-            destPath = sourcePath & "\Parameter Format.xls"
+            destPath = wf_LocalPath(sourcePath & "\Parameter Format.xls")
             If System.IO.File.Exists(destPath) = True Then
-                System.IO.File.Delete(sourcePath & "\Parameter Format.xls")
+                System.IO.File.Delete(destPath)
                 System.IO.File.Copy(modConnection.sl_ApplicationPath & "\Excel Upload Formats\Parameter Format.xls", sourcePath & "\Parameter Format.xls")
             Else
                 System.IO.File.Copy(modConnection.sl_ApplicationPath & "\Excel Upload Formats\Parameter Format.xls", sourcePath & "\Parameter Format.xls")

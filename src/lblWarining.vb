@@ -491,9 +491,9 @@ Public Class lblWarining
                 Directory.CreateDirectory(Str_sampupfilepath)
             End If
 
-            Excel_PathBackUp = Str_sampupfilepath & "\" & "Product Format.xls"
+            Excel_PathBackUp = wf_LocalPath(Str_sampupfilepath & "\" & "Product Format.xls")
             If File.Exists(Excel_PathBackUp) Then
-                File.Delete(Str_sampupfilepath & "\" & "Product Format.xls")
+                File.Delete(Excel_PathBackUp)
                 File.Copy(sl_ApplicationPath & "\Excel Upload Formats\Product Format.xls", Str_sampupfilepath & "\" & "Product Format.xls")
             Else
                 File.Copy(sl_ApplicationPath & "\Excel Upload Formats\Product Format.xls", Str_sampupfilepath & "\" & "Product Format.xls")

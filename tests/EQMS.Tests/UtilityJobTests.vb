@@ -425,7 +425,10 @@ Public Class UtilityJobTests
                                                       New Object() {ObjectForm.ObjFrmUploadCustomer, ObjectForm.ObjFrmUploadCustomer.btnuploadformat, "Cusotmer Format.xls"},
                                                       New Object() {ObjectForm.ObjFrmUploadProduct, ObjectForm.ObjFrmUploadProduct.btnuploadformat, "Product Format.xls"},
                                                       New Object() {ObjectForm.ObjFrmUploadParameter, ObjectForm.ObjFrmUploadParameter.btnuploadformat, "Parameter Format.xls"}}
+                            ' Pressed twice: the second press replaces the first copy.
                             CType(pair(1), ToolStripButton).PerformClick()
+                            CType(pair(1), ToolStripButton).PerformClick()
+                            Assert.DoesNotContain(dlg.Seen, Function(t) t.Contains("already exists"))
                             Dim copy As String = Path.Combine(ls_Work, "C:", "Temp", "EQMS", CStr(pair(2)))
                             Assert.True(File.Exists(copy), copy)
                             Assert.True(CBool(pair(0).GetType().GetMethod("wf_HeaderValidation", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(pair(0), New Object() {copy})), CStr(pair(2)))
