@@ -157,6 +157,7 @@ Public Class frmCustomer
             lblDisplay.Text = ""
             If cboCustType.Items.Count > 0 Then cboCustType.SelectedIndex = 0 : cboCustType.SelectedIndex = -1
             If cboRegion.Items.Count > 0 Then cboRegion.SelectedIndex = 0 : cboRegion.SelectedIndex = -1
+            cboCustType.Tag = Nothing : cboRegion.Tag = Nothing
             chkIsActive.CheckState = CheckState.Checked
             errProvider.SetError(txtName, "")
             ' Re-applying the load-time rights restores the add state.
@@ -180,21 +181,23 @@ Public Class frmCustomer
     End Function
 
     ''' <summary>
-    ''' The selected usrcID, or 0 when nothing is selected (as frmUploadCustomer writes it).
+    ''' The selected usrcID; when nothing is selected, the usrcID loaded with the record (Tag, kept
+    ''' when that value is no longer active), else 0 (as frmUploadCustomer writes it).
     ''' </summary>
     Private Function wf_LookupID(ByVal Combo As ComboBox) As Long
-        If IsNothing(Combo.SelectedValue) Then Return 0
+        If IsNothing(Combo.SelectedValue) Then Return CLng(Val(Combo.Tag))
         Return CLng(Combo.SelectedValue)
     End Function
 
     ''' <summary>
     ''' Selects the item whose usrcID equals the stored value, compared as numbers so the integer
     ''' types of the two queries need not match. 0/NULL (none) or an inactive value leaves the
-    ''' list unselected.
+    ''' list unselected; the stored value is kept in Tag for Save.
     ''' </summary>
     Private Sub wp_SelectLookup(ByVal Combo As ComboBox, ByVal Value As Object)
         Combo.SelectedIndex = -1
         If IsDBNull(Value) Then Exit Sub
+        Combo.Tag = Value
         For li_Index As Integer = 0 To Combo.Items.Count - 1
             If CLng(CType(Combo.Items(li_Index), DataRowView)("usrcID")) = CLng(Value) Then
                 Combo.SelectedIndex = li_Index

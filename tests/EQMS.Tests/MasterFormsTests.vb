@@ -104,9 +104,17 @@ Public Class MasterFormsTests
                         SelectGridRow(f, "grdCustomer", id)
                         Assert.Equal("Ann", Box(f, "txtContactPerson").Text)
                         Assert.Equal(CInt(typeID), CInt(Combo(f, "cboCustType").SelectedValue))
+                        Execute("UpdateStatement", "UPDATE usrChild SET usrcIsActive = 0 WHERE usrcID = " & typeID)
                         Box(f, "txtContactPerson").Text = "Bob"
                         Press(f, "btnSave")
                         Assert.Equal("Bob", Scalar("SELECT cusContactPerson FROM Customer WHERE cusID = " & id))
+
+                        ' Its type, made inactive since, is not in the list; the next save keeps it.
+                        SelectGridRow(f, "grdCustomer", id)
+                        Assert.Equal(-1, Combo(f, "cboCustType").SelectedIndex)
+                        Box(f, "txtContactPerson").Text = "Cy"
+                        Press(f, "btnSave")
+                        Assert.Equal(typeID, CLng(Scalar("SELECT cusType_usrcID FROM Customer WHERE cusID = " & id)))
 
                         Dim enqID As Long = Insert("INSERT INTO Enquiry(cusID, enqName) VALUES(" & id & ", 'UT')")
                         Try
