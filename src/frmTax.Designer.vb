@@ -287,7 +287,7 @@ Partial Class frmTax
         'SearchBox
         '
         Me.SearchBox.Controls.Add(Me.UltraExpandableGroupBoxPanel1)
-        Me.SearchBox.ExpandedSize = New System.Drawing.Size(420, 110)
+        Me.SearchBox.ExpandedSize = New System.Drawing.Size(306, 110)
         Me.SearchBox.Expanded = False
         Me.SearchBox.ExpansionIndicatorCollapsed = Global.EQMS.My.Resources.Resources.search
         Me.SearchBox.ExpansionIndicatorExpanded = Global.EQMS.My.Resources.Resources.search
@@ -304,9 +304,9 @@ Partial Class frmTax
         Appearance2.ForeColor = System.Drawing.Color.White
         Me.SearchBox.HeaderExpandedAppearance = Appearance2
         Me.SearchBox.HeaderClickAction = CType(2, Infragistics.Win.Misc.GroupBoxHeaderClickAction)
-        Me.SearchBox.Location = New System.Drawing.Point(33, 110)
+        Me.SearchBox.Location = New System.Drawing.Point(831, 150)
         Me.SearchBox.Name = "SearchBox"
-        Me.SearchBox.Size = New System.Drawing.Size(420, 28)
+        Me.SearchBox.Size = New System.Drawing.Size(306, 28)
         Me.SearchBox.TabIndex = 6
         Me.SearchBox.Text = "Search"
         Me.SearchBox.ViewStyle = CType(3, Infragistics.Win.Misc.GroupBoxViewStyle)

@@ -21,6 +21,7 @@ Public Class MasterFormsTests
                 Using f As Form = FromMenu("tsmOrg_Product"), dlg As New DialogAnswerer
                     f.Show()
                     Application.DoEvents()
+                    Assert.Equal("", Covered(f))
 
                     ' An empty name is refused and nothing is written.
                     Assert.False(Master(f).wf_Isvalid())
@@ -81,6 +82,7 @@ Public Class MasterFormsTests
                     Using f As Form = FromMenu("tsmOrg_Customer"), dlg As New DialogAnswerer
                         f.Show()
                         Application.DoEvents()
+                        Assert.Equal("", Covered(f))
 
                         Box(f, "txtName").Text = "   "
                         Press(f, "btnSave")
@@ -144,6 +146,7 @@ Public Class MasterFormsTests
                 Using f As Form = FromMenu("tsmOrg_Tax"), dlg As New DialogAnswerer
                     f.Show()
                     Application.DoEvents()
+                    Assert.Equal("", Covered(f))
 
                     Assert.False(Master(f).wf_Isvalid())
 
@@ -243,6 +246,18 @@ Public Class MasterFormsTests
         item.PerformClick()
         Application.DoEvents()
     End Sub
+
+    ''' <summary>Opens the search box as a click on its header does; names the controls beside it that it then covers.</summary>
+    Private Shared Function Covered(ByVal f As Form) As String
+        Dim box As Object = Find(f, "SearchBox")
+        box.Expanded = True
+        Application.DoEvents()
+        Dim names As String = ""
+        For Each c As Control In f.Controls
+            If c IsNot box AndAlso c.Visible AndAlso c.Bounds.IntersectsWith(box.Bounds) Then names &= c.Name & " "
+        Next
+        Return names
+    End Function
 
     Private Shared Function ErrorOf(ByVal f As Form, ByVal name As String) As String
         Dim ep As ErrorProvider = CType(f.GetType().GetProperty("errProvider", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(f, Nothing), ErrorProvider)
