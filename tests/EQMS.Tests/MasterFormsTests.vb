@@ -21,6 +21,7 @@ Public Class MasterFormsTests
                 Using f As Form = FromMenu("tsmOrg_Product"), dlg As New DialogAnswerer
                     f.Show()
                     Application.DoEvents()
+                    Assert.Equal("", Covered(f))
 
                     ' An empty name is refused and nothing is written.
                     Assert.False(Master(f).wf_Isvalid())
@@ -81,6 +82,7 @@ Public Class MasterFormsTests
                     Using f As Form = FromMenu("tsmOrg_Customer"), dlg As New DialogAnswerer
                         f.Show()
                         Application.DoEvents()
+                        Assert.Equal("", Covered(f))
 
                         Box(f, "txtName").Text = "   "
                         Press(f, "btnSave")
@@ -104,9 +106,17 @@ Public Class MasterFormsTests
                         SelectGridRow(f, "grdCustomer", id)
                         Assert.Equal("Ann", Box(f, "txtContactPerson").Text)
                         Assert.Equal(CInt(typeID), CInt(Combo(f, "cboCustType").SelectedValue))
+                        Execute("UpdateStatement", "UPDATE usrChild SET usrcIsActive = 0 WHERE usrcID = " & typeID)
                         Box(f, "txtContactPerson").Text = "Bob"
                         Press(f, "btnSave")
                         Assert.Equal("Bob", Scalar("SELECT cusContactPerson FROM Customer WHERE cusID = " & id))
+
+                        ' Its type, made inactive since, is not in the list; the next save keeps it.
+                        SelectGridRow(f, "grdCustomer", id)
+                        Assert.Equal(-1, Combo(f, "cboCustType").SelectedIndex)
+                        Box(f, "txtContactPerson").Text = "Cy"
+                        Press(f, "btnSave")
+                        Assert.Equal(typeID, CLng(Scalar("SELECT cusType_usrcID FROM Customer WHERE cusID = " & id)))
 
                         Dim enqID As Long = Insert("INSERT INTO Enquiry(cusID, enqName) VALUES(" & id & ", 'UT')")
                         Try
@@ -136,6 +146,7 @@ Public Class MasterFormsTests
                 Using f As Form = FromMenu("tsmOrg_Tax"), dlg As New DialogAnswerer
                     f.Show()
                     Application.DoEvents()
+                    Assert.Equal("", Covered(f))
 
                     Assert.False(Master(f).wf_Isvalid())
 
@@ -235,6 +246,18 @@ Public Class MasterFormsTests
         item.PerformClick()
         Application.DoEvents()
     End Sub
+
+    ''' <summary>Opens the search box as a click on its header does; names the controls beside it that it then covers.</summary>
+    Private Shared Function Covered(ByVal f As Form) As String
+        Dim box As Object = Find(f, "SearchBox")
+        box.Expanded = True
+        Application.DoEvents()
+        Dim names As String = ""
+        For Each c As Control In f.Controls
+            If c IsNot box AndAlso c.Visible AndAlso c.Bounds.IntersectsWith(box.Bounds) Then names &= c.Name & " "
+        Next
+        Return names
+    End Function
 
     Private Shared Function ErrorOf(ByVal f As Form, ByVal name As String) As String
         Dim ep As ErrorProvider = CType(f.GetType().GetProperty("errProvider", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(f, Nothing), ErrorProvider)
