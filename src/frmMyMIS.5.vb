@@ -33,7 +33,7 @@ Partial Public Class frmMyMIS
             ' be first.
             cboEmployee.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
             cboEmployee.DisplayMember = "empName"
-            cboEmployee.ValueMember = "TeamEmployee.empID"
+            cboEmployee.ValueMember = "empID"
             ' Setting SelectedIndex to 0 on an empty list would throw, so it is only set when rows
             ' came back.
             If cboEmployee.Items.Count > 0 Then

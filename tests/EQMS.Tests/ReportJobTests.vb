@@ -106,7 +106,7 @@ Public Class ReportJobTests
     End Sub
 
     <Fact>
-    Public Sub J25_MyMIS_ChartsThisMonthsEnquiries_AndZoomExportsThem()
+    Public Sub J25_MyAndTeamMIS_ChartThisMonthsEnquiries_AndZoomExportsThem()
         RunOnUiThread(
             Sub()
                 Dim d As Entered = Enter()
@@ -163,6 +163,17 @@ Public Class ReportJobTests
                 Assert.True(File.Exists(png))
                 Assert.Contains(seen, Function(s) s.Contains("MIS Save Sucessfully") AndAlso s.Contains(png))
                 File.Delete(png)
+
+                ' Team Manager > MIS with the team chosen: its member's enquiry of this month.
+                Using dlg As New DialogAnswerer
+                    mis = Open(Of frmMyMIS)(main, "tsmTM_TeamMIS")
+                    mis.cboTeam.SelectedIndex = mis.cboTeam.FindStringExact("RJ Team " & d.Stamp)
+                    GetType(frmMyMIS).GetMethod("cboTeam_SelectionChangeCommitted", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(mis, New Object() {mis.cboTeam, EventArgs.Empty})
+                    SelectNode(mis.tvMIS, "Team MIS\Enquiry\Source Wise")
+                    chart = CType(Ctl(Of Infragistics.Win.UltraWinChart.UltraChart)(mis, "ucMIS").DataSource, DataTable)
+                    Assert.Equal(1L, CLng(chart.Select("Source = 'RJ Src " & d.Stamp & "'").Single()("Count")))
+                    Assert.Empty(dlg.Seen)
+                End Using
                 Forget()
             End Sub)
     End Sub
