@@ -586,8 +586,7 @@ Partial Public Class frmMyTeamReports
     Private Sub tsmiAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiAll.Click
 
         Try
-            ' Unchecked pickers are the state that reports without a date range also use. The
-            ' dated quick periods set new values but do not check the pickers again here.
+            ' Unchecked pickers are the state that reports without a date range also use.
             dtpFromDate.Checked = False
             dtpToDate.Checked = False
             wp_Query()
@@ -595,6 +594,10 @@ Partial Public Class frmMyTeamReports
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
 
+    End Sub
+
+    Private Sub dtpDate_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpFromDate.ValueChanged, dtpToDate.ValueChanged
+        CType(sender, DateTimePicker).Checked = True
     End Sub
 
 End Class

@@ -240,7 +240,7 @@ Public Class ReportJobTests
     End Sub
 
     ''' <summary>A quick date sets the range the query uses: Last Month shows last month's enquiry
-    ''' and not today's; All drops the range.</summary>
+    ''' and not today's; All drops the range, and This Month after it sets one again.</summary>
     <Fact>
     Public Sub QuickDates_SetTheRangeOfTheQuery()
         RunOnUiThread(
@@ -261,6 +261,8 @@ Public Class ReportJobTests
                     names = Column(myRep.ultragrdReports, "Customer Name")
                     Assert.Contains(d.Name & " old", names)
                     Assert.Contains(d.Name & " mine", names)
+                    myRep.tsmiThisMonth.PerformClick()
+                    Assert.DoesNotContain(d.Name & " old", Column(myRep.ultragrdReports, "Customer Name"))
                     Assert.Empty(dlg.Seen)
                 End Using
                 Forget()
