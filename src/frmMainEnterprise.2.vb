@@ -367,7 +367,7 @@ Partial Public Class frmMainEnterprise
 
                         ' The backup switch is turned on before the path is saved. Both settings
                         ' are rows in SystemSettingsChild, told apart by sspID.
-                        strSqlquery = "UPDATE SystemSettingsChild  SET sscYesNo1 = " + ClsValueParser.BooleanValue(True) + "" + _
+                        strSqlquery = "UPDATE SystemSettingsChild  SET sscYesNo1 = " & ClsValueParser.BooleanValue(True) & "" & _
                         " WHERE sspID = " & eSystemSettingsParent.Backup & ""
                         Access.UpdateStatement(strSqlquery)
 
@@ -427,7 +427,7 @@ Partial Public Class frmMainEnterprise
 
                     BackupPath = wp_ShowBackupDialog
                     If Not BackupPath = "" Then
-                        strSqlquery = "UPDATE SystemSettingsChild  SET sscYesNo1 = " + ClsValueParser.BooleanValue(True) + "" + _
+                        strSqlquery = "UPDATE SystemSettingsChild  SET sscYesNo1 = " & ClsValueParser.BooleanValue(True) & "" & _
                         " WHERE sspID = " & eSystemSettingsParent.Backup & ""
                         Access.UpdateStatement(strSqlquery)
 

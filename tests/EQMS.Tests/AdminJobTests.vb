@@ -84,10 +84,44 @@ Public Class AdminJobTests
                 Finally
                     TestSetup.CloseForms()
                     wf_ExecuteStatement("DELETE FROM Enquiry WHERE enqName = ?", "UT J33 after backup")
-                    For Each row As DataRow In saved.Rows
-                        wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscYesNo1 = ?, sscText1 = ? WHERE sspID = ?", row("sscYesNo1"), row("sscText1"), row("sspID"))
-                    Next
-                    Directory.Delete(ls_Root, True)
+                    Restore(saved, ls_Root)
+                End Try
+            End Sub)
+    End Sub
+
+    ''' <summary>With no backup folder yet, Backup and Attachment Backup each ask for one, save it and
+    ''' back up into it.</summary>
+    <Fact>
+    Public Sub J33_FirstBackup_AsksForTheFolder_AndBacksUpIntoIt()
+        Dim ls_Root As String = Path.Combine(Path.GetTempPath(), "eqms-j33f-" & Guid.NewGuid().ToString("N").Substring(0, 8))
+        Dim saved As DataTable = wf_FillStatement("SELECT sspID, sscYesNo1, sscText1 FROM SystemSettingsChild WHERE sspID IN (?, ?)", 2, 5)
+        Directory.CreateDirectory(Path.Combine(ls_Root, "dms", "EQMS_DMS"))
+        File.WriteAllText(Path.Combine(ls_Root, "dms", "EQMS_DMS", "quote.txt"), "v1")
+        wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscYesNo1 = ?, sscText1 = ? WHERE sspID = ?", False, "", 5)
+        wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscText1 = ? WHERE sspID = ?", Path.Combine(ls_Root, "dms"), 2)
+        RunOnUiThread(
+            Sub()
+                Try
+                    Dim main As frmMainEnterprise = CType(OpenMainWindow(), frmMainEnterprise)
+                    Using dlg As New DialogAnswerer
+                        ' Mono's folder dialog: the folder as if picked in its tree, then OK.
+                        dlg.Handlers(GetType(Form).Assembly.GetType("System.Windows.Forms.CommonDialog+DialogForm")) =
+                            Sub(f)
+                                CType(f.GetType().GetField("owner", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f), FolderBrowserDialog).SelectedPath = ls_Root
+                                f.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                            End Sub
+                        main.tsmBackUP.PerformClick()
+                        Assert.Equal(ls_Root, CStr(wf_FillStatement("SELECT sscText1 FROM SystemSettingsChild WHERE sspID = ?", 5).Rows(0)(0)))
+                        ' As on a fresh start, Attachment Backup asks too.
+                        BasCommon.BackupPath = ""
+                        main.tsmAttachmentBackup.PerformClick()
+                        Assert.Equal(2, dlg.Seen.Where(Function(t) t.Contains("Backup done Successfully")).Count())
+                        Directory.GetFiles(ls_Root, "*.bak", SearchOption.AllDirectories).Single()
+                        Directory.GetFiles(ls_Root, "EQMS_DMS_*.bup", SearchOption.AllDirectories).Single()
+                    End Using
+                Finally
+                    TestSetup.CloseForms()
+                    Restore(saved, ls_Root)
                 End Try
             End Sub)
     End Sub
@@ -259,6 +293,14 @@ Public Class AdminJobTests
                     TestSetup.CloseForms()
                 End Try
             End Sub)
+    End Sub
+
+    ''' <summary>Puts back the attachment and backup settings J33 changed and removes its folder.</summary>
+    Private Shared Sub Restore(ByVal Saved As DataTable, ByVal Root As String)
+        For Each row As DataRow In Saved.Rows
+            wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscYesNo1 = ?, sscText1 = ? WHERE sspID = ?", row("sscYesNo1"), row("sscText1"), row("sspID"))
+        Next
+        Directory.Delete(Root, True)
     End Sub
 
     Private Shared Function Session(ByVal EmpID As Long) As String
