@@ -555,7 +555,7 @@ Public Class frmQuotationTax
             txtTDTaxAmount.Text = grdtax.CurrentRow.Cells("QTaxTaxableAmount").Value
 
             txtTDAmount.Text = grdtax.CurrentRow.Cells("QTaxAmount").Value
-            cboTax.SelectedValue = grdtax.CurrentRow.Cells("TaxID").Value
+            cboTax.SelectedValue = CInt(grdtax.CurrentRow.Cells("TaxID").Value)
             txtTDItems.Text = grdtax.CurrentRow.Cells("qtaxtaxableitem").Value
             ' The sign is read from the current Tax table, not from the row's stored TaxAddDeduct.
             ls_sql = "SELECT TaxAddDeduct FROM Tax WHERE TaxID =" & CLng(grdtax.CurrentRow.Cells("TaxID").Value)

@@ -177,6 +177,10 @@ Public Class FlowJobTests
                             Pick(t.cboTax, taxID)
                             Invoke(t, "cboTax_SelectionChangeCommitted")
                             t.btnSave.PerformClick()
+                            ' The line chosen again brings its tax back, and Ok keeps it.
+                            ClickRow(t, t.grdtax, "grdtax_CellClick", 0)
+                            Assert.Equal("FJ VAT " & s, t.cboTax.Text)
+                            t.btnSave.PerformClick()
                             t.btnClose.PerformClick()
                         End Sub
                     dlg.Handlers(GetType(frmQuotationTerms)) =
