@@ -216,7 +216,7 @@ Partial Public Class frmMainProfessional
             If IsNothing(ObjectForm.ObjFrmSendMail) Then
                 ObjectForm.ObjFrmSendMail = New frmSendMail()
                 ObjectForm.ObjFrmSendMail.MdiParent = Me
-                ObjectForm.ObjFrmSendMail.LoadMail = 36L
+                ObjectForm.ObjFrmSendMail.LoadMail = 44
                 ObjectForm.ObjFrmSendMail.Show()
             Else
                 ObjectForm.ObjFrmSendMail.Focus()
@@ -359,8 +359,7 @@ Partial Public Class frmMainProfessional
             If IsNothing(ObjectForm.ObjFrmSendMail) Then
                 ObjectForm.ObjFrmSendMail = New frmSendMail()
                 ObjectForm.ObjFrmSendMail.MdiParent = Me
-                ' Both email menus pass 36L, so the shared form has the same LoadMail whichever
-                ' menu created it.
+                ' LoadMail is set only on creation; a reused form keeps the value it was created with.
                 ObjectForm.ObjFrmSendMail.LoadMail = 36L
                 ObjectForm.ObjFrmSendMail.Show()
             Else

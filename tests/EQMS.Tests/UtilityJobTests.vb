@@ -232,13 +232,7 @@ Public Class UtilityJobTests
                     Dim main As frmMainEnterprise = CType(OpenMainWindow(), frmMainEnterprise)
                     Using dlg As New DialogAnswerer
                         main.tsmMy_UtilityEmail.PerformClick()
-                        Dim mail As frmSendMail = ObjectForm.ObjFrmSendMail
-                        RaiseClick(mail.picContinue)
-                        mail.dtpFromDt.Value = ld_Day : mail.dtpFromDt.Checked = True
-                        mail.dtpToDate.Value = ld_Day : mail.dtpToDate.Checked = True
-                        mail.btnEnquiryNext.PerformClick()
-                        mail.btnCustNext.PerformClick()
-                        mail.btnProdNext.PerformClick()
+                        Dim mail As frmSendMail = MailOfDay(ld_Day)
                         mail.txtSubject.Text = "Diwali offer"
                         mail.txtMsgText.Text = "Plain text offer"
                         mail.btnPreview.PerformClick()
@@ -271,6 +265,31 @@ Public Class UtilityJobTests
                     Environment.SetEnvironmentVariable("EQMS_OUTBOX", ls_Before)
                     wf_ExecuteStatement("DELETE FROM Enquiry WHERE enqName LIKE ?", "UT J11 %")
                     Directory.Delete(ls_Work, True)
+                End Try
+            End Sub)
+    End Sub
+
+    ''' <summary>Edition 3's My > Utility > Email lists the signed-in employee's enquiries only.</summary>
+    <Fact>
+    Public Sub J11_SendMail_FromMyMenuInEdition3_ListsOnlyOwnEnquiries()
+        Dim ld_Day As New Date(2021, 4, 21)
+        AddEnquiry("UT J11 Own", ld_Day, "", "own@example.com")
+        wf_ExecuteStatement("INSERT INTO Enquiry (enqDate, empID, enqName, enqMoblie, enqEmail, enqStatus_syscID) VALUES (?, 2, ?, '', ?, 0)", ld_Day, "UT J11 Others", "others@example.com")
+        RunOnUiThread(
+            Sub()
+                Try
+                    Dim main As frmMainProfessional = CType(OpenMainWindow(3), frmMainProfessional)
+                    Using dlg As New DialogAnswerer
+                        main.tsmMy_UtilityEmail.PerformClick()
+                        Dim mail As frmSendMail = MailOfDay(ld_Day)
+                        mail.txtSubject.Text = "Offer"
+                        mail.txtMsgText.Text = "Plain text offer"
+                        mail.btnTypetxtNext.PerformClick()
+                        Assert.Equal({"UT J11 Own"}, mail.grdCustomerList.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Customer Name").Value)).ToArray())
+                    End Using
+                Finally
+                    TestSetup.CloseForms()
+                    wf_ExecuteStatement("DELETE FROM Enquiry WHERE enqName LIKE ?", "UT J11 %")
                 End Try
             End Sub)
     End Sub
@@ -486,6 +505,18 @@ Public Class UtilityJobTests
     Private Shared Sub AddEnquiry(ByVal Name As String, ByVal Day As Date, ByVal Mobile As String, ByVal Email As String)
         wf_ExecuteStatement("INSERT INTO Enquiry (enqDate, empID, enqName, enqMoblie, enqEmail, enqStatus_syscID) VALUES (?, 1, ?, ?, ?, 0)", Day, Name, Mobile, Email)
     End Sub
+
+    ''' <summary>The open Send Mail screen taken to its message page for the enquiries of Day.</summary>
+    Private Shared Function MailOfDay(ByVal Day As Date) As frmSendMail
+        Dim mail As frmSendMail = ObjectForm.ObjFrmSendMail
+        RaiseClick(mail.picContinue)
+        mail.dtpFromDt.Value = Day : mail.dtpFromDt.Checked = True
+        mail.dtpToDate.Value = Day : mail.dtpToDate.Checked = True
+        mail.btnEnquiryNext.PerformClick()
+        mail.btnCustNext.PerformClick()
+        mail.btnProdNext.PerformClick()
+        Return mail
+    End Function
 
     ' A PictureBox has no PerformClick: raise its Click as a mouse click does.
     Private Shared Sub RaiseClick(ByVal Target As Control)
