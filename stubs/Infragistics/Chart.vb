@@ -18,6 +18,8 @@ Namespace Infragistics.Win.UltraWinChart
         Implements ISupportInitialize
 
         Private ReadOnly mAxis As New AxisAppearance()
+        Private mDataSource As Object
+        Private mEmptyChartText As String
         Private ReadOnly mBorder As New BorderAppearance()
         Private ReadOnly mColorModel As New ColorAppearance()
         Private ReadOnly mData As New DataAppearance()
@@ -34,7 +36,25 @@ Namespace Infragistics.Win.UltraWinChart
         Public Property ChartType As ChartType
         Public Property ColumnChart As ColumnChartAppearance
         Public Property DataSource As Object
+            Get
+                Return mDataSource
+            End Get
+            Set(value As Object)
+                mDataSource = value
+                Invalidate()
+            End Set
+        End Property
+
         Public Property EmptyChartText As String
+            Get
+                Return mEmptyChartText
+            End Get
+            Set(value As String)
+                mEmptyChartText = value
+                Invalidate()
+            End Set
+        End Property
+
         Public Property LineChart As LineChartAppearance
         Public Property PieChart As PieChartAppearance
         Public Property ScrollBarImage As Image
