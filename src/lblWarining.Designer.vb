@@ -892,7 +892,6 @@ Partial Class lblWarining
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.AutoScroll = True
-        Me.AutoSize = True
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(804, 578)
         Me.Controls.Add(Me.lbluploadingstatus)
