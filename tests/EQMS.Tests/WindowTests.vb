@@ -114,6 +114,8 @@ Public Class WindowTests
         RunOnUiThread(
             Sub()
                 Dim main As Form = OpenMain(4)
+                ' Maximized needs a window manager, which Xvfb lacks: the window gets a maximized one's bounds.
+                main.Bounds = Screen.PrimaryScreen.WorkingArea
                 Try
                     For Each pair As String() In {New String() {"tsmOrg_Enquiry", "frmNewEnquiry"}, New String() {"tsmMyEnquiry", "frmMyNewEnquiry"}}
                         Using dlg As New DialogAnswerer
