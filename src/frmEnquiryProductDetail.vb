@@ -233,7 +233,7 @@ Public Class frmEnquiryProductDetail
 
             ' Assigning Qty and Rate after Amount fires their TextChanged handlers, so the loaded
             ' Amount is replaced by Qty times Rate, e.g. Qty 3 and Rate 2.5 show 7.5.
-            cboProduct.SelectedValue = dr_Row("ProdID")
+            cboProduct.SelectedValue = CInt(dr_Row("ProdID"))
             txtAmount.Text = dr_Row("Amount")
             txtQty.Text = dr_Row("Qty")
             txtRate.Text = dr_Row("Rate")

@@ -449,7 +449,7 @@ Public Class frmFollowupAttacment
 
             Dim ftp As FtpWebRequest = FtpWebRequest.Create(DirPath)
             ftp.Credentials = New NetworkCredential(ls_UserID, ls_Password)
-            ftp.Method = WebRequestMethods.Ftp.PrintWorkingDirectory
+            ftp.Method = WebRequestMethods.Ftp.ListDirectory
 
             fres = CType(ftp.GetResponse(), FtpWebResponse)
         Catch ex As Exception

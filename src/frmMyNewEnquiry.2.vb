@@ -304,7 +304,7 @@ Partial Public Class frmMyNewEnquiry
                                    Format(ldr_tmp("efDate"), "yyyy-MM-dd") & "'," & ldr_tmp("efType_usrcID") & "," & "'" & _
                                    ldr_tmp("efRemarks").ToString.Replace("'", "''") & "')"
                         lo_DB.InsertStatement(ls_SQL_Ins)
-                        wp_Upload_File_On_FTP(ldr_tmp("efFileName"))
+                        wp_Upload_File_On_FTP(ldr_tmp("efFilePath"))
                     ElseIf ldr_tmp("efID") > 0 Then
                     End If
                 End If

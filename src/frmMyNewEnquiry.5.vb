@@ -411,7 +411,7 @@ Partial Public Class frmMyNewEnquiry
         Return ls_Full
     End Function
     ''' <summary>
-    ''' Returns True only when a PrintWorkingDirectory request on DirPath gets a response. Any
+    ''' Returns True only when a ListDirectory request on DirPath gets a response. Any
     ''' exception, including bad credentials or a malformed URL, counts as "missing".
     ''' </summary>
     Private Function wf_CheckDirectoryOnFTP(ByVal DirPath As String) As Boolean
@@ -425,7 +425,7 @@ Partial Public Class frmMyNewEnquiry
             FTPPassword = BasCommon.FTPPassword
             Request = DirectCast(Net.WebRequest.Create(DirPath), Net.FtpWebRequest)
             Request.Credentials = New System.Net.NetworkCredential(FTPUserID, FTPPassword)
-            Request.Method = System.Net.WebRequestMethods.Ftp.PrintWorkingDirectory
+            Request.Method = System.Net.WebRequestMethods.Ftp.ListDirectory
             Response = DirectCast(Request.GetResponse(), System.Net.FtpWebResponse)
         Catch ex As Exception
             Result = False

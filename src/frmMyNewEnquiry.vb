@@ -220,7 +220,7 @@ Partial Public Class frmMyNewEnquiry
             'FTP
             For Each objDr In odt_EnqFTP.Rows
                 If objDr("IsDeleted") = False Then
-                    ws_FTPFileName = objDr("efFileName")
+                    ws_FTPFileName = objDr("efFilePath")
                     trans.InsertStatement("INSERT INTO EnquiryFTP(enqID,efFileName,efDate,efType_usrcID,efRemarks) " & _
                                "VALUES(" & wl_enqID & ",'" & objDr("efFileName").ToString().Replace("'", "''") & "'," & "'" & Format(objDr("efDate"), "yyyy-MM-dd") & "'," & objDr("efType_usrcID") & "," & "'" & objDr("efRemarks").ToString().Replace("'", "''") & "')")
                     wp_Upload_File_On_FTP(ws_FTPFileName)

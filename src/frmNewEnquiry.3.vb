@@ -101,7 +101,7 @@ Partial Public Class frmNewEnquiry
         End Try
     End Sub
     ''' <summary>
-    ''' Returns True only when the server answers PWD for DirPath. Any error, including bad
+    ''' Returns True only when the server answers NLST for DirPath. Any error, including bad
     ''' credentials or no connection, counts as "not there". The MKD that follows then raises the
     ''' real error.
     ''' </summary>
@@ -117,7 +117,7 @@ Partial Public Class frmNewEnquiry
 
             FtpRequest = CType(WebRequest.Create(DirPath), System.Net.FtpWebRequest)
             FtpRequest.Credentials = New Net.NetworkCredential(user, pass)
-            FtpRequest.Method = Net.WebRequestMethods.Ftp.PrintWorkingDirectory
+            FtpRequest.Method = Net.WebRequestMethods.Ftp.ListDirectory
             FtpResponse = CType(FtpRequest.GetResponse, FtpWebResponse)
         Catch ex As Exception
             ReturnValue = False
@@ -186,7 +186,7 @@ Partial Public Class frmNewEnquiry
         End Try
     End Sub
     ''' <summary>
-    ''' Same rule as wf_CheckDirectoryOnFTP, using NLST instead of PWD. Any error returns False.
+    ''' Same rule as wf_CheckDirectoryOnFTP. Any error returns False.
     ''' </summary>
     Private Function wf_CheckDirectoryOnFTPDel(ByVal DirPath As String) As Boolean
         Dim ReturnValue As Boolean = True

@@ -151,7 +151,7 @@ Partial Public Class frmNewEnquiry
             For Each ldr_EnqFTP In odt_EnqFTP.Rows
                 If ldr_EnqFTP("IsDeleted") = False Then
                     Dim ls_FTPFileName As String
-                    ls_FTPFileName = ldr_EnqFTP("efFileName")
+                    ls_FTPFileName = ldr_EnqFTP("efFilePath")
                     Dim ls_doc$
                     ls_doc$ = "INSERT INTO EnquiryFTP" & _
                                 "(enqID,efFileName,efDate,efType_usrcID,efRemarks) " & _
@@ -278,7 +278,7 @@ Partial Public Class frmNewEnquiry
                 For Each ldr_EnqAttachment In odt_EnqAttachment.Rows
                     wp_DeleteDMS(ldr_EnqAttachment("eaFileName"))
                 Next
-                Directory.Delete(imageDir)
+                If wp_CheckDirectory(imageDir) = True Then Directory.Delete(imageDir)
                 DeleteQuery = "DELETE FROM EnquiryAttachment WHERE enqID=" & wl_enqID
                 objTrans.DeleteStatement(DeleteQuery)
             End If
@@ -294,10 +294,12 @@ Partial Public Class frmNewEnquiry
                 username = FTPUserID
                 password = FTPPassword
                 imageURL = ls_FTPURL & "/EQMS_DMS/Enquiry/" & wl_enqID
-                request = System.Net.WebRequest.Create(imageURL)
-                request.Method = System.Net.WebRequestMethods.Ftp.RemoveDirectory
-                request.Credentials = New System.Net.NetworkCredential(username, password)
-                response = request.GetResponse()
+                If wf_CheckDirectoryOnFTP(imageURL) = True Then
+                    request = System.Net.WebRequest.Create(imageURL)
+                    request.Method = System.Net.WebRequestMethods.Ftp.RemoveDirectory
+                    request.Credentials = New System.Net.NetworkCredential(username, password)
+                    response = request.GetResponse()
+                End If
                 DeleteQuery = "DELETE FROM EnquiryFTP WHERE enqID=" & wl_enqID
                 objTrans.DeleteStatement(DeleteQuery)
             End If
@@ -310,7 +312,7 @@ Partial Public Class frmNewEnquiry
             Dim ldr_FoundRow1 As DataRow
             odt_enquiry.PrimaryKey = New DataColumn() {odt_enquiry.Columns("enqID")}
             ldr_FoundRow1 = odt_enquiry.Rows.Find(wl_enqID)
-            Dim xc1 As Long = ObjectForm.dt_followup.Rows.IndexOf(ldr_FoundRow1)
+            Dim xc1 As Long = odt_enquiry.Rows.IndexOf(ldr_FoundRow1)
             If xc1 = -1 Then
             Else
                 ldr_FoundRow1.Delete()
@@ -324,6 +326,7 @@ Partial Public Class frmNewEnquiry
             wp_Clear()
 
         Catch ex As Exception
+            objTrans.RollbackTransaction()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
     End Sub

@@ -221,7 +221,7 @@ Partial Public Class frmNewEnquiry
                               "'" & (wdr_GridRow("efRemarks") & "").Replace("'", "''") & "')"
 
                     objTransaction.InsertStatement(wor_objInsert)
-                    wp_Upload_File_On_FTP(wdr_GridRow("efFileName"))
+                    wp_Upload_File_On_FTP(wdr_GridRow("efFilePath"))
 
                 ElseIf wdr_GridRow("efID") > 0 Then
                 End If
