@@ -1,13 +1,14 @@
 ' The enquiry jobs (issue 13 part 1) run from frmMainEnterprise's menus as a user would: J2 enquiry
 ' entry on both screens, My > Enquiry / Lead (frmMyNewEnquiry) and Organization > Enquiry / Lead
 ' (frmNewEnquiry): a customer picked (frmEnquiryCustomer), two product lines
-' (frmEnquiryProductDetail), a DMS attachment (frmEnqAttachment) and a link (frmEnqLink), saved,
-' found by Search, edited, the attachment opened, deleted; J3 follow-up (frmFollowUp): a follow-up
-' with a next date and Remind me added, edited and deleted (frmFollowupDetails), enquiry type and
-' closure date changed (frmChangeEnquiryType, frmChangeClosureDate), an attachment and a link
-' added (frmFollowupAttacment, frmFollowupLink); then the rules they rest on. The DMS settings are
-' the control panel's rows (SystemSettingsChild), read at sign-in; each test makes its own rows
-' with a unique stamp and puts the settings back.
+' (frmEnquiryProductDetail), a DMS and an FTP attachment (frmEnqAttachment) and a link (frmEnqLink),
+' saved, found by Search, edited (a line and another FTP file), the attachment opened, deleted; J3
+' follow-up (frmFollowUp): a follow-up with a next date and Remind me added, edited and deleted
+' (frmFollowupDetails), enquiry type and closure date changed (frmChangeEnquiryType,
+' frmChangeClosureDate), a DMS and an FTP attachment and a link added (frmFollowupAttacment,
+' frmFollowupLink); then the rules they rest on. The DMS and FTP settings are the control panel's
+' rows (SystemSettingsChild), read at sign-in; the FTP site is the one tests/run.sh starts; each
+' test makes its own rows with a unique stamp and puts the settings back.
 Imports System.Linq
 Imports System.Reflection
 Imports System.Windows.Forms
@@ -123,6 +124,17 @@ Public Class EnquiryJobTests
                             Assert.Equal(data.DocType, CInt(Scalar("SELECT eaType_usrcID FROM EnquiryAttachment WHERE enqID = ? AND eaFileName = ?", enqID, Path.GetFileName(file))))
                             Assert.True(IO.File.Exists(data.DmsFile(enqID, file)))
 
+                            ' An FTP attachment: its folders made on the site and the file uploaded.
+                            Dim terms As String = data.File("terms")
+                            Drive(Of frmFollowupAttacment)(dlg,
+                                Sub(d)
+                                    d.txtFileName.Text = terms
+                                    d.btnSave.PerformClick()
+                                End Sub)
+                            fu.tsmAddFTPFile_contextmenu.PerformClick()
+                            Application.DoEvents()
+                            Assert.Equal("UT terms " & s, FtpText(enqID, terms))
+
                             Drive(Of frmFollowupLink)(dlg,
                                 Sub(d)
                                     d.txtFilePath.Text = "http://www.example.test/spec-" & s
@@ -219,6 +231,45 @@ Public Class EnquiryJobTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub OrganizationDelete_WithoutAttachments_LeavesTheList_AndAFailedDeleteLocksNothing()
+        Dim s As String = Stamp()
+        Dim data As New Seed(s)
+        WithDms(data,
+            Sub()
+                WithFewEnquiries(
+                    Sub()
+                        RunOnUiThread(
+                            Sub()
+                                Dim plain As Integer = data.Enquiry("UT Plain " & s, 0)
+                                ' A file no attachment row names keeps the enquiry's DMS folder from going.
+                                Dim stray As Integer = data.Enquiry("UT Stray " & s, 0)
+                                Directory.CreateDirectory(Path.GetDirectoryName(data.DmsFile(stray, "stray.txt")))
+                                IO.File.WriteAllText(data.DmsFile(stray, "stray.txt"), "stray")
+                                Dim main As Form = OpenMainWindow()
+                                Dim f As frmNewEnquiry = Open(Of frmNewEnquiry)(main, "tsmOrg_Enquiry")
+                                Using dlg As New DialogAnswerer
+                                    Press(f, "btnSerach")
+                                    ClickRow(f, f.grdNewEnquiry, "grdNewEnquiry_CellClick", plain)
+                                    Press(f, "btnDelete")
+                                    Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM Enquiry WHERE enqID = ?", plain)))
+                                    Assert.DoesNotContain(plain, f.grdNewEnquiry.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CInt(r.Cells(0).Value)))
+
+                                    ' The failed delete is rolled back, so the next save goes through.
+                                    ClickRow(f, f.grdNewEnquiry, "grdNewEnquiry_CellClick", stray)
+                                    Press(f, "btnDelete")
+                                    Assert.Equal(1L, CLng(Scalar("SELECT COUNT(1) FROM Enquiry WHERE enqID = ?", stray)))
+                                    Press(f, "btnNew")
+                                    Box(f, "txtName").Text = "UT After " & s
+                                    Press(f, "btnSave")
+                                End Using
+                                Assert.Equal(1L, CLng(Scalar("SELECT COUNT(1) FROM Enquiry WHERE enqName = ?", "UT After " & s)))
+                                Forget()
+                            End Sub)
+                    End Sub)
+            End Sub)
+    End Sub
+
 #Region "J2 path"
 
     ''' <summary>
@@ -267,6 +318,8 @@ Public Class EnquiryJobTests
                                             l.btnOK.PerformClick()
                                         End Sub)
                                     Press(f, "btnAddLink")
+                                    Dim offer As String = data.File("offer")
+                                    AddFtpFile(dlg, f, offer)
                                     Press(f, "btnSave")
 
                                     Dim enqID As Integer = CInt(Scalar("SELECT enqID FROM Enquiry WHERE enqName = ?", "UT Cus " & s))
@@ -276,19 +329,34 @@ Public Class EnquiryJobTests
                                     Assert.Equal(data.DocType, CInt(Scalar("SELECT eaType_usrcID FROM EnquiryAttachment WHERE enqID = ? AND eaFileName = ?", enqID, Path.GetFileName(file))))
                                     Assert.True(IO.File.Exists(data.DmsFile(enqID, file)))
                                     Assert.Equal("site-" & s, Scalar("SELECT elFileName FROM EnquiryLink WHERE enqID = ?", enqID))
+                                    Assert.Equal("UT offer " & s, FtpText(enqID, offer))
 
                                     ' Search by part of the name lists only this enquiry.
                                     Box(f, "txtSName").Text = "Cus " & s
                                     Press(f, "btnSerach")
                                     Assert.Equal(New Integer() {enqID}, grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CInt(r.Cells(0).Value)).ToArray())
 
-                                    ' Edited.
+                                    ' Edited: remarks, a line's Qty (its product kept, not picked again), another FTP file.
                                     Press(f, "btnSerach")
                                     ClickRow(f, grid, GridName & "_CellClick", enqID)
                                     Box(f, "txtRemarks").Text = "call back friday"
+                                    Dim lines As DataGridView = CType(Field(f, "grdProductDetail"), DataGridView)
+                                    ShowTabOf(lines)
+                                    CurrentRow(lines, 0)
+                                    Drive(Of frmEnquiryProductDetail)(dlg,
+                                        Sub(p)
+                                            p.txtQty.Text = "4"
+                                            p.btnSave.PerformClick()
+                                            If p.Visible Then p.btnClose.PerformClick()
+                                        End Sub)
+                                    Press(f, "btnProdEdit")
+                                    Dim plan As String = data.File("plan")
+                                    AddFtpFile(dlg, f, plan)
                                     Press(f, "btnSave")
                                     Assert.Equal("call back friday", Scalar("SELECT enqRemarks FROM Enquiry WHERE enqID = ?", enqID))
                                     Assert.Equal(2L, CLng(Scalar("SELECT COUNT(1) FROM EnquiryProduct WHERE enqID = ?", enqID)))
+                                    Assert.Equal(1L, CLng(Scalar("SELECT COUNT(1) FROM EnquiryProduct WHERE enqID = ? AND epQuantity = 4", enqID)))
+                                    Assert.Equal("UT plan " & s, FtpText(enqID, plan))
 
                                     ' Opened: the saved file is fetched from the DMS folder into the view folder.
                                     Press(f, "btnSerach")
@@ -317,6 +385,7 @@ Public Class EnquiryJobTests
                                     Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM EnquiryAttachment WHERE enqID = ?", enqID)))
                                     Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM EnquiryLink WHERE enqID = ?", enqID)))
                                     Assert.False(Directory.Exists(Path.GetDirectoryName(data.DmsFile(enqID, file))))
+                                    Assert.False(FtpExists("/EQMS_DMS/Enquiry/" & enqID))
                                 End Using
                                 Forget()
                             End Sub)
@@ -334,6 +403,16 @@ Public Class EnquiryJobTests
                 p.btnSave.PerformClick()
             End Sub)
         Press(F, "btnProdAdd")
+    End Sub
+
+    ''' <summary>Attachment (S) > Add: the file typed, Ok; Save uploads it to the FTP site.</summary>
+    Private Shared Sub AddFtpFile(ByVal Dlg As DialogAnswerer, ByVal F As Form, ByVal File As String)
+        Drive(Of frmEnqAttachment)(Dlg,
+            Sub(a)
+                a.txtFileName.Text = File
+                a.btnOK.PerformClick()
+            End Sub)
+        Press(F, "btnAddFTP")
     End Sub
 
 #End Region
@@ -412,22 +491,25 @@ Public Class EnquiryJobTests
     End Class
 
     ''' <summary>
-    ''' Runs Body with the seed rows made and DMS (attachments) and links enabled in the control
-    ''' panel's rows (sspID 1 flags, sspID 2 the DMS folder), which the sign-in loads; the rows are
+    ''' Runs Body with the seed rows made and DMS (attachments), FTP (secure attachments) and links
+    ''' enabled in the control panel's rows (sspID 1 flags, sspID 2 the DMS folder, sspID 3 the FTP
+    ''' site, whose EQMS_DMS folder the control panel expects), which the sign-in loads; the rows are
     ''' put back and the seed removed afterwards. The INI is written first, so every statement goes
     ''' to the test database.
     ''' </summary>
     Private Shared Sub WithDms(ByVal Data As Seed, ByVal Body As Action)
         WriteIni()
-        Dim kept As DataTable = wf_FillStatement("SELECT sspID, sscYesNo1, sscYesNo3, sscText1 FROM SystemSettingsChild WHERE sspID IN (1, 2)")
+        Dim kept As DataTable = wf_FillStatement("SELECT sspID, sscYesNo1, sscYesNo2, sscYesNo3, sscText1, sscText2, sscText3 FROM SystemSettingsChild WHERE sspID IN (1, 2, 3)")
         Try
             Data.Create()
-            wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscYesNo1 = 1, sscYesNo3 = 1 WHERE sspID = 1")
+            wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscYesNo1 = 1, sscYesNo2 = 1, sscYesNo3 = 1 WHERE sspID = 1")
             wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscText1 = ? WHERE sspID = 2", Path.Combine(Data.Dir, "dms"))
+            wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscText1 = ?, sscText2 = ?, sscText3 = ? WHERE sspID = 3", FtpSite, "eqms", ClsEncryptDecrypt.Encrypt("eqms"))
+            If Not FtpExists("/EQMS_DMS") Then FtpRequest("/EQMS_DMS", Net.WebRequestMethods.Ftp.MakeDirectory).Close()
             Body()
         Finally
             For Each r As DataRow In kept.Rows
-                wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscYesNo1 = ?, sscYesNo3 = ?, sscText1 = ? WHERE sspID = ?", r(1), r(2), r(3), r(0))
+                wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscYesNo1 = ?, sscYesNo2 = ?, sscYesNo3 = ?, sscText1 = ?, sscText2 = ?, sscText3 = ? WHERE sspID = ?", r(1), r(2), r(3), r(4), r(5), r(6), r(0))
             Next
             Data.Remove()
         End Try
@@ -457,6 +539,32 @@ Public Class EnquiryJobTests
 
     Private Shared Function Scalar(ByVal Sql As String, ByVal ParamArray Values() As Object) As Object
         Return wf_FillStatement(Sql, Values).Rows(0)(0)
+    End Function
+
+    ''' <summary>The FTP site tests/run.sh starts.</summary>
+    Private Const FtpSite As String = "ftp://127.0.0.1:2121"
+
+    Private Shared Function FtpRequest(ByVal Url As String, ByVal Method As String) As Net.FtpWebResponse
+        Dim req As Net.FtpWebRequest = CType(Net.WebRequest.Create(FtpSite & Url), Net.FtpWebRequest)
+        req.Credentials = New Net.NetworkCredential("eqms", "eqms")
+        req.Method = Method
+        Return CType(req.GetResponse(), Net.FtpWebResponse)
+    End Function
+
+    Private Shared Function FtpExists(ByVal Url As String) As Boolean
+        Try
+            FtpRequest(Url, Net.WebRequestMethods.Ftp.ListDirectory).Close()
+            Return True
+        Catch ex As Net.WebException
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>The text of an attachment on the FTP site: EQMS_DMS/Enquiry/id/name.</summary>
+    Private Shared Function FtpText(ByVal EnqID As Integer, ByVal File As String) As String
+        Using r As New StreamReader(FtpRequest("/EQMS_DMS/Enquiry/" & EnqID & "/" & Path.GetFileName(File), Net.WebRequestMethods.Ftp.DownloadFile).GetResponseStream())
+            Return r.ReadToEnd()
+        End Using
     End Function
 
     ''' <summary>Clicks the main window's menu item and returns the screen it opened.</summary>
