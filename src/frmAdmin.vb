@@ -172,8 +172,7 @@ Public Class frmAdmin
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Try
             If wf_Isvalid() Then
-                'Write INI default settings; the other keys ([App] Edition, [SqlServer], licence
-                ' keys) stay, so the next start still finds them.
+                'Write INI default settings
                 ls_DbPath = Me.txtDbPath.Text
                 If Not ls_DbPath = "" Then
                     INIReadWrite.INIWrite(sl_INIPath, "App", "Path", ls_DbPath)
