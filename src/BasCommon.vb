@@ -82,6 +82,29 @@ Module BasCommon
         replacespecialchr = CStr(str)
     End Function
     ''' <summary>
+    ''' Trimmed text of a box with apostrophes doubled for a quoted SQL literal.
+    ''' </summary>
+    Public Function wf_Text(ByVal Box As TextBox) As String
+        Return Trim(Box.Text).Replace("'", "''")
+    End Function
+    ''' <summary>
+    ''' The box as an SQL number (0 when empty), written with a decimal point.
+    ''' </summary>
+    Public Function wf_Number(ByVal Box As TextBox) As String
+        If Trim(Box.Text) = "" Then Return "0"
+        Return CDbl(Trim(Box.Text)).ToString(Globalization.CultureInfo.InvariantCulture)
+    End Function
+    ''' <summary>
+    ''' The last part of a path or address (the whole text when it ends in a separator).
+    ''' </summary>
+    Public Function wf_LinkName(ByVal Link As String) As String
+        Dim ls_Name As String = Link.TrimEnd("\"c, "/"c)
+        Dim li_Pos As Integer = Math.Max(ls_Name.LastIndexOf("\"c), ls_Name.LastIndexOf("/"c))
+        ls_Name = ls_Name.Substring(li_Pos + 1)
+        If ls_Name = "" Then ls_Name = Link
+        Return Mid(ls_Name, 1, 255)
+    End Function
+    ''' <summary>
     ''' Picks the admin form. SQL settings are used when a SQL database name is configured or the
     ''' edition is 4 or 7; otherwise the plain admin form is used. Call this after lg_Edition is
     ''' set, because it reads that value.

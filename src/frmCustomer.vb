@@ -174,13 +174,6 @@ Public Class frmCustomer
 #Region "Private Function"
 
     ''' <summary>
-    ''' Trimmed text with apostrophes doubled for a quoted SQL literal.
-    ''' </summary>
-    Private Function wf_Text(ByVal Box As TextBox) As String
-        Return Trim(Box.Text).Replace("'", "''")
-    End Function
-
-    ''' <summary>
     ''' The selected usrcID; when nothing is selected, the usrcID loaded with the record (Tag, kept
     ''' when that value is no longer active), else 0 (as frmUploadCustomer writes it).
     ''' </summary>

@@ -99,15 +99,6 @@ Public Class frmFollowupLink
         Me.Close()
     End Sub
 
-    ''' <summary>The last part of a path or address (the whole text when it ends in a separator).</summary>
-    Private Function wf_LinkName(ByVal Link As String) As String
-        Dim ls_Name As String = Link.TrimEnd("\"c, "/"c)
-        Dim li_Pos As Integer = Math.Max(ls_Name.LastIndexOf("\"c), ls_Name.LastIndexOf("/"c))
-        ls_Name = ls_Name.Substring(li_Pos + 1)
-        If ls_Name = "" Then ls_Name = Link
-        Return Mid(ls_Name, 1, 255)
-    End Function
-
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Try
             If wf_Isvalid() Then

@@ -55,7 +55,7 @@ Public Class frmProduct
     Private Sub wp_Add() Implements IMaster.wp_Add
         Try
             wl_ProdID = clsDataStore.Access.InsertStatement(" INSERT INTO Product(prodName, prodCode, prodDescription, prodPrice, prodIsActive) VALUES('" & _
-                        wf_Text(txtName) & "', '" & wf_Text(txtCode) & "', '" & wf_Text(txtDescription) & "', " & wf_Price() & ", " & _
+                        wf_Text(txtName) & "', '" & wf_Text(txtCode) & "', '" & wf_Text(txtDescription) & "', " & wf_Number(txtPrice) & ", " & _
                         ClsValueParser.BooleanValue(chkIsActive.Checked) & ")")
 
             MsgBox("Record Saved !", MsgBoxStyle.Information, "EQMS")
@@ -69,7 +69,7 @@ Public Class frmProduct
     Private Sub wp_Edit() Implements IMaster.wp_Edit
         Try
             clsDataStore.Access.UpdateStatement(" UPDATE Product SET prodName = '" & wf_Text(txtName) & "', prodCode = '" & wf_Text(txtCode) & _
-                        "', prodDescription = '" & wf_Text(txtDescription) & "', prodPrice = " & wf_Price() & _
+                        "', prodDescription = '" & wf_Text(txtDescription) & "', prodPrice = " & wf_Number(txtPrice) & _
                         ", prodIsActive = " & ClsValueParser.BooleanValue(chkIsActive.Checked) & " WHERE prodID = " & wl_ProdID)
 
             MsgBox("Record Saved !", MsgBoxStyle.Information, "EQMS")
@@ -160,21 +160,6 @@ Public Class frmProduct
 #End Region
 
 #Region "Private Function"
-
-    ''' <summary>
-    ''' Trimmed text with apostrophes doubled for a quoted SQL literal.
-    ''' </summary>
-    Private Function wf_Text(ByVal Box As TextBox) As String
-        Return Trim(Box.Text).Replace("'", "''")
-    End Function
-
-    ''' <summary>
-    ''' The price as an SQL number (0 when empty), written with a decimal point.
-    ''' </summary>
-    Private Function wf_Price() As String
-        If Trim(txtPrice.Text) = "" Then Return "0"
-        Return CDbl(Trim(txtPrice.Text)).ToString(Globalization.CultureInfo.InvariantCulture)
-    End Function
 
     ''' <summary>
     ''' Counts other products with the same name; the row being edited is excluded.

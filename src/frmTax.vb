@@ -178,21 +178,6 @@ Public Class frmTax
 #Region "Private Function"
 
     ''' <summary>
-    ''' Trimmed text with apostrophes doubled for a quoted SQL literal.
-    ''' </summary>
-    Private Function wf_Text(ByVal Box As TextBox) As String
-        Return Trim(Box.Text).Replace("'", "''")
-    End Function
-
-    ''' <summary>
-    ''' The box as an SQL number (0 when empty), written with a decimal point.
-    ''' </summary>
-    Private Function wf_Number(ByVal Box As TextBox) As String
-        If Trim(Box.Text) = "" Then Return "0"
-        Return CDbl(Trim(Box.Text)).ToString(Globalization.CultureInfo.InvariantCulture)
-    End Function
-
-    ''' <summary>
     ''' Counts other taxes with the same name; the row being edited is excluded.
     ''' </summary>
     Private Function wf_DuplicateName() As Long
