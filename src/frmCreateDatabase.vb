@@ -2,8 +2,6 @@
 Imports System.IO
 Imports System.Data.SqlClient
 Imports System.Text.RegularExpressions
-Imports EQMS.modConnection
-Imports EQMS.INIReadWrite
 #End Region
 
 ''' <summary>
@@ -37,7 +35,7 @@ Public Class frmCreateDatabase
     ''' </summary>
     Public Shared Function wf_CreateDatabase(ByVal Server As String, ByVal UserID As String, ByVal Password As String, ByVal DBName As String) As Boolean
         ' Read first, so a missing script leaves the server untouched.
-        Dim ls_Script As String = File.ReadAllText((sl_ApplicationPath & "\DB\EQMS.sql").Replace("\"c, Path.DirectorySeparatorChar))
+        Dim ls_Script As String = File.ReadAllText(wf_LocalPath(sl_ApplicationPath & "\DB\EQMS.sql"))
 
         Using lo_Conn As New SqlConnection(wf_SQLConnectionString(Server, "master", UserID, Password))
             lo_Conn.Open()
