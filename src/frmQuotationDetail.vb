@@ -112,10 +112,7 @@ Public Class frmQuotationDetail
     Public Sub wp_Retrieve() Implements ITransaction.wp_Retrieve
         Try
             Dim ldr_Row As DataRow = dt_QuotDetail.Rows.Find(wl_QDStaticID)
-            ' Matched by number: the line's ProdID and the list's prodID may differ in type.
-            For li_Index As Integer = 0 To cboProduct.Items.Count - 1
-                If CLng(CType(cboProduct.Items(li_Index), DataRowView)("prodID")) = CLng(ldr_Row("ProdID")) Then cboProduct.SelectedIndex = li_Index
-            Next
+            cboProduct.SelectedValue = CInt(ldr_Row("ProdID"))
             txtDescription.Text = ldr_Row("ProdDescription") & ""
             txtUnit.Text = ldr_Row("qdUnit") & ""
             txtQty.Text = ldr_Row("Qty") & ""
