@@ -54,10 +54,6 @@ Public Class frmFollowupLink
     End Sub
 
     Private Function wf_Isvalid() As Boolean
-        If wl_enqID = 0 Then
-            MsgBox(" Please select an Enquiry ! ", MsgBoxStyle.Exclamation, "EQMS")
-            Return False
-        End If
         If Trim(txtFilePath.Text) = "" Then
             errProvider.SetError(txtFilePath, "Please enter or browse the file or address to link.")
             Return False
@@ -84,17 +80,15 @@ Public Class frmFollowupLink
         ll_elID = clsDataStore.Access.InsertStatement("INSERT INTO EnquiryLink(enqID,elFileName,elDate,elType_usrcID,elRemarks,elFilePath)" & _
                                                       " VALUES(" & wl_enqID & ",'" & ls_Name.Replace("'", "''") & "','" & Format(dtpLinkDate.Value, "yyyy-MM-dd") & "'," & _
                                                       ll_TypeID & ",'" & ls_Remarks.Replace("'", "''") & "','" & ls_Path.Replace("'", "''") & "')")
-        If Not IsNothing(dt_FollowupLink) Then
-            ldr_Row = dt_FollowupLink.NewRow
-            ldr_Row("elID") = ll_elID
-            ldr_Row("enqID") = wl_enqID
-            ldr_Row("elFilePath") = ls_Path
-            ldr_Row("elFileName") = ls_Name
-            ldr_Row("elDate") = dtpLinkDate.Value.Date
-            ldr_Row("elType_usrcID") = ll_TypeID
-            ldr_Row("elRemarks") = ls_Remarks
-            dt_FollowupLink.Rows.Add(ldr_Row)
-        End If
+        ldr_Row = dt_FollowupLink.NewRow
+        ldr_Row("elID") = ll_elID
+        ldr_Row("enqID") = wl_enqID
+        ldr_Row("elFilePath") = ls_Path
+        ldr_Row("elFileName") = ls_Name
+        ldr_Row("elDate") = dtpLinkDate.Value.Date
+        ldr_Row("elType_usrcID") = ll_TypeID
+        ldr_Row("elRemarks") = ls_Remarks
+        dt_FollowupLink.Rows.Add(ldr_Row)
         MsgBox("Record Saved", MsgBoxStyle.Information, "EQMS")
         Me.Close()
     End Sub
