@@ -82,7 +82,7 @@ Public Class frmReport
         li_No = 0
         For Each ldr_Line As DataRow In ldt_Rows.Rows
             li_No += 1
-            lsb.AppendLine(CStr(li_No).PadRight(4) & wf_Cut(ldr_Line("prodName") & "", 29).PadRight(30) & wf_Cut(ldr_Line("qdUnit") & "", 7).PadRight(8) & _
+            lsb.AppendLine(CStr(li_No).PadRight(4) & Mid(ldr_Line("prodName") & "", 1, 29).PadRight(30) & Mid(ldr_Line("qdUnit") & "", 1, 7).PadRight(8) & _
                            wf_Number(ldr_Line("qdQty")).PadLeft(10) & wf_Number(ldr_Line("qdRate")).PadLeft(13) & wf_Number(ldr_Line("qdAmount")).PadLeft(15))
             If (ldr_Line("qdDescription") & "") <> "" Then lsb.AppendLine("    " & ldr_Line("qdDescription"))
         Next
@@ -123,11 +123,6 @@ Public Class frmReport
     Private Function wf_Date(ByVal Value As Object) As String
         If IsDBNull(Value) Then Return ""
         Return Format(CDate(Value), "dd/MM/yyyy")
-    End Function
-
-    Private Function wf_Cut(ByVal Text As String, ByVal Length As Integer) As String
-        If Text.Length > Length Then Return Text.Substring(0, Length)
-        Return Text
     End Function
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
