@@ -20,26 +20,13 @@ Public Class clsDataStore
     End Function
 
     ''' <summary>
-    ''' SQL Server: Data Source=Server;Initial Catalog=DatabaseName;User ID=UserID;Password=...
-    ''' (Integrated Security when no user is set). Access: the Jet provider on the .mdb file.
+    ''' SQL Server: the INI's server, database, user and password (modRestore.wf_SQLConnectionString).
+    ''' Access: the Jet provider on the .mdb file.
     ''' </summary>
     Friend Shared Function wf_ConnectionString() As String
-        Dim lo_Sql As SqlConnectionStringBuilder
-        Dim ls_User As String
-        Dim ls_Password As String
         If wf_IsSQLServer() Then
-            lo_Sql = New SqlConnectionStringBuilder
-            lo_Sql.DataSource = wf_Setting(wf_ReadINI_SQLServer())
-            lo_Sql.InitialCatalog = wf_Setting(wf_ReadINI_SQLDBName())
-            ls_User = wf_Setting(wf_ReadINI_SQLUserID())
-            ls_Password = wf_Setting(wf_ReadINI_SQLPassword())
-            If ls_User = "" Then
-                lo_Sql.IntegratedSecurity = True
-            Else
-                lo_Sql.UserID = ls_User
-                lo_Sql.Password = ls_Password
-            End If
-            Return lo_Sql.ConnectionString
+            Return wf_SQLConnectionString(wf_Setting(wf_ReadINI_SQLServer()), wf_Setting(wf_ReadINI_SQLDBName()), _
+                                          wf_Setting(wf_ReadINI_SQLUserID()), wf_Setting(wf_ReadINI_SQLPassword()))
         Else
             Return "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & wf_ReadINI_DBPath() & "\db\EQMS.mdb"
         End If
@@ -212,7 +199,6 @@ Public Class clsDataStore
 
             ''' <summary>Opens a connection and starts the transaction on it.</summary>
             Public Sub BeginTransaction()
-                If wo_Transaction IsNot Nothing Then Throw New InvalidOperationException("A transaction is already open.")
                 wo_Connection = wf_OpenConnection()
                 Try
                     wo_Transaction = wo_Connection.BeginTransaction()
@@ -224,30 +210,25 @@ Public Class clsDataStore
 
             ''' <summary>The new identity of the inserted row, read inside the transaction.</summary>
             Public Function InsertStatement(ByVal SQL As String) As Long
-                wp_CheckOpen()
                 Return wf_Insert(wo_Connection, wo_Transaction, SQL)
             End Function
 
             ''' <summary>Rows affected.</summary>
             Public Function UpdateStatement(ByVal SQL As String) As Long
-                wp_CheckOpen()
                 Return wf_Execute(wo_Connection, wo_Transaction, SQL)
             End Function
 
             ''' <summary>Rows affected.</summary>
             Public Function DeleteStatement(ByVal SQL As String) As Long
-                wp_CheckOpen()
                 Return wf_Execute(wo_Connection, wo_Transaction, SQL)
             End Function
 
             ''' <summary>As Access.GetSingleValue, but on the transaction's connection.</summary>
             Public Function GetSingleValue(ByVal SQL As String) As Object
-                wp_CheckOpen()
                 Return wf_Scalar(wo_Connection, wo_Transaction, SQL)
             End Function
 
             Public Sub CommitTransaction()
-                wp_CheckOpen()
                 Try
                     wo_Transaction.Commit()
                 Finally
@@ -272,10 +253,6 @@ Public Class clsDataStore
                 Finally
                     wp_Close()
                 End Try
-            End Sub
-
-            Private Sub wp_CheckOpen()
-                If wo_Transaction Is Nothing Then Throw New InvalidOperationException("No transaction is open. Call BeginTransaction first.")
             End Sub
 
             Private Sub wp_Close()
