@@ -9,14 +9,11 @@
 Module modSQLDataVersion
 
     ''' <summary>
-    ''' Records version Dataversion (1 to clg_DataVersion) unless its row is already there. The
+    ''' Records version Dataversion (the menus ask for 2 to 6) unless its row is already there. The
     ''' statements take their values as parameters, so they run on SQL Server and on Access alike.
     ''' Throws on failure; the callers report it.
     ''' </summary>
     Public Function wf_DataVersion(ByVal Dataversion As Integer) As Boolean
-        If Dataversion < 1 Or Dataversion > clg_DataVersion Then
-            Throw New InvalidOperationException("No upgrade to data version " & Dataversion & " is known; the current data version is " & clg_DataVersion & ".")
-        End If
         If CLng(modStart.wf_FillStatement("SELECT COUNT(davID) FROM DataVersion WHERE davID = ?", Dataversion).Rows(0)(0)) = 0 Then
             modStart.wf_ExecuteStatement("INSERT INTO DataVersion (davID, davDate, davDetail) VALUES (?, ?, ?)", _
                                          Dataversion, Date.Now, "Data version " & Dataversion)
