@@ -153,19 +153,9 @@ Module modLogin
     ''' Errors from the data layer are not caught here; the callers show them.
     ''' </summary>
     Public Function wf_CheckModuleRights(ByVal modID As Long, ByRef CanAdd As Boolean, ByRef CanEdit As Boolean, ByRef CanDelete As Boolean) As Boolean
-        Dim ldr_Rights As DataRow
+        Dim lb_CanPrint As Boolean
 
-        If ObjectForm.gl_EmpID = -1 Then
-            CanAdd = True
-            CanEdit = True
-            CanDelete = True
-            Return True
-        End If
-        ldr_Rights = wf_GetRightsRow(modID)
-        CanAdd = wf_RightsFlag(ldr_Rights, "prCanAdd")
-        CanEdit = wf_RightsFlag(ldr_Rights, "prCanEdit")
-        CanDelete = wf_RightsFlag(ldr_Rights, "prCanDelete")
-        Return ldr_Rights IsNot Nothing
+        Return wf_CheckModuleRights(modID, CanAdd, CanEdit, lb_CanPrint, CanDelete)
     End Function
 
     ''' <summary>
