@@ -344,22 +344,10 @@ CREATE TABLE usrChild (
 );
 GO
 
-CREATE TABLE sysParent (
-    syspID   INT PRIMARY KEY,
-    syspName NVARCHAR(50) NULL
-);
-GO
-
 CREATE TABLE sysChild (
     syscID   INT PRIMARY KEY,                        -- fixed system values
-    syspID   INT NOT NULL,                           -- sysParent.syspID
+    syspID   INT NOT NULL,                           -- 1 enquiry status, 2 remind before
     syscName NVARCHAR(50) NULL
-);
-GO
-
-CREATE TABLE SystemSettingsParent (
-    sspID   INT PRIMARY KEY,
-    sspName NVARCHAR(50) NULL
 );
 GO
 
@@ -460,10 +448,6 @@ GO
 
 -- System lookups. Enquiry.enqStatus_syscID: 0 = open (no row), 1 booked, 2 lost, 3 cancelled.
 -- Enquiry.enqRemindBefore_syscID takes the codes 4..15 of the follow-up screen's list.
-INSERT INTO sysParent (syspID, syspName) VALUES (1, 'Enquiry Status');
-INSERT INTO sysParent (syspID, syspName) VALUES (2, 'Remind Before');
-GO
-
 INSERT INTO sysChild (syscID, syspID, syscName) VALUES (1, 1, 'Booked');
 INSERT INTO sysChild (syscID, syspID, syscName) VALUES (2, 1, 'Lost');
 INSERT INTO sysChild (syscID, syspID, syscName) VALUES (3, 1, 'Cancelled');
@@ -640,13 +624,6 @@ GO
 --   5 Backup     sscYesNo1 enabled, sscText1 backup folder (frmBackupControlPanel reads sspID 5)
 --   6 SMS        sscYesNo1 enabled, sscText1 URL, sscText2 user, sscText3 password,
 --                sscText4 sender name (frmSMSControlPanel reads sspID 6)
-INSERT INTO SystemSettingsParent (sspID, sspName) VALUES (1, 'DMS');
-INSERT INTO SystemSettingsParent (sspID, sspName) VALUES (2, 'Attachment');
-INSERT INTO SystemSettingsParent (sspID, sspName) VALUES (3, 'Secure Attachment (FTP)');
-INSERT INTO SystemSettingsParent (sspID, sspName) VALUES (5, 'Backup');
-INSERT INTO SystemSettingsParent (sspID, sspName) VALUES (6, 'SMS');
-GO
-
 INSERT INTO SystemSettingsChild (sspID, sscYesNo1, sscYesNo2, sscYesNo3, sscText1, sscText2, sscText3, sscText4) VALUES (1, 0, 0, 0, '', '', '', '');
 INSERT INTO SystemSettingsChild (sspID, sscYesNo1, sscYesNo2, sscYesNo3, sscText1, sscText2, sscText3, sscText4) VALUES (2, 0, 0, 0, '', '', '', '');
 INSERT INTO SystemSettingsChild (sspID, sscYesNo1, sscYesNo2, sscYesNo3, sscText1, sscText2, sscText3, sscText4) VALUES (3, 0, 0, 0, '', '', '', '');
