@@ -172,10 +172,10 @@ Module modLogin
             Return True
         End If
         ldr_Rights = wf_GetRightsRow(modID)
-        CanAdd = wf_RightsFlag(ldr_Rights, "prCanAdd")
-        CanEdit = wf_RightsFlag(ldr_Rights, "prCanEdit")
-        CanPrint = wf_RightsFlag(ldr_Rights, "prCanPrint")
-        CanDelete = wf_RightsFlag(ldr_Rights, "prCanDelete")
+        CanAdd = wf_Flag(ldr_Rights, "prCanAdd")
+        CanEdit = wf_Flag(ldr_Rights, "prCanEdit")
+        CanPrint = wf_Flag(ldr_Rights, "prCanPrint")
+        CanDelete = wf_Flag(ldr_Rights, "prCanDelete")
         Return ldr_Rights IsNot Nothing
     End Function
 
@@ -190,27 +190,17 @@ Module modLogin
             Return True
         End If
         ldr_Rights = wf_GetRightsRow(modID)
-        CanExport = wf_RightsFlag(ldr_Rights, "prCanExport")
+        CanExport = wf_Flag(ldr_Rights, "prCanExport")
         Return ldr_Rights IsNot Nothing
     End Function
 
     Private Function wf_GetRightsRow(ByVal modID As Long) As DataRow
-        Dim ls_Sql As String
         Dim ldt_Rights As DataTable
 
-        ls_Sql = "SELECT prCanAdd, prCanEdit, prCanDelete, prCanPrint, prCanExport FROM ProfileRights" & _
-                 " WHERE modID = " & modID & " AND profID = " & ObjectForm.gl_ProfileID
-        ldt_Rights = clsDataStore.Access.FillStatement(ls_Sql)
-        If ldt_Rights Is Nothing OrElse ldt_Rights.Rows.Count = 0 Then
-            Return Nothing
-        End If
+        ldt_Rights = modStart.wf_FillStatement("SELECT prCanAdd, prCanEdit, prCanDelete, prCanPrint, prCanExport FROM ProfileRights" & _
+                                               " WHERE modID = ? AND profID = ?", modID, ObjectForm.gl_ProfileID)
+        If ldt_Rights.Rows.Count = 0 Then Return Nothing
         Return ldt_Rights.Rows(0)
-    End Function
-
-    Private Function wf_RightsFlag(ByVal Row As DataRow, ByVal ColumnName As String) As Boolean
-        If Row Is Nothing Then Return False
-        If IsDBNull(Row.Item(ColumnName)) Then Return False
-        Return CBool(Row.Item(ColumnName))
     End Function
 #End Region
 

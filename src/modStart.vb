@@ -202,7 +202,7 @@ Module modStart
         Return ldt_Settings.Rows(0)
     End Function
 
-    Private Function wf_Flag(ByVal Row As DataRow, ByVal ColumnName As String) As Boolean
+    Friend Function wf_Flag(ByVal Row As DataRow, ByVal ColumnName As String) As Boolean
         If Row Is Nothing OrElse IsDBNull(Row(ColumnName)) Then Return False
         Return CBool(Row(ColumnName))
     End Function
