@@ -74,7 +74,7 @@ Module modStart
         ldr_Row = wf_SettingsRow(eSystemSettingsParent.AttachmentS)
         FTPURL = wf_Text(ldr_Row, "sscText1")
         FTPUserID = wf_Text(ldr_Row, "sscText2")
-        FTPPassword = wf_Decrypt(wf_Text(ldr_Row, "sscText3"))
+        FTPPassword = ClsEncryptDecrypt.Decrypt(wf_Text(ldr_Row, "sscText3"))
 
         ldr_Row = wf_SettingsRow(eSystemSettingsParent.Backup)
         BackupEnable = wf_Flag(ldr_Row, "sscYesNo1")
@@ -84,7 +84,7 @@ Module modStart
         SMSEnable = wf_Flag(ldr_Row, "sscYesNo1")
         SMSURL = wf_Text(ldr_Row, "sscText1")
         SMSUserName = wf_Text(ldr_Row, "sscText2")
-        SMSPassword = wf_Decrypt(wf_Text(ldr_Row, "sscText3"))
+        SMSPassword = ClsEncryptDecrypt.Decrypt(wf_Text(ldr_Row, "sscText3"))
         SMSSenderName = wf_Text(ldr_Row, "sscText4")
     End Sub
 
@@ -210,14 +210,6 @@ Module modStart
     Private Function wf_Text(ByVal Row As DataRow, ByVal ColumnName As String) As String
         If Row Is Nothing OrElse IsDBNull(Row(ColumnName)) Then Return ""
         Return CStr(Row(ColumnName))
-    End Function
-
-    ''' <summary>
-    ''' An empty stored password stays empty and is not decrypted (frmFTPControlPanel.wp_Fill).
-    ''' </summary>
-    Private Function wf_Decrypt(ByVal Stored As String) As String
-        If Stored = "" Then Return ""
-        Return ClsEncryptDecrypt.Decrypt(Stored)
     End Function
 
 End Module
