@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-
 ''' <summary>
 ''' Where the program is installed and what EQMS.ini beside it says. Every reader gives
 ''' "&lt;&lt;Not Defined&gt;&gt;" when the file, the section or the key is missing or the value
@@ -17,7 +14,7 @@ Module modConnection
     Private Const cs_NotDefined As String = "<<Not Defined>>"
 
     ''' <summary>The folder of EQMS.exe, without a trailing separator.</summary>
-    Public sl_ApplicationPath As String = wf_ApplicationPath()
+    Public sl_ApplicationPath As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("\"c, "/"c)
 
     ''' <summary>The settings file, sl_ApplicationPath &amp; "\EQMS.ini".</summary>
     Public sl_INIPath As String = sl_ApplicationPath & "\EQMS.ini"
@@ -95,19 +92,6 @@ Module modConnection
         Dim ls_Value As String = INIRead(sl_INIPath, Section, KeyName)
         If ls_Value Is Nothing OrElse ls_Value = "" Then Return cs_NotDefined
         Return ls_Value
-    End Function
-
-    ' The folder of the assembly's original file (CodeBase, not a shadow copy), else the
-    ' application domain's base folder.
-    Private Function wf_ApplicationPath() As String
-        Dim ls_Path As String = Nothing
-        Try
-            ls_Path = Path.GetDirectoryName(New Uri(Assembly.GetExecutingAssembly().CodeBase).LocalPath)
-        Catch ex As Exception
-            ls_Path = Nothing
-        End Try
-        If ls_Path Is Nothing OrElse ls_Path = "" Then ls_Path = AppDomain.CurrentDomain.BaseDirectory
-        Return ls_Path.TrimEnd("\"c, "/"c)
     End Function
 
 End Module
