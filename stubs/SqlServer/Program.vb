@@ -1,8 +1,7 @@
 ' Stand-in for Microsoft SQL Server (stubs/SqlServer): a small TDS server on 127.0.0.1 that keeps
 ' each database in a SQLite file (<DataFolder>/<name>.db) and translates the T-SQL EQMS sends.
-'   mono SqlServer.exe [--port N] [--data DIR]              serve (settings: SqlServer.exe.config Port, DataFolder)
+'   mono SqlServer.exe [--port N] [--data DIR]              serve (port 14333, data "data" beside the exe)
 '   mono SqlServer.exe [--data DIR] --load DBNAME script.sql run a T-SQL script (batches split on GO) and exit
-Imports System.Configuration
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Threading
@@ -10,10 +9,7 @@ Imports System.Threading
 Public Module Program
     Public Function Main(args As String()) As Integer
         Dim port = 14333
-        Dim setting = ConfigurationManager.AppSettings("Port")
-        If setting <> "" Then port = CInt(setting)
-        Dim dataFolder = ConfigurationManager.AppSettings("DataFolder")
-        If dataFolder = "" Then dataFolder = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data")
+        Dim dataFolder = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data")
         Dim loadDb As String = Nothing, loadFile As String = Nothing
         Dim i = 0
         While i < args.Length
@@ -47,11 +43,7 @@ Public Module Program
         Try
             Dim text = IO.File.ReadAllText(file)
             Using s As New Session(dataFolder)
-                If Not IO.File.Exists(s.DbPath(dbName)) Then
-                    Using d As New SqliteDb(s.DbPath(dbName))
-                        d.Run("PRAGMA user_version = 1", Nothing)
-                    End Using
-                End If
+                If Not IO.File.Exists(s.DbPath(dbName)) Then s.Execute("CREATE DATABASE [" & dbName & "]", Nothing)
                 s.OpenDatabase(dbName)
                 Dim batches = System.Text.RegularExpressions.Regex.Split(text, "^\s*GO\s*;?\s*$", System.Text.RegularExpressions.RegexOptions.Multiline Or System.Text.RegularExpressions.RegexOptions.IgnoreCase)
                 Dim n = 0
