@@ -1,7 +1,6 @@
 ' Stand-in for Microsoft SQL Server (stubs/SqlServer): one client session - current database
 ' (one SQLite file per database), transactions, and the statements that are not plain SQL
-' (USE, SET, BEGIN TRAN, CREATE/DROP DATABASE, BACKUP, RESTORE, DDL with SQL Server types).
-Imports System.Globalization
+' (SET, CREATE/DROP DATABASE, BACKUP, RESTORE, CREATE TABLE with SQL Server types).
 
 ''' <summary>What one statement produced, in order.</summary>
 Public Class Outcome
@@ -10,8 +9,6 @@ Public Class Outcome
     Public Count As Long
     Public CurCmd As Integer
     Public EnvType As Integer
-    Public EnvNew As String
-    Public EnvOld As String
     Public Message As String
 End Class
 
@@ -19,13 +16,9 @@ Public Class Session
     Implements IDisposable
     Public DataFolder As String
     Public DbName As String = "master"
-    Public LoginDb As String = "master"
     Public Db As SqliteDb
-    Public NoCount As Boolean
-    Public TranCount As Integer
     Private dateCols As HashSet(Of String)
     Private Shared ReadOnly FileLock As New Object
-    Public Shared Trace As Boolean = Environment.GetEnvironmentVariable("SQLSTANDIN_TRACE") = "1"
 
     Public Sub New(dataFolder As String)
         Me.DataFolder = dataFolder
@@ -47,17 +40,13 @@ Public Class Session
         Db = nd
         DbName = name
         dateCols = Nothing
-        TranCount = 0
     End Sub
 
-    ''' <summary>Connection-pool reset: roll back, forget SET options, back to the login database.</summary>
+    ''' <summary>Connection-pool reset: roll back an open transaction.</summary>
     Public Sub Reset(keepTran As Boolean)
-        If Not keepTran AndAlso Db IsNot Nothing AndAlso Db.InTransaction Then
+        If Not keepTran AndAlso Db.InTransaction Then
             Try : Db.Run("ROLLBACK", Nothing) : Catch : End Try
-            TranCount = 0
         End If
-        NoCount = False
-        If Not DbName.Equals(LoginDb, StringComparison.OrdinalIgnoreCase) Then OpenDatabase(LoginDb)
     End Sub
 
     Private Function DateColumns() As HashSet(Of String)
@@ -77,8 +66,6 @@ Public Class Session
             For Each stmt In SplitStatements(Tokenize(sql))
                 ExecuteStatement(stmt, params, outs)
             Next
-        Catch ex As SqlStandInException
-            outs.Add(New Outcome With {.Kind = "error", .Message = ex.Message})
         Catch ex As Exception
             outs.Add(New Outcome With {.Kind = "error", .Message = ex.Message})
         End Try
@@ -86,11 +73,11 @@ Public Class Session
     End Function
 
     Private Sub Done(outs As List(Of Outcome), Optional count As Long = -1, Optional curCmd As Integer = 0)
-        outs.Add(New Outcome With {.Kind = If(count >= 0 AndAlso Not NoCount, "count", "done"), .Count = Math.Max(count, 0), .CurCmd = curCmd})
+        outs.Add(New Outcome With {.Kind = If(count >= 0, "count", "done"), .Count = Math.Max(count, 0), .CurCmd = curCmd})
     End Sub
 
     Private Function Ctx() As Context
-        Return New Context With {.DateColumns = DateColumns(), .DbName = DbName, .TranCount = TranCount}
+        Return New Context With {.DateColumns = DateColumns()}
     End Function
 
     Private Function NameAt(toks As List(Of Node), i As Integer) As String
@@ -109,25 +96,8 @@ Public Class Session
         Dim w0 = If(toks(0).Kind = "w"c, toks(0).Text.ToUpperInvariant(), "")
         Dim w1 = If(toks.Count > 1 AndAlso toks(1).Kind = "w"c, toks(1).Text.ToUpperInvariant(), "")
         Select Case w0
-            Case "USE"
-                Dim name = NameAt(toks, 1)
-                Dim old = DbName
-                If Db.InTransaction Then Db.Run("COMMIT", Nothing)
-                OpenDatabase(name)
-                outs.Add(New Outcome With {.Kind = "env", .EnvType = 1, .EnvNew = name, .EnvOld = old})
-                Done(outs)
             Case "SET"
-                If w1 = "NOCOUNT" Then NoCount = toks.Count > 2 AndAlso toks(2).IsWord("ON")
-                Done(outs) ' IDENTITY_INSERT, DATEFORMAT, ANSI_* ... : nothing to do in SQLite
-            Case "BEGIN"
-                If w1 <> "" AndAlso w1 <> "TRAN" AndAlso w1 <> "TRANSACTION" Then Throw New SqlStandInException("BEGIN ... END blocks are not supported by the SQL Server stand-in.")
-                BeginTran(outs) : Done(outs)
-            Case "COMMIT"
-                CommitTran(outs) : Done(outs)
-            Case "ROLLBACK"
-                RollbackTran(outs) : Done(outs)
-            Case "SAVE"
-                Db.Run("SAVEPOINT """ & NameAt(toks, 2) & """", Nothing) : Done(outs)
+                Done(outs) ' IDENTITY_INSERT: nothing to do in SQLite
             Case "CREATE"
                 If w1 = "DATABASE" Then
                     Dim p = DbPath(NameAt(toks, 2))
@@ -138,69 +108,34 @@ Public Class Session
                         End Using
                     End SyncLock
                     Done(outs)
-                ElseIf w1 = "TABLE" Then
+                Else
                     Dim nested = Nest(toks)
-                    StripFileGroups(nested)
-                    Dim c = Ctx()
-                    Db.Run(TranslateCreateTable(nested, c), Nothing)
+                    Db.Run(TranslateCreateTable(nested, Ctx()), Nothing)
                     Dim gi = nested.FindIndex(Function(x) x.Kind = "g"c)
                     dateCols = Nothing
                     DateTriggers(nested(gi - 1).Text)
                     Done(outs)
-                Else
-                    Dim nested = Nest(toks)
-                    RemoveWords(nested, "CLUSTERED", "NONCLUSTERED")
-                    StripFileGroups(nested)
-                    RemoveDbo(nested)
-                    Dim wi = nested.FindIndex(Function(x) x.IsWord("WITH"))
-                    If w1 <> "VIEW" AndAlso wi > 0 AndAlso wi + 1 < nested.Count AndAlso nested(wi + 1).Kind = "g"c Then nested.RemoveRange(wi, 2)
-                    RewriteExpr(nested, Ctx())
-                    Db.Run(Render(nested), Nothing)
-                    Done(outs)
                 End If
             Case "DROP"
-                If w1 = "DATABASE" Then
-                    Dim name = NameAt(toks, 2)
-                    If name.Equals(DbName, StringComparison.OrdinalIgnoreCase) Then Throw New SqlStandInException("Cannot drop database """ & name & """ because it is currently in use.")
-                    If Not File.Exists(DbPath(name)) Then Throw New SqlStandInException("Cannot drop the database '" & name & "', because it does not exist.")
-                    File.Delete(DbPath(name))
-                Else
-                    Dim nested = Nest(toks)
-                    RemoveDbo(nested)
-                    Db.Run(Render(nested), Nothing)
-                    dateCols = Nothing
-                End If
-                Done(outs)
-            Case "ALTER"
-                AlterTable(Nest(toks))
-                Done(outs)
-            Case "TRUNCATE"
-                Dim nested = Nest(toks)
-                RemoveDbo(nested)
-                Db.Run("DELETE FROM " & Render(nested.GetRange(2, nested.Count - 2)), Nothing)
+                Dim name = NameAt(toks, 2)
+                If name.Equals(DbName, StringComparison.OrdinalIgnoreCase) Then Throw New SqlStandInException("Cannot drop database """ & name & """ because it is currently in use.")
+                If Not File.Exists(DbPath(name)) Then Throw New SqlStandInException("Cannot drop the database '" & name & "', because it does not exist.")
+                File.Delete(DbPath(name))
                 Done(outs)
             Case "BACKUP"
                 ' A Windows path (the program's backslashes) names the same file here.
                 Backup(NameAt(toks, 2), StringAfter(toks, "DISK").Replace("\"c, Path.DirectorySeparatorChar))
                 Done(outs)
             Case "RESTORE"
-                If w1 = "VERIFYONLY" Then
-                    CheckBackupFile(StringAfter(toks, "DISK").Replace("\"c, Path.DirectorySeparatorChar))
-                Else
-                    Restore(NameAt(toks, 2), StringAfter(toks, "DISK").Replace("\"c, Path.DirectorySeparatorChar))
-                End If
+                Restore(NameAt(toks, 2), StringAfter(toks, "DISK").Replace("\"c, Path.DirectorySeparatorChar))
                 Done(outs)
-            Case "PRINT", "DECLARE", "EXEC", "EXECUTE", "IF", "WHILE", "GO"
-                Throw New SqlStandInException("'" & toks(0).Text & "' is not supported by the SQL Server stand-in.")
             Case Else
                 Dim nested = Nest(toks)
                 If w0 = "INSERT" AndAlso Not nested(1).IsWord("INTO") Then nested.Insert(1, New Node("w"c, "INTO"))
                 If w0 = "DELETE" AndAlso nested.Count > 1 AndAlso Not nested(1).IsWord("FROM") Then nested.Insert(1, New Node("w"c, "FROM"))
                 SysDatabases(nested)
                 RewriteExpr(nested, Ctx())
-                Dim sql = Render(nested)
-                If Trace Then Console.Error.WriteLine("SQL> " & sql)
-                For Each r In Db.Run(sql, params)
+                For Each r In Db.Run(Render(nested), params)
                     If r.IsQuery Then
                         If r.Rows.Count = 0 Then AggregateTypes(nested, r)
                         outs.Add(New Outcome With {.Kind = "rows", .Result = r})
@@ -229,30 +164,20 @@ Public Class Session
 
     ' ---- transactions ----
     Public Sub BeginTran(outs As List(Of Outcome))
-        If TranCount = 0 OrElse Not Db.InTransaction Then
-            Db.Run("BEGIN IMMEDIATE", Nothing)
-            TranCount = 1
-            outs.Add(New Outcome With {.Kind = "env", .EnvType = 8, .EnvNew = "tx"})
-        Else
-            TranCount += 1
-        End If
+        Db.Run("BEGIN IMMEDIATE", Nothing)
+        outs.Add(New Outcome With {.Kind = "env", .EnvType = 8})
     End Sub
 
     Public Sub CommitTran(outs As List(Of Outcome))
-        If TranCount = 0 OrElse Not Db.InTransaction Then TranCount = 0 : Throw New SqlStandInException("The COMMIT TRANSACTION request has no corresponding BEGIN TRANSACTION.")
-        TranCount -= 1
-        If TranCount = 0 Then
-            Db.Run("COMMIT", Nothing)
-            outs.Add(New Outcome With {.Kind = "env", .EnvType = 9, .EnvOld = "tx"})
-        End If
+        If Not Db.InTransaction Then Throw New SqlStandInException("The COMMIT TRANSACTION request has no corresponding BEGIN TRANSACTION.")
+        Db.Run("COMMIT", Nothing)
+        outs.Add(New Outcome With {.Kind = "env", .EnvType = 9})
     End Sub
 
-    Public Sub RollbackTran(outs As List(Of Outcome), Optional savepoint As String = Nothing)
-        If savepoint <> "" Then Db.Run("ROLLBACK TO """ & savepoint & """", Nothing) : Return
-        If TranCount = 0 OrElse Not Db.InTransaction Then TranCount = 0 : Throw New SqlStandInException("The ROLLBACK TRANSACTION request has no corresponding BEGIN TRANSACTION.")
-        TranCount = 0
+    Public Sub RollbackTran(outs As List(Of Outcome))
+        If Not Db.InTransaction Then Throw New SqlStandInException("The ROLLBACK TRANSACTION request has no corresponding BEGIN TRANSACTION.")
         Db.Run("ROLLBACK", Nothing)
-        outs.Add(New Outcome With {.Kind = "env", .EnvType = 10, .EnvOld = "tx"})
+        outs.Add(New Outcome With {.Kind = "env", .EnvType = 10})
     End Sub
 
     ' ---- DDL helpers ----
@@ -273,38 +198,9 @@ Public Class Session
         Db.Run("CREATE TRIGGER ""tsql_dt_" & table & "_u"" AFTER UPDATE OF " & String.Join(", ", cols) & " ON " & q & " BEGIN UPDATE " & q & " SET " & sets & " WHERE rowid = NEW.rowid; END", Nothing)
     End Sub
 
-    ''' <summary>ALTER TABLE t ADD c type [, c2 type] / DROP COLUMN c; ALTER COLUMN and ADD CONSTRAINT are ignored.</summary>
-    Private Sub AlterTable(nested As List(Of Node))
-        RemoveDbo(nested)
-        If nested.Count < 4 OrElse Not nested(1).IsWord("TABLE") Then Throw New SqlStandInException("Only ALTER TABLE is supported by the SQL Server stand-in.")
-        Dim table = nested(2).Text
-        Dim rest = nested.GetRange(3, nested.Count - 3)
-        If rest(0).IsWord("ADD") AndAlso Not (rest.Count > 1 AndAlso rest(1).IsWord("CONSTRAINT", "PRIMARY", "FOREIGN", "UNIQUE", "CHECK")) Then
-            Dim g = Node.Group(rest.GetRange(1, rest.Count - 1))
-            For Each colDef In Args(g)
-                If colDef.Count > 0 AndAlso colDef(0).IsWord("COLUMN") Then colDef.RemoveAt(0)
-                ' reuse the CREATE TABLE column translation on a one-column table definition
-                Dim fake As New List(Of Node) From {New Node("w"c, "CREATE"), New Node("w"c, "TABLE"), New Node("q"c, table), Node.Group(colDef)}
-                Dim created = TranslateCreateTable(fake, Ctx())
-                Dim colSql = created.Substring(created.IndexOf("("c) + 1)
-                colSql = colSql.Substring(0, colSql.Length - 1)
-                Db.Run("ALTER TABLE """ & table & """ ADD COLUMN " & colSql, Nothing)
-            Next
-            dateCols = Nothing
-            DateTriggers(table)
-        ElseIf rest(0).IsWord("DROP") AndAlso rest.Count > 1 AndAlso rest(1).IsWord("COLUMN") Then
-            For Each c In Args(Node.Group(rest.GetRange(2, rest.Count - 2)))
-                Db.Run("ALTER TABLE """ & table & """ DROP COLUMN " & Render(c), Nothing)
-            Next
-            dateCols = Nothing
-            DateTriggers(table)
-        End If
-        ' ALTER COLUMN / ADD CONSTRAINT / DROP CONSTRAINT: SQLite columns take any type; nothing to do
-    End Sub
-
     ' ---- databases ----
 
-    ''' <summary>sys.databases / master..sysdatabases are answered from the data folder's files.</summary>
+    ''' <summary>sys.databases is answered from the data folder's files.</summary>
     Private Sub SysDatabases(nested As List(Of Node))
         Dim found = False
         For i = 0 To nested.Count - 1
@@ -313,17 +209,12 @@ Public Class Session
             If t.Kind = "g"c Then SysDatabases(t.Items) : Continue For
             If t.IsWord("sys") AndAlso i + 2 < nested.Count AndAlso nested(i + 1).IsOp(".") AndAlso nested(i + 2).IsWord("databases") Then
                 nested.RemoveRange(i, 2) : nested(i).Text = "temp.tsql_databases" : found = True
-            ElseIf t.IsWord("sysdatabases", "databases") AndAlso (i = 0 OrElse Not nested(i - 1).IsOp(".")) AndAlso i > 0 AndAlso nested(i - 1).IsWord("FROM", "JOIN") Then
-                t.Text = "temp.tsql_databases" : found = True
             End If
         Next
         If Not found Then Return
-        Db.Run("CREATE TEMP TABLE IF NOT EXISTS tsql_databases (name TEXT COLLATE NOCASE, database_id INTEGER, dbid INTEGER); DELETE FROM temp.tsql_databases", Nothing)
-        Dim id = 0
-        For Each f In Directory.GetFiles(DataFolder, "*.db").OrderBy(Function(x) x)
-            id += 1
-            Dim p As New Dictionary(Of String, Object) From {{"@n", Path.GetFileNameWithoutExtension(f)}, {"@i", CLng(id)}}
-            Db.Run("INSERT INTO temp.tsql_databases VALUES (@n, @i, @i)", p)
+        Db.Run("CREATE TEMP TABLE IF NOT EXISTS tsql_databases (name TEXT COLLATE NOCASE); DELETE FROM temp.tsql_databases", Nothing)
+        For Each f In Directory.GetFiles(DataFolder, "*.db")
+            Db.Run("INSERT INTO temp.tsql_databases VALUES (@n)", New Dictionary(Of String, Object) From {{"@n", Path.GetFileNameWithoutExtension(f)}})
         Next
     End Sub
 

@@ -9,7 +9,6 @@ Public Module SqliteNative
     Public Const SQLITE_INTEGER As Integer = 1
     Public Const SQLITE_FLOAT As Integer = 2
     Public Const SQLITE_TEXT As Integer = 3
-    Public Const SQLITE_BLOB As Integer = 4
     Public Const SQLITE_NULL As Integer = 5
     Public ReadOnly SQLITE_TRANSIENT As New IntPtr(-1)
 
@@ -31,9 +30,6 @@ Public Module SqliteNative
     <DllImport("sqlite3", CallingConvention:=CallingConvention.Cdecl)>
     Public Function sqlite3_prepare16_v2(db As IntPtr, sql As IntPtr, nBytes As Integer, ByRef stmt As IntPtr, ByRef tail As IntPtr) As Integer
     End Function
-    <DllImport("sqlite3", CallingConvention:=CallingConvention.Cdecl)>
-    Public Sub sqlite3_interrupt(db As IntPtr)
-    End Sub
     <DllImport("sqlite3", CallingConvention:=CallingConvention.Cdecl)>
     Public Function sqlite3_step(stmt As IntPtr) As Integer
     End Function
@@ -65,12 +61,6 @@ Public Module SqliteNative
     Public Function sqlite3_column_bytes16(stmt As IntPtr, i As Integer) As Integer
     End Function
     <DllImport("sqlite3", CallingConvention:=CallingConvention.Cdecl)>
-    Public Function sqlite3_column_blob(stmt As IntPtr, i As Integer) As IntPtr
-    End Function
-    <DllImport("sqlite3", CallingConvention:=CallingConvention.Cdecl)>
-    Public Function sqlite3_column_bytes(stmt As IntPtr, i As Integer) As Integer
-    End Function
-    <DllImport("sqlite3", CallingConvention:=CallingConvention.Cdecl)>
     Public Function sqlite3_changes(db As IntPtr) As Integer
     End Function
     <DllImport("sqlite3", CallingConvention:=CallingConvention.Cdecl)>
@@ -90,9 +80,6 @@ Public Module SqliteNative
     End Function
     <DllImport("sqlite3", CallingConvention:=CallingConvention.Cdecl, CharSet:=CharSet.Unicode)>
     Public Function sqlite3_bind_text16(stmt As IntPtr, i As Integer, v As String, nBytes As Integer, destructor As IntPtr) As Integer
-    End Function
-    <DllImport("sqlite3", CallingConvention:=CallingConvention.Cdecl)>
-    Public Function sqlite3_bind_blob(stmt As IntPtr, i As Integer, v As Byte(), n As Integer, destructor As IntPtr) As Integer
     End Function
     <DllImport("sqlite3", CallingConvention:=CallingConvention.Cdecl)>
     Public Function sqlite3_bind_null(stmt As IntPtr, i As Integer) As Integer
@@ -142,10 +129,8 @@ End Module
 Public Class SqliteDb
     Implements IDisposable
     Public Handle As IntPtr
-    Public FileName As String
 
     Public Sub New(path As String)
-        FileName = path
         If sqlite3_open16(path, Handle) <> SQLITE_OK Then
             Dim msg = LastError()
             sqlite3_close_v2(Handle)
@@ -203,9 +188,6 @@ Public Class SqliteDb
                     sqlite3_bind_int64(stmt, idx, CLng(v))
                 ElseIf TypeOf v Is Double Then
                     sqlite3_bind_double(stmt, idx, CDbl(v))
-                ElseIf TypeOf v Is Byte() Then
-                    Dim b = DirectCast(v, Byte())
-                    sqlite3_bind_blob(stmt, idx, b, b.Length, SQLITE_TRANSIENT)
                 Else
                     Dim s = CStr(v)
                     sqlite3_bind_text16(stmt, idx, s, s.Length * 2, SQLITE_TRANSIENT)
@@ -231,11 +213,6 @@ Public Class SqliteDb
                     Case SQLITE_FLOAT : row(i) = sqlite3_column_double(stmt, i)
                     Case SQLITE_TEXT
                         row(i) = Marshal.PtrToStringUni(sqlite3_column_text16(stmt, i), sqlite3_column_bytes16(stmt, i) \ 2)
-                    Case SQLITE_BLOB
-                        Dim len = sqlite3_column_bytes(stmt, i)
-                        Dim b(len - 1) As Byte
-                        If len > 0 Then Marshal.Copy(sqlite3_column_blob(stmt, i), b, 0, len)
-                        row(i) = b
                     Case Else : row(i) = DBNull.Value
                 End Select
             Next

@@ -1,5 +1,5 @@
 ' Stand-in for Microsoft SQL Server (stubs/SqlServer): the T-SQL built-in functions SQLite lacks
-' (CONVERT/CAST with date styles, DATENAME, DATEPART, DATEADD, DATEDIFF, LEN, + on strings, ...),
+' (CONVERT/CAST with the date styles EQMS asks for, DATENAME, DATEPART, DATEADD, DATEDIFF, + on strings),
 ' registered on every SQLite connection. Dates are held as text 'yyyy-MM-dd HH:mm:ss'.
 Imports System.Globalization
 Imports System.Runtime.InteropServices
@@ -18,10 +18,6 @@ Public Module TSqlFunctions
         Add(db, "tsql_datepart", 2, AddressOf FnDatePart)
         Add(db, "tsql_dateadd", 3, AddressOf FnDateAdd)
         Add(db, "tsql_datediff", 3, AddressOf FnDateDiff)
-        Add(db, "tsql_len", 1, AddressOf FnLen)
-        Add(db, "tsql_right", 2, AddressOf FnRight)
-        Add(db, "tsql_charindex", 2, AddressOf FnCharIndex)
-        Add(db, "tsql_charindex", 3, AddressOf FnCharIndex)
         ' SQL Server's default collation ignores case and trailing blanks ('bob' = 'bob '): the
         ' NOCASE text columns compare the same way (UTF-16LE, the encoding sqlite3_open16 creates).
         sqlite3_create_collation(db, "NOCASE", 2, IntPtr.Zero, NoCase)
@@ -121,22 +117,11 @@ Public Module TSqlFunctions
 
     Public Function FormatStyle(d As DateTime, style As Integer) As String
         Select Case style
-            Case 1 : Return d.ToString("MM/dd/yy", Inv)
             Case 3 : Return d.ToString("dd/MM/yy", Inv)
-            Case 101 : Return d.ToString("MM/dd/yyyy", Inv)
-            Case 102 : Return d.ToString("yyyy.MM.dd", Inv)
             Case 103 : Return d.ToString("dd/MM/yyyy", Inv)
-            Case 104 : Return d.ToString("dd.MM.yyyy", Inv)
-            Case 105 : Return d.ToString("dd-MM-yyyy", Inv)
             Case 106 : Return d.ToString("dd MMM yyyy", Inv)
-            Case 107 : Return d.ToString("MMM dd, yyyy", Inv)
-            Case 8, 108 : Return d.ToString("HH:mm:ss", Inv)
-            Case 110 : Return d.ToString("MM-dd-yyyy", Inv)
+            Case 108 : Return d.ToString("HH:mm:ss", Inv)
             Case 111 : Return d.ToString("yyyy/MM/dd", Inv)
-            Case 112 : Return d.ToString("yyyyMMdd", Inv)
-            Case 20, 120 : Return d.ToString("yyyy-MM-dd HH:mm:ss", Inv)
-            Case 21, 121 : Return d.ToString("yyyy-MM-dd HH:mm:ss.fff", Inv)
-            Case 126 : Return d.ToString("yyyy-MM-ddTHH:mm:ss.fff", Inv)
             Case Else ' 0/100: mon dd yyyy hh:miAM
                 Return d.ToString("MMM", Inv) & " " & d.Day.ToString().PadLeft(2) & " " & d.Year & " " &
                        (((d.Hour + 11) Mod 12) + 1).ToString().PadLeft(2) & ":" & d.ToString("mm", Inv) & If(d.Hour < 12, "AM", "PM")
@@ -333,24 +318,4 @@ Public Module TSqlFunctions
     Private Function Trunc(d As DateTime, seconds As Integer) As DateTime
         Return New DateTime(d.Ticks - d.Ticks Mod (TimeSpan.TicksPerSecond * seconds))
     End Function
-
-    Private Sub FnLen(a As Object(), ctx As IntPtr)
-        If a(0) Is Nothing Then Result(ctx, Nothing) : Return
-        Result(ctx, CLng(If(TypeOf a(0) Is String, CStr(a(0)), NumText(a(0))).TrimEnd(" "c).Length))
-    End Sub
-
-    Private Sub FnRight(a As Object(), ctx As IntPtr)
-        If a(0) Is Nothing OrElse a(1) Is Nothing Then Result(ctx, Nothing) : Return
-        Dim s = If(TypeOf a(0) Is String, CStr(a(0)), NumText(a(0)))
-        Dim n = Math.Max(0, Math.Min(s.Length, CInt(a(1))))
-        Result(ctx, s.Substring(s.Length - n))
-    End Sub
-
-    Private Sub FnCharIndex(a As Object(), ctx As IntPtr)
-        If a(0) Is Nothing OrElse a(1) Is Nothing Then Result(ctx, Nothing) : Return
-        Dim start = If(a.Length > 2 AndAlso a(2) IsNot Nothing, Math.Max(1, CInt(a(2))), 1)
-        Dim hay = NumText(a(1))
-        If start > hay.Length Then Result(ctx, 0L) : Return
-        Result(ctx, CLng(hay.IndexOf(NumText(a(0)), start - 1, StringComparison.OrdinalIgnoreCase) + 1))
-    End Sub
 End Module

@@ -10,7 +10,6 @@ Public Class TdsConnection
     Private ReadOnly session As Session
     Private packetSize As Integer = 4096
     Private Shared ReadOnly Collation As Byte() = {&H9, &H4, &HD0, &H0, &H34}
-    Private Shared ReadOnly Latin1 As Encoding = Encoding.GetEncoding(28591)
     Private out As New MemoryStream
     Private w As New BinaryWriter(out, Encoding.Unicode)
 
@@ -79,13 +78,10 @@ Public Class TdsConnection
                 Select Case type
                     Case &H12 : PreLogin()
                     Case &H10 : Login(msg)
-                    Case 1 : If Not RunWatched(Sub() Batch(msg)) Then Exit Do
-                    Case 3 : If Not RunWatched(Sub() Rpc(msg)) Then Exit Do
+                    Case 1 : Batch(msg)
+                    Case 3 : Rpc(msg)
                     Case 14 : TransactionRequest(msg)
                     Case 6 : WriteDone(&HFD, &H20, 0, 0) : Send()
-                    Case Else
-                        WriteError("The SQL Server stand-in does not support TDS packet type " & type & ".")
-                        WriteDone(&HFD, 2, 0, 0) : Send()
                 End Select
             Loop
         Catch ex As IOException
@@ -97,35 +93,6 @@ Public Class TdsConnection
             client.Close()
         End Try
     End Sub
-
-    ''' <summary>Runs a request on a worker thread; an Attention arriving meanwhile interrupts SQLite
-    ''' and is acknowledged (DONE with the attention bit) after the request's answer.</summary>
-    Private Function RunWatched(work As Action) As Boolean
-        Dim failure As Exception = Nothing
-        Dim worker As New Threading.Thread(Sub()
-                                                Try
-                                                    work()
-                                                Catch ex As Exception
-                                                    failure = ex
-                                                End Try
-                                            End Sub)
-        worker.IsBackground = True
-        worker.Start()
-        Dim attention = False, gone = False
-        While Not worker.Join(20)
-            If Not attention AndAlso Not gone AndAlso client.Client.Poll(0, SelectMode.SelectRead) Then
-                Dim type, status As Integer
-                Dim msg = If(client.Available > 0, ReadMessage(type, status), Nothing)
-                If msg Is Nothing Then gone = True Else attention = type = 6
-                If Session.Trace Then Console.Error.WriteLine("during request: " & If(gone, "client gone", "packet type " & type))
-                If session.Db IsNot Nothing Then sqlite3_interrupt(session.Db.Handle)
-            End If
-        End While
-        If failure IsNot Nothing Then Throw failure
-        If gone Then Return False
-        If attention Then WriteDone(&HFD, &H20, 0, 0) : Send()
-        Return True
-    End Function
 
     Private Sub PreLogin()
         ' options: VERSION, ENCRYPTION (2 = not supported), INSTOPT, THREADID, MARS
@@ -151,7 +118,6 @@ Public Class TdsConnection
         If pSize >= 512 AndAlso pSize <= 32767 Then packetSize = pSize
         Try
             session.OpenDatabase(dbName)
-            session.LoginDb = dbName
         Catch ex As Exception
             WriteError(ex.Message, 4060, 11)
             WriteDone(&HFD, 2, 0, 0) : Send()
@@ -191,45 +157,25 @@ Public Class TdsConnection
         Send()
     End Sub
 
+    ''' <summary>One sp_executesql call (SqlClient names it by proc id): the statement, the parameter
+    ''' declarations, then the parameter values.</summary>
     Private Sub Rpc(msg As Byte())
         Dim r As New BinaryReader(New MemoryStream(msg), Encoding.Unicode)
-        r.BaseStream.Position = SkipHeaders(msg)
+        r.BaseStream.Position = SkipHeaders(msg) + 6 ' &HFFFF, proc id 10, option flags
         Try
-            Do
-                Dim nameLen = r.ReadUInt16()
-                Dim procName As String
-                If nameLen = &HFFFF Then
-                    Dim id = r.ReadUInt16()
-                    procName = If(id = 10, "sp_executesql", "proc#" & id)
-                Else
-                    procName = Encoding.Unicode.GetString(r.ReadBytes(nameLen * 2))
-                End If
-                r.ReadUInt16() ' option flags
-                Dim values As New List(Of KeyValuePair(Of String, Object))
-                While r.BaseStream.Position < r.BaseStream.Length
-                    Dim b = msg(CInt(r.BaseStream.Position))
-                    If b = &H80 OrElse b = &HFF Then Exit While
-                    Dim pn = Encoding.Unicode.GetString(r.ReadBytes(r.ReadByte() * 2))
-                    r.ReadByte() ' status
-                    values.Add(New KeyValuePair(Of String, Object)(pn, ReadParam(r)))
-                End While
-                Dim last = r.BaseStream.Position >= r.BaseStream.Length
-                If Not procName.Equals("sp_executesql", StringComparison.OrdinalIgnoreCase) AndAlso Not procName.Equals("dbo.sp_executesql", StringComparison.OrdinalIgnoreCase) Then
-                    WriteError("Could not find stored procedure '" & procName & "'.", 2812)
-                    WriteDone(&HFE, 2, 0, 0)
-                Else
-                    Dim sql = CStr(values(0).Value)
-                    Dim ps As New Dictionary(Of String, Object)
-                    For i = 2 To values.Count - 1
-                        ps(values(i).Key) = values(i).Value
-                    Next
-                    WriteOutcomes(session.Execute(sql, ps), True)
-                    w.Write(CByte(&H79)) : w.Write(0) ' RETURNSTATUS
-                    WriteDone(&HFE, If(last, 0, 1), 0, 0)
-                End If
-                If last Then Exit Do
-                r.ReadByte() ' batch separator
-            Loop
+            Dim values As New List(Of KeyValuePair(Of String, Object))
+            While r.BaseStream.Position < r.BaseStream.Length
+                Dim pn = Encoding.Unicode.GetString(r.ReadBytes(r.ReadByte() * 2))
+                r.ReadByte() ' status
+                values.Add(New KeyValuePair(Of String, Object)(pn, ReadParam(r)))
+            End While
+            Dim ps As New Dictionary(Of String, Object)
+            For i = 2 To values.Count - 1
+                ps(values(i).Key) = values(i).Value
+            Next
+            WriteOutcomes(session.Execute(CStr(values(0).Value), ps), True)
+            w.Write(CByte(&H79)) : w.Write(0) ' RETURNSTATUS
+            WriteDone(&HFE, 0, 0, 0)
         Catch ex As Exception
             out = New MemoryStream : w = New BinaryWriter(out, Encoding.Unicode)
             WriteError("The SQL Server stand-in could not read the RPC request: " & ex.Message)
@@ -238,23 +184,13 @@ Public Class TdsConnection
         Send()
     End Sub
 
-    ''' <summary>Reads TYPE_INFO and the value of one RPC parameter; values become what SQLite binds.</summary>
+    ''' <summary>Reads TYPE_INFO and the value of one RPC parameter; values become what SQLite binds.
+    ''' SqlClient sends the program's values (Integer, Long, Boolean, Double, Date, String, DBNull) as
+    ''' INTN, BITN, FLTN, DATETIMN and NVARCHAR.</summary>
     Private Function ReadParam(r As BinaryReader) As Object
         Dim t = r.ReadByte()
         Select Case t
-            Case &H1F : Return Nothing
-            Case &H30 : Return CLng(r.ReadByte())
-            Case &H34 : Return CLng(r.ReadInt16())
-            Case &H38 : Return CLng(r.ReadInt32())
-            Case &H7F : Return r.ReadInt64()
-            Case &H32 : Return CLng(r.ReadByte())
-            Case &H3B : Return CDbl(r.ReadSingle())
-            Case &H3E : Return r.ReadDouble()
-            Case &H3D : Return DateTimeValue(r, 8)
-            Case &H3A : Return DateTimeValue(r, 4)
-            Case &H3C : Return MoneyValue(r, 8)
-            Case &H7A : Return MoneyValue(r, 4)
-            Case &H26, &H68, &H6D, &H6F, &H6E, &H24 ' INTN BITN FLTN DATETIMN MONEYN GUID
+            Case &H26, &H68, &H6D, &H6F ' INTN BITN FLTN DATETIMN
                 r.ReadByte()
                 Dim len = r.ReadByte()
                 If len = 0 Then Return Nothing
@@ -268,45 +204,14 @@ Public Class TdsConnection
                         End Select
                     Case &H68 : Return If(r.ReadByte() <> 0, 1L, 0L)
                     Case &H6D : Return If(len = 4, CDbl(r.ReadSingle()), r.ReadDouble())
-                    Case &H6F : Return DateTimeValue(r, len)
-                    Case &H6E : Return MoneyValue(r, len)
-                    Case Else : Return New Guid(r.ReadBytes(16)).ToString().ToUpperInvariant()
+                    Case Else
+                        Dim days = r.ReadInt32()
+                        Dim ticks = r.ReadUInt32()
+                        Return New DateTime(1900, 1, 1).AddDays(days).AddMilliseconds(Math.Round(ticks * 10 / 3.0)).ToString(IsoFormat, CultureInfo.InvariantCulture)
                 End Select
-            Case &H6A, &H6C ' DECIMALN NUMERICN
-                r.ReadByte() : r.ReadByte()
-                Dim scale = r.ReadByte()
-                Dim len = r.ReadByte()
-                If len = 0 Then Return Nothing
-                Dim sign = r.ReadByte()
-                Dim mag = r.ReadBytes(len - 1)
-                Dim v As Decimal = 0
-                For i = mag.Length - 1 To 0 Step -1
-                    v = v * 256D + mag(i)
-                Next
-                v = v / CDec(Math.Pow(10, scale))
-                If sign = 0 Then v = -v
-                If scale = 0 AndAlso v >= Long.MinValue AndAlso v <= Long.MaxValue Then Return CLng(v)
-                Return CDbl(v)
-            Case &H28 ' DATEN
-                Dim len = r.ReadByte()
-                If len = 0 Then Return Nothing
-                Return DateFromDays(r).ToString(IsoFormat, CultureInfo.InvariantCulture)
-            Case &H29, &H2A, &H2B ' TIMEN DATETIME2N DATETIMEOFFSETN
-                Dim scale = r.ReadByte()
-                Dim len = r.ReadByte()
-                If len = 0 Then Return Nothing
-                Dim tlen = If(scale <= 2, 3, If(scale <= 4, 4, 5))
-                Dim tb = r.ReadBytes(tlen)
-                Dim ticks As Long = 0
-                For i = tlen - 1 To 0 Step -1 : ticks = ticks * 256 + tb(i) : Next
-                Dim tod = TimeSpan.FromTicks(ticks * CLng(Math.Pow(10, 7 - scale)))
-                If t = &H29 Then Return New DateTime(1900, 1, 1).Add(tod).ToString(IsoFormat, CultureInfo.InvariantCulture)
-                Dim d = DateFromDays(r).Add(tod)
-                If t = &H2B Then d = d.AddMinutes(r.ReadInt16())
-                Return d.ToString(IsoFormat, CultureInfo.InvariantCulture)
-            Case &HA7, &HAF, &HE7, &HEF, &HA5, &HAD ' (n)varchar, (n)char, varbinary, binary
+            Case &HE7 ' NVARCHAR
                 Dim maxLen = r.ReadUInt16()
-                If t <> &HA5 AndAlso t <> &HAD Then r.ReadBytes(5)
+                r.ReadBytes(5)
                 Dim data As Byte()
                 If maxLen = &HFFFF Then
                     data = ReadPlp(r)
@@ -316,16 +221,7 @@ Public Class TdsConnection
                     data = r.ReadBytes(len)
                 End If
                 If data Is Nothing Then Return Nothing
-                If t = &HA5 OrElse t = &HAD Then Return data
-                Return If(t = &HE7 OrElse t = &HEF, Encoding.Unicode.GetString(data), Latin1.GetString(data))
-            Case &H23, &H63, &H22 ' text, ntext, image
-                r.ReadInt32()
-                If t <> &H22 Then r.ReadBytes(5)
-                Dim len = r.ReadInt32()
-                If len < 0 Then Return Nothing
-                Dim data = r.ReadBytes(len)
-                If t = &H22 Then Return data
-                Return If(t = &H63, Encoding.Unicode.GetString(data), Latin1.GetString(data))
+                Return Encoding.Unicode.GetString(data)
             Case Else
                 Throw New Exception("parameter type 0x" & t.ToString("X2") & " is not supported")
         End Select
@@ -344,52 +240,13 @@ Public Class TdsConnection
         Return ms.ToArray()
     End Function
 
-    Private Function DateFromDays(r As BinaryReader) As DateTime
-        Dim b = r.ReadBytes(3)
-        Return New DateTime(1, 1, 1).AddDays(b(0) + b(1) * 256 + b(2) * 65536)
-    End Function
-
-    Private Function DateTimeValue(r As BinaryReader, len As Integer) As String
-        Dim d As DateTime
-        If len = 4 Then
-            d = New DateTime(1900, 1, 1).AddDays(r.ReadUInt16()).AddMinutes(r.ReadUInt16())
-        Else
-            Dim days = r.ReadInt32()
-            Dim ticks = r.ReadUInt32()
-            d = New DateTime(1900, 1, 1).AddDays(days).AddMilliseconds(Math.Round(ticks * 10 / 3.0))
-        End If
-        Return d.ToString(IsoFormat, CultureInfo.InvariantCulture)
-    End Function
-
-    Private Function MoneyValue(r As BinaryReader, len As Integer) As Double
-        If len = 4 Then Return r.ReadInt32() / 10000.0
-        Dim hi As Long = r.ReadInt32(), lo As Long = r.ReadUInt32()
-        Return ((hi << 32) Or lo) / 10000.0
-    End Function
-
     Private Sub TransactionRequest(msg As Byte())
-        Dim pos = SkipHeaders(msg)
-        Dim req = BitConverter.ToUInt16(msg, pos)
         Dim outs As New List(Of Outcome)
         Try
-            Select Case req
+            Select Case BitConverter.ToUInt16(msg, SkipHeaders(msg))
                 Case 5 : session.BeginTran(outs)
-                Case 7, 8
-                    Dim nameLen = msg(pos + 2)
-                    Dim flagsPos = pos + 3 + nameLen * 2
-                    If req = 7 Then
-                        session.TranCount = 1 : session.CommitTran(outs)
-                    ElseIf nameLen > 0 Then
-                        session.RollbackTran(outs, Encoding.Unicode.GetString(msg, pos + 3, nameLen * 2))
-                    Else
-                        session.RollbackTran(outs)
-                    End If
-                    If flagsPos < msg.Length AndAlso (msg(flagsPos) And 1) = 1 Then session.BeginTran(outs)
-                Case 9
-                    Dim nameLen = msg(pos + 2)
-                    session.Db.Run("SAVEPOINT """ & Encoding.Unicode.GetString(msg, pos + 3, nameLen * 2) & """", Nothing)
-                Case Else
-                    Throw New SqlStandInException("Distributed transactions are not supported by the SQL Server stand-in.")
+                Case 7 : session.CommitTran(outs)
+                Case 8 : session.RollbackTran(outs)
             End Select
         Catch ex As Exception
             outs.Add(New Outcome With {.Kind = "error", .Message = ex.Message})
@@ -410,8 +267,6 @@ Public Class TdsConnection
                 Case "env"
                     If o.EnvType = 8 Then
                         WriteEnvBytes(8, BitConverter.GetBytes(CLng(session.GetHashCode())), New Byte() {})
-                    ElseIf o.EnvType = 1 Then
-                        WriteEnv(1, Unicode(o.EnvNew), Unicode(o.EnvOld))
                     Else
                         WriteEnvBytes(o.EnvType, New Byte() {}, BitConverter.GetBytes(CLng(session.GetHashCode())))
                     End If
@@ -426,7 +281,7 @@ Public Class TdsConnection
     End Sub
 
     Private Sub WriteDone(token As Integer, status As Integer, curCmd As Integer, count As Long)
-        If session.Db IsNot Nothing AndAlso session.TranCount > 0 Then status = status Or 4
+        If session.Db IsNot Nothing AndAlso session.Db.InTransaction Then status = status Or 4
         w.Write(CByte(token)) : w.Write(CUShort(status)) : w.Write(CUShort(curCmd)) : w.Write(count)
     End Sub
 
@@ -457,43 +312,28 @@ Public Class TdsConnection
     End Sub
 
     ' ---------- result sets ----------
-    ' column kinds: I1 I2 I4 I8 F8 BIT DT DEC STR BIN
+    ' column kinds: I4 I8 F8 BIT DT STR
     Private Class ColInfo
         Public Kind As String
-        Public Prec As Integer = 18
-        Public Scale As Integer
         Public Max As Boolean
     End Class
 
-    Private Function KindFromDecl(decl As String, c As ColInfo) As Boolean
-        Dim d = decl.ToLowerInvariant().Trim()
-        Dim baseName = d, args As String() = {}
-        Dim p = d.IndexOf("("c)
-        If p > 0 Then baseName = d.Substring(0, p).Trim() : args = d.Substring(p + 1).TrimEnd(")"c).Split(","c)
-        Select Case baseName
-            Case "int", "integer" : c.Kind = "I4"
-            Case "bigint" : c.Kind = "I8"
-            Case "smallint" : c.Kind = "I2"
-            Case "tinyint" : c.Kind = "I1"
-            Case "bit" : c.Kind = "BIT"
-            Case "float", "real", "double" : c.Kind = "F8"
-            Case "datetime", "smalldatetime", "date", "datetime2" : c.Kind = "DT"
-            Case "money", "smallmoney" : c.Kind = "DEC" : c.Prec = 19 : c.Scale = 4
-            Case "decimal", "numeric"
-                c.Kind = "DEC"
-                If args.Length > 0 Then c.Prec = Math.Min(38, CInt(args(0).Trim()))
-                If args.Length > 1 Then c.Scale = CInt(args(1).Trim())
-                If c.Scale > 28 Then c.Scale = 28
-            Case "varchar", "nvarchar", "char", "nchar", "text", "ntext", "sysname", "uniqueidentifier" : c.Kind = "STR"
-            Case Else : Return False
+    ''' <summary>The kind of a column of the schema's types (and of the typed aggregates); Nothing for others.</summary>
+    Private Function KindFromDecl(decl As String) As String
+        Select Case decl.Split("("c)(0).Trim().ToLowerInvariant()
+            Case "int", "integer" : Return "I4"
+            Case "bit" : Return "BIT"
+            Case "float" : Return "F8"
+            Case "datetime" : Return "DT"
+            Case "nvarchar" : Return "STR"
         End Select
-        Return True
+        Return Nothing
     End Function
 
     Private Shared ReadOnly IsoDate As New System.Text.RegularExpressions.Regex("^\d{4}-\d{2}-\d{2} \d{2}:\d{2}:\d{2}$")
 
     Private Function KindFromValues(rows As List(Of Object()), i As Integer) As String
-        Dim hasInt = False, hasDbl = False, hasStr = False, hasBin = False, big = False
+        Dim hasInt = False, hasDbl = False, hasStr = False, big = False
         For Each row In rows
             Dim v = row(i)
             If TypeOf v Is Long Then
@@ -503,14 +343,11 @@ Public Class TdsConnection
                 hasDbl = True
             ElseIf TypeOf v Is String Then
                 hasStr = True
-            ElseIf TypeOf v Is Byte() Then
-                hasBin = True
             End If
         Next
-        If hasStr AndAlso Not hasInt AndAlso Not hasDbl AndAlso Not hasBin AndAlso
+        If hasStr AndAlso Not hasInt AndAlso Not hasDbl AndAlso
            rows.TrueForAll(Function(row) Not TypeOf row(i) Is String OrElse IsoDate.IsMatch(CStr(row(i)))) Then Return "DT"
-        If hasStr OrElse (hasBin AndAlso (hasInt OrElse hasDbl)) Then Return "STR"
-        If hasBin Then Return "BIN"
+        If hasStr Then Return "STR"
         If hasDbl Then Return "F8"
         If hasInt Then Return If(big, "I8", "I4")
         Return "STR"
@@ -523,7 +360,7 @@ Public Class TdsConnection
         Dim inv = CultureInfo.InvariantCulture
         Try
             Select Case c.Kind
-                Case "I1", "I2", "I4", "I8"
+                Case "I4", "I8"
                     Dim l As Long
                     If TypeOf v Is Long Then
                         l = CLng(v)
@@ -533,8 +370,7 @@ Public Class TdsConnection
                     Else
                         ok = False : Return Nothing
                     End If
-                    Dim lim = If(c.Kind = "I1", 255L, If(c.Kind = "I2", 32767L, If(c.Kind = "I4", CLng(Integer.MaxValue), Long.MaxValue)))
-                    If l > lim OrElse (c.Kind = "I1" AndAlso l < 0) OrElse (c.Kind = "I2" AndAlso l < -32768) OrElse (c.Kind = "I4" AndAlso l < Integer.MinValue) Then ok = False : Return Nothing
+                    If c.Kind = "I4" AndAlso (l > Integer.MaxValue OrElse l < Integer.MinValue) Then ok = False : Return Nothing
                     Return l
                 Case "F8"
                     If TypeOf v Is String Then
@@ -542,18 +378,7 @@ Public Class TdsConnection
                         If Double.TryParse(CStr(v), NumberStyles.Float, inv, d) Then Return d
                         ok = False : Return Nothing
                     End If
-                    If TypeOf v Is Byte() Then ok = False : Return Nothing
                     Return CDbl(v)
-                Case "DEC"
-                    Dim d As Decimal
-                    If TypeOf v Is String Then
-                        If Not Decimal.TryParse(CStr(v), NumberStyles.Float, inv, d) Then ok = False : Return Nothing
-                    ElseIf TypeOf v Is Byte() Then
-                        ok = False : Return Nothing
-                    Else
-                        d = CDec(v)
-                    End If
-                    Return Math.Round(d, c.Scale, MidpointRounding.AwayFromZero)
                 Case "BIT"
                     If TypeOf v Is String Then
                         Dim s = CStr(v).Trim().ToLowerInvariant()
@@ -561,17 +386,12 @@ Public Class TdsConnection
                         If s = "false" OrElse s = "0" Then Return False
                         ok = False : Return Nothing
                     End If
-                    If TypeOf v Is Byte() Then ok = False : Return Nothing
                     Return CDbl(v) <> 0
                 Case "DT"
                     Dim d As DateTime
                     If ParseDate(v, d) Then Return d
                     ok = False : Return Nothing
-                Case "BIN"
-                    If TypeOf v Is Byte() Then Return v
-                    ok = False : Return Nothing
                 Case Else
-                    If TypeOf v Is Byte() Then Return BitConverter.ToString(DirectCast(v, Byte())).Replace("-", "")
                     Return NumText(v)
             End Select
         Catch
@@ -586,7 +406,7 @@ Public Class TdsConnection
         For r = 0 To res.Rows.Count - 1 : values(r) = New Object(n - 1) {} : Next
         For i = 0 To n - 1
             Dim c As New ColInfo
-            If Not KindFromDecl(res.DeclTypes(i), c) Then c.Kind = KindFromValues(res.Rows, i)
+            c.Kind = If(KindFromDecl(res.DeclTypes(i)), KindFromValues(res.Rows, i))
             Dim allOk = True
             For r = 0 To res.Rows.Count - 1
                 Dim ok As Boolean
@@ -609,15 +429,11 @@ Public Class TdsConnection
             Dim c = cols(i)
             w.Write(0) : w.Write(CUShort(9)) ' user type, flags: nullable + updatable unknown
             Select Case c.Kind
-                Case "I1" : w.Write(CByte(&H26)) : w.Write(CByte(1))
-                Case "I2" : w.Write(CByte(&H26)) : w.Write(CByte(2))
                 Case "I4" : w.Write(CByte(&H26)) : w.Write(CByte(4))
                 Case "I8" : w.Write(CByte(&H26)) : w.Write(CByte(8))
                 Case "F8" : w.Write(CByte(&H6D)) : w.Write(CByte(8))
                 Case "BIT" : w.Write(CByte(&H68)) : w.Write(CByte(1))
                 Case "DT" : w.Write(CByte(&H6F)) : w.Write(CByte(8))
-                Case "DEC" : w.Write(CByte(&H6A)) : w.Write(CByte(17)) : w.Write(CByte(c.Prec)) : w.Write(CByte(c.Scale))
-                Case "BIN" : w.Write(CByte(&HA5)) : w.Write(CUShort(&HFFFF))
                 Case Else : w.Write(CByte(&HE7)) : w.Write(CUShort(If(c.Max, &HFFFF, 8000))) : w.Write(Collation)
             End Select
             Dim name = ColumnName(res.Names(i))
@@ -646,11 +462,9 @@ Public Class TdsConnection
     Private Sub WriteValue(v As Object, c As ColInfo)
         Dim isNull = v Is Nothing OrElse TypeOf v Is DBNull
         Select Case c.Kind
-            Case "I1", "I2", "I4", "I8", "F8", "BIT", "DT", "DEC"
+            Case "I4", "I8", "F8", "BIT", "DT"
                 If isNull Then w.Write(CByte(0)) : Return
                 Select Case c.Kind
-                    Case "I1" : w.Write(CByte(1)) : w.Write(CByte(CLng(v)))
-                    Case "I2" : w.Write(CByte(2)) : w.Write(CShort(CLng(v)))
                     Case "I4" : w.Write(CByte(4)) : w.Write(CInt(CLng(v)))
                     Case "I8" : w.Write(CByte(8)) : w.Write(CLng(v))
                     Case "F8" : w.Write(CByte(8)) : w.Write(CDbl(v))
@@ -662,15 +476,7 @@ Public Class TdsConnection
                         Dim ticks = CLng(Math.Round(d.TimeOfDay.TotalMilliseconds * 0.3))
                         If ticks >= 25920000 Then ticks = 25919999
                         w.Write(CByte(8)) : w.Write(days) : w.Write(CUInt(ticks))
-                    Case "DEC"
-                        Dim d = CDec(v)
-                        Dim scaled = Decimal.Truncate(Math.Abs(d) * CDec(Math.Pow(10, c.Scale)))
-                        Dim bits = Decimal.GetBits(scaled)
-                        w.Write(CByte(17)) : w.Write(CByte(If(d < 0, 0, 1)))
-                        w.Write(bits(0)) : w.Write(bits(1)) : w.Write(bits(2)) : w.Write(0)
                 End Select
-            Case "BIN"
-                WritePlp(If(isNull, Nothing, DirectCast(v, Byte())))
             Case Else
                 Dim b = If(isNull, Nothing, Unicode(CStr(v)))
                 If c.Max Then

@@ -41,9 +41,6 @@ Public Module Translator
                 i += 1
             ElseIf c = "-"c AndAlso i + 1 < n AndAlso sql(i + 1) = "-"c Then
                 While i < n AndAlso sql(i) <> vbLf : i += 1 : End While
-            ElseIf c = "/"c AndAlso i + 1 < n AndAlso sql(i + 1) = "*"c Then
-                Dim e = sql.IndexOf("*/", i + 2)
-                i = If(e < 0, n, e + 2)
             ElseIf c = "'"c OrElse ((c = "N"c OrElse c = "n"c) AndAlso i + 1 < n AndAlso sql(i + 1) = "'"c) Then
                 If c <> "'"c Then i += 1
                 Dim sb As New StringBuilder
@@ -67,10 +64,6 @@ Public Module Translator
             ElseIf Char.IsDigit(c) OrElse (c = "."c AndAlso i + 1 < n AndAlso Char.IsDigit(sql(i + 1))) Then
                 Dim s = i
                 While i < n AndAlso (Char.IsDigit(sql(i)) OrElse sql(i) = "."c) : i += 1 : End While
-                If i < n AndAlso (sql(i) = "e"c OrElse sql(i) = "E"c) AndAlso i + 1 < n AndAlso (Char.IsDigit(sql(i + 1)) OrElse sql(i + 1) = "-"c OrElse sql(i + 1) = "+"c) Then
-                    i += 2
-                    While i < n AndAlso Char.IsDigit(sql(i)) : i += 1 : End While
-                End If
                 list.Add(New Node("n"c, sql.Substring(s, i - s)))
             ElseIf Char.IsLetter(c) OrElse c = "_"c OrElse c = "#"c OrElse c = "@"c Then
                 Dim s = i
@@ -116,21 +109,15 @@ Public Module Translator
         If t.Kind <> "w"c Then Return False
         Dim prev = cur(cur.Count - 1)
         Dim first = cur(0)
-        If first.IsWord("WITH") AndAlso t.IsWord("SELECT", "INSERT", "UPDATE", "DELETE") AndAlso Not cur.Exists(Function(x) x.IsWord("SELECT") AndAlso cur.IndexOf(x) > 0 AndAlso cur(cur.IndexOf(x) - 1).IsOp(")")) Then Return False
         Select Case t.Text.ToUpperInvariant()
             Case "SELECT"
                 If prev.IsWord("UNION", "ALL", "EXCEPT", "INTERSECT", "AS") OrElse prev.IsOp("(") Then Return False
-                If first.IsWord("INSERT") AndAlso Not cur.Exists(Function(x) x.IsWord("VALUES", "SELECT")) Then Return False
-                If first.IsWord("CREATE") AndAlso cur.Count > 1 AndAlso cur(1).IsWord("VIEW") Then Return False
-                Return True
+                Return Not (first.IsWord("INSERT") AndAlso Not cur.Exists(Function(x) x.IsWord("VALUES", "SELECT")))
             Case "INSERT", "UPDATE", "DELETE"
                 Return Not prev.IsWord("ON") AndAlso Not first.IsWord("CREATE")
             Case "SET"
                 Return Not first.IsWord("UPDATE") AndAlso Not prev.IsWord("ON")
-            Case "DROP"
-                Return Not first.IsWord("ALTER")
-            Case "CREATE", "ALTER", "USE", "BEGIN", "COMMIT", "ROLLBACK", "SAVE", "BACKUP", "RESTORE", "TRUNCATE", "DECLARE", "EXEC", "EXECUTE", "PRINT"
-                If first.IsWord("BEGIN", "COMMIT", "ROLLBACK", "SAVE") AndAlso cur.Count = 1 Then Return False
+            Case "CREATE", "DROP", "BACKUP", "RESTORE"
                 Return True
         End Select
         Return False
@@ -207,8 +194,6 @@ Public Module Translator
     ' ---------- expression rewriting ----------
     Public Class Context
         Public DateColumns As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
-        Public DbName As String = "master"
-        Public TranCount As Integer
     End Class
 
     ''' <summary>Rewrites one DML statement (already nested) in place.</summary>
@@ -222,28 +207,8 @@ Public Module Translator
             Dim t = nodes(i)
             Dim nxt = If(i + 1 < nodes.Count, nodes(i + 1), Nothing)
             Dim isCall = t.Kind = "w"c AndAlso nxt IsNot Nothing AndAlso nxt.Kind = "g"c
-            If t.IsWord("dbo") AndAlso nxt IsNot Nothing AndAlso nxt.IsOp(".") Then
-                nodes.RemoveRange(i, 2) : Continue While
-            End If
-            If t.Kind = "q"c AndAlso t.Text.Equals("dbo", StringComparison.OrdinalIgnoreCase) AndAlso nxt IsNot Nothing AndAlso nxt.IsOp(".") Then
-                nodes.RemoveRange(i, 2) : Continue While
-            End If
-            ' db..table
-            If (t.Kind = "w"c OrElse t.Kind = "q"c) AndAlso nxt IsNot Nothing AndAlso nxt.IsOp(".") AndAlso i + 2 < nodes.Count AndAlso nodes(i + 2).IsOp(".") Then
-                nodes.RemoveRange(i, 3) : Continue While
-            End If
-            If t.Kind = "v"c Then
-                Select Case t.Text.ToUpperInvariant()
-                    Case "@@IDENTITY" : nodes(i) = New Node("w"c, "last_insert_rowid") : nodes.Insert(i + 1, Node.Group(New List(Of Node)))
-                    Case "@@ROWCOUNT" : nodes(i) = New Node("w"c, "changes") : nodes.Insert(i + 1, Node.Group(New List(Of Node)))
-                    Case "@@TRANCOUNT" : nodes(i) = New Node("n"c, ctx.TranCount.ToString())
-                    Case "@@VERSION" : nodes(i) = Lit("Microsoft SQL Server stand-in (SQLite)")
-                    Case "@@SPID" : nodes(i) = New Node("n"c, "51")
-                End Select
-            End If
-            ' WITH (NOLOCK) table hints
-            If t.IsWord("WITH") AndAlso nxt IsNot Nothing AndAlso nxt.Kind = "g"c AndAlso nxt.Items.Count > 0 AndAlso nxt.Items(0).IsWord("NOLOCK", "READUNCOMMITTED", "ROWLOCK", "UPDLOCK", "HOLDLOCK") Then
-                nodes.RemoveRange(i, 2) : Continue While
+            If t.Kind = "v"c AndAlso t.Text.Equals("@@IDENTITY", StringComparison.OrdinalIgnoreCase) Then
+                nodes(i) = New Node("w"c, "last_insert_rowid") : nodes.Insert(i + 1, Node.Group(New List(Of Node)))
             End If
             If isCall Then
                 Dim a = Args(nxt)
@@ -251,21 +216,8 @@ Public Module Translator
                 Select Case t.Text.ToUpperInvariant()
                     Case "ISNULL" : t.Text = "IFNULL"
                     Case "SUBSTRING" : t.Text = "substr"
-                    Case "LEN" : t.Text = "tsql_len"
-                    Case "CHARINDEX" : t.Text = "tsql_charindex"
-                    Case "RIGHT" : t.Text = "tsql_right"
-                    Case "LEFT"
-                        If a.Count = 2 Then repl = Call1("substr", New List(Of List(Of Node)) From {a(0), New List(Of Node) From {New Node("n"c, "1")}, a(1)})
-                    Case "GETDATE", "SYSDATETIME", "CURRENT_TIMESTAMP"
+                    Case "GETDATE"
                         repl = Call1("datetime", New List(Of List(Of Node)) From {New List(Of Node) From {Lit("now")}, New List(Of Node) From {Lit("localtime")}})
-                    Case "GETUTCDATE"
-                        repl = Call1("datetime", New List(Of List(Of Node)) From {New List(Of Node) From {Lit("now")}})
-                    Case "SCOPE_IDENTITY" : t.Text = "last_insert_rowid"
-                    Case "IDENT_CURRENT"
-                        Dim sel = Tokenize("SELECT seq FROM sqlite_sequence WHERE name = ")
-                        sel.AddRange(a(0))
-                        repl = New List(Of Node) From {Node.Group(sel)}
-                    Case "DB_NAME" : repl = New List(Of Node) From {Lit(ctx.DbName)}
                     Case "CONVERT"
                         If a.Count >= 2 Then
                             Dim typeText = Render(a(0))
@@ -370,7 +322,7 @@ Public Module Translator
 
     ' an operand is a chain of atoms joined by . * / % (and - on the left side)
     Private Function IsAtom(t As Node) As Boolean
-        Return t.Kind = "s"c OrElse t.Kind = "n"c OrElse t.Kind = "v"c OrElse t.Kind = "q"c OrElse t.Kind = "g"c OrElse (t.Kind = "w"c AndAlso (Not Keywords.Contains(t.Text) OrElse t.IsWord("NULL", "LEFT", "RIGHT")))
+        Return t.Kind = "s"c OrElse t.Kind = "n"c OrElse t.Kind = "v"c OrElse t.Kind = "q"c OrElse t.Kind = "g"c OrElse (t.Kind = "w"c AndAlso (Not Keywords.Contains(t.Text) OrElse t.IsWord("NULL")))
     End Function
 
     ''' <summary>Every binary + becomes tsql_add(a, b): numbers add, strings join (decided by SQLite's value types).</summary>
@@ -419,85 +371,27 @@ Public Module Translator
     ' ---------- DDL ----------
     Private ReadOnly TextTypes As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {"varchar", "nvarchar", "char", "nchar", "text", "ntext", "sysname"}
 
-    ''' <summary>CREATE TABLE with SQL Server types: IDENTITY, (MAX), CLUSTERED, ON [PRIMARY]; text columns compare case-insensitively.</summary>
+    ''' <summary>CREATE TABLE with SQL Server types: IDENTITY; text columns compare case-insensitively.</summary>
     Public Function TranslateCreateTable(nodes As List(Of Node), ctx As Context) As String
         Dim gi = nodes.FindIndex(Function(x) x.Kind = "g"c)
         If gi < 0 Then Throw New SqlStandInException("Incorrect syntax near CREATE TABLE.")
-        Dim head = nodes.GetRange(0, gi)
-        RemoveDbo(head)
-        Dim defs = Args(nodes(gi))
-        Dim identityCol As String = Nothing
         Dim outDefs As New List(Of List(Of Node))
-        For Each d In defs
-            RemoveWords(d, "CLUSTERED", "NONCLUSTERED")
-            If d.Count = 0 Then Continue For
-            If d(0).IsWord("CONSTRAINT", "PRIMARY", "UNIQUE", "FOREIGN", "CHECK") Then
-                Dim pk = d.FindIndex(Function(x) x.IsWord("PRIMARY"))
-                If pk >= 0 AndAlso identityCol IsNot Nothing Then
-                    Dim g = d.Find(Function(x) x.Kind = "g"c)
-                    If g IsNot Nothing AndAlso g.Items.Count >= 1 AndAlso String.Equals(g.Items(0).Text, identityCol, StringComparison.OrdinalIgnoreCase) AndAlso Args(g).Count = 1 Then Continue For
-                End If
-                StripWith(d)
-                outDefs.Add(d) : Continue For
-            End If
-            Dim idn = d.FindIndex(Function(x) x.IsWord("IDENTITY"))
-            If idn > 0 Then
-                identityCol = d(0).Text
+        For Each d In Args(nodes(gi))
+            If d.Exists(Function(x) x.IsWord("IDENTITY")) Then
                 outDefs.Add(New List(Of Node) From {d(0), New Node("w"c, "INTEGER PRIMARY KEY AUTOINCREMENT")})
                 Continue For
             End If
             ' column type: word [ (n) ]
             If d.Count >= 2 AndAlso d(1).Kind = "q"c Then d(1).Kind = "w"c
             If d.Count >= 2 AndAlso d(1).Kind = "w"c Then
-                Dim k = 2
-                If d.Count > 2 AndAlso d(2).Kind = "g"c Then
-                    If d(2).Items.Count = 1 AndAlso d(2).Items(0).IsWord("MAX") Then d.RemoveAt(2) Else k = 3
-                End If
-                Dim ci = d.FindIndex(Function(x) x.IsWord("COLLATE"))
-                If ci >= 0 AndAlso ci + 1 < d.Count Then d.RemoveRange(ci, 2)
+                Dim k = If(d.Count > 2 AndAlso d(2).Kind = "g"c, 3, 2)
                 If TextTypes.Contains(d(1).Text) Then d.Insert(k, New Node("w"c, "COLLATE NOCASE"))
-                If d(1).IsWord("datetime", "smalldatetime", "date", "datetime2") Then ctx.DateColumns.Add(d(0).Text)
             End If
             RewriteExpr(d, ctx)
             outDefs.Add(d)
         Next
-        Dim result As New List(Of Node)(head)
+        Dim result As New List(Of Node)(nodes.GetRange(0, gi))
         result.Add(Node.Group(JoinArgs(outDefs)))
         Return Render(result)
     End Function
-
-    Private Sub StripWith(d As List(Of Node))
-        Dim w = d.FindIndex(Function(x) x.IsWord("WITH"))
-        If w >= 0 AndAlso w + 1 < d.Count AndAlso d(w + 1).Kind = "g"c Then d.RemoveRange(w, 2)
-        Dim o = d.FindIndex(Function(x) x.IsWord("ON"))
-        If o >= 0 AndAlso o + 1 < d.Count AndAlso (d(o + 1).IsWord("PRIMARY") OrElse d(o + 1).Kind = "q"c) Then d.RemoveRange(o, 2)
-    End Sub
-
-    Public Sub RemoveWords(d As List(Of Node), ParamArray words As String())
-        d.RemoveAll(Function(x) x.IsWord(words))
-    End Sub
-
-    Public Sub RemoveDbo(d As List(Of Node))
-        Dim i = 0
-        While i + 1 < d.Count
-            If (d(i).IsWord("dbo") OrElse (d(i).Kind = "q"c AndAlso d(i).Text.Equals("dbo", StringComparison.OrdinalIgnoreCase))) AndAlso d(i + 1).IsOp(".") Then
-                d.RemoveRange(i, 2)
-            Else
-                i += 1
-            End If
-        End While
-    End Sub
-
-    ''' <summary>Strips a trailing "ON [PRIMARY]" / "TEXTIMAGE_ON [PRIMARY]" after the column list.</summary>
-    Public Sub StripFileGroups(nodes As List(Of Node))
-        Dim i = 0
-        While i < nodes.Count - 1
-            If nodes(i).IsWord("ON", "TEXTIMAGE_ON") AndAlso (nodes(i + 1).IsWord("PRIMARY") OrElse nodes(i + 1).Kind = "q"c) AndAlso i > 0 AndAlso nodes(i - 1).Kind = "g"c OrElse
-               nodes(i).IsWord("TEXTIMAGE_ON") Then
-                nodes.RemoveRange(i, 2)
-            Else
-                i += 1
-            End If
-        End While
-    End Sub
 End Module
