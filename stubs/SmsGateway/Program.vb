@@ -5,12 +5,10 @@
 ' url?username=..&password=..&sendername=..&mobileno=..&message=.. (frmAdmin, frmSQLSettings).
 ' This listener takes such requests on 127.0.0.1 and appends each message as one line to a log file:
 '   time <TAB> mobileno <TAB> sendername <TAB> username <TAB> message
-' (tab, CR, LF and "\" in the fields are written as \t \r \n \\). It answers "OK <n>".
-' Settings: SmsGateway.exe.config appSettings Port (18080) and LogFile (sms.log beside the program);
-' the command line may override them: --port N  --log FILE
+' (tab, CR, LF and "\" in the fields are written as \t \r \n \\), answering with an empty 200.
+' Port 18080 and log file sms.log beside the program, or: --port N  --log FILE
 Option Strict On
 
-Imports System.Configuration
 Imports System.IO
 Imports System.Net
 Imports System.Text
@@ -20,15 +18,10 @@ Namespace SmsGateway
     Public Module Program
 
         Private ReadOnly mo_Utf8 As New UTF8Encoding(False)
-        Private ml_Count As Long
 
         Public Function Main(ByVal args As String()) As Integer
             Dim li_Port As Integer = 18080
             Dim ls_Log As String = "sms.log"
-            Dim ls_Setting As String = ConfigurationManager.AppSettings("Port")
-            If Not String.IsNullOrEmpty(ls_Setting) Then li_Port = Integer.Parse(ls_Setting)
-            ls_Setting = ConfigurationManager.AppSettings("LogFile")
-            If Not String.IsNullOrEmpty(ls_Setting) Then ls_Log = ls_Setting
 
             Dim i As Integer = 0
             While i < args.Length
@@ -50,11 +43,7 @@ Namespace SmsGateway
             Dim lo_Listener As New HttpListener()
             lo_Listener.Prefixes.Add("http://127.0.0.1:" & li_Port & "/")
             lo_Listener.Start()
-            Dim ls_Base As String = "http://127.0.0.1:" & li_Port & "/send"
             Console.WriteLine("SMS gateway listening on http://127.0.0.1:" & li_Port & "/, log " & ls_Log)
-            Console.WriteLine("SMS URL setting (Control Panel template): " & ls_Base &
-                              "?username=@un@&password=@pwd@&sendername=@sID@&mobileno=@mno@&message=@msg@")
-            Console.WriteLine("SMS URL for the frmAdmin / frmSQLSettings test: " & ls_Base)
 
             While True
                 Dim lo_Context As HttpListenerContext = lo_Listener.GetContext()
@@ -80,32 +69,10 @@ Namespace SmsGateway
                 End Using
             End If
             Dim lo_Values As Dictionary(Of String, String) = ParseQuery(lo_Request.RawUrl)
-            Dim ls_Mobile As String = Nothing, ls_Message As String = Nothing
-            Dim ls_Sender As String = Nothing, ls_User As String = Nothing, ls_Password As String = Nothing
-            lo_Values.TryGetValue("mobileno", ls_Mobile)
-            lo_Values.TryGetValue("message", ls_Message)
-            lo_Values.TryGetValue("sendername", ls_Sender)
-            lo_Values.TryGetValue("username", ls_User)
-            lo_Values.TryGetValue("password", ls_Password)
-
-            If String.IsNullOrEmpty(ls_User) OrElse String.IsNullOrEmpty(ls_Password) Then
-                Reply(Context, 401, "ERROR username and password are required")
-            ElseIf String.IsNullOrWhiteSpace(ls_Mobile) Then
-                Reply(Context, 400, "ERROR mobileno is missing")
-            ElseIf ls_Message Is Nothing Then
-                Reply(Context, 400, "ERROR message is missing")
-            Else
-                Dim ls_Line As String = DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss") & vbTab & Field(ls_Mobile) & vbTab &
-                                        Field(ls_Sender) & vbTab & Field(ls_User) & vbTab & Field(ls_Message) & vbLf
-                Dim ll_Id As Long
-                SyncLock mo_Utf8
-                    File.AppendAllText(LogFile, ls_Line, mo_Utf8)
-                    ml_Count += 1
-                    ll_Id = ml_Count
-                End SyncLock
-                Console.WriteLine("sent to " & ls_Mobile)
-                Reply(Context, 200, "OK " & ll_Id)
-            End If
+            File.AppendAllText(LogFile, DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss") & vbTab & Field(lo_Values, "mobileno") & vbTab &
+                               Field(lo_Values, "sendername") & vbTab & Field(lo_Values, "username") & vbTab &
+                               Field(lo_Values, "message") & vbLf, mo_Utf8)
+            Context.Response.Close()
         End Sub
 
         ' Name=value pairs after the first "?" of the raw request target, split on "&", with %xx and
@@ -128,19 +95,12 @@ Namespace SmsGateway
             Return Uri.UnescapeDataString(Text.Replace("+"c, " "c))
         End Function
 
-        Private Function Field(ByVal Text As String) As String
-            If Text Is Nothing Then Return ""
+        ' One value of the query, "" when it is missing.
+        Private Function Field(ByVal Values As Dictionary(Of String, String), ByVal Name As String) As String
+            Dim Text As String = Nothing
+            If Not Values.TryGetValue(Name, Text) Then Return ""
             Return Text.Replace("\", "\\").Replace(vbTab, "\t").Replace(vbCr, "\r").Replace(vbLf, "\n")
         End Function
-
-        Private Sub Reply(ByVal Context As HttpListenerContext, ByVal Status As Integer, ByVal Text As String)
-            Dim lo_Bytes As Byte() = mo_Utf8.GetBytes(Text)
-            Context.Response.StatusCode = Status
-            Context.Response.ContentType = "text/plain; charset=utf-8"
-            Context.Response.ContentLength64 = lo_Bytes.Length
-            Context.Response.OutputStream.Write(lo_Bytes, 0, lo_Bytes.Length)
-            Context.Response.Close()
-        End Sub
 
     End Module
 
