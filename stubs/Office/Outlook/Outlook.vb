@@ -22,14 +22,12 @@ Namespace Microsoft.Office.Interop.Outlook
         olFormatHTML = 2
     End Enum
 
-    ''' <summary>The Outlook program. CreateObject("Outlook.Application") finds it by its ProgId.</summary>
-    <ProgId("Outlook.Application")>
+    ''' <summary>The Outlook program.</summary>
     Public Class Application
 
-        ''' <summary>A new, empty item of the given type (only mail items are made).</summary>
+        ''' <summary>A new, empty mail item (EQMS asks for olMailItem only).</summary>
         Public Function CreateItem(ByVal ItemType As OlItemType) As Object
-            If ItemType = OlItemType.olMailItem Then Return New MailItem()
-            Throw New COMException("This stand-in makes mail items only.", &H80004001)
+            Return New MailItem()
         End Function
 
         ''' <summary>The outbox folder: EQMS_OUTBOX if set, else "outbox" beside the running program.</summary>
@@ -71,7 +69,6 @@ Namespace Microsoft.Office.Interop.Outlook
     Public Class MailItem
 
         Private ReadOnly mo_Attachments As New Attachments()
-        Private mb_Sent As Boolean
 
         Public Property [To] As String = ""
         Public Property Subject As String = ""
@@ -86,16 +83,12 @@ Namespace Microsoft.Office.Interop.Outlook
         End Property
 
         ''' <summary>Sends the message: it is written into the outbox folder. A message with no
-        ''' recipient, or one already sent, throws, as in Outlook.</summary>
+        ''' recipient throws, as in Outlook.</summary>
         Public Sub Send()
-            If mb_Sent Then
-                Throw New COMException("The item has been moved or deleted.", &H8004010F)
-            End If
             If String.IsNullOrWhiteSpace([To]) Then
                 Throw New COMException("There must be at least one name or contact group in the To, Cc, or Bcc box.", &H80004005)
             End If
             WriteTo(Application.OutboxFolder, "Sent")
-            mb_Sent = True
         End Sub
 
         ''' <summary>Shows the message to the user to finish and send; here it is written into the
@@ -113,8 +106,7 @@ Namespace Microsoft.Office.Interop.Outlook
             lo_Text.AppendLine("Subject: " & Subject)
             lo_Text.AppendLine("BodyFormat: " & BodyFormat.ToString())
             For Each ls_File As String In mo_Attachments.Files
-                Dim ll_Size As Long = If(File.Exists(ls_File), New FileInfo(ls_File).Length, -1L)
-                lo_Text.AppendLine("Attachment: " & Path.GetFileName(ls_File) & " (" & ll_Size & " bytes)")
+                lo_Text.AppendLine("Attachment: " & Path.GetFileName(ls_File) & " (" & New FileInfo(ls_File).Length & " bytes)")
             Next
             lo_Text.AppendLine("--- Body ---")
             lo_Text.AppendLine(Body)
