@@ -76,10 +76,6 @@ Public Class Session
         outs.Add(New Outcome With {.Kind = If(count >= 0, "count", "done"), .Count = Math.Max(count, 0), .CurCmd = curCmd})
     End Sub
 
-    Private Function Ctx() As Context
-        Return New Context With {.DateColumns = DateColumns()}
-    End Function
-
     Private Function NameAt(toks As List(Of Node), i As Integer) As String
         If i >= toks.Count Then Throw New SqlStandInException("Incorrect syntax: a name is missing.")
         Return toks(i).Text
@@ -110,7 +106,7 @@ Public Class Session
                     Done(outs)
                 Else
                     Dim nested = Nest(toks)
-                    Db.Run(TranslateCreateTable(nested, Ctx()), Nothing)
+                    Db.Run(TranslateCreateTable(nested), Nothing)
                     Dim gi = nested.FindIndex(Function(x) x.Kind = "g"c)
                     dateCols = Nothing
                     DateTriggers(nested(gi - 1).Text)
@@ -131,10 +127,8 @@ Public Class Session
                 Done(outs)
             Case Else
                 Dim nested = Nest(toks)
-                If w0 = "INSERT" AndAlso Not nested(1).IsWord("INTO") Then nested.Insert(1, New Node("w"c, "INTO"))
-                If w0 = "DELETE" AndAlso nested.Count > 1 AndAlso Not nested(1).IsWord("FROM") Then nested.Insert(1, New Node("w"c, "FROM"))
                 SysDatabases(nested)
-                RewriteExpr(nested, Ctx())
+                RewriteExpr(nested, DateColumns())
                 For Each r In Db.Run(Render(nested), params)
                     If r.IsQuery Then
                         If r.Rows.Count = 0 Then AggregateTypes(nested, r)

@@ -151,7 +151,7 @@ Public Module TSqlFunctions
         End If
     End Sub
 
-    ''' <summary>tsql_convert('type', value[, style]) - CONVERT and CAST.</summary>
+    ''' <summary>tsql_convert('type', value[, style]) - CONVERT and CAST to the text and number types EQMS uses.</summary>
     Private Sub FnConvert(a As Object(), ctx As IntPtr)
         Dim t = CStr(a(0)).ToLowerInvariant().Replace(" ", "")
         Dim v = a(1)
@@ -177,15 +177,6 @@ Public Module TSqlFunctions
                 If size < 0 AndAlso (baseType = "varchar" OrElse baseType = "nvarchar" OrElse baseType = "char" OrElse baseType = "nchar") Then size = 30
                 If size > 0 AndAlso s.Length > size Then s = s.Substring(0, size)
                 Result(ctx, s)
-            Case "datetime", "smalldatetime", "date", "datetime2"
-                Dim d As DateTime
-                If TypeOf v Is String AndAlso style = 103 Then
-                    d = DateTime.ParseExact(CStr(v).Trim(), {"d/M/yyyy", "d/M/yyyy H:m:s"}, Inv, DateTimeStyles.None)
-                Else
-                    d = DateArg(v)
-                End If
-                If baseType = "date" Then d = d.Date
-                Result(ctx, d.ToString(IsoFormat, Inv))
             Case "int", "integer", "bigint", "smallint", "tinyint"
                 Dim d As Double
                 If TypeOf v Is String Then
@@ -194,15 +185,6 @@ Public Module TSqlFunctions
                     d = CDbl(v)
                 End If
                 Result(ctx, CLng(Math.Truncate(d)))
-            Case "bit"
-                Dim d As Double
-                If TypeOf v Is String Then
-                    Dim s = CStr(v).Trim().ToLowerInvariant()
-                    If s = "true" Then d = 1 Else If s = "false" Then d = 0 Else If Not TryNumber(s, d) Then Throw New Exception("Conversion failed when converting the varchar value '" & CStr(v) & "' to data type bit.")
-                Else
-                    d = CDbl(v)
-                End If
-                Result(ctx, If(d <> 0, 1L, 0L))
             Case Else ' float, real, decimal, numeric, money
                 Dim d As Double
                 If TypeOf v Is String Then

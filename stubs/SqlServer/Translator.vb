@@ -192,15 +192,11 @@ Public Module Translator
     End Function
 
     ' ---------- expression rewriting ----------
-    Public Class Context
-        Public DateColumns As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
-    End Class
-
-    ''' <summary>Rewrites one DML statement (already nested) in place.</summary>
-    Public Sub RewriteExpr(nodes As List(Of Node), ctx As Context)
+    ''' <summary>Rewrites one DML statement (already nested) in place; dateColumns are the DATETIME columns.</summary>
+    Public Sub RewriteExpr(nodes As List(Of Node), dateColumns As HashSet(Of String))
         ' inner groups first
         For Each t In nodes
-            If t.Kind = "g"c Then RewriteExpr(t.Items, ctx)
+            If t.Kind = "g"c Then RewriteExpr(t.Items, dateColumns)
         Next
         Dim i = 0
         While i < nodes.Count
@@ -248,7 +244,7 @@ Public Module Translator
                 End If
                 i += 1 : Continue While
             End If
-            If t.Kind = "s"c Then NormaliseDateLiteral(nodes, i, ctx)
+            If t.Kind = "s"c Then NormaliseDateLiteral(nodes, i, dateColumns)
             i += 1
         End While
         UnionNumbers(nodes)
@@ -277,7 +273,7 @@ Public Module Translator
     Private ReadOnly DateLiteral As New Regex("^\s*\d{4}[-/.]\d{1,2}[-/.]\d{1,2}(\s+\d{1,2}:\d{2}(:\d{2}(\.\d+)?)?(\s*[AaPp][Mm])?)?\s*$")
 
     ''' <summary>A date literal compared with a DATETIME column is written the way dates are stored.</summary>
-    Private Sub NormaliseDateLiteral(nodes As List(Of Node), i As Integer, ctx As Context)
+    Private Sub NormaliseDateLiteral(nodes As List(Of Node), i As Integer, dateColumns As HashSet(Of String))
         Dim t = nodes(i)
         If Not DateLiteral.IsMatch(t.Text) Then Return
         Dim col As Node = Nothing
@@ -286,7 +282,7 @@ Public Module Translator
         If col Is Nothing AndAlso cmp(i + 1) AndAlso i + 2 < nodes.Count AndAlso Not (i + 3 < nodes.Count AndAlso nodes(i + 3).IsOp(".")) Then col = nodes(i + 2)
         If col Is Nothing AndAlso i >= 2 AndAlso nodes(i - 1).IsWord("BETWEEN") Then col = nodes(i - 2)
         If col Is Nothing AndAlso i >= 4 AndAlso nodes(i - 1).IsWord("AND") AndAlso nodes(i - 3).IsWord("BETWEEN") Then col = nodes(i - 4)
-        If col Is Nothing OrElse (col.Kind <> "w"c AndAlso col.Kind <> "q"c) OrElse Not ctx.DateColumns.Contains(col.Text) Then Return
+        If col Is Nothing OrElse (col.Kind <> "w"c AndAlso col.Kind <> "q"c) OrElse Not dateColumns.Contains(col.Text) Then Return
         Dim d As DateTime
         If ParseDate(t.Text, d) Then t.Text = d.ToString(IsoFormat, Globalization.CultureInfo.InvariantCulture)
     End Sub
@@ -301,7 +297,6 @@ Public Module Translator
                 If k + 1 < nodes.Count AndAlso nodes(k).IsWord("TOP") AndAlso (nodes(k + 1).Kind = "n"c OrElse nodes(k + 1).Kind = "g"c OrElse nodes(k + 1).Kind = "v"c) Then
                     Dim count = nodes(k + 1)
                     nodes.RemoveRange(k, 2)
-                    If k < nodes.Count AndAlso nodes(k).IsWord("PERCENT") Then nodes.RemoveAt(k)
                     Dim e = i + 1
                     While e < nodes.Count AndAlso Not nodes(e).IsWord("UNION", "EXCEPT", "INTERSECT") : e += 1 : End While
                     Dim compound = e < nodes.Count OrElse (i > 0 AndAlso nodes.FindLastIndex(i - 1, Function(x) x.IsWord("UNION", "EXCEPT", "INTERSECT")) >= 0)
@@ -369,10 +364,8 @@ Public Module Translator
     End Sub
 
     ' ---------- DDL ----------
-    Private ReadOnly TextTypes As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {"varchar", "nvarchar", "char", "nchar", "text", "ntext", "sysname"}
-
     ''' <summary>CREATE TABLE with SQL Server types: IDENTITY; text columns compare case-insensitively.</summary>
-    Public Function TranslateCreateTable(nodes As List(Of Node), ctx As Context) As String
+    Public Function TranslateCreateTable(nodes As List(Of Node)) As String
         Dim gi = nodes.FindIndex(Function(x) x.Kind = "g"c)
         If gi < 0 Then Throw New SqlStandInException("Incorrect syntax near CREATE TABLE.")
         Dim outDefs As New List(Of List(Of Node))
@@ -382,12 +375,7 @@ Public Module Translator
                 Continue For
             End If
             ' column type: word [ (n) ]
-            If d.Count >= 2 AndAlso d(1).Kind = "q"c Then d(1).Kind = "w"c
-            If d.Count >= 2 AndAlso d(1).Kind = "w"c Then
-                Dim k = If(d.Count > 2 AndAlso d(2).Kind = "g"c, 3, 2)
-                If TextTypes.Contains(d(1).Text) Then d.Insert(k, New Node("w"c, "COLLATE NOCASE"))
-            End If
-            RewriteExpr(d, ctx)
+            If d.Count >= 2 AndAlso d(1).IsWord("nvarchar") Then d.Insert(If(d.Count > 2 AndAlso d(2).Kind = "g"c, 3, 2), New Node("w"c, "COLLATE NOCASE"))
             outDefs.Add(d)
         Next
         Dim result As New List(Of Node)(nodes.GetRange(0, gi))
