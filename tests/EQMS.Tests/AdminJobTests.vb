@@ -41,7 +41,7 @@ Public Class AdminJobTests
 
     <Fact>
     Public Sub J33_BackupAndRestore_OfTheDataAndTheAttachments()
-        Dim ls_Root As String = Path.Combine(Path.GetTempPath(), "eqms-j33-" & Guid.NewGuid().ToString("N").Substring(0, 8))
+        Dim ls_Root As String = Path.Combine(Path.GetTempPath(), "eqms-j33-" & Stamp())
         Dim ls_Backup As String = Path.Combine(ls_Root, "backup")
         Dim ls_Quote As String = Path.Combine(ls_Root, "dms", "EQMS_DMS", "Enquiry", "1", "quote.txt")
         Dim saved As DataTable = wf_FillStatement("SELECT sspID, sscYesNo1, sscText1 FROM SystemSettingsChild WHERE sspID IN (?, ?)", 2, 5)
@@ -93,7 +93,7 @@ Public Class AdminJobTests
     ''' back up into it.</summary>
     <Fact>
     Public Sub J33_FirstBackup_AsksForTheFolder_AndBacksUpIntoIt()
-        Dim ls_Root As String = Path.Combine(Path.GetTempPath(), "eqms-j33f-" & Guid.NewGuid().ToString("N").Substring(0, 8))
+        Dim ls_Root As String = Path.Combine(Path.GetTempPath(), "eqms-j33f-" & Stamp())
         Dim saved As DataTable = wf_FillStatement("SELECT sspID, sscYesNo1, sscText1 FROM SystemSettingsChild WHERE sspID IN (?, ?)", 2, 5)
         Directory.CreateDirectory(Path.Combine(ls_Root, "dms", "EQMS_DMS"))
         File.WriteAllText(Path.Combine(ls_Root, "dms", "EQMS_DMS", "quote.txt"), "v1")

@@ -10,10 +10,6 @@ Imports EQMS
 <Collection("Database")>
 Public Class AdminPiecesTests
 
-    Private Shared Function Stamp() As String
-        Return Guid.NewGuid().ToString("N").Substring(0, 8)
-    End Function
-
     Private Shared Function Connect(ByVal Database As String) As SqlConnection
         Dim lo_Conn As New SqlConnection(modRestore.wf_SQLConnectionString(modConnection.wf_ReadINI_SQLServer(), Database, _
                                          modConnection.wf_ReadINI_SQLUserID(), modConnection.wf_ReadINI_SQLPassword()))

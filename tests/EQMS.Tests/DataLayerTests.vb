@@ -12,7 +12,7 @@ Imports Xunit
 Public Class DataLayerTests
     Implements IDisposable
 
-    Private ReadOnly ms_Db As String = "dltest" & Guid.NewGuid().ToString("N").Substring(0, 8)
+    Private ReadOnly ms_Db As String = "dltest" & Stamp()
     Private ReadOnly ms_IniFile As String = Path.Combine(modConnection.sl_ApplicationPath, "EQMS.ini")
     Private ReadOnly ms_SavedIni As String = Nothing
     Private ReadOnly mi_SavedEdition As Integer

@@ -2,12 +2,11 @@
 ' quotation viewer (frmReport) and the two link dialogs (frmEnqLink, frmFollowupLink). Each test
 ' makes the rows it needs with clsDataStore.Access, opens the dialog as its caller does (the same
 ' properties), fills its controls and runs its own handlers (toolbar buttons).
-' Needs the SQL Server stand-in with the schema (EQMS.ini is written by TestSetup.WriteIni).
-' The forms are created by name, so this file compiles before they join EQMS.vbproj; message
+' Needs the SQL Server stand-in with the schema (EQMS.ini is written by TestSetup.WriteIni); message
 ' boxes are answered by TestSetup.DialogAnswerer.
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports Xunit
+Imports EQMS
 
 Public Class EnquiryDialogsTests
 
@@ -26,8 +25,8 @@ Public Class EnquiryDialogsTests
                     Dim reasonID As Long = Insert("INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(" & (4 + status) & ", 'UT Reason " & s & "', 1)")
                     Assert.Equal(1L, CLng(Scalar(OpenListSql(enqID))))
 
-                    Using f As Form = NewForm("frmUpdateEnquiry"), dlg As New TestSetup.DialogAnswerer
-                        SetProp(f, "StaticID", enqID)
+                    Using f As New frmUpdateEnquiry, dlg As New TestSetup.DialogAnswerer
+                        f.StaticID = enqID
                         f.Show()
                         Application.DoEvents()
                         Combo(f, "cboStatus").SelectedValue = CInt(status)
@@ -74,17 +73,17 @@ Public Class EnquiryDialogsTests
                 Dim lines As DataTable = LineTable()
 
                 ' Add: the product brings its price, amount = qty x rate.
-                Using f As Form = NewForm("frmQuotationDetail"), dlg As New TestSetup.DialogAnswerer
-                    SetProp(f, "StaticID", 0L)
-                    SetProp(f, "tblQuotDetail", lines)
+                Using f As New frmQuotationDetail, dlg As New TestSetup.DialogAnswerer
+                    f.StaticID = 0
+                    f.tblQuotDetail = lines
                     f.Show()
                     Application.DoEvents()
                     PickValue(Combo(f, "cboProduct"), prodID)
-                    Invoke(f, "cboProduct_SelectionChangeCommitted")
+                    Invoke(f, "cboProduct_SelectionChangeCommitted", Nothing, EventArgs.Empty)
                     Assert.Equal("4.5", Box(f, "txtRate").Text)
                     Box(f, "txtQty").Text = "4"
                     Press(f, "btnSave")
-                    Assert.True(CBool(GetProp(f, "ChangeFlag")), String.Join(" / ", dlg.Seen))
+                    Assert.True(f.ChangeFlag, String.Join(" / ", dlg.Seen))
                 End Using
                 Assert.Equal(1, lines.Rows.Count)
                 Dim row As DataRow = lines.Rows(0)
@@ -94,15 +93,15 @@ Public Class EnquiryDialogsTests
                 Assert.Equal(18.0, CDbl(row("Amount")))
 
                 ' Edit the same line.
-                Using f As Form = NewForm("frmQuotationDetail"), dlg As New TestSetup.DialogAnswerer
-                    SetProp(f, "StaticID", CLng(row("QDetailStaticID")))
-                    SetProp(f, "tblQuotDetail", lines)
+                Using f As New frmQuotationDetail, dlg As New TestSetup.DialogAnswerer
+                    f.StaticID = CLng(row("QDetailStaticID"))
+                    f.tblQuotDetail = lines
                     f.Show()
                     Application.DoEvents()
                     Assert.Equal("4", Box(f, "txtQty").Text)
                     Box(f, "txtRate").Text = "5"
                     Press(f, "btnSave")
-                    Assert.True(CBool(GetProp(f, "ChangeFlag")), String.Join(" / ", dlg.Seen))
+                    Assert.True(f.ChangeFlag, String.Join(" / ", dlg.Seen))
                 End Using
                 Assert.Equal(1, lines.Rows.Count)
                 Assert.Equal(20.0, CDbl(row("Amount")))
@@ -112,8 +111,8 @@ Public Class EnquiryDialogsTests
                 Dim qhID As Long = Insert("INSERT INTO QuotationHeader(qhNo, qhDate, enqID, qhGrossAmount, qhTaxAmount, qhNetAmount, qhName, qhAddress) VALUES(0, '" & Format(Today, "yyyy-MM-dd") & "', " & enqID & ", 20, 2.5, 22.5, 'UT Quote " & s & "', 'Main Road')")
                 Insert("INSERT INTO QuotationDetails(qhID, prodID, qdQty, qdRate, qdAmount, qdUnit, qdDescription) VALUES(" & qhID & ", " & prodID & ", 4, 5, 20, 'nos.', 'Blue widget')")
                 Insert("INSERT INTO QuotationTerms(qhID, qtTerms) VALUES(" & qhID & ", 'Delivery in 2 weeks')")
-                Using f As Form = NewForm("frmReport"), dlg As New TestSetup.DialogAnswerer
-                    SetProp(f, "wl_ID", qhID)
+                Using f As New frmReport, dlg As New TestSetup.DialogAnswerer
+                    f.wl_ID = qhID
                     f.Show()
                     Application.DoEvents()
                     Dim text As String = Box(f, "txtReport").Text
@@ -135,9 +134,9 @@ Public Class EnquiryDialogsTests
 
                 ' Enquiry screen: the row joins odt_EnqLink; the screen saves it later.
                 Dim enqLinks As DataTable = LinkTable(True)
-                Using f As Form = NewForm("frmEnqLink"), dlg As New TestSetup.DialogAnswerer
-                    SetProp(f, "StaticID", 0L)
-                    SetProp(f, "EnquiryLink", enqLinks)
+                Using f As New frmEnqLink, dlg As New TestSetup.DialogAnswerer
+                    f.StaticID = 0
+                    f.EnquiryLink = enqLinks
                     f.Show()
                     Application.DoEvents()
                     Box(f, "txtFilePath").Text = "http://example.com/docs/offer-" & s & ".pdf"
@@ -155,9 +154,9 @@ Public Class EnquiryDialogsTests
                 Dim enqID As Long = Insert("INSERT INTO Enquiry(enqDate, enqName, empID, enqStatus_syscID) VALUES('" & Format(Today, "yyyy-MM-dd") & "', 'UT Link " & s & "', 1, 0)")
                 Dim fupLinks As DataTable = LinkTable(False)
                 Dim path As String = "C:\Docs\plan-" & s & ".doc"
-                Using f As Form = NewForm("frmFollowupLink"), dlg As New TestSetup.DialogAnswerer
-                    SetProp(f, "StaticID", enqID)
-                    SetProp(f, "dt_FollowUpEnqLink", fupLinks)
+                Using f As New frmFollowupLink, dlg As New TestSetup.DialogAnswerer
+                    f.StaticID = enqID
+                    f.dt_FollowUpEnqLink = fupLinks
                     f.Show()
                     Application.DoEvents()
                     Box(f, "txtFilePath").Text = path
@@ -174,10 +173,6 @@ Public Class EnquiryDialogsTests
     End Sub
 
 #Region "Helpers"
-
-    Private Shared Function Stamp() As String
-        Return Guid.NewGuid().ToString("N").Substring(0, 8)
-    End Function
 
     ' frmEnquiryStatus's open list (module 11), narrowed to one enquiry, as a count.
     Private Shared Function OpenListSql(ByVal enqID As Long) As String
@@ -219,71 +214,6 @@ Public Class EnquiryDialogsTests
         dt.Columns.Add("elRemarks", GetType(String)).DefaultValue = ""
         dt.Columns.Add("IsDeleted", GetType(Boolean)).DefaultValue = False
         Return dt
-    End Function
-
-    Private Shared Function NewForm(ByVal name As String) As Form
-        Return CType(Activator.CreateInstance(GetType(EQMS.ITransaction).Assembly.GetType("EQMS." & name, True)), Form)
-    End Function
-
-    Private Shared Sub SetProp(ByVal f As Form, ByVal name As String, ByVal value As Object)
-        f.GetType().GetProperty(name).SetValue(f, value, Nothing)
-    End Sub
-
-    Private Shared Function GetProp(ByVal f As Form, ByVal name As String) As Object
-        Return f.GetType().GetProperty(name).GetValue(f, Nothing)
-    End Function
-
-    ' Runs one of the form's own event handlers.
-    Private Shared Sub Invoke(ByVal f As Form, ByVal handler As String)
-        f.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, New Object() {Nothing, EventArgs.Empty})
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Function Find(ByVal f As Form, ByVal name As String) As Control
-        Dim found() As Control = f.Controls.Find(name, True)
-        Assert.True(found.Length > 0, "control " & name & " not found")
-        Return found(0)
-    End Function
-
-    Private Shared Function Box(ByVal f As Form, ByVal name As String) As TextBox
-        Return CType(Find(f, name), TextBox)
-    End Function
-
-    Private Shared Function Combo(ByVal f As Form, ByVal name As String) As ComboBox
-        Return CType(Find(f, name), ComboBox)
-    End Function
-
-    Private Shared Sub PickValue(ByVal cbo As ComboBox, ByVal id As Long)
-        For i As Integer = 0 To cbo.Items.Count - 1
-            If CLng(CType(cbo.Items(i), DataRowView)(cbo.ValueMember)) = id Then
-                cbo.SelectedIndex = i
-                Application.DoEvents()
-                Return
-            End If
-        Next
-        Throw New Exception("value " & id & " not in " & cbo.Name)
-    End Sub
-
-    ' Clicks a TlStrip button as the user would.
-    Private Shared Sub Press(ByVal f As Form, ByVal name As String)
-        Dim item As ToolStripItem = CType(Find(f, "TlStrip"), ToolStrip).Items(name)
-        Assert.True(item.Enabled, name & " is disabled")
-        item.PerformClick()
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Function Execute(ByVal member As String, ByVal sql As String) As Object
-        Dim access As Type = GetType(EQMS.ITransaction).Assembly.GetType("EQMS.clsDataStore+Access", True)
-        Dim m As MethodInfo = access.GetMethod(member, BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic, Nothing, New Type() {GetType(String)}, Nothing)
-        Return m.Invoke(Nothing, New Object() {sql})
-    End Function
-
-    Private Shared Function Scalar(ByVal sql As String) As Object
-        Return Execute("GetSingleValue", sql)
-    End Function
-
-    Private Shared Function Insert(ByVal sql As String) As Long
-        Return CLng(Execute("InsertStatement", sql))
     End Function
 
 #End Region

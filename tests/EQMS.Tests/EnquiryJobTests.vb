@@ -10,9 +10,7 @@
 ' rows (SystemSettingsChild), read at sign-in; the FTP site is the one tests/run.sh starts; each
 ' test makes its own rows with a unique stamp and puts the settings back.
 Imports System.Linq
-Imports System.Reflection
 Imports System.Windows.Forms
-Imports Infragistics.Win.UltraWinTabControl
 Imports Xunit
 Imports EQMS
 
@@ -533,33 +531,6 @@ Public Class EnquiryJobTests
         End Try
     End Sub
 
-    Private Shared Function Stamp() As String
-        Return Guid.NewGuid().ToString("N").Substring(0, 8)
-    End Function
-
-    Private Shared Function Scalar(ByVal Sql As String, ByVal ParamArray Values() As Object) As Object
-        Return wf_FillStatement(Sql, Values).Rows(0)(0)
-    End Function
-
-    ''' <summary>The FTP site tests/run.sh starts.</summary>
-    Private Const FtpSite As String = "ftp://127.0.0.1:2121"
-
-    Private Shared Function FtpRequest(ByVal Url As String, ByVal Method As String) As Net.FtpWebResponse
-        Dim req As Net.FtpWebRequest = CType(Net.WebRequest.Create(FtpSite & Url), Net.FtpWebRequest)
-        req.Credentials = New Net.NetworkCredential("eqms", "eqms")
-        req.Method = Method
-        Return CType(req.GetResponse(), Net.FtpWebResponse)
-    End Function
-
-    Private Shared Function FtpExists(ByVal Url As String) As Boolean
-        Try
-            FtpRequest(Url, Net.WebRequestMethods.Ftp.ListDirectory).Close()
-            Return True
-        Catch ex As Net.WebException
-            Return False
-        End Try
-    End Function
-
     ''' <summary>The text of an attachment on the FTP site: EQMS_DMS/Enquiry/id/name.</summary>
     Private Shared Function FtpText(ByVal EnqID As Integer, ByVal File As String) As String
         Using r As New StreamReader(FtpRequest("/EQMS_DMS/Enquiry/" & EnqID & "/" & Path.GetFileName(File), Net.WebRequestMethods.Ftp.DownloadFile).GetResponseStream())
@@ -567,115 +538,9 @@ Public Class EnquiryJobTests
         End Using
     End Function
 
-    ''' <summary>Clicks the main window's menu item and returns the screen it opened.</summary>
-    Private Shared Function Open(Of T As Form)(ByVal Main As Form, ByVal Item As String) As T
-        Dim mi As ToolStripMenuItem = Menu(Main.MainMenuStrip.Items, Item)
-        Assert.NotNull(mi)
-        Assert.True(mi.Enabled, Item & " is disabled")
-        mi.PerformClick()
-        Application.DoEvents()
-        Return Main.MdiChildren.OfType(Of T)().Single()
-    End Function
-
-    Private Shared Function Menu(ByVal Items As ToolStripItemCollection, ByVal Name As String) As ToolStripMenuItem
-        For Each mi As ToolStripMenuItem In Items.OfType(Of ToolStripMenuItem)()
-            If mi.Name = Name Then Return mi
-            Dim found As ToolStripMenuItem = Menu(mi.DropDownItems, Name)
-            If found IsNot Nothing Then Return found
-        Next
-        Return Nothing
-    End Function
-
-    ''' <summary>A control (a WithEvents property) or a plain field of the screen, by name.</summary>
-    Private Shared Function Field(ByVal F As Object, ByVal Name As String) As Object
-        Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.IgnoreCase
-        Dim pi As PropertyInfo = F.GetType().GetProperty(Name, Flags)
-        If pi IsNot Nothing Then Return pi.GetValue(F, Nothing)
-        Return F.GetType().GetField(Name, Flags).GetValue(F)
-    End Function
-
-    Private Shared Function Box(ByVal F As Form, ByVal Name As String) As TextBox
-        Return CType(Field(F, Name), TextBox)
-    End Function
-
-    ''' <summary>
-    ''' Presses a screen's button as the user would: a toolbar button, or a button whose tab is
-    ''' first brought to the front (a button on a hidden tab page cannot be clicked).
-    ''' </summary>
-    Private Shared Sub Press(ByVal F As Form, ByVal Name As String)
-        Dim c As Object = Field(F, Name)
-        If TypeOf c Is ToolStripItem Then
-            Assert.True(CType(c, ToolStripItem).Enabled, Name & " is disabled")
-            CType(c, ToolStripItem).PerformClick()
-        Else
-            Dim b As Button = CType(c, Button)
-            ShowTabOf(b)
-            b.PerformClick()
-        End If
-        Application.DoEvents()
-    End Sub
-
-    ''' <summary>
-    ''' Shows the control as the user gets to it: its tab page brought to the front, its collapsed
-    ''' group box (the Search box) expanded.
-    ''' </summary>
-    Private Shared Sub ShowTabOf(ByVal C As Control)
-        Dim p As Control = C.Parent
-        While p IsNot Nothing
-            Dim tabs As UltraTabControl = TryCast(p.Parent, UltraTabControl)
-            If tabs IsNot Nothing Then
-                For Each t As UltraTab In tabs.Tabs
-                    If t.TabPage Is p Then t.Selected = True
-                Next
-            End If
-            If TypeOf p Is Infragistics.Win.Misc.UltraExpandableGroupBox Then CType(p, Infragistics.Win.Misc.UltraExpandableGroupBox).Expanded = True
-            p = p.Parent
-        End While
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Sub Invoke(ByVal F As Object, ByVal Handler As String, ByVal ParamArray Args() As Object)
-        F.GetType().GetMethod(Handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(F, Args)
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Sub CurrentRow(ByVal Grid As DataGridView, ByVal Index As Integer)
-        Grid.CurrentCell = Grid.Rows(Index).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
-    End Sub
-
-    ''' <summary>Makes the grid row whose column 0 holds the id current and runs the form's CellClick handler.</summary>
-    Private Shared Sub ClickRow(ByVal F As Form, ByVal Grid As DataGridView, ByVal Handler As String, ByVal ID As Integer)
-        For Each row As DataGridViewRow In Grid.Rows
-            If CLng(row.Cells(0).Value) = ID Then
-                CurrentRow(Grid, row.Index)
-                Invoke(F, Handler, Grid, New DataGridViewCellEventArgs(1, row.Index))
-                Return
-            End If
-        Next
-        Throw New Exception("row " & ID & " not in " & Grid.Name)
-    End Sub
-
-    ''' <summary>The dialogs Drive handled; closed from ShowDialog, they are disposed by Forget.</summary>
-    Private Shared ReadOnly wo_Dialogs As New List(Of Form)
-
     ''' <summary>The next T the screen shows with ShowDialog is filled and closed by Body.</summary>
     Private Shared Sub Drive(Of T As Form)(ByVal Dlg As DialogAnswerer, ByVal Body As Action(Of T))
-        Dlg.Handlers(GetType(T)) = Sub(f)
-                                       wo_Dialogs.Add(f)
-                                       Body(CType(f, T))
-                                   End Sub
-    End Sub
-
-    ''' <summary>Closes every window (and the dialogs shown) and clears the screens ObjectForm still holds.</summary>
-    Private Shared Sub Forget()
-        For Each d As Form In wo_Dialogs
-            d.Dispose()
-        Next
-        wo_Dialogs.Clear()
-        CloseForms()
-        For Each fi As FieldInfo In GetType(ObjectForm).GetFields(BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
-            If TypeOf fi.GetValue(Nothing) Is Form AndAlso CType(fi.GetValue(Nothing), Form).IsDisposed Then fi.SetValue(Nothing, Nothing)
-        Next
+        Dlg.Handlers(GetType(T)) = Sub(f) Body(CType(f, T))
     End Sub
 
 #End Region

@@ -15,7 +15,7 @@ Public Class FlowJobTests
     Public Sub J4_Closure_ClosesAnOpenEnquiryAsLost()
         TestSetup.RunOnUiThread(
             Sub()
-                Dim main As frmMainEnterprise = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Dim s As String = Stamp()
                 Dim enqID As Long = NewEnquiry("FJ Closure " & s, 1)
                 Dim reasonID As Long = NewID("usrChild", "usrcID", "INSERT INTO usrChild (usrpID, usrcName, usrcIsActive) VALUES (?, ?, ?)", 6, "FJ Lost " & s, 1)
@@ -28,7 +28,7 @@ Public Class FlowJobTests
                             u.txtRemarks.Text = "went elsewhere"
                             u.btnSave.PerformClick()
                         End Sub
-                    Dim st As frmEnquiryStatus = Open(Of frmEnquiryStatus)(main.tsmOrg_EnquiryStatus)
+                    Dim st As frmEnquiryStatus = Open(Of frmEnquiryStatus)(main, "tsmOrg_EnquiryStatus")
                     Assert.True(RowOf(st.grdOpenEnquiry, 0, enqID) >= 0)
                     st.uegbEC.Expanded = True
                     st.txtSEnqNo.Text = CStr(enqID)
@@ -39,8 +39,8 @@ Public Class FlowJobTests
                     Assert.Equal(-1, RowOf(st.grdOpenEnquiry, 0, enqID))
                     Assert.Contains(dlg.Seen, Function(t) t.Contains("is closed as Lost"))
                 End Using
-                Assert.Equal(2L, CLng(Value("SELECT enqStatus_syscID FROM Enquiry WHERE enqID = ?", enqID)))
-                Assert.Equal(reasonID, CLng(Value("SELECT enqReason_usrcID FROM Enquiry WHERE enqID = ?", enqID)))
+                Assert.Equal(2L, CLng(Scalar("SELECT enqStatus_syscID FROM Enquiry WHERE enqID = ?", enqID)))
+                Assert.Equal(reasonID, CLng(Scalar("SELECT enqReason_usrcID FROM Enquiry WHERE enqID = ?", enqID)))
             End Sub)
     End Sub
 
@@ -48,7 +48,7 @@ Public Class FlowJobTests
     Public Sub J5_Assign_AssignsATickedEnquiryFoundBySearch()
         TestSetup.RunOnUiThread(
             Sub()
-                Dim main As frmMainEnterprise = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Dim s As String = Stamp()
                 Dim enqID As Long = NewEnquiry("FJ Assign " & s, 0)
                 Dim empID As Long = NewEmployee("FJ Emp " & s)
@@ -59,7 +59,7 @@ Public Class FlowJobTests
                             shown = CType(f, frmAssignEnquiryMoreDetail).txtName.Text
                             CType(f, frmAssignEnquiryMoreDetail).btnClose.PerformClick()
                         End Sub
-                    Dim a As frmAssgin = Open(Of frmAssgin)(main.tsmOrg_AssignEnquiry)
+                    Dim a As frmAssgin = Open(Of frmAssgin)(main, "tsmOrg_AssignEnquiry")
                     ' Search rebinds the grid: its columns come back under the query's names.
                     a.ultragrpSearch.Expanded = True
                     a.txtCusName.Text = "FJ Assign " & s
@@ -72,11 +72,11 @@ Public Class FlowJobTests
                     Assert.Equal("FJ Assign " & s, shown)
                     a.grdAssginEnquiry.Rows(row).Cells(0).Value = True
                     Pick(a.cboEmployee, empID)
-                    Invoke(a, "cboEmployee_SelectionChangeCommitted")
+                    Invoke(a, "cboEmployee_SelectionChangeCommitted", a, EventArgs.Empty)
                     a.btnSave.PerformClick()
                     Assert.Equal(-1, RowOf(a.grdAssginEnquiry, 1, enqID))
                 End Using
-                Assert.Equal(empID, CLng(Value("SELECT empID FROM Enquiry WHERE enqID = ?", enqID)))
+                Assert.Equal(empID, CLng(Scalar("SELECT empID FROM Enquiry WHERE enqID = ?", enqID)))
             End Sub)
     End Sub
 
@@ -84,15 +84,15 @@ Public Class FlowJobTests
     Public Sub J6_ReAssign_MovesTheEnquiryAndWritesItsHistory()
         TestSetup.RunOnUiThread(
             Sub()
-                Dim main As frmMainEnterprise = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Dim s As String = Stamp()
                 Dim fromID As Long = NewEmployee("FJ From " & s)
                 Dim toID As Long = NewEmployee("FJ To " & s)
                 Dim enqID As Long = NewEnquiry("FJ ReAssign " & s, fromID)
                 Using dlg As New TestSetup.DialogAnswerer
-                    Dim r As frmReAssignEnquiry = Open(Of frmReAssignEnquiry)(main.tsmOrg_ReAssignEnquiry)
+                    Dim r As frmReAssignEnquiry = Open(Of frmReAssignEnquiry)(main, "tsmOrg_ReAssignEnquiry")
                     Pick(r.cboEmpolyeeFrom, fromID)
-                    Invoke(r, "cboEmpolyeeFrom_SelectionChangeCommitted")
+                    Invoke(r, "cboEmpolyeeFrom_SelectionChangeCommitted", r, EventArgs.Empty)
                     r.grdEnquiry.Rows(RowOf(r.grdEnquiry, 1, enqID)).Cells("Select").Value = True
                     Pick(r.cboEmployeeTo, toID)
                     r.txtReason.Text = "on leave"
@@ -100,8 +100,8 @@ Public Class FlowJobTests
                     Assert.Contains(dlg.Seen, Function(t) t.Contains("Re Assign From  FJ From " & s & "  To  FJ To " & s))
                     Assert.Equal(-1, RowOf(r.grdEnquiry, 1, enqID))
                 End Using
-                Assert.Equal(toID, CLng(Value("SELECT empID FROM Enquiry WHERE enqID = ?", enqID)))
-                Assert.Equal(1L, CLng(Value("SELECT COUNT(*) FROM EnquiryReassignHistory WHERE enqID = ? AND empID_From = ? AND empID_To = ? AND erhReason = ?", enqID, fromID, toID, "on leave")))
+                Assert.Equal(toID, CLng(Scalar("SELECT empID FROM Enquiry WHERE enqID = ?", enqID)))
+                Assert.Equal(1L, CLng(Scalar("SELECT COUNT(*) FROM EnquiryReassignHistory WHERE enqID = ? AND empID_From = ? AND empID_To = ? AND erhReason = ?", enqID, fromID, toID, "on leave")))
             End Sub)
     End Sub
 
@@ -109,18 +109,18 @@ Public Class FlowJobTests
     Public Sub J7_ReOpen_ReopensABookedEnquiry()
         TestSetup.RunOnUiThread(
             Sub()
-                Dim main As frmMainEnterprise = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Dim enqID As Long = NewBooking("FJ ReOpen " & Stamp())
                 Using dlg As New TestSetup.DialogAnswerer
-                    Dim r As frmReOpenEnquiry = Open(Of frmReOpenEnquiry)(main.tsmOrg_ReOpenEnquiry)
+                    Dim r As frmReOpenEnquiry = Open(Of frmReOpenEnquiry)(main, "tsmOrg_ReOpenEnquiry")
                     r.txtEnquiryNo.Text = CStr(enqID)
                     r.btnEnquiryNo.PerformClick()
                     r.btnSave.PerformClick()
                     Assert.Contains(dlg.Seen, Function(t) t.Contains("Enquiry No. " & enqID & "  Is Re Open"))
                 End Using
-                Assert.Equal(0L, CLng(Value("SELECT enqStatus_syscID FROM Enquiry WHERE enqID = ?", enqID)))
-                Assert.Equal(0.0, CDbl(Value("SELECT enqBookedAmount FROM Enquiry WHERE enqID = ?", enqID)))
-                Assert.Equal(0L, CLng(Value("SELECT COUNT(*) FROM OrderProduct WHERE enqID = ?", enqID)))
+                Assert.Equal(0L, CLng(Scalar("SELECT enqStatus_syscID FROM Enquiry WHERE enqID = ?", enqID)))
+                Assert.Equal(0.0, CDbl(Scalar("SELECT enqBookedAmount FROM Enquiry WHERE enqID = ?", enqID)))
+                Assert.Equal(0L, CLng(Scalar("SELECT COUNT(*) FROM OrderProduct WHERE enqID = ?", enqID)))
             End Sub)
     End Sub
 
@@ -130,12 +130,12 @@ Public Class FlowJobTests
     Public Sub J7_ReOpen_OfAnOpenEnquiry_IsRefused()
         TestSetup.RunOnUiThread(
             Sub()
-                Dim main As frmMainEnterprise = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Dim s As String = Stamp()
                 Dim openID As Long = NewEnquiry("FJ Open " & s, 1)
                 Dim enqID As Long = NewBooking("FJ Refused " & s)
                 Using dlg As New TestSetup.DialogAnswerer
-                    Dim r As frmReOpenEnquiry = Open(Of frmReOpenEnquiry)(main.tsmOrg_ReOpenEnquiry)
+                    Dim r As frmReOpenEnquiry = Open(Of frmReOpenEnquiry)(main, "tsmOrg_ReOpenEnquiry")
                     r.txtEnquiryNo.Text = CStr(openID)
                     r.btnEnquiryNo.PerformClick()
                     Assert.Contains(dlg.Seen, Function(t) t.Contains("Cannot Find Enquiry No."))
@@ -145,8 +145,8 @@ Public Class FlowJobTests
                     r.btnSave.PerformClick()
                     Assert.Contains(dlg.Seen, Function(t) t.Contains("Sorry! Enquiry is already opened."))
                 End Using
-                Assert.Equal(500.0, CDbl(Value("SELECT enqBookedAmount FROM Enquiry WHERE enqID = ?", enqID)))
-                Assert.Equal(1L, CLng(Value("SELECT COUNT(*) FROM OrderProduct WHERE enqID = ?", enqID)))
+                Assert.Equal(500.0, CDbl(Scalar("SELECT enqBookedAmount FROM Enquiry WHERE enqID = ?", enqID)))
+                Assert.Equal(1L, CLng(Scalar("SELECT COUNT(*) FROM OrderProduct WHERE enqID = ?", enqID)))
             End Sub)
     End Sub
 
@@ -154,7 +154,7 @@ Public Class FlowJobTests
     Public Sub J8_Quotation_SavesLinesTaxAndTerms_ReopensAndShowsIt()
         TestSetup.RunOnUiThread(
             Sub()
-                Dim main As frmMainEnterprise = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Dim s As String = Stamp()
                 Dim enqID As Long = NewEnquiry("FJ Quote " & s, 1)
                 Dim gadget As Long = NewID("Product", "prodID", "INSERT INTO Product (prodName, prodDescription, prodPrice, prodIsActive) VALUES (?, ?, ?, ?)", "FJ Gadget " & s, "A gadget", 250, 1)
@@ -167,7 +167,7 @@ Public Class FlowJobTests
                         Sub(f)
                             Dim d As frmQuotationDetail = CType(f, frmQuotationDetail)
                             Pick(d.cboProduct, widget)
-                            Invoke(d, "cboProduct_SelectionChangeCommitted")
+                            Invoke(d, "cboProduct_SelectionChangeCommitted", d, EventArgs.Empty)
                             d.txtQty.Text = "3"
                             d.btnSave.PerformClick()
                         End Sub
@@ -175,7 +175,7 @@ Public Class FlowJobTests
                         Sub(f)
                             Dim t As frmQuotationTax = CType(f, frmQuotationTax)
                             Pick(t.cboTax, taxID)
-                            Invoke(t, "cboTax_SelectionChangeCommitted")
+                            Invoke(t, "cboTax_SelectionChangeCommitted", t, EventArgs.Empty)
                             t.btnSave.PerformClick()
                             ' The line chosen again brings its tax back, and Ok keeps it.
                             ClickRow(t, t.grdtax, "grdtax_CellClick", 0)
@@ -197,15 +197,15 @@ Public Class FlowJobTests
                             CType(f, frmReport).btnClose.PerformClick()
                         End Sub
 
-                    Dim q As frmQuotationHeader = Open(Of frmQuotationHeader)(main.tsmQuotation)
+                    Dim q As frmQuotationHeader = Open(Of frmQuotationHeader)(main, "tsmQuotation")
                     Pick(q.cboEnquiryNo, enqID)
-                    Invoke(q, "cboEnquiryNo_SelectionChangeCommitted")
+                    Invoke(q, "cboEnquiryNo_SelectionChangeCommitted", q, EventArgs.Empty)
                     q.btnAdd.PerformClick()
                     q.btnAddTax.PerformClick()
                     q.btnTermConds.PerformClick()
                     Assert.Equal("1430", q.txtBilledAmount.Text)
                     q.btnSave.PerformClick()
-                    Dim qhID As Long = CLng(Value("SELECT MAX(qhID) FROM QuotationHeader WHERE enqID = ?", enqID))
+                    Dim qhID As Long = CLng(Scalar("SELECT MAX(qhID) FROM QuotationHeader WHERE enqID = ?", enqID))
                     Assert.Contains(dlg.Seen, Function(t) t.Contains("Quotation No." & qhID & " Saved !"))
 
                     ' The saved quotation, chosen in the list, comes back with its lines; Print shows it.
@@ -214,10 +214,10 @@ Public Class FlowJobTests
                     Assert.Equal("1430", q.txtBilledAmount.Text)
                     q.btnPrint.PerformClick()
                 End Using
-                Assert.Equal(1430.0, CDbl(Value("SELECT qhNetAmount FROM QuotationHeader WHERE enqID = ?", enqID)))
-                Assert.Equal(1300.0, CDbl(Value("SELECT SUM(qdAmount) FROM QuotationDetails d INNER JOIN QuotationHeader h ON d.qhID = h.qhID WHERE h.enqID = ?", enqID)))
-                Assert.Equal(130.0, CDbl(Value("SELECT SUM(qtaxAmount) FROM QuotationTax t INNER JOIN QuotationHeader h ON t.qhID = h.qhID WHERE h.enqID = ?", enqID)))
-                Assert.Equal(1L, CLng(Value("SELECT COUNT(*) FROM QuotationTerms t INNER JOIN QuotationHeader h ON t.qhID = h.qhID WHERE h.enqID = ?", enqID)))
+                Assert.Equal(1430.0, CDbl(Scalar("SELECT qhNetAmount FROM QuotationHeader WHERE enqID = ?", enqID)))
+                Assert.Equal(1300.0, CDbl(Scalar("SELECT SUM(qdAmount) FROM QuotationDetails d INNER JOIN QuotationHeader h ON d.qhID = h.qhID WHERE h.enqID = ?", enqID)))
+                Assert.Equal(130.0, CDbl(Scalar("SELECT SUM(qtaxAmount) FROM QuotationTax t INNER JOIN QuotationHeader h ON t.qhID = h.qhID WHERE h.enqID = ?", enqID)))
+                Assert.Equal(1L, CLng(Scalar("SELECT COUNT(*) FROM QuotationTerms t INNER JOIN QuotationHeader h ON t.qhID = h.qhID WHERE h.enqID = ?", enqID)))
                 Assert.Contains("FJ Widget " & s, report)
                 Assert.Contains("Delivery within 2 weeks", report)
                 Assert.Matches("Net Amount\s+1430\.00", report)
@@ -230,7 +230,7 @@ Public Class FlowJobTests
             Sub()
                 Dim enqID As Long = NewEnquiry("FJ Remind " & Stamp(), 1)
                 Due(enqID, Now.AddMinutes(-1))
-                Dim main As frmMainEnterprise = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Using dlg As New TestSetup.DialogAnswerer
                     Dim until As Date = Now.AddSeconds(20)
                     While ObjectForm.ObjFrmReminder Is Nothing AndAlso Now < until
@@ -255,7 +255,7 @@ Public Class FlowJobTests
     Public Sub J9_Reminder_SnoozeMovesIt_DismissTurnsItOff()
         TestSetup.RunOnUiThread(
             Sub()
-                Dim main As frmMainEnterprise = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Dim s As String = Stamp()
                 Dim tenID As Long = NewEnquiry("FJ Snooze10 " & s, 1)
                 Dim tomorrowID As Long = NewEnquiry("FJ SnoozeTmr " & s, 1)
@@ -264,7 +264,7 @@ Public Class FlowJobTests
                 Due(tomorrowID, Now.AddDays(-1))
                 Due(offID, Now.AddMinutes(-3))
                 Using dlg As New TestSetup.DialogAnswerer
-                    Dim r As frmReminder = Open(Of frmReminder)(main.tsmMy_Reminder)
+                    Dim r As frmReminder = Open(Of frmReminder)(main, "tsmMy_Reminder")
                     Dim before As Date = Now
                     ClickRow(r, r.grdReminder, "grdReminder_CellClick", RowOf(r.grdReminder, 0, tenID))
                     r.tsm10Min.PerformClick()
@@ -276,10 +276,10 @@ Public Class FlowJobTests
                     For Each id As Long In New Long() {tenID, tomorrowID, offID}
                         Assert.Equal(-1, RowOf(r.grdReminder, 0, id))
                     Next
-                    Dim ten As Date = CDate(Value("SELECT enqRemindOn FROM Enquiry WHERE enqID = ?", tenID))
+                    Dim ten As Date = CDate(Scalar("SELECT enqRemindOn FROM Enquiry WHERE enqID = ?", tenID))
                     Assert.InRange(ten, before.Date.AddHours(before.Hour).AddMinutes(before.Minute + 10), before.AddMinutes(11))
-                    Assert.Equal(Today.AddDays(1).AddHours(8), CDate(Value("SELECT enqRemindOn FROM Enquiry WHERE enqID = ?", tomorrowID)))
-                    Assert.False(CBool(Value("SELECT enqIsReminderNeeded FROM Enquiry WHERE enqID = ?", offID)))
+                    Assert.Equal(Today.AddDays(1).AddHours(8), CDate(Scalar("SELECT enqRemindOn FROM Enquiry WHERE enqID = ?", tomorrowID)))
+                    Assert.False(CBool(Scalar("SELECT enqIsReminderNeeded FROM Enquiry WHERE enqID = ?", offID)))
                     r.btnRefresh.PerformClick()
                     Assert.Equal(-1, RowOf(r.grdReminder, 0, tenID))
                 End Using
@@ -287,29 +287,6 @@ Public Class FlowJobTests
     End Sub
 
 #Region "Helpers"
-    Private Shared Function OpenMain() As frmMainEnterprise
-        Dim main As Form = TestSetup.OpenMainWindow()
-        Assert.IsType(Of frmMainEnterprise)(main)
-        Return CType(main, frmMainEnterprise)
-    End Function
-
-    ''' <summary>Clicks the menu item and returns the screen it opened.</summary>
-    Private Shared Function Open(Of T As Form)(ByVal Item As ToolStripMenuItem) As T
-        Assert.True(Item.Available AndAlso Item.Enabled, Item.Name & " is not offered")
-        Item.PerformClick()
-        Application.DoEvents()
-        Return Application.OpenForms.OfType(Of T)().Last()
-    End Function
-
-    Private Shared Function Stamp() As String
-        Return Now.ToString("HHmmssfff") & CStr(New Random().Next(1000))
-    End Function
-
-    Private Shared Function NewID(ByVal Table As String, ByVal Key As String, ByVal Sql As String, ByVal ParamArray Values() As Object) As Long
-        wf_ExecuteStatement(Sql, Values)
-        Return CLng(wf_FillStatement("SELECT MAX(" & Key & ") FROM " & Table).Rows(0)(0))
-    End Function
-
     Private Shared Function NewEnquiry(ByVal Name As String, ByVal EmpID As Long) As Long
         Return NewID("Enquiry", "enqID", "INSERT INTO Enquiry (enqDate, enqTime, empID, enqName, enqAddress, enqStatus_syscID) VALUES (?, ?, ?, ?, ?, 0)",
                      Format(Today, "yyyy-MM-dd"), Format(Now, "yyyy-MM-dd HH:mm:ss"), EmpID, Name, "1 High St")
@@ -332,10 +309,6 @@ Public Class FlowJobTests
         wf_ExecuteStatement("UPDATE Enquiry SET enqNextFupDate = ?, enqNextFupTime = ?, enqNextFupRemarks = ?, enqIsReminderNeeded = 1, enqRemindBefore_syscID = 8, enqRemindOn = ? WHERE enqID = ?",
                             Format(RemindOn, "yyyy-MM-dd"), Format(RemindOn, "yyyy-MM-dd HH:mm:00"), "call back", Format(RemindOn, "yyyy-MM-dd HH:mm:00"), EnqID)
     End Sub
-
-    Private Shared Function Value(ByVal Sql As String, ByVal ParamArray Values() As Object) As Object
-        Return wf_FillStatement(Sql, Values).Rows(0)(0)
-    End Function
 
     ''' <summary>Selects the list item whose value is Value (numbers compared as numbers).</summary>
     Private Shared Sub Pick(ByVal Box As ComboBox, ByVal Value As Long)
@@ -367,12 +340,6 @@ Public Class FlowJobTests
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Runs the screen's own event handler (one the control raises on a user's choice).</summary>
-    Private Shared Sub Invoke(ByVal Screen As Form, ByVal Handler As String)
-        Screen.GetType().GetMethod(Handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public) _
-            .Invoke(Screen, New Object() {Screen, EventArgs.Empty})
-        Application.DoEvents()
-    End Sub
 #End Region
 
 End Class

@@ -1,12 +1,10 @@
 ' Tests of the Product, Customer and Tax masters (J17, J18, J21: frmProduct, frmCustomer, frmTax):
 ' each form is opened from Organization > Master of the Enterprise main window (the administrator
-' signed in, MasterJobTests.OpenMain), its fields filled and its own toolbar buttons / grid handler /
+' signed in, TestSetup.OpenMainWindow), its fields filled and its own toolbar buttons / grid handler /
 ' IMaster members run against the database: a new row is saved, edited, an empty or duplicate name
 ' is refused, a row in use is not deleted and an unused row is.
 ' The tests reach the controls by name (Controls.Find, ToolStrip items, reflection); message boxes
 ' are answered by TestSetup.DialogAnswerer.
-Imports System.Reflection
-Imports System.Threading
 Imports System.Windows.Forms
 Imports Xunit
 
@@ -61,14 +59,14 @@ Public Class MasterFormsTests
                         Assert.Equal(1L, CLng(Scalar("SELECT COUNT(1) FROM Product WHERE prodID = " & id)))
                         Assert.Contains(dlg.Seen, Function(t) t.Contains("Cannot Delete"))
                     Finally
-                        Execute("DeleteStatement", "DELETE FROM EnquiryProduct WHERE epID = " & useID)
+                        clsDataStore.Access.DeleteStatement("DELETE FROM EnquiryProduct WHERE epID = " & useID)
                     End Try
                     SelectGridRow(f, "grdProduct", id)
                     Press(f, "btnDelete")
                     Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM Product WHERE prodID = " & id)))
                     f.Close()
                 End Using
-                MasterJobTests.Forget()
+                Forget()
             End Sub)
     End Sub
 
@@ -106,7 +104,7 @@ Public Class MasterFormsTests
                         SelectGridRow(f, "grdCustomer", id)
                         Assert.Equal("Ann", Box(f, "txtContactPerson").Text)
                         Assert.Equal(CInt(typeID), CInt(Combo(f, "cboCustType").SelectedValue))
-                        Execute("UpdateStatement", "UPDATE usrChild SET usrcIsActive = 0 WHERE usrcID = " & typeID)
+                        clsDataStore.Access.UpdateStatement("UPDATE usrChild SET usrcIsActive = 0 WHERE usrcID = " & typeID)
                         Box(f, "txtContactPerson").Text = "Bob"
                         Press(f, "btnSave")
                         Assert.Equal("Bob", Scalar("SELECT cusContactPerson FROM Customer WHERE cusID = " & id))
@@ -124,7 +122,7 @@ Public Class MasterFormsTests
                             Press(f, "btnDelete")
                             Assert.Equal(1L, CLng(Scalar("SELECT COUNT(1) FROM Customer WHERE cusID = " & id)))
                         Finally
-                            Execute("DeleteStatement", "DELETE FROM Enquiry WHERE enqID = " & enqID)
+                            clsDataStore.Access.DeleteStatement("DELETE FROM Enquiry WHERE enqID = " & enqID)
                         End Try
                         SelectGridRow(f, "grdCustomer", id)
                         Press(f, "btnDelete")
@@ -132,8 +130,8 @@ Public Class MasterFormsTests
                         f.Close()
                     End Using
                 Finally
-                    Execute("DeleteStatement", "DELETE FROM usrChild WHERE usrcID = " & typeID)
-                    MasterJobTests.Forget()
+                    clsDataStore.Access.DeleteStatement("DELETE FROM usrChild WHERE usrcID = " & typeID)
+                    Forget()
                 End Try
             End Sub)
     End Sub
@@ -180,40 +178,26 @@ Public Class MasterFormsTests
                         Press(f, "btnDelete")
                         Assert.Equal(1L, CLng(Scalar("SELECT COUNT(1) FROM Tax WHERE taxID = " & id)))
                     Finally
-                        Execute("DeleteStatement", "DELETE FROM QuotationTax WHERE qtaxID = " & useID)
+                        clsDataStore.Access.DeleteStatement("DELETE FROM QuotationTax WHERE qtaxID = " & useID)
                     End Try
                     SelectGridRow(f, "grdTax", id)
                     Press(f, "btnDelete")
                     Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM Tax WHERE taxID = " & id)))
                     f.Close()
                 End Using
-                MasterJobTests.Forget()
+                Forget()
             End Sub)
     End Sub
 
 #Region "Helpers"
 
-    Private Shared Function Stamp() As String
-        Return Guid.NewGuid().ToString("N").Substring(0, 8)
-    End Function
-
     ''' <summary>Organization > Master > the item: the screen it opens in the main window.</summary>
     Private Shared Function FromMenu(ByVal item As String) As Form
-        Return MasterJobTests.Open(Of Form)(MasterJobTests.OpenMain(), item)
+        Return Open(Of Form)(OpenMainWindow(), item)
     End Function
 
     Private Shared Function Master(ByVal f As Form) As EQMS.IMaster
         Return CType(f, EQMS.IMaster)
-    End Function
-
-    Private Shared Function Find(ByVal f As Form, ByVal name As String) As Control
-        Dim found() As Control = f.Controls.Find(name, True)
-        Assert.True(found.Length > 0, "control " & name & " not found")
-        Return found(0)
-    End Function
-
-    Private Shared Function Box(ByVal f As Form, ByVal name As String) As TextBox
-        Return CType(Find(f, name), TextBox)
     End Function
 
     Private Shared Function Check(ByVal f As Form, ByVal name As String) As CheckBox
@@ -223,29 +207,6 @@ Public Class MasterFormsTests
     Private Shared Function Radio(ByVal f As Form, ByVal name As String) As RadioButton
         Return CType(Find(f, name), RadioButton)
     End Function
-
-    Private Shared Function Combo(ByVal f As Form, ByVal name As String) As ComboBox
-        Return CType(Find(f, name), ComboBox)
-    End Function
-
-    ''' <summary>Selects the list item whose value (usrcID) is id.</summary>
-    Private Shared Sub PickValue(ByVal cbo As ComboBox, ByVal id As Long)
-        For i As Integer = 0 To cbo.Items.Count - 1
-            If CLng(CType(cbo.Items(i), DataRowView)(cbo.ValueMember)) = id Then
-                cbo.SelectedIndex = i
-                Return
-            End If
-        Next
-        Throw New Exception("value " & id & " not in " & cbo.Name)
-    End Sub
-
-    ''' <summary>Clicks a TlStrip button (New, Save, Delete, Close) as the user would.</summary>
-    Private Shared Sub Press(ByVal f As Form, ByVal name As String)
-        Dim item As ToolStripItem = CType(Find(f, "TlStrip"), ToolStrip).Items(name)
-        Assert.True(item.Enabled, name & " is disabled (rights of the signed-in profile?)")
-        item.PerformClick()
-        Application.DoEvents()
-    End Sub
 
     ''' <summary>Opens the search box as a click on its header does; names the controls beside it that it then covers.</summary>
     Private Shared Function Covered(ByVal f As Form) As String
@@ -260,38 +221,13 @@ Public Class MasterFormsTests
     End Function
 
     Private Shared Function ErrorOf(ByVal f As Form, ByVal name As String) As String
-        Dim ep As ErrorProvider = CType(f.GetType().GetProperty("errProvider", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(f, Nothing), ErrorProvider)
-        Return ep.GetError(Find(f, name))
+        Return CType(Field(f, "errProvider"), ErrorProvider).GetError(Find(f, name))
     End Function
 
     ''' <summary>Makes the grid row holding the id (hidden column 0) current and runs the form's CellClick handler.</summary>
     Private Shared Sub SelectGridRow(ByVal f As Form, ByVal gridName As String, ByVal id As Long)
-        Dim grid As DataGridView = CType(Find(f, gridName), DataGridView)
-        For Each row As DataGridViewRow In grid.Rows
-            If CLng(row.Cells(0).Value) = id Then
-                grid.CurrentCell = row.Cells(1)
-                f.GetType().GetMethod(gridName & "_CellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, New Object() {grid, New DataGridViewCellEventArgs(1, row.Index)})
-                Application.DoEvents()
-                Return
-            End If
-        Next
-        Throw New Exception("row " & id & " not in " & gridName)
+        ClickRow(f, CType(Find(f, gridName), DataGridView), gridName & "_CellClick", CInt(id))
     End Sub
-
-    ''' <summary>Calls a Shared member of the program's data layer (clsDataStore.Access), which is Friend to the tests.</summary>
-    Private Shared Function Execute(ByVal member As String, ByVal sql As String) As Object
-        Dim access As Type = GetType(EQMS.IMaster).Assembly.GetType("EQMS.clsDataStore+Access", True)
-        Dim m As MethodInfo = access.GetMethod(member, BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic, Nothing, New Type() {GetType(String)}, Nothing)
-        Return m.Invoke(Nothing, New Object() {sql})
-    End Function
-
-    Private Shared Function Scalar(ByVal sql As String) As Object
-        Return Execute("GetSingleValue", sql)
-    End Function
-
-    Private Shared Function Insert(ByVal sql As String) As Long
-        Return CLng(Execute("InsertStatement", sql))
-    End Function
 
 #End Region
 

@@ -6,7 +6,6 @@
 ' (frmMy_Profile); then the rules they rest on (duplicates refused, the user limit where the code
 ' applies it, one team per member, the password checks). Each test makes its own rows with a
 ' unique stamp. J17, J18 and J21 are in MasterFormsTests.
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports Xunit
 Imports EQMS
@@ -19,7 +18,7 @@ Public Class MasterJobTests
         RunOnUiThread(
             Sub()
                 Dim name As String = "UT Src " & Stamp()
-                Dim main As frmMainEnterprise = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Using dlg As New DialogAnswerer
                     ' Enquiry entry's "+" beside Source opens the shared parameter screen inside
                     ' the main window.
@@ -64,7 +63,7 @@ Public Class MasterJobTests
         RunOnUiThread(
             Sub()
                 Dim name As String = "UT Dup " & Stamp()
-                Dim main As frmMainEnterprise = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Using dlg As New DialogAnswerer
                     Dim par As frmParameter = Open(Of frmParameter)(main, "tsmOrg_Parameter")
                     For Each type As Integer In New Integer() {2, 2, 3}
@@ -98,7 +97,7 @@ Public Class MasterJobTests
                 Dim s As String = Stamp()
                 wf_ExecuteStatement("INSERT INTO Team (tName, empID, tIsActive) VALUES (?, ?, ?)", "UT Team " & s, 1, 1)
                 Dim teamID As Integer = CInt(Scalar("SELECT tID FROM Team WHERE tName = ?", "UT Team " & s))
-                Dim main As frmMainEnterprise = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Dim emp As frmEmployee = Open(Of frmEmployee)(main, "tsmOrg_Employee")
                 emp.txtName.Text = "UT Emp " & s
                 emp.txtMobNo.Text = "98" & s
@@ -140,7 +139,7 @@ Public Class MasterJobTests
                 End Using
                 Forget()
                 ' The login typed is the one the sign-in takes.
-                Assert.NotNull(SignInAs("ut" & s, "pw" & s))
+                Assert.NotNull(SignIn(Login:="ut" & s, Password:="pw" & s))
                 Assert.Equal(CLng(id), ObjectForm.gl_EmpID)
                 Forget()
             End Sub)
@@ -153,7 +152,7 @@ Public Class MasterJobTests
                 Dim s As String = Stamp()
                 NewEmployee(s, 13)
                 Try
-                    Dim main As frmMainEnterprise = OpenMain()
+                    Dim main As frmMainEnterprise = OpenMainWindow()
                     Dim emp As frmEmployee = Open(Of frmEmployee)(main, "tsmOrg_Employee")
                     FillEmployee(emp, "UT Twin " & s, "ut" & s)
                     Using dlg As New DialogAnswerer
@@ -192,7 +191,7 @@ Public Class MasterJobTests
                 Dim unused As Integer = NewEmployee(s & "u", 13)
                 wf_ExecuteStatement("INSERT INTO TeamEmployee (tID, empID) VALUES (?, ?)", 0, member)
                 Try
-                    Dim main As frmMainEnterprise = OpenMain()
+                    Dim main As frmMainEnterprise = OpenMainWindow()
                     Using dlg As New DialogAnswerer
                         Dim emp As frmEmployee = Open(Of frmEmployee)(main, "tsmOrg_Employee")
                         ClickRow(emp, emp.grdEmployee, "grdEmployee_CellClick", member)
@@ -218,7 +217,7 @@ Public Class MasterJobTests
                 Dim s As String = Stamp()
                 Dim owner As Integer = NewEmployee(s & "o", 13)
                 Dim member As Integer = NewEmployee(s & "m", 13)
-                Dim main As frmMainEnterprise = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Dim team As frmTeam = Open(Of frmTeam)(main, "tsmOrg_Team")
                 team.txtTeamName.Text = "UT Team " & s
                 team.cboOwner.SelectedValue = owner
@@ -234,7 +233,7 @@ Public Class MasterJobTests
                     Assert.Equal("UT Team " & s, team.txtTeamName.Text)
                     Assert.Equal(owner, CInt(team.cboOwner.SelectedValue))
                     Assert.Equal(1, team.grdTeamMember.Rows.Count)
-                    team.grdTeamMember.CurrentCell = FirstVisible(team.grdTeamMember.Rows(0))
+                    CurrentRow(team.grdTeamMember, 0)
                     team.btnDel.PerformClick()
                     Press(team.btnSave)
                     Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM TeamEmployee WHERE tID = ?", id)))
@@ -252,7 +251,7 @@ Public Class MasterJobTests
                 Dim member As Integer = NewEmployee(s, 13)
                 wf_ExecuteStatement("INSERT INTO Team (tName, empID, tIsActive) VALUES (?, ?, ?)", "UT First " & s, 1, 1)
                 wf_ExecuteStatement("INSERT INTO TeamEmployee (tID, empID) VALUES (?, ?)", CInt(Scalar("SELECT tID FROM Team WHERE tName = ?", "UT First " & s)), member)
-                Dim main As frmMainEnterprise = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Dim team As frmTeam = Open(Of frmTeam)(main, "tsmOrg_Team")
                 team.txtTeamName.Text = "UT Second " & s
                 team.cboOwner.SelectedValue = 1
@@ -271,7 +270,7 @@ Public Class MasterJobTests
         RunOnUiThread(
             Sub()
                 Dim s As String = Stamp()
-                Dim main As frmMainEnterprise = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Using dlg As New DialogAnswerer
                     ' Admin > Profile Rights: a new profile that may view products, nothing else.
                     Dim pr As frmProfileRights = Open(Of frmProfileRights)(main, "tsmProfileRights")
@@ -290,7 +289,7 @@ Public Class MasterJobTests
 
                 ' An employee holding it signs in: only Product is offered, and read-only.
                 NewEmployee(s, prof)
-                main = OpenMain("ut" & s, "pw" & s)
+                main = OpenMainWindow(Login:="ut" & s, Password:="pw" & s)
                 Assert.True(main.tsmOrg_Product.Enabled)
                 Assert.False(main.tsmOrg_Parameter.Enabled)
                 Assert.False(main.tsmOrg_Employee.Enabled)
@@ -309,7 +308,7 @@ Public Class MasterJobTests
             Sub()
                 Dim s As String = Stamp()
                 NewEmployee(s, SelfProfile(s))
-                Dim main As frmMainEnterprise = OpenMain("ut" & s, "pw" & s)
+                Dim main As frmMainEnterprise = OpenMainWindow(Login:="ut" & s, Password:="pw" & s)
                 Using dlg As New DialogAnswerer
                     Dim cp As frmChangePassword = Open(Of frmChangePassword)(main, "tsmChangePassword")
                     cp.txtOldPwd.Text = "pw" & s
@@ -328,7 +327,7 @@ Public Class MasterJobTests
                     Application.DoEvents()
                     Assert.Contains(dlg.Seen, Function(t) t.Contains("Invalid Login ID or Password"))
                 End Using
-                Assert.NotNull(SignInAs("ut" & s, "new" & s))
+                Assert.NotNull(SignIn(Login:="ut" & s, Password:="new" & s))
                 Forget()
             End Sub)
     End Sub
@@ -339,7 +338,7 @@ Public Class MasterJobTests
             Sub()
                 Dim s As String = Stamp()
                 Dim id As Integer = NewEmployee(s, SelfProfile(s))
-                Dim main As frmMainEnterprise = OpenMain("ut" & s, "pw" & s)
+                Dim main As frmMainEnterprise = OpenMainWindow(Login:="ut" & s, Password:="pw" & s)
                 Using dlg As New DialogAnswerer
                     Dim cp As frmChangePassword = Open(Of frmChangePassword)(main, "tsmChangePassword")
                     cp.txtOldPwd.Text = "wrong"
@@ -371,7 +370,7 @@ Public Class MasterJobTests
                 wf_ExecuteStatement("INSERT INTO Team (tName, empID, tIsActive) VALUES (?, ?, ?)", "UT In " & s, 1, 1)
                 wf_ExecuteStatement("INSERT INTO TeamEmployee (tID, empID) VALUES (?, ?)", CInt(Scalar("SELECT tID FROM Team WHERE tName = ?", "UT In " & s)), id)
                 wf_ExecuteStatement("INSERT INTO Team (tName, empID, tIsActive) VALUES (?, ?, ?)", "UT Led " & s, id, 1)
-                Dim main As frmMainEnterprise = OpenMain("ut" & s, "pw" & s)
+                Dim main As frmMainEnterprise = OpenMainWindow(Login:="ut" & s, Password:="pw" & s)
                 Using dlg As New DialogAnswerer
                     Dim mp As frmMy_Profile = Open(Of frmMy_Profile)(main, "tsmMy_Profile")
                     Assert.Equal("UT Emp " & s, mp.lblEmpName.Text)
@@ -389,14 +388,6 @@ Public Class MasterJobTests
     End Sub
 
 #Region "Helpers"
-
-    Private Shared Function Stamp() As String
-        Return Guid.NewGuid().ToString("N").Substring(0, 8)
-    End Function
-
-    Private Shared Function Scalar(ByVal Sql As String, ByVal ParamArray Values() As Object) As Object
-        Return wf_FillStatement(Sql, Values).Rows(0)(0)
-    End Function
 
     ''' <summary>An active employee "UT Emp stamp", login "utstamp", password "pwstamp".</summary>
     Private Shared Function NewEmployee(ByVal S As String, ByVal ProfID As Integer) As Integer
@@ -433,89 +424,6 @@ Public Class MasterJobTests
         Assert.Equal(1, Team.grdTeamMember.Rows.Count)
     End Sub
 
-    ''' <summary>Signs in through frmLogin (edition 4); returns the licence notice, or Nothing.</summary>
-    Private Shared Function SignInAs(ByVal Login As String, ByVal Password As String) As Form
-        TestSetup.WriteIni()
-        Using dlg As New DialogAnswerer
-            Dim f As New frmLogin
-            f.Show()
-            Application.DoEvents()
-            f.txtLoginID.Text = Login
-            f.txtPassword.Text = Password
-            f.btnOK.PerformClick()
-            Application.DoEvents()
-        End Using
-        Return TestSetup.Notice()
-    End Function
-
-    ''' <summary>
-    ''' Signs in (the administrator unless a login is given) and takes the route behind the licence
-    ''' notice to the Enterprise main window; a follow-up type is held so the route skips the
-    ''' first-run wizard.
-    ''' </summary>
-    Friend Shared Function OpenMain(Optional ByVal Login As String = AdminLoginID, Optional ByVal Password As String = AdminPassword) As frmMainEnterprise
-        Forget()
-        BasCommon.gs_SessionID = ""
-        wf_ExecuteStatement("INSERT INTO usrChild (usrpID, usrcName, usrcIsActive) VALUES (?, ?, ?)", 4, "MJ Call", 1)
-        Try
-            Dim notice As Form = SignInAs(Login, Password)
-            Assert.NotNull(notice)
-            Using dlg As New DialogAnswerer
-                TestSetup.OpenBehindNotice(notice)
-            End Using
-        Finally
-            wf_ExecuteStatement("DELETE FROM usrChild WHERE usrpID = ? AND usrcName = ?", 4, "MJ Call")
-        End Try
-        Return Assert.IsType(Of frmMainEnterprise)(BasCommon.ow_Main)
-    End Function
-
-    ''' <summary>Clicks the main window's menu item and returns the screen it opened.</summary>
-    Friend Shared Function Open(Of T As Form)(ByVal Main As Form, ByVal Item As String) As T
-        Dim mi As ToolStripMenuItem = Menu(Main.MainMenuStrip.Items, Item)
-        Assert.NotNull(mi)
-        Assert.True(mi.Enabled, Item & " is disabled")
-        mi.PerformClick()
-        Application.DoEvents()
-        Return Application.OpenForms.OfType(Of T)().Last()
-    End Function
-
-    Private Shared Function Menu(ByVal Items As ToolStripItemCollection, ByVal Name As String) As ToolStripMenuItem
-        For Each mi As ToolStripMenuItem In Items.OfType(Of ToolStripMenuItem)()
-            If mi.Name = Name Then Return mi
-            Dim found As ToolStripMenuItem = Menu(mi.DropDownItems, Name)
-            If found IsNot Nothing Then Return found
-        Next
-        Return Nothing
-    End Function
-
-    ''' <summary>Clicks a toolbar button as the user would.</summary>
-    Private Shared Sub Press(ByVal Item As ToolStripItem)
-        Assert.True(Item.Enabled, Item.Name & " is disabled")
-        Item.PerformClick()
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Sub Invoke(ByVal F As Form, ByVal Handler As String, ByVal ParamArray Args() As Object)
-        F.GetType().GetMethod(Handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(F, Args)
-        Application.DoEvents()
-    End Sub
-
-    ''' <summary>Makes the grid row whose column 0 holds the id current and runs the form's CellClick handler.</summary>
-    Private Shared Sub ClickRow(ByVal F As Form, ByVal Grid As DataGridView, ByVal Handler As String, ByVal ID As Integer)
-        For Each row As DataGridViewRow In Grid.Rows
-            If CLng(row.Cells(0).Value) = ID Then
-                Grid.CurrentCell = FirstVisible(row)
-                Invoke(F, Handler, Grid, New DataGridViewCellEventArgs(1, row.Index))
-                Return
-            End If
-        Next
-        Throw New Exception("row " & ID & " not in " & Grid.Name)
-    End Sub
-
-    Private Shared Function FirstVisible(ByVal Row As DataGridViewRow) As DataGridViewCell
-        Return Row.Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
-    End Function
-
     Private Shared Function Values(ByVal Combo As ComboBox) As List(Of Integer)
         Dim list As New List(Of Integer)
         For Each item As DataRowView In Combo.Items
@@ -545,14 +453,6 @@ Public Class MasterJobTests
         End Using
         Application.DoEvents()
         Assert.True(driven, GetType(T).Name & " was not shown")
-    End Sub
-
-    ''' <summary>Closes every window and clears the screens ObjectForm still holds.</summary>
-    Friend Shared Sub Forget()
-        TestSetup.CloseForms()
-        For Each fi As FieldInfo In GetType(ObjectForm).GetFields(BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
-            If TypeOf fi.GetValue(Nothing) Is Form AndAlso CType(fi.GetValue(Nothing), Form).IsDisposed Then fi.SetValue(Nothing, Nothing)
-        Next
     End Sub
 
 #End Region

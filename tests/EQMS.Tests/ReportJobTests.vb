@@ -19,7 +19,7 @@ Public Class ReportJobTests
         RunOnUiThread(
             Sub()
                 Dim d As Entered = Enter()
-                Dim main As Form = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Using dlg As New DialogAnswerer
                     ' My > Reports > Report: the signed-in employee's enquiries of this month.
                     Dim myRep As frmMyTeamReports = Open(Of frmMyTeamReports)(main, "tsmMy_ReportsMain")
@@ -50,7 +50,7 @@ Public Class ReportJobTests
         RunOnUiThread(
             Sub()
                 Dim d As Entered = Enter()
-                Dim main As Form = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Using dlg As New DialogAnswerer
                     Dim org As frmReports = Open(Of frmReports)(main, "tsmOrg_Report")
                     SelectNode(org.tvReports, "EQMS\Enquiry List")
@@ -74,7 +74,7 @@ Public Class ReportJobTests
         RunOnUiThread(
             Sub()
                 Dim d As Entered = Enter()
-                Dim main As Form = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Using dlg As New DialogAnswerer
                     ' Organization > Reports > Enquiry History: every enquiry; a click shows its details.
                     Dim hist As frmEnquiryHistory = Open(Of frmEnquiryHistory)(main, "tsmOrg_EnquiryHistory")
@@ -110,7 +110,7 @@ Public Class ReportJobTests
         RunOnUiThread(
             Sub()
                 Dim d As Entered = Enter()
-                Dim main As Form = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Dim png As String = Path.Combine(Path.GetTempPath(), "RJ_MIS_" & d.Stamp & ".png")
                 Dim mis As frmMyMIS
                 Dim chart As DataTable
@@ -168,7 +168,7 @@ Public Class ReportJobTests
                 Using dlg As New DialogAnswerer
                     mis = Open(Of frmMyMIS)(main, "tsmTM_TeamMIS")
                     mis.cboTeam.SelectedIndex = mis.cboTeam.FindStringExact("RJ Team " & d.Stamp)
-                    GetType(frmMyMIS).GetMethod("cboTeam_SelectionChangeCommitted", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(mis, New Object() {mis.cboTeam, EventArgs.Empty})
+                    Invoke(mis, "cboTeam_SelectionChangeCommitted", mis.cboTeam, EventArgs.Empty)
                     SelectNode(mis.tvMIS, "Team MIS\Enquiry\Source Wise")
                     chart = CType(Ctl(Of Infragistics.Win.UltraWinChart.UltraChart)(mis, "ucMIS").DataSource, DataTable)
                     Assert.Equal(1L, CLng(chart.Select("Source = 'RJ Src " & d.Stamp & "'").Single()("Count")))
@@ -182,7 +182,7 @@ Public Class ReportJobTests
     Public Sub J26_Dashboards_CountTheEnteredEnquiries()
         RunOnUiThread(
             Sub()
-                Dim main As Form = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Using dlg As New DialogAnswerer
                     ' My Dashboard: this month's new enquiries "count/amount" grow by the one entered.
                     Dim dash As frmMy_Dashboard = Open(Of frmMy_Dashboard)(main, "tsmMy_Dashboard")
@@ -218,7 +218,7 @@ Public Class ReportJobTests
         RunOnUiThread(
             Sub()
                 Dim d As Entered = Enter()
-                Dim main As Form = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Using dlg As New DialogAnswerer
                     Dim rep As frmMonthlyReport = Open(Of frmMonthlyReport)(main, "tsmiTeamMonthlyReport")
                     rep.cboTeam.SelectedIndex = rep.cboTeam.FindStringExact("RJ Team " & d.Stamp)
@@ -246,7 +246,7 @@ Public Class ReportJobTests
         RunOnUiThread(
             Sub()
                 Dim d As Entered = Enter()
-                Dim main As Form = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Using dlg As New DialogAnswerer
                     Dim myRep As frmMyTeamReports = Open(Of frmMyTeamReports)(main, "tsmMy_ReportsMain")
                     SelectNode(myRep.tvReports, "EQMS\Enquiry\List")
@@ -276,7 +276,7 @@ Public Class ReportJobTests
         RunOnUiThread(
             Sub()
                 Dim d As Entered = Enter()
-                Dim main As Form = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Using dlg As New DialogAnswerer
                     Dim org As frmReports = Open(Of frmReports)(main, "tsmOrg_Report")
                     SelectNode(org.tvReports, "EQMS\Enquiry List")
@@ -310,7 +310,7 @@ Public Class ReportJobTests
     ''' enquiry "adhoc".
     ''' </summary>
     Private Shared Function Enter() As Entered
-        Dim d As New Entered With {.Stamp = Guid.NewGuid().ToString("N").Substring(0, 8)}
+        Dim d As New Entered With {.Stamp = Stamp()}
         d.Name = "RJ " & d.Stamp
         Dim src As Long = NewID("usrChild", "usrcID", "INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(2, ?, 1)", "RJ Src " & d.Stamp)
         Dim typ As Long = NewID("usrChild", "usrcID", "INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(14, ?, 1)", "RJ Type " & d.Stamp)
@@ -345,55 +345,6 @@ Public Class ReportJobTests
         If Status <> 0 Then wf_ExecuteStatement("UPDATE Enquiry SET enqStatus_syscID = ?, enqStatusDate = ?, enqStatusRemarks = '' WHERE enqID = ?", Status, Format(Today, "yyyy-MM-dd"), id)
         Return id
     End Function
-
-    Private Shared Function NewID(ByVal Table As String, ByVal Key As String, ByVal Sql As String, ByVal ParamArray Values() As Object) As Long
-        wf_ExecuteStatement(Sql, Values)
-        Return CLng(wf_FillStatement("SELECT MAX(" & Key & ") FROM " & Table).Rows(0)(0))
-    End Function
-
-    ''' <summary>Signs in and takes the notice's I Agree route with a follow-up type in UsrChild, so
-    ''' the route ends at the main window.</summary>
-    Private Shared Function OpenMain() As Form
-        Forget()
-        BasCommon.gs_SessionID = ""
-        wf_ExecuteStatement("INSERT INTO usrChild (usrpID, usrcName, usrcIsActive) VALUES (?, ?, ?)", 4, "RJ Call", 1)
-        Try
-            Using dlg As New DialogAnswerer
-                TestSetup.OpenBehindNotice(TestSetup.SignIn())
-            End Using
-        Finally
-            wf_ExecuteStatement("DELETE FROM usrChild WHERE usrpID = ? AND usrcName = ?", 4, "RJ Call")
-        End Try
-        Assert.IsType(Of frmMainEnterprise)(BasCommon.ow_Main)
-        Return BasCommon.ow_Main
-    End Function
-
-    ''' <summary>Clicks the main window's menu item and returns the screen it opened.</summary>
-    Private Shared Function Open(Of T As Form)(ByVal Main As Form, ByVal Item As String) As T
-        Dim mi As ToolStripMenuItem = Menu(Main.MainMenuStrip.Items, Item)
-        Assert.NotNull(mi)
-        Assert.True(mi.Available, Item & " is not offered")
-        mi.PerformClick()
-        Application.DoEvents()
-        Return Application.OpenForms.OfType(Of T)().Last()
-    End Function
-
-    Private Shared Function Menu(ByVal Items As ToolStripItemCollection, ByVal Name As String) As ToolStripMenuItem
-        For Each mi As ToolStripMenuItem In Items.OfType(Of ToolStripMenuItem)()
-            If mi.Name = Name Then Return mi
-            Dim found As ToolStripMenuItem = Menu(mi.DropDownItems, Name)
-            If found IsNot Nothing Then Return found
-        Next
-        Return Nothing
-    End Function
-
-    ''' <summary>Disposes the windows and forgets the screens ObjectForm still holds from them.</summary>
-    Private Shared Sub Forget()
-        TestSetup.CloseForms()
-        For Each fi As FieldInfo In GetType(ObjectForm).GetFields(BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
-            If TypeOf fi.GetValue(Nothing) Is Form AndAlso CType(fi.GetValue(Nothing), Form).IsDisposed Then fi.SetValue(Nothing, Nothing)
-        Next
-    End Sub
 
     Private Shared Sub SelectNode(ByVal Tree As TreeView, ByVal Path As String)
         Dim node As TreeNode = Find(Tree.Nodes, Function(n) n.FullPath = Path)

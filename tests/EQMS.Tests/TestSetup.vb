@@ -4,11 +4,13 @@
 ' The licence stand-in refuses, so the sign-in ends at the expiry notice (frmAMCExpired, I Agree
 ' disabled); tests begin behind it, at the route its I Agree takes (OpenBehindNotice).
 ' Forms belong to the thread that made them: sign in, open and test on one STA thread
-' (RunOnUiThread); ow_Main and the default instances are that thread's.
+' (RunOnUiThread); ow_Main and the default instances are that thread's. Below them, the helpers
+' the test classes share to open screens from the menus, press their buttons and read rows.
 Imports System.Linq
 Imports System.Reflection
 Imports System.Threading
 Imports System.Windows.Forms
+Imports Infragistics.Win.UltraWinTabControl
 Imports EQMS
 
 Public Module TestSetup
@@ -29,20 +31,21 @@ Public Module TestSetup
     End Sub
 
     ''' <summary>
-    ''' Writes the INI (for Edition), opens frmLogin, types the login and presses OK. Returns the
-    ''' licence notice the sign-in opened; throws when the sign-in did not go through.
+    ''' Writes the INI (for Edition), opens frmLogin, types the login (the administrator's unless
+    ''' given) and presses OK. Returns the licence notice the sign-in opened; throws when the
+    ''' sign-in did not go through.
     ''' </summary>
-    Public Function SignIn(Optional ByVal Edition As Integer = 4) As Form
+    Public Function SignIn(Optional ByVal Edition As Integer = 4, Optional ByVal Login As String = AdminLoginID, Optional ByVal Password As String = AdminPassword) As Form
         WriteIni(Edition)
         Using dlg As New DialogAnswerer
-            Dim login As New frmLogin
-            login.Show()
+            Dim f As New frmLogin
+            f.Show()
             Application.DoEvents()
-            login.txtLoginID.Text = AdminLoginID
-            login.txtPassword.Text = AdminPassword
-            login.btnOK.PerformClick()
+            f.txtLoginID.Text = Login
+            f.txtPassword.Text = Password
+            f.btnOK.PerformClick()
             Application.DoEvents()
-            If ObjectForm.gl_EmpID <> 1 Then Throw New Exception("sign-in failed: " & String.Join(" / ", dlg.Seen))
+            If Notice() Is Nothing Then Throw New Exception("sign-in failed: " & String.Join(" / ", dlg.Seen))
         End Using
         Return Notice()
     End Function
@@ -57,20 +60,17 @@ Public Module TestSetup
 
     ''' <summary>
     ''' Closes what an earlier test left (and forgets the disposed single-instance forms), signs in
-    ''' for Edition and takes the notice's I Agree route with a follow-up type in UsrChild, so the
+    ''' for Edition (as Login if given) and takes the notice's I Agree route with a follow-up type in UsrChild, so the
     ''' route ends at the edition's main window, which is returned.
     ''' </summary>
-    Public Function OpenMainWindow(Optional ByVal Edition As Integer = 4) As Form
-        CloseForms()
-        For Each fi As FieldInfo In GetType(ObjectForm).GetFields(BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
-            If TypeOf fi.GetValue(Nothing) Is Form AndAlso CType(fi.GetValue(Nothing), Form).IsDisposed Then fi.SetValue(Nothing, Nothing)
-        Next
+    Public Function OpenMainWindow(Optional ByVal Edition As Integer = 4, Optional ByVal Login As String = AdminLoginID, Optional ByVal Password As String = AdminPassword) As Form
+        Forget()
         If TypeOf BasCommon.ObjFrmAdmin Is Form AndAlso CType(BasCommon.ObjFrmAdmin, Form).IsDisposed Then BasCommon.ObjFrmAdmin = Nothing
         BasCommon.gs_SessionID = ""
         wf_ExecuteStatement("INSERT INTO usrChild (usrpID, usrcName, usrcIsActive) VALUES (?, ?, ?)", 4, "TS Call", 1)
         Try
             Using dlg As New DialogAnswerer
-                OpenBehindNotice(SignIn(Edition))
+                OpenBehindNotice(SignIn(Edition, Login, Password))
             End Using
         Finally
             wf_ExecuteStatement("DELETE FROM usrChild WHERE usrpID = ? AND usrcName = ?", 4, "TS Call")
@@ -100,6 +100,14 @@ Public Module TestSetup
         Next
     End Sub
 
+    ''' <summary>Closes every window and forgets the disposed screens ObjectForm still holds.</summary>
+    Public Sub Forget()
+        CloseForms()
+        For Each fi As FieldInfo In GetType(ObjectForm).GetFields(BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
+            If TypeOf fi.GetValue(Nothing) Is Form AndAlso CType(fi.GetValue(Nothing), Form).IsDisposed Then fi.SetValue(Nothing, Nothing)
+        Next
+    End Sub
+
     ''' <summary>Runs the body on its own STA thread (forms and message boxes need one).</summary>
     Public Sub RunOnUiThread(ByVal body As Action)
         Dim failure As Exception = Nothing
@@ -115,6 +123,164 @@ Public Module TestSetup
         t.Join()
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
+
+    ''' <summary>A unique stamp for the names of the rows a test makes.</summary>
+    Public Function Stamp() As String
+        Return Guid.NewGuid().ToString("N").Substring(0, 8)
+    End Function
+
+    ''' <summary>The first value of the query's first row.</summary>
+    Public Function Scalar(ByVal Sql As String, ByVal ParamArray Values() As Object) As Object
+        Return wf_FillStatement(Sql, Values).Rows(0)(0)
+    End Function
+
+    ''' <summary>Runs the INSERT; returns the table's highest Key, the new row's.</summary>
+    Public Function NewID(ByVal Table As String, ByVal Key As String, ByVal Sql As String, ByVal ParamArray Values() As Object) As Long
+        wf_ExecuteStatement(Sql, Values)
+        Return CLng(wf_FillStatement("SELECT MAX(" & Key & ") FROM " & Table).Rows(0)(0))
+    End Function
+
+    ''' <summary>Runs the INSERT through the program's data layer; returns the new row's key.</summary>
+    Public Function Insert(ByVal Sql As String) As Long
+        Return clsDataStore.Access.InsertStatement(Sql)
+    End Function
+
+    ''' <summary>Clicks the main window's menu item (offered: available and enabled) and returns the screen it opened.</summary>
+    Public Function Open(Of T As Form)(ByVal Main As Form, ByVal Item As String) As T
+        Dim mi As ToolStripMenuItem = Menu(Main.MainMenuStrip.Items, Item)
+        Assert.NotNull(mi)
+        Assert.True(mi.Available AndAlso mi.Enabled, Item & " is not offered")
+        mi.PerformClick()
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    Private Function Menu(ByVal Items As ToolStripItemCollection, ByVal Name As String) As ToolStripMenuItem
+        For Each mi As ToolStripMenuItem In Items.OfType(Of ToolStripMenuItem)()
+            If mi.Name = Name Then Return mi
+            Dim found As ToolStripMenuItem = Menu(mi.DropDownItems, Name)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>A control (a WithEvents property) or a plain field of the screen, by name.</summary>
+    Public Function Field(ByVal F As Object, ByVal Name As String) As Object
+        Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.IgnoreCase
+        Dim pi As PropertyInfo = F.GetType().GetProperty(Name, Flags)
+        If pi IsNot Nothing Then Return pi.GetValue(F, Nothing)
+        Return F.GetType().GetField(Name, Flags).GetValue(F)
+    End Function
+
+    Public Function Find(ByVal F As Form, ByVal Name As String) As Control
+        Dim found() As Control = F.Controls.Find(Name, True)
+        Assert.True(found.Length > 0, "control " & Name & " not found")
+        Return found(0)
+    End Function
+
+    Public Function Box(ByVal F As Form, ByVal Name As String) As TextBox
+        Return CType(Find(F, Name), TextBox)
+    End Function
+
+    Public Function Combo(ByVal F As Form, ByVal Name As String) As ComboBox
+        Return CType(Find(F, Name), ComboBox)
+    End Function
+
+    ''' <summary>Selects the list item whose value is ID.</summary>
+    Public Sub PickValue(ByVal Cbo As ComboBox, ByVal ID As Long)
+        For i As Integer = 0 To Cbo.Items.Count - 1
+            If CLng(CType(Cbo.Items(i), DataRowView)(Cbo.ValueMember)) = ID Then
+                Cbo.SelectedIndex = i
+                Application.DoEvents()
+                Return
+            End If
+        Next
+        Throw New Exception("value " & ID & " not in " & Cbo.Name)
+    End Sub
+
+    ''' <summary>
+    ''' Presses a screen's button as the user would: a toolbar button, or a button whose tab is
+    ''' first brought to the front (a button on a hidden tab page cannot be clicked).
+    ''' </summary>
+    Public Sub Press(ByVal F As Form, ByVal Name As String)
+        Dim c As Object = Field(F, Name)
+        If TypeOf c Is ToolStripItem Then
+            Press(CType(c, ToolStripItem))
+        Else
+            Dim b As Button = CType(c, Button)
+            ShowTabOf(b)
+            b.PerformClick()
+            Application.DoEvents()
+        End If
+    End Sub
+
+    ''' <summary>Clicks a toolbar button as the user would.</summary>
+    Public Sub Press(ByVal Item As ToolStripItem)
+        Assert.True(Item.Enabled, Item.Name & " is disabled")
+        Item.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the control as the user gets to it: its tab page brought to the front, its collapsed
+    ''' group box (the Search box) expanded.
+    ''' </summary>
+    Public Sub ShowTabOf(ByVal C As Control)
+        Dim p As Control = C.Parent
+        While p IsNot Nothing
+            Dim tabs As UltraTabControl = TryCast(p.Parent, UltraTabControl)
+            If tabs IsNot Nothing Then
+                For Each t As UltraTab In tabs.Tabs
+                    If t.TabPage Is p Then t.Selected = True
+                Next
+            End If
+            If TypeOf p Is Infragistics.Win.Misc.UltraExpandableGroupBox Then CType(p, Infragistics.Win.Misc.UltraExpandableGroupBox).Expanded = True
+            p = p.Parent
+        End While
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Runs one of the object's own event handlers with the arguments given.</summary>
+    Public Sub Invoke(ByVal Target As Object, ByVal Handler As String, ByVal ParamArray Args() As Object)
+        Target.GetType().GetMethod(Handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(Target, Args)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Makes the row current at its first visible cell.</summary>
+    Public Sub CurrentRow(ByVal Grid As DataGridView, ByVal Index As Integer)
+        Grid.CurrentCell = Grid.Rows(Index).Cells.Cast(Of DataGridViewCell)().First(Function(c) c.Visible)
+    End Sub
+
+    ''' <summary>Makes the grid row whose column 0 holds the id current and runs the form's CellClick handler.</summary>
+    Public Sub ClickRow(ByVal F As Form, ByVal Grid As DataGridView, ByVal Handler As String, ByVal ID As Integer)
+        For Each row As DataGridViewRow In Grid.Rows
+            If CLng(row.Cells(0).Value) = ID Then
+                CurrentRow(Grid, row.Index)
+                Invoke(F, Handler, Grid, New DataGridViewCellEventArgs(1, row.Index))
+                Return
+            End If
+        Next
+        Throw New Exception("row " & ID & " not in " & Grid.Name)
+    End Sub
+
+    ''' <summary>The FTP site tests/run.sh starts.</summary>
+    Public Const FtpSite As String = "ftp://127.0.0.1:2121"
+
+    Public Function FtpRequest(ByVal Url As String, ByVal Method As String) As Net.FtpWebResponse
+        Dim req As Net.FtpWebRequest = CType(Net.WebRequest.Create(FtpSite & Url), Net.FtpWebRequest)
+        req.Credentials = New Net.NetworkCredential("eqms", "eqms")
+        req.Method = Method
+        Return CType(req.GetResponse(), Net.FtpWebResponse)
+    End Function
+
+    Public Function FtpExists(ByVal Url As String) As Boolean
+        Try
+            FtpRequest(Url, Net.WebRequestMethods.Ftp.ListDirectory).Close()
+            Return True
+        Catch ex As Net.WebException
+            Return False
+        End Try
+    End Function
 
     ''' <summary>
     ''' While alive, answers every modal window (message boxes, and the wizard) with Yes/OK, which

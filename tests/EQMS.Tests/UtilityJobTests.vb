@@ -22,7 +22,7 @@ Public Class UtilityJobTests
         Dim saved As DataTable = SaveSettings()
         Directory.CreateDirectory(Path.Combine(ls_Dms, "EQMS_DMS"))
         Directory.CreateDirectory(ls_Backup)
-        FtpMakeDirectory("ftp://127.0.0.1:2121/EQMS_DMS")
+        If Not FtpExists("/EQMS_DMS") Then FtpRequest("/EQMS_DMS", WebRequestMethods.Ftp.MakeDirectory).Close()
         wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscYesNo1 = ?, sscYesNo2 = ?, sscYesNo3 = ?", False, False, False)
         RunOnUiThread(
             Sub()
@@ -99,7 +99,7 @@ Public Class UtilityJobTests
                     End Using
                     ' Saved encrypted; the FTP check left no test file on the site.
                     Assert.NotEqual("secret", CStr(wf_FillStatement("SELECT sscText3 FROM SystemSettingsChild WHERE sspID = ?", 6).Rows(0)(0)))
-                    Assert.False(FtpExists("ftp://127.0.0.1:2121/EQMS_DMS/DMSTemp"))
+                    Assert.False(FtpExists("/EQMS_DMS/DMSTemp"))
 
                     ' The start loads them (modStart.wp_LoadSettings at sign-in).
                     BasCommon.SMSURL = "" : BasCommon.SMSPassword = "" : BasCommon.FTPURL = "" : BasCommon.FTPPassword = ""
@@ -306,7 +306,7 @@ Public Class UtilityJobTests
                         main.tsmOrg_Upload_Enquiry.PerformClick()
                         Dim up As frmUploadEnquiry = ObjectForm.ObjFrmUploadEnquiry
                         up.cboEmployee.SelectedIndex = up.cboEmployee.Items.Cast(Of DataRowView)().ToList().FindIndex(Function(r) CStr(r("empName")) = "Admin")
-                        Invoke(up, "cboEmployee_SelectionChangeCommitted")
+                        Invoke(up, "cboEmployee_SelectionChangeCommitted", Nothing, EventArgs.Empty)
                         Dim sheet As DataTable = NewSheet("EnquiryDate", "CustomerName", "ContactPersonName", "Address", "TelephoneNo", "MobileNo",
                                                        "Email", "Website", "EnquiryRemarks", "NextFollowupDate", "NextFollowupRemarks")
                         sheet.Rows.Add(New Date(2031, 5, 2), "UT J12 Asha", "Asha", "1 Road", "011", "9811111111", "asha@example.com", "asha.example", "wants 2", New Date(2031, 5, 9), "call")
@@ -489,7 +489,7 @@ Public Class UtilityJobTests
 #Region "Helpers"
 
     Private Shared Function NewFolder(ByVal Name As String) As String
-        Dim ls_Dir As String = Path.Combine(Path.GetTempPath(), "eqms-" & Name & "-" & Guid.NewGuid().ToString("N").Substring(0, 8))
+        Dim ls_Dir As String = Path.Combine(Path.GetTempPath(), "eqms-" & Name & "-" & Stamp())
         Directory.CreateDirectory(ls_Dir)
         Return ls_Dir
     End Function
@@ -524,10 +524,6 @@ Public Class UtilityJobTests
     ' A PictureBox has no PerformClick: raise its Click as a mouse click does.
     Private Shared Sub RaiseClick(ByVal Target As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Target, New Object() {EventArgs.Empty})
-    End Sub
-
-    Private Shared Sub Invoke(ByVal Target As Object, ByVal Handler As String)
-        Target.GetType().GetMethod(Handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Target, New Object() {Nothing, EventArgs.Empty})
     End Sub
 
     ' The table the Jet read of Sheet1 fills: one column per header, as text unless set later.
@@ -582,26 +578,6 @@ Public Class UtilityJobTests
             End Try
         Loop
         Return gateway
-    End Function
-
-    Private Shared Sub FtpMakeDirectory(ByVal Url As String)
-        If FtpExists(Url) Then Exit Sub
-        Dim req As FtpWebRequest = CType(WebRequest.Create(Url), FtpWebRequest)
-        req.Credentials = New NetworkCredential("eqms", "eqms")
-        req.Method = WebRequestMethods.Ftp.MakeDirectory
-        req.GetResponse().Close()
-    End Sub
-
-    Private Shared Function FtpExists(ByVal Url As String) As Boolean
-        Try
-            Dim req As FtpWebRequest = CType(WebRequest.Create(Url), FtpWebRequest)
-            req.Credentials = New NetworkCredential("eqms", "eqms")
-            req.Method = WebRequestMethods.Ftp.ListDirectory
-            req.GetResponse().Close()
-            Return True
-        Catch ex As WebException
-            Return False
-        End Try
     End Function
 
 #End Region
