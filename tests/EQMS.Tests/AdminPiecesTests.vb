@@ -1,11 +1,10 @@
-Imports System.Linq
 Imports System.Data.SqlClient
 Imports EQMS
 
 ''' <summary>
-''' The organisation report (frmReports) and Create Database (frmCreateDatabase) against the SQL
-''' Server stand-in, with EQMS.ini from the shared setup pointing at database EQMS. Restore and the
-''' data-version steps are AdminJobTests' (J33, J38), from their menu items.
+''' Create Database (frmCreateDatabase) against the SQL Server stand-in, with EQMS.ini from the
+''' shared setup pointing at database EQMS. The organisation report is ReportJobTests' (J23);
+''' restore and the data-version steps are AdminJobTests' (J33, J38), from their menu items.
 ''' </summary>
 <Collection("Database")>
 Public Class AdminPiecesTests
@@ -16,20 +15,6 @@ Public Class AdminPiecesTests
         lo_Conn.Open()
         Return lo_Conn
     End Function
-
-    <Fact>
-    Public Sub OrgReport_ListsEveryEmployeesEnquiries()
-        Dim ls_Name As String = "UT Org " & Stamp()
-        modStart.wf_ExecuteStatement("INSERT INTO Enquiry (enqDate, empID, enqName, enqStatus_syscID) VALUES (?, 1, ?, 0)", Date.Today, ls_Name)
-        Try
-            Dim ldt_Today As DataTable = frmReports.wf_GetReport(ReportType.Enquiry_List, Date.Today, Date.Today)
-            Assert.Contains(ldt_Today.Rows.Cast(Of DataRow)(), Function(r) CStr(r("Customer Name")) = ls_Name)
-            Dim ldt_Before As DataTable = frmReports.wf_GetReport(ReportType.Enquiry_List, Nothing, Date.Today.AddDays(-1))
-            Assert.DoesNotContain(ldt_Before.Rows.Cast(Of DataRow)(), Function(r) Not IsDBNull(r("Customer Name")) AndAlso CStr(r("Customer Name")) = ls_Name)
-        Finally
-            modStart.wf_ExecuteStatement("DELETE FROM Enquiry WHERE enqName = ?", ls_Name)
-        End Try
-    End Sub
 
     <Fact>
     Public Sub CreateDatabase_LoadsSchema_AndRefusesAnExistingName()

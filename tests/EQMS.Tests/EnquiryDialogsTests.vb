@@ -1,5 +1,5 @@
-' Tests of the enquiry sub-dialogs: closure (frmUpdateEnquiry), quotation line (frmQuotationDetail),
-' quotation viewer (frmReport) and the two link dialogs (frmEnqLink, frmFollowupLink). Each test
+' Tests of the enquiry sub-dialogs: closure (frmUpdateEnquiry), quotation line (frmQuotationDetail)
+' and quotation viewer (frmReport); the link dialogs are the J2 and J3 tests'. Each test
 ' makes the rows it needs with clsDataStore.Access, opens the dialog as its caller does (the same
 ' properties), fills its controls and runs its own handlers (toolbar buttons).
 ' Needs the SQL Server stand-in with the schema (EQMS.ini is written by TestSetup.WriteIni); message
@@ -124,54 +124,6 @@ Public Class EnquiryDialogsTests
             End Sub)
     End Sub
 
-    <Fact>
-    Public Sub LinkDialogs_AddTheLinkToTheCallersTable()
-        TestSetup.RunOnUiThread(
-            Sub()
-                TestSetup.WriteIni()
-                Dim s As String = Stamp()
-                Dim typeID As Long = Insert("INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(9, 'UT Doc " & s & "', 1)")
-
-                ' Enquiry screen: the row joins odt_EnqLink; the screen saves it later.
-                Dim enqLinks As DataTable = LinkTable(True)
-                Using f As New frmEnqLink, dlg As New TestSetup.DialogAnswerer
-                    f.StaticID = 0
-                    f.EnquiryLink = enqLinks
-                    f.Show()
-                    Application.DoEvents()
-                    Box(f, "txtFilePath").Text = "http://example.com/docs/offer-" & s & ".pdf"
-                    PickValue(Combo(f, "cboLinkType"), typeID)
-                    Box(f, "txtRemarks").Text = "O'Brien's offer"
-                    Press(f, "btnOK")
-                End Using
-                Assert.Equal(1, enqLinks.Rows.Count)
-                Assert.Equal("offer-" & s & ".pdf", CStr(enqLinks.Rows(0)("elFileName")))
-                Assert.Equal(typeID, CLng(enqLinks.Rows(0)("elType_usrcID")))
-                Assert.Equal(0L, CLng(enqLinks.Rows(0)("elID")))
-                Assert.Equal("O'Brien's offer", CStr(enqLinks.Rows(0)("elRemarks")))
-
-                ' Follow-up screen: saved at once for the enquiry and added to dt_FollowupLink.
-                Dim enqID As Long = Insert("INSERT INTO Enquiry(enqDate, enqName, empID, enqStatus_syscID) VALUES('" & Format(Today, "yyyy-MM-dd") & "', 'UT Link " & s & "', 1, 0)")
-                Dim fupLinks As DataTable = LinkTable(False)
-                Dim path As String = "C:\Docs\plan-" & s & ".doc"
-                Using f As New frmFollowupLink, dlg As New TestSetup.DialogAnswerer
-                    f.StaticID = enqID
-                    f.dt_FollowUpEnqLink = fupLinks
-                    f.Show()
-                    Application.DoEvents()
-                    Box(f, "txtFilePath").Text = path
-                    PickValue(Combo(f, "cboLinkType"), typeID)
-                    Press(f, "btnOK")
-                End Using
-                Assert.Equal(1, fupLinks.Rows.Count)
-                Assert.Equal(path, CStr(fupLinks.Rows(0)("elFilePath")))
-                Assert.Equal("plan-" & s & ".doc", CStr(fupLinks.Rows(0)("elFileName")))
-                Dim elID As Long = CLng(fupLinks.Rows(0)("elID"))
-                Assert.Equal(path, CStr(Scalar("SELECT elFilePath FROM EnquiryLink WHERE elID = " & elID & " AND enqID = " & enqID)))
-                Assert.Equal(typeID, CLng(Scalar("SELECT elType_usrcID FROM EnquiryLink WHERE elID = " & elID)))
-            End Sub)
-    End Sub
-
 #Region "Helpers"
 
     ' frmEnquiryStatus's open list (module 11), narrowed to one enquiry, as a count.
@@ -194,24 +146,6 @@ Public Class EnquiryDialogsTests
         dt.Columns.Add("Qty", GetType(Double)).DefaultValue = 0
         dt.Columns.Add("Rate", GetType(Double)).DefaultValue = 0
         dt.Columns.Add("Amount", GetType(Double)).DefaultValue = 0
-        dt.Columns.Add("IsDeleted", GetType(Boolean)).DefaultValue = False
-        Return dt
-    End Function
-
-    ' The enquiry screens' odt_EnqLink / frmFollowUp's dt_FollowupLink.
-    Private Shared Function LinkTable(ByVal enquiryScreen As Boolean) As DataTable
-        Dim dt As New DataTable
-        dt.Columns.Add("elStaticID", GetType(Int64))
-        dt.Columns("elStaticID").AutoIncrement = True
-        dt.Columns("elStaticID").AutoIncrementSeed = 1
-        dt.PrimaryKey = New DataColumn() {dt.Columns("elStaticID")}
-        dt.Columns.Add("elID", GetType(Int64)).DefaultValue = 0
-        dt.Columns.Add("enqID", GetType(Int64)).DefaultValue = 0
-        dt.Columns.Add("elDate", GetType(DateTime))
-        dt.Columns.Add("elFilePath", GetType(String)).DefaultValue = 0
-        dt.Columns.Add("elFileName", GetType(String)).DefaultValue = ""
-        dt.Columns.Add("elType_usrcID", GetType(Int64)).DefaultValue = 0
-        dt.Columns.Add("elRemarks", GetType(String)).DefaultValue = ""
         dt.Columns.Add("IsDeleted", GetType(Boolean)).DefaultValue = False
         Return dt
     End Function

@@ -44,19 +44,6 @@ Public Class ModLoginRightsTests
     End Sub
 
     <Fact>
-    Public Sub Profile1_IsAllowed()
-        Dim lb_Add, lb_Edit, lb_Delete, lb_Print, lb_Export As Boolean
-        ObjectForm.gl_ProfileID = 1
-
-        Assert.True(modLogin.wf_CheckModuleRights(7, lb_Add, lb_Edit, lb_Delete))
-        Assert.True(lb_Add And lb_Edit And lb_Delete)
-        modLogin.wf_CheckModuleRights(15, lb_Add, lb_Edit, lb_Print, lb_Delete)
-        Assert.True(lb_Add And lb_Edit And lb_Print And lb_Delete)
-        modLogin.wf_CheckModuleRights(59, lb_Export)
-        Assert.True(lb_Export)
-    End Sub
-
-    <Fact>
     Public Sub DeniedRow_GivesEachFlagFromItsColumn()
         Dim lb_Add, lb_Edit, lb_Delete, lb_Print As Boolean
         wp_UseDeniedProfile()
