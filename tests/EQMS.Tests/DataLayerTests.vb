@@ -144,70 +144,66 @@ Public Class DataLayerTests
         Return (From r As DataRow In dt.Rows Select CLng(r(0))).ToArray()
     End Function
 
-    Private Shared Function Builder() As ClsConditionBuilder
-        Return New ClsConditionBuilder
-    End Function
-
     <Fact>
     Public Sub ConditionBuilder_EachOperatorAndTypeRunsAsWhere()
         Dim cb As ClsConditionBuilder
 
         ' Dates: Date values (time of day dropped for DateType), dd/MM/yyyy text and yyyy/M/d text.
-        cb = Builder()
+        cb = New ClsConditionBuilder
         cb.Add("itmDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, New Date(2024, 3, 1, 17, 45, 0), New Date(2024, 3, 15, 8, 0, 0), True)
         Assert.Equal(New Long() {1, 2}, Ids(cb))
-        cb = Builder()
+        cb = New ClsConditionBuilder
         cb.Add("itmDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, Format(New Date(2024, 3, 2), "dd/MM/yyyy"), Format(New Date(2024, 4, 2), "dd/MM/yyyy"), True)
         Assert.Equal(New Long() {2, 3}, Ids(cb))
-        cb = Builder()
+        cb = New ClsConditionBuilder
         cb.Add("itmDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, 2024 & "/" & 4 & "/01", 2024 & "/" & 4 & "/" & 30, True)
         Assert.Equal(New Long() {3}, Ids(cb))
-        cb = Builder()
+        cb = New ClsConditionBuilder
         cb.Add("itmDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, New Date(2024, 3, 15, 23, 0, 0), , True)
         cb.Add("itmDate", ClsConditionBuilder.ComparisionOperator.LesserThanEquals, ClsConditionBuilder.DataType.DateType, New Date(2024, 4, 2), Nothing, True)
         Assert.Equal(New Long() {2, 3}, Ids(cb))
-        cb = Builder()
+        cb = New ClsConditionBuilder
         cb.Add("itmDate", ClsConditionBuilder.ComparisionOperator.GreaterThan, ClsConditionBuilder.DataType.DateType, New Date(2024, 3, 1), Nothing, True)
         cb.Add("itmDate", ClsConditionBuilder.ComparisionOperator.LesserThan, ClsConditionBuilder.DataType.DateType, New Date(2024, 4, 2), Nothing, True)
         Assert.Equal(New Long() {2}, Ids(cb))
         ' The other spellings of <= and of the date types.
         For Each op As ClsConditionBuilder.ComparisionOperator In {ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.ComparisionOperator.LessThanOrEqualTo}
             For Each dtype As ClsConditionBuilder.DataType In {ClsConditionBuilder.DataType.String, ClsConditionBuilder.DataType.DateTime, ClsConditionBuilder.DataType.DateTimeType, ClsConditionBuilder.DataType.DateInCustomFormat}
-                cb = Builder()
+                cb = New ClsConditionBuilder
                 cb.Add("itmDate", op, dtype, New Date(2024, 3, 15), Nothing, True)
                 Assert.Equal(New Long() {1, 2}, Ids(cb))
             Next
         Next
-        cb = Builder()
+        cb = New ClsConditionBuilder
         cb.Add("itmDate", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateTimeType, New Date(2024, 3, 15), Nothing, True)
         Assert.Equal(New Long() {2}, Ids(cb))
 
         ' Text expressions (flag False, 4-argument form): yyyy-MM-dd dates and HH:mm:ss times.
-        cb = Builder()
+        cb = New ClsConditionBuilder
         cb.Add("Replace(Convert(varchar,itmDate,111),'/','-')", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.DateType, New Date(2024, 3, 15))
         Assert.Equal(New Long() {2}, Ids(cb))
-        cb = Builder()
+        cb = New ClsConditionBuilder
         cb.Add("Convert(varchar,itmTime,108)", ClsConditionBuilder.ComparisionOperator.LesserThanEquals, ClsConditionBuilder.DataType.TimeType, "14:30:00", Nothing, False)
         Assert.Equal(New Long() {1, 2}, Ids(cb))
-        cb = Builder()
+        cb = New ClsConditionBuilder
         cb.Add("Convert(varchar,itmTime,108)", ClsConditionBuilder.ComparisionOperator.GreaterThan, ClsConditionBuilder.DataType.DateType, "2:30 PM", Nothing, False)
         Assert.Equal(New Long() {3}, Ids(cb))
 
         ' Numbers (including text and enum values), booleans and text.
-        cb = Builder()
+        cb = New ClsConditionBuilder
         cb.Add("itmQty", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, "12", Nothing, True)
         Assert.Equal(New Long() {2}, Ids(cb))
-        cb = Builder()
+        cb = New ClsConditionBuilder
         cb.Add("itmQty", ClsConditionBuilder.ComparisionOperator.NotEquals, ClsConditionBuilder.DataType.NumericType, DayOfWeek.Sunday, Nothing, True)
         cb.Add("itmActive", ClsConditionBuilder.ComparisionOperator.[Equals], ClsConditionBuilder.DataType.BooleanType, True, Nothing, True)
         Assert.Equal(New Long() {1}, Ids(cb))
-        cb = Builder()
+        cb = New ClsConditionBuilder
         cb.Add("itmName", ClsConditionBuilder.ComparisionOperator.Contains, ClsConditionBuilder.DataType.StringType, "Neil''s", Nothing, True)
         Assert.Equal(New Long() {2}, Ids(cb))
-        cb = Builder()
+        cb = New ClsConditionBuilder
         cb.Add("itmName", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.StringType, "Paper", Nothing, True)
         Assert.Equal(New Long() {3}, Ids(cb))
-        cb = Builder()
+        cb = New ClsConditionBuilder
         cb.Add("itmName", ClsConditionBuilder.ComparisionOperator.NotEquals, ClsConditionBuilder.DataType.StringType, "", Nothing, True)
         Assert.Equal(New Long() {1, 2, 3}, Ids(cb))
     End Sub

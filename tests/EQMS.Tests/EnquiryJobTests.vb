@@ -538,11 +538,6 @@ Public Class EnquiryJobTests
         End Using
     End Function
 
-    ''' <summary>The next T the screen shows with ShowDialog is filled and closed by Body.</summary>
-    Private Shared Sub Drive(Of T As Form)(ByVal Dlg As DialogAnswerer, ByVal Body As Action(Of T))
-        Dlg.Handlers(GetType(T)) = Sub(f) Body(CType(f, T))
-    End Sub
-
 #End Region
 
 End Class

@@ -23,8 +23,8 @@ Public Class FlowJobTests
                     dlg.Handlers(GetType(frmUpdateEnquiry)) =
                         Sub(f)
                             Dim u As frmUpdateEnquiry = CType(f, frmUpdateEnquiry)
-                            Pick(u.cboStatus, 2)
-                            Pick(u.cboReason, reasonID)
+                            PickValue(u.cboStatus, 2)
+                            PickValue(u.cboReason, reasonID)
                             u.txtRemarks.Text = "went elsewhere"
                             u.btnSave.PerformClick()
                         End Sub
@@ -71,7 +71,7 @@ Public Class FlowJobTests
                     a.MoreDetailsToolStripMenuItem.PerformClick()
                     Assert.Equal("FJ Assign " & s, shown)
                     a.grdAssginEnquiry.Rows(row).Cells(0).Value = True
-                    Pick(a.cboEmployee, empID)
+                    PickValue(a.cboEmployee, empID)
                     Invoke(a, "cboEmployee_SelectionChangeCommitted", a, EventArgs.Empty)
                     a.btnSave.PerformClick()
                     Assert.Equal(-1, RowOf(a.grdAssginEnquiry, 1, enqID))
@@ -91,10 +91,10 @@ Public Class FlowJobTests
                 Dim enqID As Long = NewEnquiry("FJ ReAssign " & s, fromID)
                 Using dlg As New TestSetup.DialogAnswerer
                     Dim r As frmReAssignEnquiry = Open(Of frmReAssignEnquiry)(main, "tsmOrg_ReAssignEnquiry")
-                    Pick(r.cboEmpolyeeFrom, fromID)
+                    PickValue(r.cboEmpolyeeFrom, fromID)
                     Invoke(r, "cboEmpolyeeFrom_SelectionChangeCommitted", r, EventArgs.Empty)
                     r.grdEnquiry.Rows(RowOf(r.grdEnquiry, 1, enqID)).Cells("Select").Value = True
-                    Pick(r.cboEmployeeTo, toID)
+                    PickValue(r.cboEmployeeTo, toID)
                     r.txtReason.Text = "on leave"
                     r.btnSave.PerformClick()
                     Assert.Contains(dlg.Seen, Function(t) t.Contains("Re Assign From  FJ From " & s & "  To  FJ To " & s))
@@ -166,7 +166,7 @@ Public Class FlowJobTests
                     dlg.Handlers(GetType(frmQuotationDetail)) =
                         Sub(f)
                             Dim d As frmQuotationDetail = CType(f, frmQuotationDetail)
-                            Pick(d.cboProduct, widget)
+                            PickValue(d.cboProduct, widget)
                             Invoke(d, "cboProduct_SelectionChangeCommitted", d, EventArgs.Empty)
                             d.txtQty.Text = "3"
                             d.btnSave.PerformClick()
@@ -174,7 +174,7 @@ Public Class FlowJobTests
                     dlg.Handlers(GetType(frmQuotationTax)) =
                         Sub(f)
                             Dim t As frmQuotationTax = CType(f, frmQuotationTax)
-                            Pick(t.cboTax, taxID)
+                            PickValue(t.cboTax, taxID)
                             Invoke(t, "cboTax_SelectionChangeCommitted", t, EventArgs.Empty)
                             t.btnSave.PerformClick()
                             ' The line chosen again brings its tax back, and Ok keeps it.
@@ -198,7 +198,7 @@ Public Class FlowJobTests
                         End Sub
 
                     Dim q As frmQuotationHeader = Open(Of frmQuotationHeader)(main, "tsmQuotation")
-                    Pick(q.cboEnquiryNo, enqID)
+                    PickValue(q.cboEnquiryNo, enqID)
                     Invoke(q, "cboEnquiryNo_SelectionChangeCommitted", q, EventArgs.Empty)
                     q.btnAdd.PerformClick()
                     q.btnAddTax.PerformClick()
@@ -308,18 +308,6 @@ Public Class FlowJobTests
     Private Shared Sub Due(ByVal EnqID As Long, ByVal RemindOn As Date)
         wf_ExecuteStatement("UPDATE Enquiry SET enqNextFupDate = ?, enqNextFupTime = ?, enqNextFupRemarks = ?, enqIsReminderNeeded = 1, enqRemindBefore_syscID = 8, enqRemindOn = ? WHERE enqID = ?",
                             Format(RemindOn, "yyyy-MM-dd"), Format(RemindOn, "yyyy-MM-dd HH:mm:00"), "call back", Format(RemindOn, "yyyy-MM-dd HH:mm:00"), EnqID)
-    End Sub
-
-    ''' <summary>Selects the list item whose value is Value (numbers compared as numbers).</summary>
-    Private Shared Sub Pick(ByVal Box As ComboBox, ByVal Value As Long)
-        For i As Integer = 0 To Box.Items.Count - 1
-            Box.SelectedIndex = i
-            If CLng(Box.SelectedValue) = Value Then
-                Application.DoEvents()
-                Return
-            End If
-        Next
-        Throw New Exception(Box.Name & " does not list " & Value)
     End Sub
 
     ''' <summary>The grid row whose cell Column holds Value, or -1.</summary>

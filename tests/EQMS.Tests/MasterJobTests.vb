@@ -107,11 +107,14 @@ Public Class MasterJobTests
                 ' Adhoc > Add: the team is picked in frmAdhocTeam and listed on the employee.
                 emp.utcEmployee.Tabs(1).Selected = True
                 Application.DoEvents()
-                Dialog(Of frmAdhocTeam)(Sub() emp.btnAddTeam.PerformClick(),
-                                        Sub(d)
-                                            d.cboTeam.SelectedValue = teamID
-                                            d.btnSave.PerformClick()
-                                        End Sub)
+                Using dlg As New DialogAnswerer
+                    Drive(Of frmAdhocTeam)(dlg,
+                        Sub(d)
+                            d.cboTeam.SelectedValue = teamID
+                            d.btnSave.PerformClick()
+                        End Sub)
+                    emp.btnAddTeam.PerformClick()
+                End Using
                 Using dlg As New DialogAnswerer
                     Press(emp.btnSave)
                     Assert.Contains(dlg.Seen, Function(t) t.Contains("Record Saved"))
@@ -416,11 +419,14 @@ Public Class MasterJobTests
     Private Shared Sub AddMember(ByVal Team As frmTeam, ByVal EmpID As Integer)
         Team.utcTeam.Tabs(1).Selected = True
         Application.DoEvents()
-        Dialog(Of FrmTeamMember)(Sub() Team.btnAdd.PerformClick(),
-                                 Sub(d)
-                                     d.cboTeamMember.SelectedValue = EmpID
-                                     d.btnSave.PerformClick()
-                                 End Sub)
+        Using dlg As New DialogAnswerer
+            Drive(Of FrmTeamMember)(dlg,
+                Sub(d)
+                    d.cboTeamMember.SelectedValue = EmpID
+                    d.btnSave.PerformClick()
+                End Sub)
+            Team.btnAdd.PerformClick()
+        End Using
         Assert.Equal(1, Team.grdTeamMember.Rows.Count)
     End Sub
 
@@ -431,29 +437,6 @@ Public Class MasterJobTests
         Next
         Return list
     End Function
-
-    ''' <summary>
-    ''' Runs Click, which shows a T with ShowDialog, and drives that dialog with Drive once it is
-    ''' shown (a timer of this thread, as DialogAnswerer does for message boxes; no DialogAnswerer
-    ''' may be alive then, or it closes the dialog first).
-    ''' </summary>
-    Private Shared Sub Dialog(Of T As Form)(ByVal Click As Action, ByVal Drive As Action(Of T))
-        Dim driven As Boolean = False
-        Using wt As New Timer With {.Interval = 50}
-            AddHandler wt.Tick, Sub()
-                                    Dim d As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
-                                    If d IsNot Nothing AndAlso d.Visible AndAlso Not driven Then
-                                        driven = True
-                                        wt.Stop()
-                                        Drive(d)
-                                    End If
-                                End Sub
-            wt.Start()
-            Click()
-        End Using
-        Application.DoEvents()
-        Assert.True(driven, GetType(T).Name & " was not shown")
-    End Sub
 
 #End Region
 

@@ -120,48 +120,30 @@ Public Class ReportJobTests
                     ' The screen opens with Status <<All>> and this month's range: today's enquiry
                     ' counts, last month's does not.
                     Assert.Equal("<<All>>", mis.cboStatus.Text)
-                    chart = CType(Ctl(Of Infragistics.Win.UltraWinChart.UltraChart)(mis, "ucMIS").DataSource, DataTable)
+                    chart = CType(Field(mis, "ucMIS").DataSource, DataTable)
                     Assert.Equal(1L, CLng(chart.Select("Source = 'RJ Src " & d.Stamp & "'").Single()("Count")))
                     Assert.Empty(dlg.Seen)
                 End Using
 
                 ' Zoom shows the same data; its Export saves the chart as a PNG (the save dialog is
-                ' answered with the file name, message boxes with OK).
+                ' answered with the file name).
                 Dim zoomed As DataTable = Nothing
-                Dim zoom As frmMISZoom = Nothing
-                Dim seen As New List(Of String)
-                Using boxes As New Timer With {.Interval = 50}, t As New Timer With {.Interval = 50}
-                    AddHandler boxes.Tick,
-                        Sub()
-                            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                If f.Modal AndAlso f.GetType().Name = "MessageBoxForm" AndAlso f.DialogResult = DialogResult.None Then
-                                    seen.Add(MessageText(f))
-                                    f.DialogResult = DialogResult.OK
-                                End If
-                            Next
+                Using dlg As New DialogAnswerer
+                    dlg.FileName = png
+                    dlg.Handlers(GetType(frmMISZoom)) =
+                        Sub(f)
+                            Dim z As frmMISZoom = CType(f, frmMISZoom)
+                            zoomed = CType(Field(z, "ucMIS").DataSource, DataTable)
+                            ' Mono's dialog refuses to start in a folder that is gone.
+                            z.sfd_MIS.InitialDirectory = Path.GetDirectoryName(png)
+                            z.tsbExport.PerformClick()
+                            z.Close()
                         End Sub
-                    AddHandler t.Tick,
-                        Sub()
-                            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                If TypeOf f Is frmMISZoom AndAlso f.Visible AndAlso zoomed Is Nothing Then
-                                    Dim z As frmMISZoom = CType(f, frmMISZoom)
-                                    zoom = z
-                                    zoomed = CType(Ctl(Of Infragistics.Win.UltraWinChart.UltraChart)(z, "ucMIS").DataSource, DataTable)
-                                    SaveAs(z.sfd_MIS, png)
-                                    z.tsbExport.PerformClick()
-                                    z.Close()
-                                End If
-                            Next
-                        End Sub
-                    boxes.Start()
-                    t.Start()
                     mis.btnZoom.PerformClick()
+                    Assert.Same(chart, zoomed)
+                    Assert.True(File.Exists(png))
+                    Assert.Contains(dlg.Seen, Function(s) s.Contains("MIS Save Sucessfully") AndAlso s.Contains(png))
                 End Using
-                ' A dialog is not disposed by its closing (the screen leaves it to the finalizer).
-                zoom.Dispose()
-                Assert.Same(chart, zoomed)
-                Assert.True(File.Exists(png))
-                Assert.Contains(seen, Function(s) s.Contains("MIS Save Sucessfully") AndAlso s.Contains(png))
                 File.Delete(png)
 
                 ' Team Manager > MIS with the team chosen: its member's enquiry of this month.
@@ -170,7 +152,7 @@ Public Class ReportJobTests
                     mis.cboTeam.SelectedIndex = mis.cboTeam.FindStringExact("RJ Team " & d.Stamp)
                     Invoke(mis, "cboTeam_SelectionChangeCommitted", mis.cboTeam, EventArgs.Empty)
                     SelectNode(mis.tvMIS, "Team MIS\Enquiry\Source Wise")
-                    chart = CType(Ctl(Of Infragistics.Win.UltraWinChart.UltraChart)(mis, "ucMIS").DataSource, DataTable)
+                    chart = CType(Field(mis, "ucMIS").DataSource, DataTable)
                     Assert.Equal(1L, CLng(chart.Select("Source = 'RJ Src " & d.Stamp & "'").Single()("Count")))
                     Assert.Empty(dlg.Seen)
                 End Using
@@ -193,7 +175,7 @@ Public Class ReportJobTests
                     Dim after() As String = dash.txtNew.Text.Split("/"c)
                     Assert.Equal(CLng(before(0)) + 1, CLng(after(0)))
                     Assert.Equal(CDbl(before(1)) + 450, CDbl(after(1)))
-                    Dim types As DataTable = CType(Ctl(Of Infragistics.Win.UltraWinChart.UltraChart)(dash, "ucOpenEnq").DataSource, DataTable)
+                    Dim types As DataTable = CType(Field(dash, "ucOpenEnq").DataSource, DataTable)
                     ' Open by type: the open enquiries of this month and last month.
                     Assert.Equal(2L, CLng(types.Select("usrcName = 'RJ Type " & d.Stamp & "'").Single()("Count")))
                     dash.Close()
@@ -382,43 +364,6 @@ Public Class ReportJobTests
         Grid.CurrentCell = Grid(0, Row)
         GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Grid, New Object() {New DataGridViewCellEventArgs(0, Row)})
         Application.DoEvents()
-    End Sub
-
-    ''' <summary>The string fields of a message box form (its message among them).</summary>
-    Private Shared Function MessageText(ByVal Box As Form) As String
-        Return String.Join(" | ", Box.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public) _
-            .Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) CStr(fi.GetValue(Box))))
-    End Function
-
-    Private Shared Function Ctl(Of T As Control)(ByVal Parent As Control, ByVal Name As String) As T
-        Return CType(Parent.Controls.Find(Name, True)(0), T)
-    End Function
-
-    ''' <summary>
-    ''' Answers the save dialog (Mono's file dialog) with FileName once it shows, in FileName's
-    ''' folder; should it stay open, cancels it, so the run never waits on it.
-    ''' </summary>
-    Private Shared Sub SaveAs(ByVal Dialog As SaveFileDialog, ByVal FileName As String)
-        Dim field = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Dialog)
-        Dim pressed As Boolean = False
-        Dim t As New Timer With {.Interval = 100}
-        Dialog.InitialDirectory = Path.GetDirectoryName(FileName)
-        AddHandler t.Tick,
-            Sub()
-                Dim box As Control = CType(field("fileNameComboBox"), Control)
-                If box Is Nothing OrElse Not box.Visible Then
-                    If pressed Then t.Stop() : t.Dispose()
-                    Return
-                End If
-                If pressed Then
-                    CType(field("cancelButton"), Button).PerformClick()
-                    Return
-                End If
-                pressed = True
-                box.Text = Path.GetFileName(FileName)
-                CType(field("openSaveButton"), Button).PerformClick()
-            End Sub
-        t.Start()
     End Sub
 
     ''' <summary>Runs the export and returns the file its message names (written, not empty).</summary>

@@ -282,6 +282,11 @@ Public Module TestSetup
         End Try
     End Function
 
+    ''' <summary>The next T the screen shows with ShowDialog is filled and closed by Body.</summary>
+    Public Sub Drive(Of T As Form)(ByVal Dlg As DialogAnswerer, ByVal Body As Action(Of T))
+        Dlg.Handlers(GetType(T)) = Sub(f) Body(CType(f, T))
+    End Sub
+
     ''' <summary>
     ''' While alive, answers every modal window (message boxes, and the wizard) with Yes/OK, which
     ''' closes it, and records its caption and texts in Seen. Under Mono a
