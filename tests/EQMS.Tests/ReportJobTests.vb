@@ -19,7 +19,7 @@ Public Class ReportJobTests
         RunOnUiThread(
             Sub()
                 Dim d As Entered = Enter()
-                Dim main As Form = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Using dlg As New DialogAnswerer
                     ' My > Reports > Report: the signed-in employee's enquiries of this month.
                     Dim myRep As frmMyTeamReports = Open(Of frmMyTeamReports)(main, "tsmMy_ReportsMain")
@@ -50,7 +50,7 @@ Public Class ReportJobTests
         RunOnUiThread(
             Sub()
                 Dim d As Entered = Enter()
-                Dim main As Form = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Using dlg As New DialogAnswerer
                     Dim org As frmReports = Open(Of frmReports)(main, "tsmOrg_Report")
                     SelectNode(org.tvReports, "EQMS\Enquiry List")
@@ -74,7 +74,7 @@ Public Class ReportJobTests
         RunOnUiThread(
             Sub()
                 Dim d As Entered = Enter()
-                Dim main As Form = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Using dlg As New DialogAnswerer
                     ' Organization > Reports > Enquiry History: every enquiry; a click shows its details.
                     Dim hist As frmEnquiryHistory = Open(Of frmEnquiryHistory)(main, "tsmOrg_EnquiryHistory")
@@ -110,7 +110,7 @@ Public Class ReportJobTests
         RunOnUiThread(
             Sub()
                 Dim d As Entered = Enter()
-                Dim main As Form = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Dim png As String = Path.Combine(Path.GetTempPath(), "RJ_MIS_" & d.Stamp & ".png")
                 Dim mis As frmMyMIS
                 Dim chart As DataTable
@@ -120,57 +120,39 @@ Public Class ReportJobTests
                     ' The screen opens with Status <<All>> and this month's range: today's enquiry
                     ' counts, last month's does not.
                     Assert.Equal("<<All>>", mis.cboStatus.Text)
-                    chart = CType(Ctl(Of Infragistics.Win.UltraWinChart.UltraChart)(mis, "ucMIS").DataSource, DataTable)
+                    chart = CType(Field(mis, "ucMIS").DataSource, DataTable)
                     Assert.Equal(1L, CLng(chart.Select("Source = 'RJ Src " & d.Stamp & "'").Single()("Count")))
                     Assert.Empty(dlg.Seen)
                 End Using
 
                 ' Zoom shows the same data; its Export saves the chart as a PNG (the save dialog is
-                ' answered with the file name, message boxes with OK).
+                ' answered with the file name).
                 Dim zoomed As DataTable = Nothing
-                Dim zoom As frmMISZoom = Nothing
-                Dim seen As New List(Of String)
-                Using boxes As New Timer With {.Interval = 50}, t As New Timer With {.Interval = 50}
-                    AddHandler boxes.Tick,
-                        Sub()
-                            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                If f.Modal AndAlso f.GetType().Name = "MessageBoxForm" AndAlso f.DialogResult = DialogResult.None Then
-                                    seen.Add(MessageText(f))
-                                    f.DialogResult = DialogResult.OK
-                                End If
-                            Next
+                Using dlg As New DialogAnswerer
+                    dlg.FileName = png
+                    dlg.Handlers(GetType(frmMISZoom)) =
+                        Sub(f)
+                            Dim z As frmMISZoom = CType(f, frmMISZoom)
+                            zoomed = CType(Field(z, "ucMIS").DataSource, DataTable)
+                            ' Mono's dialog refuses to start in a folder that is gone.
+                            z.sfd_MIS.InitialDirectory = Path.GetDirectoryName(png)
+                            z.tsbExport.PerformClick()
+                            z.Close()
                         End Sub
-                    AddHandler t.Tick,
-                        Sub()
-                            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                If TypeOf f Is frmMISZoom AndAlso f.Visible AndAlso zoomed Is Nothing Then
-                                    Dim z As frmMISZoom = CType(f, frmMISZoom)
-                                    zoom = z
-                                    zoomed = CType(Ctl(Of Infragistics.Win.UltraWinChart.UltraChart)(z, "ucMIS").DataSource, DataTable)
-                                    SaveAs(z.sfd_MIS, png)
-                                    z.tsbExport.PerformClick()
-                                    z.Close()
-                                End If
-                            Next
-                        End Sub
-                    boxes.Start()
-                    t.Start()
                     mis.btnZoom.PerformClick()
+                    Assert.Same(chart, zoomed)
+                    Assert.True(File.Exists(png))
+                    Assert.Contains(dlg.Seen, Function(s) s.Contains("MIS Save Sucessfully") AndAlso s.Contains(png))
                 End Using
-                ' A dialog is not disposed by its closing (the screen leaves it to the finalizer).
-                zoom.Dispose()
-                Assert.Same(chart, zoomed)
-                Assert.True(File.Exists(png))
-                Assert.Contains(seen, Function(s) s.Contains("MIS Save Sucessfully") AndAlso s.Contains(png))
                 File.Delete(png)
 
                 ' Team Manager > MIS with the team chosen: its member's enquiry of this month.
                 Using dlg As New DialogAnswerer
                     mis = Open(Of frmMyMIS)(main, "tsmTM_TeamMIS")
                     mis.cboTeam.SelectedIndex = mis.cboTeam.FindStringExact("RJ Team " & d.Stamp)
-                    GetType(frmMyMIS).GetMethod("cboTeam_SelectionChangeCommitted", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(mis, New Object() {mis.cboTeam, EventArgs.Empty})
+                    Invoke(mis, "cboTeam_SelectionChangeCommitted", mis.cboTeam, EventArgs.Empty)
                     SelectNode(mis.tvMIS, "Team MIS\Enquiry\Source Wise")
-                    chart = CType(Ctl(Of Infragistics.Win.UltraWinChart.UltraChart)(mis, "ucMIS").DataSource, DataTable)
+                    chart = CType(Field(mis, "ucMIS").DataSource, DataTable)
                     Assert.Equal(1L, CLng(chart.Select("Source = 'RJ Src " & d.Stamp & "'").Single()("Count")))
                     Assert.Empty(dlg.Seen)
                 End Using
@@ -182,7 +164,7 @@ Public Class ReportJobTests
     Public Sub J26_Dashboards_CountTheEnteredEnquiries()
         RunOnUiThread(
             Sub()
-                Dim main As Form = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Using dlg As New DialogAnswerer
                     ' My Dashboard: this month's new enquiries "count/amount" grow by the one entered.
                     Dim dash As frmMy_Dashboard = Open(Of frmMy_Dashboard)(main, "tsmMy_Dashboard")
@@ -193,7 +175,7 @@ Public Class ReportJobTests
                     Dim after() As String = dash.txtNew.Text.Split("/"c)
                     Assert.Equal(CLng(before(0)) + 1, CLng(after(0)))
                     Assert.Equal(CDbl(before(1)) + 450, CDbl(after(1)))
-                    Dim types As DataTable = CType(Ctl(Of Infragistics.Win.UltraWinChart.UltraChart)(dash, "ucOpenEnq").DataSource, DataTable)
+                    Dim types As DataTable = CType(Field(dash, "ucOpenEnq").DataSource, DataTable)
                     ' Open by type: the open enquiries of this month and last month.
                     Assert.Equal(2L, CLng(types.Select("usrcName = 'RJ Type " & d.Stamp & "'").Single()("Count")))
                     dash.Close()
@@ -218,7 +200,7 @@ Public Class ReportJobTests
         RunOnUiThread(
             Sub()
                 Dim d As Entered = Enter()
-                Dim main As Form = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Using dlg As New DialogAnswerer
                     Dim rep As frmMonthlyReport = Open(Of frmMonthlyReport)(main, "tsmiTeamMonthlyReport")
                     rep.cboTeam.SelectedIndex = rep.cboTeam.FindStringExact("RJ Team " & d.Stamp)
@@ -246,7 +228,7 @@ Public Class ReportJobTests
         RunOnUiThread(
             Sub()
                 Dim d As Entered = Enter()
-                Dim main As Form = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Using dlg As New DialogAnswerer
                     Dim myRep As frmMyTeamReports = Open(Of frmMyTeamReports)(main, "tsmMy_ReportsMain")
                     SelectNode(myRep.tvReports, "EQMS\Enquiry\List")
@@ -276,7 +258,7 @@ Public Class ReportJobTests
         RunOnUiThread(
             Sub()
                 Dim d As Entered = Enter()
-                Dim main As Form = OpenMain()
+                Dim main As frmMainEnterprise = OpenMainWindow()
                 Using dlg As New DialogAnswerer
                     Dim org As frmReports = Open(Of frmReports)(main, "tsmOrg_Report")
                     SelectNode(org.tvReports, "EQMS\Enquiry List")
@@ -310,7 +292,7 @@ Public Class ReportJobTests
     ''' enquiry "adhoc".
     ''' </summary>
     Private Shared Function Enter() As Entered
-        Dim d As New Entered With {.Stamp = Guid.NewGuid().ToString("N").Substring(0, 8)}
+        Dim d As New Entered With {.Stamp = Stamp()}
         d.Name = "RJ " & d.Stamp
         Dim src As Long = NewID("usrChild", "usrcID", "INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(2, ?, 1)", "RJ Src " & d.Stamp)
         Dim typ As Long = NewID("usrChild", "usrcID", "INSERT INTO usrChild(usrpID, usrcName, usrcIsActive) VALUES(14, ?, 1)", "RJ Type " & d.Stamp)
@@ -345,55 +327,6 @@ Public Class ReportJobTests
         If Status <> 0 Then wf_ExecuteStatement("UPDATE Enquiry SET enqStatus_syscID = ?, enqStatusDate = ?, enqStatusRemarks = '' WHERE enqID = ?", Status, Format(Today, "yyyy-MM-dd"), id)
         Return id
     End Function
-
-    Private Shared Function NewID(ByVal Table As String, ByVal Key As String, ByVal Sql As String, ByVal ParamArray Values() As Object) As Long
-        wf_ExecuteStatement(Sql, Values)
-        Return CLng(wf_FillStatement("SELECT MAX(" & Key & ") FROM " & Table).Rows(0)(0))
-    End Function
-
-    ''' <summary>Signs in and takes the notice's I Agree route with a follow-up type in UsrChild, so
-    ''' the route ends at the main window.</summary>
-    Private Shared Function OpenMain() As Form
-        Forget()
-        BasCommon.gs_SessionID = ""
-        wf_ExecuteStatement("INSERT INTO usrChild (usrpID, usrcName, usrcIsActive) VALUES (?, ?, ?)", 4, "RJ Call", 1)
-        Try
-            Using dlg As New DialogAnswerer
-                TestSetup.OpenBehindNotice(TestSetup.SignIn())
-            End Using
-        Finally
-            wf_ExecuteStatement("DELETE FROM usrChild WHERE usrpID = ? AND usrcName = ?", 4, "RJ Call")
-        End Try
-        Assert.IsType(Of frmMainEnterprise)(BasCommon.ow_Main)
-        Return BasCommon.ow_Main
-    End Function
-
-    ''' <summary>Clicks the main window's menu item and returns the screen it opened.</summary>
-    Private Shared Function Open(Of T As Form)(ByVal Main As Form, ByVal Item As String) As T
-        Dim mi As ToolStripMenuItem = Menu(Main.MainMenuStrip.Items, Item)
-        Assert.NotNull(mi)
-        Assert.True(mi.Available, Item & " is not offered")
-        mi.PerformClick()
-        Application.DoEvents()
-        Return Application.OpenForms.OfType(Of T)().Last()
-    End Function
-
-    Private Shared Function Menu(ByVal Items As ToolStripItemCollection, ByVal Name As String) As ToolStripMenuItem
-        For Each mi As ToolStripMenuItem In Items.OfType(Of ToolStripMenuItem)()
-            If mi.Name = Name Then Return mi
-            Dim found As ToolStripMenuItem = Menu(mi.DropDownItems, Name)
-            If found IsNot Nothing Then Return found
-        Next
-        Return Nothing
-    End Function
-
-    ''' <summary>Disposes the windows and forgets the screens ObjectForm still holds from them.</summary>
-    Private Shared Sub Forget()
-        TestSetup.CloseForms()
-        For Each fi As FieldInfo In GetType(ObjectForm).GetFields(BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
-            If TypeOf fi.GetValue(Nothing) Is Form AndAlso CType(fi.GetValue(Nothing), Form).IsDisposed Then fi.SetValue(Nothing, Nothing)
-        Next
-    End Sub
 
     Private Shared Sub SelectNode(ByVal Tree As TreeView, ByVal Path As String)
         Dim node As TreeNode = Find(Tree.Nodes, Function(n) n.FullPath = Path)
@@ -431,43 +364,6 @@ Public Class ReportJobTests
         Grid.CurrentCell = Grid(0, Row)
         GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Grid, New Object() {New DataGridViewCellEventArgs(0, Row)})
         Application.DoEvents()
-    End Sub
-
-    ''' <summary>The string fields of a message box form (its message among them).</summary>
-    Private Shared Function MessageText(ByVal Box As Form) As String
-        Return String.Join(" | ", Box.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public) _
-            .Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) CStr(fi.GetValue(Box))))
-    End Function
-
-    Private Shared Function Ctl(Of T As Control)(ByVal Parent As Control, ByVal Name As String) As T
-        Return CType(Parent.Controls.Find(Name, True)(0), T)
-    End Function
-
-    ''' <summary>
-    ''' Answers the save dialog (Mono's file dialog) with FileName once it shows, in FileName's
-    ''' folder; should it stay open, cancels it, so the run never waits on it.
-    ''' </summary>
-    Private Shared Sub SaveAs(ByVal Dialog As SaveFileDialog, ByVal FileName As String)
-        Dim field = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Dialog)
-        Dim pressed As Boolean = False
-        Dim t As New Timer With {.Interval = 100}
-        Dialog.InitialDirectory = Path.GetDirectoryName(FileName)
-        AddHandler t.Tick,
-            Sub()
-                Dim box As Control = CType(field("fileNameComboBox"), Control)
-                If box Is Nothing OrElse Not box.Visible Then
-                    If pressed Then t.Stop() : t.Dispose()
-                    Return
-                End If
-                If pressed Then
-                    CType(field("cancelButton"), Button).PerformClick()
-                    Return
-                End If
-                pressed = True
-                box.Text = Path.GetFileName(FileName)
-                CType(field("openSaveButton"), Button).PerformClick()
-            End Sub
-        t.Start()
     End Sub
 
     ''' <summary>Runs the export and returns the file its message names (written, not empty).</summary>
