@@ -82,17 +82,11 @@ Module BasCommon
         replacespecialchr = CStr(str)
     End Function
     ''' <summary>
-    ''' Trimmed text of a box with apostrophes doubled for a quoted SQL literal.
+    ''' The box as a number (0 when empty).
     ''' </summary>
-    Public Function wf_Text(ByVal Box As TextBox) As String
-        Return Trim(Box.Text).Replace("'", "''")
-    End Function
-    ''' <summary>
-    ''' The box as an SQL number (0 when empty), written with a decimal point.
-    ''' </summary>
-    Public Function wf_Number(ByVal Box As TextBox) As String
-        If Trim(Box.Text) = "" Then Return "0"
-        Return CDbl(Trim(Box.Text)).ToString(Globalization.CultureInfo.InvariantCulture)
+    Public Function wf_Number(ByVal Box As TextBox) As Double
+        If Trim(Box.Text) = "" Then Return 0
+        Return CDbl(Trim(Box.Text))
     End Function
     ''' <summary>
     ''' The last part of a path or address (the whole text when it ends in a separator).

@@ -54,20 +54,34 @@ Public Class clsDataStore
         Return lo_Con
     End Function
 
-    Private Shared Function wf_Command(ByVal Con As DbConnection, ByVal Trans As DbTransaction, ByVal SQL As String) As DbCommand
+    Private Shared Function wf_Command(ByVal Con As DbConnection, ByVal Trans As DbTransaction, ByVal SQL As String, ByVal ParamArray Values() As Object) As DbCommand
         Dim lo_Cmd As DbCommand = Con.CreateCommand()
+        Dim lo_Parameter As DbParameter
+        ' Values bind to the ? placeholders in order: SQL Server's parameters are named, so each ?
+        ' becomes @p0, @p1, ...; OleDb takes ? as it stands.
+        If TypeOf Con Is SqlConnection Then
+            For li_Index As Integer = 0 To Values.Length - 1
+                SQL = Replace(SQL, "?", "@p" & li_Index, 1, 1)
+            Next
+        End If
         lo_Cmd.CommandText = SQL
         lo_Cmd.CommandType = CommandType.Text
         If Trans IsNot Nothing Then lo_Cmd.Transaction = Trans
+        For li_Index As Integer = 0 To Values.Length - 1
+            lo_Parameter = lo_Cmd.CreateParameter()
+            lo_Parameter.ParameterName = "@p" & li_Index
+            lo_Parameter.Value = Values(li_Index)
+            lo_Cmd.Parameters.Add(lo_Parameter)
+        Next
         Return lo_Cmd
     End Function
 
     ' DataAdapter.Fill into the given table: columns matched by name, missing ones added, the
     ' table's own AutoIncrement columns left to number the rows, nothing cleared.
-    Private Shared Sub wp_Fill(ByVal SQL As String, ByVal dt As DataTable)
+    Friend Shared Sub wp_Fill(ByVal SQL As String, ByVal dt As DataTable, ByVal ParamArray Values() As Object)
         Dim lo_Adapter As DbDataAdapter
         Using lo_Con As DbConnection = wf_OpenConnection()
-            Using lo_Cmd As DbCommand = wf_Command(lo_Con, Nothing, SQL)
+            Using lo_Cmd As DbCommand = wf_Command(lo_Con, Nothing, SQL, Values)
                 If TypeOf lo_Con Is SqlConnection Then
                     lo_Adapter = New SqlDataAdapter(CType(lo_Cmd, SqlCommand))
                 Else
@@ -80,23 +94,23 @@ Public Class clsDataStore
         End Using
     End Sub
 
-    Private Shared Function wf_Scalar(ByVal Con As DbConnection, ByVal Trans As DbTransaction, ByVal SQL As String) As Object
-        Using lo_Cmd As DbCommand = wf_Command(Con, Trans, SQL)
+    Private Shared Function wf_Scalar(ByVal Con As DbConnection, ByVal Trans As DbTransaction, ByVal SQL As String, ByVal ParamArray Values() As Object) As Object
+        Using lo_Cmd As DbCommand = wf_Command(Con, Trans, SQL, Values)
             Return lo_Cmd.ExecuteScalar()
         End Using
     End Function
 
-    Private Shared Function wf_Execute(ByVal Con As DbConnection, ByVal Trans As DbTransaction, ByVal SQL As String) As Long
-        Using lo_Cmd As DbCommand = wf_Command(Con, Trans, SQL)
+    Private Shared Function wf_Execute(ByVal Con As DbConnection, ByVal Trans As DbTransaction, ByVal SQL As String, ByVal ParamArray Values() As Object) As Long
+        Using lo_Cmd As DbCommand = wf_Command(Con, Trans, SQL, Values)
             Return lo_Cmd.ExecuteNonQuery()
         End Using
     End Function
 
     ' Runs the INSERT and reads the key it generated on the same connection (and transaction):
     ' @@IDENTITY works on both SQL Server and Jet 4. 0 when the table has no identity column.
-    Private Shared Function wf_Insert(ByVal Con As DbConnection, ByVal Trans As DbTransaction, ByVal SQL As String) As Long
+    Private Shared Function wf_Insert(ByVal Con As DbConnection, ByVal Trans As DbTransaction, ByVal SQL As String, ByVal ParamArray Values() As Object) As Long
         Dim lo_Key As Object
-        wf_Execute(Con, Trans, SQL)
+        wf_Execute(Con, Trans, SQL, Values)
         lo_Key = wf_Scalar(Con, Trans, "SELECT @@IDENTITY")
         If lo_Key Is Nothing OrElse IsDBNull(lo_Key) Then Return 0
         Return CLng(lo_Key)
@@ -131,16 +145,16 @@ Public Class clsDataStore
         ''' First column of the first row, as the engine returns it: DBNull.Value for a NULL,
         ''' Nothing when there is no row. The caller converts.
         ''' </summary>
-        Public Shared Function GetSingleValue(ByVal SQL As String) As Object
+        Public Shared Function GetSingleValue(ByVal SQL As String, ByVal ParamArray Values() As Object) As Object
             Using lo_Con As DbConnection = wf_OpenConnection()
-                Return wf_Scalar(lo_Con, Nothing, SQL)
+                Return wf_Scalar(lo_Con, Nothing, SQL, Values)
             End Using
         End Function
 
         ''' <summary>Rows affected.</summary>
-        Public Shared Function UpdateStatement(ByVal SQL As String) As Long
+        Public Shared Function UpdateStatement(ByVal SQL As String, ByVal ParamArray Values() As Object) As Long
             Using lo_Con As DbConnection = wf_OpenConnection()
-                Return wf_Execute(lo_Con, Nothing, SQL)
+                Return wf_Execute(lo_Con, Nothing, SQL, Values)
             End Using
         End Function
 
@@ -152,9 +166,9 @@ Public Class clsDataStore
         End Function
 
         ''' <summary>The new identity (AutoNumber) of the inserted row.</summary>
-        Public Shared Function InsertStatement(ByVal SQL As String) As Long
+        Public Shared Function InsertStatement(ByVal SQL As String, ByVal ParamArray Values() As Object) As Long
             Using lo_Con As DbConnection = wf_OpenConnection()
-                Return wf_Insert(lo_Con, Nothing, SQL)
+                Return wf_Insert(lo_Con, Nothing, SQL, Values)
             End Using
         End Function
 
@@ -209,13 +223,13 @@ Public Class clsDataStore
             End Sub
 
             ''' <summary>The new identity of the inserted row, read inside the transaction.</summary>
-            Public Function InsertStatement(ByVal SQL As String) As Long
-                Return wf_Insert(wo_Connection, wo_Transaction, SQL)
+            Public Function InsertStatement(ByVal SQL As String, ByVal ParamArray Values() As Object) As Long
+                Return wf_Insert(wo_Connection, wo_Transaction, SQL, Values)
             End Function
 
             ''' <summary>Rows affected.</summary>
-            Public Function UpdateStatement(ByVal SQL As String) As Long
-                Return wf_Execute(wo_Connection, wo_Transaction, SQL)
+            Public Function UpdateStatement(ByVal SQL As String, ByVal ParamArray Values() As Object) As Long
+                Return wf_Execute(wo_Connection, wo_Transaction, SQL, Values)
             End Function
 
             ''' <summary>Rows affected.</summary>

@@ -49,9 +49,9 @@ Public Class frmCustomer
     Private Sub wp_Add() Implements IMaster.wp_Add
         Try
             wl_CusID = clsDataStore.Access.InsertStatement(" INSERT INTO Customer(cusName, cusContactPerson, cusAddress, cusTelNo, cusMobileNo, cusEmail, cusWebsite, cusType_usrcID, cusRegion_usrcID, cusIsActive)" & _
-                        " VALUES('" & wf_Text(txtName) & "', '" & wf_Text(txtContactPerson) & "', '" & wf_Text(txtAddress) & "', '" & _
-                        wf_Text(txtTelNo) & "', '" & wf_Text(txtMobileNo) & "', '" & wf_Text(txtEmail) & "', '" & wf_Text(txtWebsite) & "', " & _
-                        wf_LookupID(cboCustType) & ", " & wf_LookupID(cboRegion) & ", " & ClsValueParser.BooleanValue(chkIsActive.Checked) & ")")
+                        " VALUES(?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", Trim(txtName.Text), Trim(txtContactPerson.Text), Trim(txtAddress.Text), _
+                        Trim(txtTelNo.Text), Trim(txtMobileNo.Text), Trim(txtEmail.Text), Trim(txtWebsite.Text), _
+                        wf_LookupID(cboCustType), wf_LookupID(cboRegion), ClsValueParser.BooleanValue(chkIsActive.Checked))
 
             MsgBox("Record Saved !", MsgBoxStyle.Information, "EQMS")
             wp_Fill()
@@ -63,11 +63,10 @@ Public Class frmCustomer
 
     Private Sub wp_Edit() Implements IMaster.wp_Edit
         Try
-            clsDataStore.Access.UpdateStatement(" UPDATE Customer SET cusName = '" & wf_Text(txtName) & "', cusContactPerson = '" & wf_Text(txtContactPerson) & _
-                        "', cusAddress = '" & wf_Text(txtAddress) & "', cusTelNo = '" & wf_Text(txtTelNo) & "', cusMobileNo = '" & wf_Text(txtMobileNo) & _
-                        "', cusEmail = '" & wf_Text(txtEmail) & "', cusWebsite = '" & wf_Text(txtWebsite) & _
-                        "', cusType_usrcID = " & wf_LookupID(cboCustType) & ", cusRegion_usrcID = " & wf_LookupID(cboRegion) & _
-                        ", cusIsActive = " & ClsValueParser.BooleanValue(chkIsActive.Checked) & " WHERE cusID = " & wl_CusID)
+            clsDataStore.Access.UpdateStatement(" UPDATE Customer SET cusName = ?, cusContactPerson = ?, cusAddress = ?, cusTelNo = ?, cusMobileNo = ?, cusEmail = ?," & _
+                        " cusWebsite = ?, cusType_usrcID = ?, cusRegion_usrcID = ?, cusIsActive = ? WHERE cusID = ?", Trim(txtName.Text), Trim(txtContactPerson.Text), _
+                        Trim(txtAddress.Text), Trim(txtTelNo.Text), Trim(txtMobileNo.Text), Trim(txtEmail.Text), Trim(txtWebsite.Text), _
+                        wf_LookupID(cboCustType), wf_LookupID(cboRegion), ClsValueParser.BooleanValue(chkIsActive.Checked), wl_CusID)
 
             MsgBox("Record Saved !", MsgBoxStyle.Information, "EQMS")
             wp_Fill()
@@ -212,10 +211,8 @@ Public Class frmCustomer
     ''' Counts other customers with the same name; the row being edited is excluded.
     ''' </summary>
     Private Function wf_DuplicateName() As Long
-        Dim ls_SQL As String
         Try
-            ls_SQL = "SELECT COUNT(1) FROM Customer WHERE cusName ='" & wf_Text(txtName) & "' AND cusID <> " & wl_CusID
-            Return CLng(clsDataStore.Access.GetSingleValue(ls_SQL))
+            Return CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(1) FROM Customer WHERE cusName = ? AND cusID <> ?", Trim(txtName.Text), wl_CusID))
         Catch Exp As Exception
             MsgBox(Exp.Message, MsgBoxStyle.Critical, "wf_DuplicateName()")
         End Try

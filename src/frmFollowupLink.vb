@@ -60,8 +60,7 @@ Public Class frmFollowupLink
         End If
         errProvider.SetError(txtFilePath, "")
         ' The same link is added once per enquiry.
-        If CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(1) FROM EnquiryLink WHERE enqID = " & wl_enqID & _
-                                                   " AND elFilePath = '" & Trim(txtFilePath.Text).Replace("'", "''") & "'")) > 0 Then
+        If CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(1) FROM EnquiryLink WHERE enqID = ? AND elFilePath = ?", wl_enqID, Trim(txtFilePath.Text))) > 0 Then
             MsgBox(Trim(txtFilePath.Text) & " is already added.", MsgBoxStyle.Information, "EQMS")
             Return False
         End If
@@ -77,9 +76,8 @@ Public Class frmFollowupLink
         Dim ldr_Row As DataRow
         If Not IsNothing(cboLinkType.SelectedValue) Then ll_TypeID = CLng(cboLinkType.SelectedValue)
 
-        ll_elID = clsDataStore.Access.InsertStatement("INSERT INTO EnquiryLink(enqID,elFileName,elDate,elType_usrcID,elRemarks,elFilePath)" & _
-                                                      " VALUES(" & wl_enqID & ",'" & ls_Name.Replace("'", "''") & "','" & Format(dtpLinkDate.Value, "yyyy-MM-dd") & "'," & _
-                                                      ll_TypeID & ",'" & ls_Remarks.Replace("'", "''") & "','" & ls_Path.Replace("'", "''") & "')")
+        ll_elID = clsDataStore.Access.InsertStatement("INSERT INTO EnquiryLink(enqID,elFileName,elDate,elType_usrcID,elRemarks,elFilePath) VALUES(?, ?, ?, ?, ?, ?)", _
+                                                      wl_enqID, ls_Name, Format(dtpLinkDate.Value, "yyyy-MM-dd"), ll_TypeID, ls_Remarks, ls_Path)
         ldr_Row = dt_FollowupLink.NewRow
         ldr_Row("elID") = ll_elID
         ldr_Row("enqID") = wl_enqID

@@ -54,9 +54,8 @@ Public Class frmProduct
 
     Private Sub wp_Add() Implements IMaster.wp_Add
         Try
-            wl_ProdID = clsDataStore.Access.InsertStatement(" INSERT INTO Product(prodName, prodCode, prodDescription, prodPrice, prodIsActive) VALUES('" & _
-                        wf_Text(txtName) & "', '" & wf_Text(txtCode) & "', '" & wf_Text(txtDescription) & "', " & wf_Number(txtPrice) & ", " & _
-                        ClsValueParser.BooleanValue(chkIsActive.Checked) & ")")
+            wl_ProdID = clsDataStore.Access.InsertStatement(" INSERT INTO Product(prodName, prodCode, prodDescription, prodPrice, prodIsActive) VALUES(?, ?, ?, ?, ?)", _
+                        Trim(txtName.Text), Trim(txtCode.Text), Trim(txtDescription.Text), wf_Number(txtPrice), ClsValueParser.BooleanValue(chkIsActive.Checked))
 
             MsgBox("Record Saved !", MsgBoxStyle.Information, "EQMS")
             wp_Fill()
@@ -68,9 +67,8 @@ Public Class frmProduct
 
     Private Sub wp_Edit() Implements IMaster.wp_Edit
         Try
-            clsDataStore.Access.UpdateStatement(" UPDATE Product SET prodName = '" & wf_Text(txtName) & "', prodCode = '" & wf_Text(txtCode) & _
-                        "', prodDescription = '" & wf_Text(txtDescription) & "', prodPrice = " & wf_Number(txtPrice) & _
-                        ", prodIsActive = " & ClsValueParser.BooleanValue(chkIsActive.Checked) & " WHERE prodID = " & wl_ProdID)
+            clsDataStore.Access.UpdateStatement(" UPDATE Product SET prodName = ?, prodCode = ?, prodDescription = ?, prodPrice = ?, prodIsActive = ? WHERE prodID = ?", _
+                        Trim(txtName.Text), Trim(txtCode.Text), Trim(txtDescription.Text), wf_Number(txtPrice), ClsValueParser.BooleanValue(chkIsActive.Checked), wl_ProdID)
 
             MsgBox("Record Saved !", MsgBoxStyle.Information, "EQMS")
             wp_Fill()
@@ -165,10 +163,8 @@ Public Class frmProduct
     ''' Counts other products with the same name; the row being edited is excluded.
     ''' </summary>
     Private Function wf_DuplicateName() As Long
-        Dim ls_SQL As String
         Try
-            ls_SQL = "SELECT COUNT(1) FROM Product WHERE prodName ='" & wf_Text(txtName) & "' AND prodID <> " & wl_ProdID
-            Return CLng(clsDataStore.Access.GetSingleValue(ls_SQL))
+            Return CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(1) FROM Product WHERE prodName = ? AND prodID <> ?", Trim(txtName.Text), wl_ProdID))
         Catch Exp As Exception
             MsgBox(Exp.Message, MsgBoxStyle.Critical, "wf_DuplicateName()")
         End Try

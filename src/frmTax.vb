@@ -63,9 +63,8 @@ Public Class frmTax
 
     Private Sub wp_Add() Implements IMaster.wp_Add
         Try
-            wl_TaxID = clsDataStore.Access.InsertStatement(" INSERT INTO Tax(taxName, taxPercentage, taxAmount, taxAddDeduct, taxIsActive) VALUES('" & _
-                        wf_Text(txtName) & "', " & wf_Number(txtPercentage) & ", " & wf_Number(txtAmount) & ", " & _
-                        ClsValueParser.BooleanValue(rdoAdd.Checked) & ", " & ClsValueParser.BooleanValue(chkIsActive.Checked) & ")")
+            wl_TaxID = clsDataStore.Access.InsertStatement(" INSERT INTO Tax(taxName, taxPercentage, taxAmount, taxAddDeduct, taxIsActive) VALUES(?, ?, ?, ?, ?)", _
+                        Trim(txtName.Text), wf_Number(txtPercentage), wf_Number(txtAmount), ClsValueParser.BooleanValue(rdoAdd.Checked), ClsValueParser.BooleanValue(chkIsActive.Checked))
 
             MsgBox("Record Saved !", MsgBoxStyle.Information, "EQMS")
             wp_Fill()
@@ -77,9 +76,8 @@ Public Class frmTax
 
     Private Sub wp_Edit() Implements IMaster.wp_Edit
         Try
-            clsDataStore.Access.UpdateStatement(" UPDATE Tax SET taxName = '" & wf_Text(txtName) & "', taxPercentage = " & wf_Number(txtPercentage) & _
-                        ", taxAmount = " & wf_Number(txtAmount) & ", taxAddDeduct = " & ClsValueParser.BooleanValue(rdoAdd.Checked) & _
-                        ", taxIsActive = " & ClsValueParser.BooleanValue(chkIsActive.Checked) & " WHERE taxID = " & wl_TaxID)
+            clsDataStore.Access.UpdateStatement(" UPDATE Tax SET taxName = ?, taxPercentage = ?, taxAmount = ?, taxAddDeduct = ?, taxIsActive = ? WHERE taxID = ?", _
+                        Trim(txtName.Text), wf_Number(txtPercentage), wf_Number(txtAmount), ClsValueParser.BooleanValue(rdoAdd.Checked), ClsValueParser.BooleanValue(chkIsActive.Checked), wl_TaxID)
 
             MsgBox("Record Saved !", MsgBoxStyle.Information, "EQMS")
             wp_Fill()
@@ -181,10 +179,8 @@ Public Class frmTax
     ''' Counts other taxes with the same name; the row being edited is excluded.
     ''' </summary>
     Private Function wf_DuplicateName() As Long
-        Dim ls_SQL As String
         Try
-            ls_SQL = "SELECT COUNT(1) FROM Tax WHERE taxName ='" & wf_Text(txtName) & "' AND taxID <> " & wl_TaxID
-            Return CLng(clsDataStore.Access.GetSingleValue(ls_SQL))
+            Return CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(1) FROM Tax WHERE taxName = ? AND taxID <> ?", Trim(txtName.Text), wl_TaxID))
         Catch Exp As Exception
             MsgBox(Exp.Message, MsgBoxStyle.Critical, "wf_DuplicateName()")
         End Try

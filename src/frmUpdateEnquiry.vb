@@ -133,33 +133,30 @@ Public Class frmUpdateEnquiry
         Dim ll_Status As Long
         Dim lb_Booked As Boolean
         Dim ls_SQL As String
+        Dim lo_Values As New List(Of Object)
         Dim ldr_Row As DataRow
         Try
             ll_Status = CLng(cboStatus.SelectedValue)
             lb_Booked = (ll_Status = StatusBooked)
 
-            ls_SQL = "UPDATE Enquiry SET enqStatus_syscID = " & ll_Status & _
-                     ", enqStatusDate = '" & Format(dtpStatusDate.Value, "yyyy-MM-dd") & "'" & _
-                     ", enqReason_usrcID = " & wf_ComboValue(cboReason) & _
-                     ", enqStatusRemarks = '" & wf_Text(txtRemarks) & "'"
+            ls_SQL = "UPDATE Enquiry SET enqStatus_syscID = ?, enqStatusDate = ?, enqReason_usrcID = ?, enqStatusRemarks = ?"
+            lo_Values.AddRange(New Object() {ll_Status, Format(dtpStatusDate.Value, "yyyy-MM-dd"), wf_ComboValue(cboReason), wf_Text(txtRemarks)})
             If lb_Booked Then
-                ls_SQL &= ", enqBookedAmount = " & Val(txtBookedAmount.Text) & _
-                          ", enqIncentive = " & Val(txtIncentive.Text) & _
-                          ", enqPaymentType_usrcID = " & wf_ComboValue(cboPaymentType) & _
-                          ", enqBankName = '" & wf_Text(txtBankName) & "'" & _
-                          ", enqChequeNo = '" & wf_Text(txtChequeNo) & "'" & _
-                          ", enqAmountPaid = " & Val(txtAmountPaid.Text) & _
-                          ", enqPaymentDate = " & IIf(dtpPaymentDate.Checked, "'" & Format(dtpPaymentDate.Value, "yyyy-MM-dd") & "'", "NULL") & _
-                          ", enqPaymentRemark = '" & wf_Text(txtPaymentRemark) & "'"
+                ls_SQL &= ", enqBookedAmount = ?, enqIncentive = ?, enqPaymentType_usrcID = ?, enqBankName = ?, enqChequeNo = ?" & _
+                          ", enqAmountPaid = ?, enqPaymentDate = ?, enqPaymentRemark = ?"
+                lo_Values.AddRange(New Object() {Val(txtBookedAmount.Text), Val(txtIncentive.Text), wf_ComboValue(cboPaymentType), wf_Text(txtBankName), _
+                                   wf_Text(txtChequeNo), Val(txtAmountPaid.Text), IIf(dtpPaymentDate.Checked, Format(dtpPaymentDate.Value, "yyyy-MM-dd"), DBNull.Value), _
+                                   wf_Text(txtPaymentRemark)})
             Else
                 ls_SQL &= ", enqBookedAmount = 0, enqIncentive = 0, enqPaymentType_usrcID = 0, enqBankName = '', enqChequeNo = ''" & _
                           ", enqAmountPaid = 0, enqPaymentDate = NULL, enqPaymentRemark = ''"
             End If
             ' Only an enquiry that is still open is closed.
-            ls_SQL &= " WHERE enqID = " & wl_enqID & " AND enqStatus_syscID = 0"
+            ls_SQL &= " WHERE enqID = ? AND enqStatus_syscID = 0"
+            lo_Values.Add(wl_enqID)
 
             lo_Trans.BeginTransaction()
-            If lo_Trans.UpdateStatement(ls_SQL) = 0 Then
+            If lo_Trans.UpdateStatement(ls_SQL, lo_Values.ToArray()) = 0 Then
                 lo_Trans.RollbackTransaction()
                 MsgBox("Enquiry No. " & wl_enqID & " is already closed.", MsgBoxStyle.Information, "EQMS")
                 Exit Sub
@@ -167,9 +164,8 @@ Public Class frmUpdateEnquiry
             lo_Trans.DeleteStatement("DELETE FROM OrderProduct WHERE enqID = " & wl_enqID)
             If lb_Booked Then
                 For Each ldr_Row In wdt_Product.Rows
-                    lo_Trans.InsertStatement("INSERT INTO OrderProduct(enqID, prodID, opQuantity, opRate, opAmount) VALUES(" & wl_enqID & "," & _
-                                             ldr_Row("prodID") & "," & Val(ldr_Row("opQuantity") & "") & "," & Val(ldr_Row("opRate") & "") & "," & _
-                                             Val(ldr_Row("opAmount") & "") & ")")
+                    lo_Trans.InsertStatement("INSERT INTO OrderProduct(enqID, prodID, opQuantity, opRate, opAmount) VALUES(?, ?, ?, ?, ?)", wl_enqID, _
+                                             ldr_Row("prodID"), Val(ldr_Row("opQuantity") & ""), Val(ldr_Row("opRate") & ""), Val(ldr_Row("opAmount") & ""))
                 Next
             End If
             lo_Trans.CommitTransaction()
@@ -287,7 +283,7 @@ Public Class frmUpdateEnquiry
     End Function
 
     Private Function wf_Text(ByVal txt As TextBox) As String
-        Return Mid(Trim(txt.Text), 1, 255).Replace("'", "''")
+        Return Mid(Trim(txt.Text), 1, 255)
     End Function
 #End Region
 

@@ -1,7 +1,3 @@
-Imports System.Data.Common
-Imports System.Data.OleDb
-Imports System.Data.SqlClient
-
 ''' <summary>
 ''' The start after sign-in: the employee check, the version and the settings the screens read
 ''' from BasCommon, the session id kept in Employee.usrSessionID and the route to the edition's
@@ -138,17 +134,7 @@ Module modStart
     ''' </summary>
     Public Function wf_FillStatement(ByVal Sql As String, ByVal ParamArray Values() As Object) As DataTable
         Dim ldt_Result As New DataTable
-
-        Using lo_Command As DbCommand = wf_NewCommand(Sql, Values)
-            Try
-                lo_Command.Connection.Open()
-                Using lo_Reader As DbDataReader = lo_Command.ExecuteReader()
-                    ldt_Result.Load(lo_Reader)
-                End Using
-            Finally
-                lo_Command.Connection.Dispose()
-            End Try
-        End Using
+        clsDataStore.wp_Fill(Sql, ldt_Result, Values)
         Return ldt_Result
     End Function
 
@@ -157,39 +143,7 @@ Module modStart
     ''' number of rows it touched.
     ''' </summary>
     Public Function wf_ExecuteStatement(ByVal Sql As String, ByVal ParamArray Values() As Object) As Integer
-        Using lo_Command As DbCommand = wf_NewCommand(Sql, Values)
-            Try
-                lo_Command.Connection.Open()
-                Return lo_Command.ExecuteNonQuery()
-            Finally
-                lo_Command.Connection.Dispose()
-            End Try
-        End Using
-    End Function
-
-    ''' <summary>
-    ''' A command on clsDataStore's engine and connection (it offers no parameters): SQL Server's
-    ''' parameters are named, so each ? becomes @p0, @p1, ...; OleDb takes ? in order.
-    ''' </summary>
-    Private Function wf_NewCommand(ByVal Sql As String, ByVal Values() As Object) As DbCommand
-        Dim lo_Command As DbCommand
-        Dim lo_Parameter As DbParameter
-
-        If clsDataStore.wf_IsSQLServer() Then
-            For li_Index As Integer = 0 To Values.Length - 1
-                Sql = Replace(Sql, "?", "@p" & li_Index, 1, 1)
-            Next
-            lo_Command = New SqlCommand(Sql, New SqlConnection(clsDataStore.wf_ConnectionString()))
-        Else
-            lo_Command = New OleDbCommand(Sql, New OleDbConnection(clsDataStore.wf_ConnectionString()))
-        End If
-        For li_Index As Integer = 0 To Values.Length - 1
-            lo_Parameter = lo_Command.CreateParameter()
-            lo_Parameter.ParameterName = "@p" & li_Index
-            lo_Parameter.Value = Values(li_Index)
-            lo_Command.Parameters.Add(lo_Parameter)
-        Next
-        Return lo_Command
+        Return CInt(clsDataStore.Access.UpdateStatement(Sql, Values))
     End Function
 #End Region
 
