@@ -159,9 +159,9 @@ Public Class clsDataStore
         End Function
 
         ''' <summary>Rows affected.</summary>
-        Public Shared Function DeleteStatement(ByVal SQL As String) As Long
+        Public Shared Function DeleteStatement(ByVal SQL As String, ByVal ParamArray Values() As Object) As Long
             Using lo_Con As DbConnection = wf_OpenConnection()
-                Return wf_Execute(lo_Con, Nothing, SQL)
+                Return wf_Execute(lo_Con, Nothing, SQL, Values)
             End Using
         End Function
 
@@ -233,8 +233,8 @@ Public Class clsDataStore
             End Function
 
             ''' <summary>Rows affected.</summary>
-            Public Function DeleteStatement(ByVal SQL As String) As Long
-                Return wf_Execute(wo_Connection, wo_Transaction, SQL)
+            Public Function DeleteStatement(ByVal SQL As String, ByVal ParamArray Values() As Object) As Long
+                Return wf_Execute(wo_Connection, wo_Transaction, SQL, Values)
             End Function
 
             ''' <summary>As Access.GetSingleValue, but on the transaction's connection.</summary>

@@ -82,7 +82,7 @@ Public Class frmCustomer
     Private Sub wp_Delete() Implements IMaster.wp_Delete
         Dim ll_Count As Integer
         Try
-            ll_Count = clsDataStore.Access.DeleteStatement("DELETE FROM Customer WHERE cusID=" & wl_CusID)
+            ll_Count = clsDataStore.Access.DeleteStatement("DELETE FROM Customer WHERE cusID = ?", wl_CusID)
             If ll_Count > 0 Then
                 MsgBox("Record Deleted Succesfully.", MsgBoxStyle.Information)
                 wp_Fill()
@@ -111,7 +111,7 @@ Public Class frmCustomer
         Dim ldt_Customer As DataTable
         Try
             Cursor = Cursors.WaitCursor
-            ldt_Customer = clsDataStore.Access.FillStatement("SELECT cusName, cusContactPerson, cusAddress, cusTelNo, cusMobileNo, cusEmail, cusWebsite, cusType_usrcID, cusRegion_usrcID, cusIsActive FROM Customer WHERE cusID=" & wl_CusID)
+            ldt_Customer = wf_FillStatement("SELECT cusName, cusContactPerson, cusAddress, cusTelNo, cusMobileNo, cusEmail, cusWebsite, cusType_usrcID, cusRegion_usrcID, cusIsActive FROM Customer WHERE cusID = ?", wl_CusID)
             If ldt_Customer.Rows.Count > 0 Then
                 With ldt_Customer.Rows(0)
                     txtName.Text = CStr(IIf(IsDBNull(.Item("cusName")), "", .Item("cusName")))
@@ -199,9 +199,7 @@ Public Class frmCustomer
     End Sub
 
     Private Sub wp_FillLookup(ByVal Combo As ComboBox, ByVal UsrpID As Integer)
-        Dim ls_SQL As String
-        ls_SQL = "SELECT usrcID, usrcName FROM usrChild WHERE usrpID = " & UsrpID & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
-        Combo.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
+        Combo.DataSource = wf_FillStatement("SELECT usrcID, usrcName FROM usrChild WHERE usrpID = ? AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC", UsrpID)
         Combo.DisplayMember = "usrcName"
         Combo.ValueMember = "usrcID"
         If Combo.Items.Count > 0 Then Combo.SelectedIndex = 0 : Combo.SelectedIndex = -1

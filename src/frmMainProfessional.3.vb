@@ -475,10 +475,8 @@ Partial Public Class frmMainProfessional
                     folderDlg.ShowDialog()
                     ls_BackupPath = folderDlg.SelectedPath
                     If ls_BackupPath <> "" Then
-                        clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscYesNo1 = " & ClsValueParser.BooleanValue(True) & _
-                                                            " WHERE sspID = " & eSystemSettingsParent.Backup)
-                        clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscText1 = '" & ls_BackupPath.Replace("'", "''") & "'" & _
-                                                            " WHERE sspID = " & CStr(eSystemSettingsParent.Backup))
+                        clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscYesNo1 = ? WHERE sspID = ?", ClsValueParser.BooleanValue(True), CInt(eSystemSettingsParent.Backup))
+                        clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscText1 = ? WHERE sspID = ?", ls_BackupPath, CInt(eSystemSettingsParent.Backup))
                         BackupPath = ls_BackupPath
                         wp_DMSBackup(ls_BackupPath)
                     Else

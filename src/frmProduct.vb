@@ -84,7 +84,7 @@ Public Class frmProduct
     Private Sub wp_Delete() Implements IMaster.wp_Delete
         Dim ll_Count As Integer
         Try
-            ll_Count = clsDataStore.Access.DeleteStatement("DELETE FROM Product WHERE prodID=" & wl_ProdID)
+            ll_Count = clsDataStore.Access.DeleteStatement("DELETE FROM Product WHERE prodID = ?", wl_ProdID)
             If ll_Count > 0 Then
                 MsgBox("Record Deleted Succesfully.", MsgBoxStyle.Information)
                 wp_Fill()
@@ -107,7 +107,7 @@ Public Class frmProduct
         Dim ldt_Product As DataTable
         Try
             Cursor = Cursors.WaitCursor
-            ldt_Product = clsDataStore.Access.FillStatement("SELECT prodName, prodCode, prodDescription, prodPrice, prodIsActive FROM Product WHERE prodID=" & wl_ProdID)
+            ldt_Product = wf_FillStatement("SELECT prodName, prodCode, prodDescription, prodPrice, prodIsActive FROM Product WHERE prodID = ?", wl_ProdID)
             If ldt_Product.Rows.Count > 0 Then
                 With ldt_Product.Rows(0)
                     txtName.Text = CStr(IIf(IsDBNull(.Item("prodName")), "", .Item("prodName")))

@@ -156,7 +156,7 @@ Public Class frmQuotationDetail
         Dim ldt_Product As DataTable
         Try
             If IsNothing(cboProduct.SelectedValue) Then Exit Sub
-            ldt_Product = clsDataStore.Access.FillStatement("SELECT prodPrice, prodDescription FROM Product WHERE prodID = " & cboProduct.SelectedValue)
+            ldt_Product = wf_FillStatement("SELECT prodPrice, prodDescription FROM Product WHERE prodID = ?", cboProduct.SelectedValue)
             If ldt_Product.Rows.Count > 0 Then
                 txtRate.Text = Val(ldt_Product.Rows(0)("prodPrice") & "")
                 txtDescription.Text = ldt_Product.Rows(0)("prodDescription") & ""

@@ -46,11 +46,11 @@ Public Class frmReport
         Dim li_No As Integer
         Dim ls_Rule As String = New String("-"c, 80)
 
-        ldt_Header = clsDataStore.Access.FillStatement("SELECT QuotationHeader.qhID, QuotationHeader.qhNo, QuotationHeader.qhDate, QuotationHeader.enqID," & _
-                                                       " QuotationHeader.qhName, QuotationHeader.qhAddress, QuotationHeader.qhGrossAmount, QuotationHeader.qhTaxAmount," & _
-                                                       " QuotationHeader.qhNetAmount, Enquiry.enqContactPerson, Enquiry.enqTelephone, Enquiry.enqMoblie, Enquiry.enqEmail" & _
-                                                       " FROM QuotationHeader LEFT JOIN Enquiry ON QuotationHeader.enqID = Enquiry.enqID" & _
-                                                       " WHERE QuotationHeader.qhID = " & wl_QhID)
+        ldt_Header = wf_FillStatement("SELECT QuotationHeader.qhID, QuotationHeader.qhNo, QuotationHeader.qhDate, QuotationHeader.enqID," & _
+                                      " QuotationHeader.qhName, QuotationHeader.qhAddress, QuotationHeader.qhGrossAmount, QuotationHeader.qhTaxAmount," & _
+                                      " QuotationHeader.qhNetAmount, Enquiry.enqContactPerson, Enquiry.enqTelephone, Enquiry.enqMoblie, Enquiry.enqEmail" & _
+                                      " FROM QuotationHeader LEFT JOIN Enquiry ON QuotationHeader.enqID = Enquiry.enqID" & _
+                                      " WHERE QuotationHeader.qhID = ?", wl_QhID)
         If ldt_Header.Rows.Count = 0 Then
             btnPrint.Enabled = False
             Return "Quotation No. " & wl_QhID & " is not found."
@@ -75,10 +75,10 @@ Public Class frmReport
         lsb.AppendLine(ls_Rule)
         lsb.AppendLine("No. " & "Product".PadRight(30) & "Unit".PadRight(8) & "Qty".PadLeft(10) & "Rate".PadLeft(13) & "Amount".PadLeft(15))
         lsb.AppendLine(ls_Rule)
-        ldt_Rows = clsDataStore.Access.FillStatement("SELECT Product.prodName, QuotationDetails.qdDescription, QuotationDetails.qdUnit, QuotationDetails.qdQty," & _
-                                                     " QuotationDetails.qdRate, QuotationDetails.qdAmount FROM QuotationDetails LEFT JOIN Product" & _
-                                                     " ON QuotationDetails.prodID = Product.prodID WHERE QuotationDetails.qhID = " & wl_QhID & _
-                                                     " ORDER BY QuotationDetails.qdID")
+        ldt_Rows = wf_FillStatement("SELECT Product.prodName, QuotationDetails.qdDescription, QuotationDetails.qdUnit, QuotationDetails.qdQty," & _
+                                    " QuotationDetails.qdRate, QuotationDetails.qdAmount FROM QuotationDetails LEFT JOIN Product" & _
+                                    " ON QuotationDetails.prodID = Product.prodID WHERE QuotationDetails.qhID = ?" & _
+                                    " ORDER BY QuotationDetails.qdID", wl_QhID)
         li_No = 0
         For Each ldr_Line As DataRow In ldt_Rows.Rows
             li_No += 1
@@ -90,9 +90,9 @@ Public Class frmReport
         lsb.AppendLine("Gross Amount".PadLeft(65) & wf_Number(ldr("qhGrossAmount")).PadLeft(15))
 
         ' Taxes: added or deducted (Tax.taxAddDeduct).
-        ldt_Rows = clsDataStore.Access.FillStatement("SELECT Tax.taxName, Tax.taxAddDeduct, QuotationTax.qtaxPercentage, QuotationTax.qtaxAmount" & _
-                                                     " FROM QuotationTax LEFT JOIN Tax ON QuotationTax.taxID = Tax.taxID WHERE QuotationTax.qhID = " & wl_QhID & _
-                                                     " ORDER BY QuotationTax.qtaxID")
+        ldt_Rows = wf_FillStatement("SELECT Tax.taxName, Tax.taxAddDeduct, QuotationTax.qtaxPercentage, QuotationTax.qtaxAmount" & _
+                                    " FROM QuotationTax LEFT JOIN Tax ON QuotationTax.taxID = Tax.taxID WHERE QuotationTax.qhID = ?" & _
+                                    " ORDER BY QuotationTax.qtaxID", wl_QhID)
         For Each ldr_Tax As DataRow In ldt_Rows.Rows
             Dim ls_Sign As String = IIf(IsDBNull(ldr_Tax("taxAddDeduct")) OrElse CBool(ldr_Tax("taxAddDeduct")), "(+) ", "(-) ")
             lsb.AppendLine((ls_Sign & ldr_Tax("taxName") & " @ " & wf_Number(ldr_Tax("qtaxPercentage")) & " %").PadLeft(65) & wf_Number(ldr_Tax("qtaxAmount")).PadLeft(15))
@@ -102,7 +102,7 @@ Public Class frmReport
         lsb.AppendLine(ls_Rule)
 
         ' Terms and conditions
-        ldt_Rows = clsDataStore.Access.FillStatement("SELECT qtTerms FROM QuotationTerms WHERE qhID = " & wl_QhID & " ORDER BY qtID")
+        ldt_Rows = wf_FillStatement("SELECT qtTerms FROM QuotationTerms WHERE qhID = ? ORDER BY qtID", wl_QhID)
         If ldt_Rows.Rows.Count > 0 Then
             lsb.AppendLine()
             lsb.AppendLine("Terms & Conditions")

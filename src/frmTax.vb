@@ -93,7 +93,7 @@ Public Class frmTax
     Private Sub wp_Delete() Implements IMaster.wp_Delete
         Dim ll_Count As Integer
         Try
-            ll_Count = clsDataStore.Access.DeleteStatement("DELETE FROM Tax WHERE taxID=" & wl_TaxID)
+            ll_Count = clsDataStore.Access.DeleteStatement("DELETE FROM Tax WHERE taxID = ?", wl_TaxID)
             If ll_Count > 0 Then
                 MsgBox("Record Deleted Succesfully.", MsgBoxStyle.Information)
                 wp_Fill()
@@ -116,7 +116,7 @@ Public Class frmTax
         Dim ldt_Tax As DataTable
         Try
             Cursor = Cursors.WaitCursor
-            ldt_Tax = clsDataStore.Access.FillStatement("SELECT taxName, taxPercentage, taxAmount, taxAddDeduct, taxIsActive FROM Tax WHERE taxID=" & wl_TaxID)
+            ldt_Tax = wf_FillStatement("SELECT taxName, taxPercentage, taxAmount, taxAddDeduct, taxIsActive FROM Tax WHERE taxID = ?", wl_TaxID)
             If ldt_Tax.Rows.Count > 0 Then
                 With ldt_Tax.Rows(0)
                     txtName.Text = CStr(IIf(IsDBNull(.Item("taxName")), "", .Item("taxName")))

@@ -90,7 +90,7 @@ Public Class frmUpdateEnquiry
     Public Sub wp_Retrieve() Implements ITransaction.wp_Retrieve
         Dim ldt_Enquiry As DataTable
         Try
-            ldt_Enquiry = clsDataStore.Access.FillStatement("SELECT enqID, enqName, enqDate, enqStatus_syscID FROM Enquiry WHERE enqID = " & wl_enqID)
+            ldt_Enquiry = wf_FillStatement("SELECT enqID, enqName, enqDate, enqStatus_syscID FROM Enquiry WHERE enqID = ?", wl_enqID)
             If ldt_Enquiry.Rows.Count = 0 Then
                 MsgBox("Enquiry No. " & wl_enqID & " is not found.", MsgBoxStyle.Exclamation, "EQMS")
                 btnSave.Enabled = False
@@ -161,7 +161,7 @@ Public Class frmUpdateEnquiry
                 MsgBox("Enquiry No. " & wl_enqID & " is already closed.", MsgBoxStyle.Information, "EQMS")
                 Exit Sub
             End If
-            lo_Trans.DeleteStatement("DELETE FROM OrderProduct WHERE enqID = " & wl_enqID)
+            lo_Trans.DeleteStatement("DELETE FROM OrderProduct WHERE enqID = ?", wl_enqID)
             If lb_Booked Then
                 For Each ldr_Row In wdt_Product.Rows
                     lo_Trans.InsertStatement("INSERT INTO OrderProduct(enqID, prodID, opQuantity, opRate, opAmount) VALUES(?, ?, ?, ?, ?)", wl_enqID, _
@@ -216,8 +216,8 @@ Public Class frmUpdateEnquiry
                 cboReason.DataSource = Nothing
             Else
                 ll_Status = CLng(cboStatus.SelectedValue)
-                cboReason.DataSource = clsDataStore.Access.FillStatement("SELECT usrcID, usrcName FROM usrChild WHERE usrpID = " & (BookedReasonParent - 1 + ll_Status) & _
-                                                                        " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName")
+                cboReason.DataSource = wf_FillStatement("SELECT usrcID, usrcName FROM usrChild WHERE usrpID = ? AND usrcIsActive = " & _
+                                                   ClsValueParser.BooleanValue(True) & " ORDER BY usrcName", BookedReasonParent - 1 + ll_Status)
                 cboReason.DisplayMember = "usrcName"
                 cboReason.ValueMember = "usrcID"
                 cboReason.SelectedIndex = -1
