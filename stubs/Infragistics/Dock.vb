@@ -15,7 +15,7 @@ Namespace Infragistics.Win.UltraWinDock
         Implements ISupportInitialize
 
         Private ReadOnly mDockAreas As DockAreasCollection
-        Private ReadOnly mControlPanes As ControlPanesCollection
+        Private ReadOnly mControlPanes As New ControlPanesCollection()
         Private mInit As Integer
 
         Public Property CaptionButtonStyle As UIElementButtonStyle
@@ -35,7 +35,6 @@ Namespace Infragistics.Win.UltraWinDock
 
         Public Sub New()
             mDockAreas = New DockAreasCollection(Me)
-            mControlPanes = New ControlPanesCollection(Me)
         End Sub
 
         Public Sub New(container As IContainer)
@@ -166,13 +165,11 @@ Namespace Infragistics.Win.UltraWinDock
 
         Private ReadOnly mPanes As New DockablePanesCollection()
         Private ReadOnly mDefaultSettings As New PaneSettings()
-        Friend ReadOnly DockedLocation As DockedLocation
 
         Public Property DockedBefore As Guid
         Public Property UnfilledSize As Size
 
         Public Sub New(location As DockedLocation, id As Guid)
-            DockedLocation = location
         End Sub
 
         Public ReadOnly Property Panes As DockablePanesCollection
@@ -251,7 +248,6 @@ Namespace Infragistics.Win.UltraWinDock
 
     Public Class DockAreasCollection
         Private ReadOnly mOwner As UltraDockManager
-        Private ReadOnly mList As New List(Of DockAreaPane)
 
         Friend Sub New(owner As UltraDockManager)
             mOwner = owner
@@ -259,8 +255,6 @@ Namespace Infragistics.Win.UltraWinDock
 
         Public Sub AddRange(areas As DockAreaPane())
             For Each a As DockAreaPane In areas
-                a.Manager = mOwner
-                mList.Add(a)
                 For Each p As DockablePaneBase In a.Panes.All
                     p.Manager = mOwner
                     Dim cp As DockableControlPane = TryCast(p, DockableControlPane)
@@ -271,12 +265,7 @@ Namespace Infragistics.Win.UltraWinDock
     End Class
 
     Public Class ControlPanesCollection
-        Private ReadOnly mOwner As UltraDockManager
         Private ReadOnly mList As New List(Of DockableControlPane)
-
-        Friend Sub New(owner As UltraDockManager)
-            mOwner = owner
-        End Sub
 
         Default Public ReadOnly Property Item(index As Integer) As DockableControlPane
             Get

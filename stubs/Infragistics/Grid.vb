@@ -12,12 +12,6 @@ Namespace Infragistics.Win.UltraWinGrid
 
     Public Class InitializeLayoutEventArgs
         Inherits EventArgs
-
-        Private ReadOnly mLayout As UltraGridLayout
-
-        Friend Sub New(layout As UltraGridLayout)
-            mLayout = layout
-        End Sub
     End Class
 
     Public Class UltraGrid
@@ -89,9 +83,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Friend Function CellValue(rowIndex As Integer, key As String) As Object
             If mList Is Nothing OrElse mProps Is Nothing Then Return Nothing
-            Dim pd As PropertyDescriptor = mProps.Find(key, True)
-            If pd Is Nothing Then Throw New ArgumentException("Key not found: " & key, "key")
-            Return pd.GetValue(mList(rowIndex))
+            Return mProps.Find(key, True).GetValue(mList(rowIndex))
         End Function
 
         Private Sub Bind()
@@ -144,7 +136,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Next
 
             If mDataSource IsNot Nothing Then
-                RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(mLayout))
+                RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs())
             End If
         End Sub
 
@@ -165,7 +157,6 @@ Namespace Infragistics.Win.UltraWinGrid
 
     ''' <summary>The grid's layout: its bands and display settings.</summary>
     Public Class UltraGridLayout
-        Private ReadOnly mGrid As UltraGrid
         Private ReadOnly mBands As BandsCollection
         Private ReadOnly mSerializer As BandsSerializer
         Private ReadOnly mGroupByBox As New GroupByBox()
@@ -173,7 +164,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Private mAppearance As Appearance
 
         Friend Sub New(grid As UltraGrid)
-            mGrid = grid
             mBands = New BandsCollection(grid)
             mSerializer = New BandsSerializer(mBands)
         End Sub
@@ -239,7 +229,6 @@ Namespace Infragistics.Win.UltraWinGrid
         ''' <summary>A designer-declared band replaces the first band; its columns become design templates.</summary>
         Friend Sub SetDesignBand(band As UltraGridBand)
             band.Grid = mGrid
-            band.Summaries.Band = band
             For Each c As UltraGridColumn In band.Columns.All
                 band.AddDesignColumn(c)
             Next
@@ -262,18 +251,15 @@ Namespace Infragistics.Win.UltraWinGrid
 
     Public Class UltraGridBand
         Private ReadOnly mColumns As ColumnsCollection
-        Private ReadOnly mSummaries As SummarySettingsCollection
+        Private ReadOnly mSummaries As New SummarySettingsCollection()
         Private ReadOnly mDesign As New Dictionary(Of String, UltraGridColumn)(StringComparer.OrdinalIgnoreCase)
         Friend Grid As UltraGrid
-        Friend ReadOnly Key As String
 
         Public Property SummaryFooterCaption As String
         Public Property UseRowLayout As Boolean
 
         Public Sub New(key As String, parentIndex As Integer)
-            Me.Key = key
             mColumns = New ColumnsCollection(Me)
-            mSummaries = New SummarySettingsCollection(Me)
         End Sub
 
         Public ReadOnly Property Columns As ColumnsCollection
@@ -451,11 +437,6 @@ Namespace Infragistics.Win.UltraWinGrid
 
     Public Class SummarySettingsCollection
         Private ReadOnly mList As New List(Of SummarySettings)
-        Friend Band As UltraGridBand
-
-        Friend Sub New(band As UltraGridBand)
-            Me.Band = band
-        End Sub
 
         Default Public ReadOnly Property Item(index As Integer) As SummarySettings
             Get
@@ -464,7 +445,7 @@ Namespace Infragistics.Win.UltraWinGrid
         End Property
 
         Public Function Add(summaryType As SummaryType, column As UltraGridColumn) As SummarySettings
-            Dim s As New SummarySettings(summaryType, column)
+            Dim s As New SummarySettings(column)
             mList.Add(s)
             Return s
         End Function
@@ -483,11 +464,9 @@ Namespace Infragistics.Win.UltraWinGrid
     ''' <summary>A summary (e.g. a column total) of a band; the exporter writes its value under the rows.</summary>
     Public Class SummarySettings
         Private mAppearance As Appearance
-        Friend ReadOnly SummaryType As SummaryType
         Friend ReadOnly Column As UltraGridColumn
 
-        Friend Sub New(t As SummaryType, c As UltraGridColumn)
-            SummaryType = t
+        Friend Sub New(c As UltraGridColumn)
             Column = c
         End Sub
 

@@ -93,7 +93,6 @@ Namespace Infragistics.Win.UltraWinSchedule
 
     Public Class Appointment
         Friend ReadOnly StartDateTime As Date
-        Friend ReadOnly EndDateTime As Date
 
         Public Property BarColor As Color
         Public Property DataKey As Object
@@ -102,7 +101,6 @@ Namespace Infragistics.Win.UltraWinSchedule
 
         Public Sub New(startDateTime As Date, endDateTime As Date)
             Me.StartDateTime = startDateTime
-            Me.EndDateTime = endDateTime
         End Sub
     End Class
 

@@ -68,7 +68,6 @@ Namespace Infragistics.Win.UltraWinTabControl
                 Return mSelected
             End Get
             Set(value As UltraTab)
-                If value IsNot Nothing AndAlso value.TabControl IsNot Me Then Return
                 mSelected = value
                 LayoutPages()
                 Invalidate()
@@ -87,7 +86,7 @@ Namespace Infragistics.Win.UltraWinTabControl
 
         Friend Sub TabsChanged()
             mVisibleTabs.Refresh()
-            If mSelected Is Nothing OrElse Not mTabs.Contains(mSelected) Then mSelected = FirstVisible()
+            If mSelected Is Nothing Then mSelected = FirstVisible()
             LayoutPages()
             Invalidate()
         End Sub
@@ -194,7 +193,6 @@ Namespace Infragistics.Win.UltraWinTabControl
             End Get
             Set(value As UltraTabPageControl)
                 mTabPage = value
-                If value IsNot Nothing Then value.Tab = Me
                 If TabControl IsNot Nothing Then TabControl.LayoutPages()
             End Set
         End Property
@@ -215,12 +213,7 @@ Namespace Infragistics.Win.UltraWinTabControl
                 Return TabControl IsNot Nothing AndAlso TabControl.SelectedTab Is Me
             End Get
             Set(value As Boolean)
-                If TabControl Is Nothing Then Return
-                If value Then
-                    TabControl.SelectedTab = Me
-                ElseIf TabControl.SelectedTab Is Me Then
-                    TabControl.SelectedTab = Nothing
-                End If
+                If value Then TabControl.SelectedTab = Me
             End Set
         End Property
     End Class
@@ -228,7 +221,6 @@ Namespace Infragistics.Win.UltraWinTabControl
     ''' <summary>The page (container of controls) belonging to one tab.</summary>
     Public Class UltraTabPageControl
         Inherits Control
-        Friend Tab As UltraTab
 
         Public Sub New()
             SetStyle(ControlStyles.OptimizedDoubleBuffer Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.UserPaint, True)
@@ -270,18 +262,12 @@ Namespace Infragistics.Win.UltraWinTabControl
             mOwner.TabsChanged()
         End Sub
 
-        Friend Function Contains(t As UltraTab) As Boolean
-            Return mList.Contains(t)
-        End Function
-
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return mList.GetEnumerator()
         End Function
     End Class
 
     Public Class VisibleTabsCollection
-        Implements IEnumerable
-
         Private ReadOnly mOwner As UltraTabControl
         Private mList As New List(Of UltraTab)
 
@@ -302,10 +288,6 @@ Namespace Infragistics.Win.UltraWinTabControl
                 Return mList(index)
             End Get
         End Property
-
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return mList.GetEnumerator()
-        End Function
     End Class
 
     Public Enum UltraTabControlStyle
