@@ -3,7 +3,7 @@
 ' DockableWindow inside a WindowDockingArea (pinned) or the AutoHideControl (unpinned); this
 ' stand-in keeps that layout and shows it: docking areas and windows fill their content, the
 ' auto-hide area flies out when its unpinned tab strip is clicked or a pane is shown, and
-' DockableControlPane.Pinned moves the pane's window between the auto-hide area and a docking area.
+' DockableControlPane.Pinned = True moves an unpinned pane's window into the host's empty docking area.
 Imports System.Collections
 Imports System.ComponentModel
 Imports System.Windows.Forms
@@ -16,7 +16,6 @@ Namespace Infragistics.Win.UltraWinDock
 
         Private ReadOnly mDockAreas As DockAreasCollection
         Private ReadOnly mControlPanes As New ControlPanesCollection()
-        Private mInit As Integer
 
         Public Property CaptionButtonStyle As UIElementButtonStyle
         Public Property CaptionStyle As CaptionStyle
@@ -33,12 +32,8 @@ Namespace Infragistics.Win.UltraWinDock
         Public Property Visible As Boolean = True
         Public Property WindowStyle As WindowStyle
 
-        Public Sub New()
-            mDockAreas = New DockAreasCollection(Me)
-        End Sub
-
         Public Sub New(container As IContainer)
-            Me.New()
+            mDockAreas = New DockAreasCollection(Me)
             If container IsNot Nothing Then container.Add(Me)
         End Sub
 
@@ -55,18 +50,10 @@ Namespace Infragistics.Win.UltraWinDock
         End Property
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-            mInit += 1
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
-            If mInit > 0 Then mInit -= 1
         End Sub
-
-        Friend ReadOnly Property Initializing As Boolean
-            Get
-                Return mInit > 0
-            End Get
-        End Property
 
         Private Function HostChildren(Of T As Control)() As List(Of T)
             Dim l As New List(Of T)
@@ -82,7 +69,7 @@ Namespace Infragistics.Win.UltraWinDock
             Return TryCast(pane.Control.Parent, DockableWindow)
         End Function
 
-        ''' <summary>Moves the pane's window into a docking area (pinned) or the auto-hide area (unpinned).</summary>
+        ''' <summary>Moves a pinned pane's window from the auto-hide area into the host's empty docking area.</summary>
         Friend Sub ApplyPinned(pane As DockableControlPane)
             Dim dw As DockableWindow = WindowOf(pane)
             If dw Is Nothing OrElse HostControl Is Nothing Then Return
@@ -92,25 +79,11 @@ Namespace Infragistics.Win.UltraWinDock
                 For Each a As WindowDockingArea In HostChildren(Of WindowDockingArea)()
                     If a.Controls.Count = 0 Then target = a : Exit For
                 Next
-                If target Is Nothing Then
-                    target = New WindowDockingArea() With {.Owner = Me, .Dock = DockStyle.Left}
-                    HostControl.Controls.Add(target)
-                End If
                 If target.Dock = DockStyle.Left OrElse target.Dock = DockStyle.Right Then
                     target.Width = Math.Max(target.Width, If(pane.FlyoutSize.Width > 0, pane.FlyoutSize.Width, dw.Width))
                 End If
                 target.Controls.Add(dw)
                 target.Visible = True
-                auto.Visible = False
-            ElseIf Not pane.Pinned AndAlso TypeOf dw.Parent Is WindowDockingArea Then
-                Dim auto As AutoHideControl = HostChildren(Of AutoHideControl)().FirstOrDefault()
-                If auto Is Nothing Then
-                    auto = New AutoHideControl() With {.Owner = Me}
-                    HostControl.Controls.Add(auto)
-                End If
-                Dim area As Control = dw.Parent
-                auto.Controls.Add(dw)
-                If area.Controls.Count = 0 Then area.Visible = False
                 auto.Visible = False
             End If
             For Each tabs As UnpinnedTabArea In HostChildren(Of UnpinnedTabArea)()
@@ -212,7 +185,7 @@ Namespace Infragistics.Win.UltraWinDock
             Set(value As Boolean)
                 If value = mPinned Then Return
                 mPinned = value
-                If Manager IsNot Nothing AndAlso Not Manager.Initializing Then Manager.ApplyPinned(Me)
+                If Manager IsNot Nothing Then Manager.ApplyPinned(Me)
             End Set
         End Property
 

@@ -1,8 +1,7 @@
 ' Stands in for Infragistics.Win.UltraWinGrid.ExcelExport (Infragistics NetAdvantage for Windows
 ' Forms: UltraGridExcelExporter). Written from the EQMS callers: Export(grid, fileName) writes
 ' the grid's visible columns (captions as the first row, in visible-position order), its rows and
-' any band summaries to a workbook. The workbook itself is written by the NPOI package: an .xlsx
-' name gets an XSSF (Office Open XML) workbook, any other name an HSSF (.xls BIFF8) workbook.
+' any band summaries to an .xls workbook, written by the NPOI package (HSSF, BIFF8).
 Imports System.ComponentModel
 Imports System.IO
 Imports NPOI.SS.UserModel
@@ -12,24 +11,13 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
     Public Class UltraGridExcelExporter
         Inherits Component
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(container As IContainer)
             If container IsNot Nothing Then container.Add(Me)
         End Sub
 
         ''' <summary>Writes the grid's visible columns and rows to fileName (replacing it).</summary>
         Public Sub Export(grid As UltraGrid, fileName As String)
-            If grid Is Nothing Then Throw New ArgumentNullException("grid")
-            If String.IsNullOrEmpty(fileName) Then Throw New ArgumentNullException("fileName")
-
-            Dim wb As IWorkbook
-            If String.Equals(Path.GetExtension(fileName), ".xlsx", StringComparison.OrdinalIgnoreCase) Then
-                wb = New NPOI.XSSF.UserModel.XSSFWorkbook()
-            Else
-                wb = New NPOI.HSSF.UserModel.HSSFWorkbook()
-            End If
+            Dim wb As IWorkbook = New NPOI.HSSF.UserModel.HSSFWorkbook()
             Dim sheet As ISheet = wb.CreateSheet("Sheet1")
 
             Dim band As UltraGridBand = grid.DisplayLayout.Bands(0)
@@ -76,8 +64,6 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
                 Next
             End If
 
-            Dim dir As String = Path.GetDirectoryName(Path.GetFullPath(fileName))
-            If Not String.IsNullOrEmpty(dir) Then Directory.CreateDirectory(dir)
             Using fs As New FileStream(fileName, FileMode.Create, FileAccess.Write)
                 wb.Write(fs)
             End Using

@@ -3,7 +3,7 @@
 ' controls). Written from the EQMS callers (frmMy_Dashboard). UltraCalendarInfo keeps the active
 ' day and the appointments; UltraDayView lists the active day's appointments (a click on one
 ' selects it); UltraMonthViewMulti shows the active month (raising BeforeMonthScroll for it at
-' EndInit or when first shown), moves it with PerformAction (raising BeforeMonthScroll when the
+' EndInit), moves it with PerformAction (raising BeforeMonthScroll when the
 ' month changes) and makes a clicked day the active day.
 Imports System.ComponentModel
 Imports System.Windows.Forms
@@ -166,9 +166,6 @@ Namespace Infragistics.Win.UltraWinSchedule
         Public Property ViewStyle As ViewStyle
         Public Property WeekAppearance As Appearance
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(container As IContainer)
             If container IsNot Nothing Then container.Add(Me)
         End Sub
@@ -270,7 +267,7 @@ Namespace Infragistics.Win.UltraWinSchedule
         Public Property BorderStyle As UIElementBorderStyle
         Public Property CalendarLook As UltraCalendarLook
 
-        Protected Sub New()
+        Public Sub New()
             SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.UserPaint, True)
         End Sub
 
@@ -322,9 +319,6 @@ Namespace Infragistics.Win.UltraWinSchedule
         Public Property TimeSlotInterval As TimeSlotInterval
         Public Property UseOsThemes As DefaultableBoolean
         Public Property WorkingHourTimeSlotAppearance As Appearance
-
-        Public Sub New()
-        End Sub
 
         Private Function DayAppointments() As List(Of Appointment)
             Dim d As Date = CalendarInfo.ActiveDay.Date
@@ -387,30 +381,14 @@ Namespace Infragistics.Win.UltraWinSchedule
         Public Property TrailingDaysVisible As Boolean
         Public Property UseFlatMode As DefaultableBoolean
 
-        Public Sub New()
-        End Sub
-
         ''' <summary>
         ''' The first month is set when the designer ends the control's initialisation (before the
-        ''' form's Load), else when it is first shown: BeforeMonthScroll is raised for it.
+        ''' form's Load): BeforeMonthScroll is raised for it.
         ''' </summary>
         Public Overrides Sub EndInit()
             MyBase.EndInit()
-            SetFirstMonth()
+            RaiseEvent BeforeMonthScroll(Me, New BeforeMonthScrollEventArgs(New Month(CalendarInfo.ActiveDay.Date)))
         End Sub
-
-        Protected Overrides Sub OnHandleCreated(e As EventArgs)
-            MyBase.OnHandleCreated(e)
-            SetFirstMonth()
-        End Sub
-
-        Private Sub SetFirstMonth()
-            If Not mFirstShown Then
-                mFirstShown = True
-                RaiseEvent BeforeMonthScroll(Me, New BeforeMonthScrollEventArgs(New Month(New Date(CalendarInfo.ActiveDay.Date.Year, CalendarInfo.ActiveDay.Date.Month, 1))))
-            End If
-        End Sub
-        Private mFirstShown As Boolean
 
         ''' <summary>Moves the active day by a month or a week; BeforeMonthScroll is raised first when the month changes.</summary>
         Public Function PerformAction(action As MonthViewMultiAction) As Boolean
@@ -430,7 +408,7 @@ Namespace Infragistics.Win.UltraWinSchedule
         Private Sub MoveTo(n As Date)
             Dim d As Date = CalendarInfo.ActiveDay.Date
             If n.Year <> d.Year OrElse n.Month <> d.Month Then
-                RaiseEvent BeforeMonthScroll(Me, New BeforeMonthScrollEventArgs(New Month(New Date(n.Year, n.Month, 1))))
+                RaiseEvent BeforeMonthScroll(Me, New BeforeMonthScrollEventArgs(New Month(n)))
             End If
             CalendarInfo.SetActiveDay(n)
             Invalidate()
