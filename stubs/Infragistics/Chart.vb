@@ -471,12 +471,10 @@ Namespace Infragistics.UltraChart.Shared.Styles
     End Class
 
     Public Enum AxisLabelLayoutBehaviors
-        [None] = 0
         [Auto] = 1
     End Enum
 
     Public Enum AxisRangeType
-        [Automatic] = 0
         [Custom] = 1
         [Dynamic] = 2
     End Enum
@@ -488,7 +486,6 @@ Namespace Infragistics.UltraChart.Shared.Styles
     End Enum
 
     Public Enum ChartType
-        [ColumnChart] = 0
         [PieChart] = 1
         [LineChart] = 2
         [StackBarChart] = 3
@@ -500,7 +497,6 @@ Namespace Infragistics.UltraChart.Shared.Styles
     End Enum
 
     Public Enum ColorScaling
-        [None] = 0
         [Increasing] = 1
         [Random] = 2
     End Enum
@@ -522,7 +518,6 @@ Namespace Infragistics.UltraChart.Shared.Styles
     End Enum
 
     Public Enum LineCapStyle
-        [Flat] = 0
         [Square] = 1
         [Round] = 2
         [Triangle] = 3

@@ -356,24 +356,20 @@ Namespace Infragistics.Win.UltraWinDock
     End Class
 
     Public Enum CaptionStyle
-        [Default] = 0
         [ListAppearance] = 1
         [Mixed] = 2
     End Enum
 
     Public Enum DockAreaLayoutStyle
-        [Default] = 0
         [FillContainer] = 1
         [SideBySide] = 2
     End Enum
 
     Public Enum DockedLocation
-        [Floating] = 0
         [DockedLeft] = 1
     End Enum
 
     Public Enum WindowStyle
-        [Default] = 0
         [Office2007] = 1
         [VisualStudio2005] = 2
         [ToolWindow] = 3

@@ -166,12 +166,10 @@ Namespace Infragistics.Win.UltraWinExplorerBar
     End Class
 
     Public Enum ItemStyle
-        [Default] = 0
         [StateButton] = 1
     End Enum
 
     Public Enum UltraExplorerBarViewStyle
-        [Default] = 0
         [OutlookNavigationPane] = 1
     End Enum
 

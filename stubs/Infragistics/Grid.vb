@@ -680,54 +680,44 @@ Namespace Infragistics.Win.UltraWinGrid
     End Class
 
     Public Enum AllowAddNew
-        [Default] = 0
         [No] = 1
     End Enum
 
     Public Enum AllowRowSummaries
-        [Default] = 0
         [False] = 1
         [True] = 2
         [BasedOnDataType] = 3
     End Enum
 
     Public Enum CellClickAction
-        [Default] = 0
         [EditAndSelectText] = 1
     End Enum
 
     Public Enum ColumnChooserStyle
-        [Default] = 0
         [AllColumnsWithCheckBoxes] = 1
     End Enum
 
     Public Enum FilterUIType
-        [Default] = 0
         [FilterRow] = 1
     End Enum
 
     Public Enum HeaderClickAction
-        [Default] = 0
         [SortMulti] = 1
     End Enum
 
     Public Enum LabelPosition
-        [Default] = 0
         [LabelOnly] = 1
     End Enum
 
     Public Enum MultipleBandSupport
-        [Default] = 0
         [DisplayColumnsFromAllBands] = 1
     End Enum
 
     Public Enum ScrollBounds
-        [Default] = 0
         [ScrollToFill] = 1
     End Enum
 
     Public Enum ScrollStyle
-        [Default] = 0
         [Immediate] = 1
     End Enum
 
@@ -736,7 +726,6 @@ Namespace Infragistics.Win.UltraWinGrid
     End Enum
 
     Public Enum ViewStyleBand
-        [Default] = 0
         [Horizontal] = 1
         [OutlookGroupBy] = 2
     End Enum

@@ -214,7 +214,6 @@ Namespace Infragistics.Win.Misc
     End Class
 
     Public Enum GroupBoxBorderStyle
-        [Default] = 0
         [RectangularSolid] = 1
         [RoundedSolid] = 2
         [Etched] = 3
@@ -231,7 +230,6 @@ Namespace Infragistics.Win.Misc
     ''' both resolve to this member.
     ''' </summary>
     Public Enum GroupBoxExpansionIndicator
-        [Default] = 0
         [Far] = 1
         [CheckBox] = 2
         [SemiCircle] = 4
@@ -239,14 +237,12 @@ Namespace Infragistics.Win.Misc
     End Enum
 
     Public Enum GroupBoxHeaderClickAction
-        [Default] = 0
         [ToggleExpansion] = 1
         [Select] = 3
         [Toggle] = 4
     End Enum
 
     Public Enum GroupBoxHeaderPosition
-        [Default] = 0
         [LeftOutsideBorder] = 1
         [BottomLeft] = 2
         [LeftTop] = 3
@@ -260,7 +256,6 @@ Namespace Infragistics.Win.Misc
     End Enum
 
     Public Enum GroupBoxViewStyle
-        [Default] = 0
         [Office2003] = 1
         [Office2007] = 2
     End Enum

@@ -465,27 +465,22 @@ Namespace Infragistics.Win.UltraWinSchedule
     End Class
 
     Public Enum DayDisplayStyle
-        [Default] = 0
         [MultiLine] = 1
     End Enum
 
     Public Enum DayOfWeekCaptionStyle
-        [Default] = 0
         [Full] = 1
     End Enum
 
     Public Enum TimeSlotDescriptorLabelStyle
-        [Default] = 0
         [DateAndTime] = 1
     End Enum
 
     Public Enum TimeSlotInterval
-        [Default] = 0
         [ThirtyMinutes] = 1
     End Enum
 
     Public Enum ViewStyle
-        [Default] = 0
         [OutlookGroupBox] = 1
     End Enum
 
@@ -511,7 +506,6 @@ Namespace Infragistics.Win.UltraWinScrollBar
     End Class
 
     Public Enum ScrollBarViewStyle
-        [Default] = 0
         [OutlookGroupBox] = 1
     End Enum
 

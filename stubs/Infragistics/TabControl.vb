@@ -291,7 +291,6 @@ Namespace Infragistics.Win.UltraWinTabControl
     End Class
 
     Public Enum UltraTabControlStyle
-        [Default] = 0
         [Office2007Ribbon] = 1
         [Office2007] = 2
         [VisualStudio] = 3
@@ -306,13 +305,11 @@ End Namespace
 Namespace Infragistics.Win.UltraWinTabs
 
     Public Enum TabOrientation
-        [Default] = 0
         [LeftTop] = 1
         [VerticalLeft] = 2
     End Enum
 
     Public Enum TabStyle
-        [Default] = 0
         [VisualStudio2005] = 1
         [Office2007] = 2
         [Office2003] = 3

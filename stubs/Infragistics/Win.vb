@@ -62,12 +62,10 @@ Namespace Infragistics.Win
     End Class
 
     Public Enum Alpha
-        [Default] = 0
         [Opaque] = 1
     End Enum
 
     Public Enum AutoCompleteMode
-        [Default] = 0
         [Append] = 1
     End Enum
 
@@ -78,12 +76,10 @@ Namespace Infragistics.Win
     End Enum
 
     Public Enum GradientAlignment
-        [Default] = 0
         [Element] = 1
     End Enum
 
     Public Enum GradientStyle
-        [Default] = 0
         [None] = 1
         [Vertical] = 2
         [Horizontal] = 3
@@ -102,20 +98,15 @@ Namespace Infragistics.Win
     End Enum
 
     Public Enum HAlign
-        [Default] = 0
-        [Left] = 1
-        [Center] = 2
         [Right] = 3
     End Enum
 
     Public Enum HeaderStyle
-        [Default] = 0
         [WindowsXPCommand] = 1
         [XPThemed] = 2
     End Enum
 
     Public Enum TextTrimming
-        [Default] = 0
         [EllipsisCharacter] = 1
     End Enum
 
@@ -136,7 +127,6 @@ Namespace Infragistics.Win
     End Enum
 
     Public Enum UIElementButtonStyle
-        [Default] = 0
         [ButtonSoft] = 1
         [WindowsXP] = 2
     End Enum
