@@ -161,7 +161,7 @@ Namespace Infragistics.Win.UltraWinChart
             Dim labelProp As PropertyDescriptor = Nothing
             Dim valueProp As PropertyDescriptor = Nothing
             For Each pd As PropertyDescriptor In props
-                If valueProp Is Nothing AndAlso IsNumeric(pd.PropertyType) Then
+                If valueProp Is Nothing AndAlso IsNumber(pd.PropertyType) Then
                     valueProp = pd
                 ElseIf labelProp Is Nothing AndAlso pd.PropertyType Is GetType(String) Then
                     labelProp = pd
@@ -177,15 +177,6 @@ Namespace Infragistics.Win.UltraWinChart
                 labels.Add(If(l Is Nothing OrElse TypeOf l Is DBNull, CStr(i + 1), l.ToString()))
             Next
         End Sub
-
-        Private Shared Function IsNumeric(t As Type) As Boolean
-            Select Case Type.GetTypeCode(If(Nullable.GetUnderlyingType(t), t))
-                Case TypeCode.Byte, TypeCode.SByte, TypeCode.Int16, TypeCode.UInt16, TypeCode.Int32, TypeCode.UInt32,
-                     TypeCode.Int64, TypeCode.UInt64, TypeCode.Single, TypeCode.Double, TypeCode.Decimal
-                    Return True
-            End Select
-            Return False
-        End Function
 
         Private Shared ReadOnly Palette As Color() = {Color.SteelBlue, Color.IndianRed, Color.SeaGreen, Color.Goldenrod,
             Color.MediumPurple, Color.Chocolate, Color.CadetBlue, Color.OliveDrab, Color.Orchid, Color.SlateGray}
@@ -249,13 +240,6 @@ Namespace Infragistics.Win.UltraWinChart
         Private Shared Function ColorOr(c As Color, fallback As Color) As Color
             Return If(c.IsEmpty, fallback, c)
         End Function
-
-        Private Shared Sub DrawText(g As Graphics, r As Rectangle, text As String, f As Font, c As Color, h As StringAlignment, v As StringAlignment)
-            If String.IsNullOrEmpty(text) OrElse r.Width <= 0 OrElse r.Height <= 0 Then Return
-            Using b As New SolidBrush(c), sf As New StringFormat() With {.Alignment = h, .LineAlignment = v}
-                g.DrawString(text, f, b, r, sf)
-            End Using
-        End Sub
     End Class
 
 End Namespace

@@ -1,6 +1,7 @@
 ' Part of the stand-in for Infragistics NetAdvantage for Windows Forms: resolves a control's
 ' DataSource to a list and its item properties (Friend helper; Mono's ListBindingHelper is not
-' implemented, so this does the same for the sources EQMS binds: DataTable, DataView, DataSet).
+' implemented, so this does the same for the sources EQMS binds: DataTable, DataView, DataSet),
+' and tells the numeric columns the chart draws and the exporter writes as numbers.
 Imports System.Collections
 Imports System.ComponentModel
 
@@ -35,6 +36,15 @@ Namespace Infragistics.Win
                 End If
             Next
             Return New PropertyDescriptorCollection(Nothing)
+        End Function
+
+        Friend Function IsNumber(t As Type) As Boolean
+            Select Case Type.GetTypeCode(t)
+                Case TypeCode.Byte, TypeCode.SByte, TypeCode.Int16, TypeCode.UInt16, TypeCode.Int32, TypeCode.UInt32,
+                     TypeCode.Int64, TypeCode.UInt64, TypeCode.Single, TypeCode.Double, TypeCode.Decimal
+                    Return True
+            End Select
+            Return False
         End Function
 
     End Module

@@ -4,7 +4,6 @@
 ' stand-in keeps that layout and shows it: docking areas and windows fill their content, the
 ' auto-hide area flies out when its unpinned tab strip is clicked or a pane is shown, and
 ' DockableControlPane.Pinned = True moves an unpinned pane's window into the host's empty docking area.
-Imports System.Collections
 Imports System.ComponentModel
 Imports System.Windows.Forms
 

@@ -73,18 +73,16 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
         Private Shared Sub WriteValue(row As IRow, ci As Integer, v As Object, dateStyle As ICellStyle)
             If v Is Nothing OrElse TypeOf v Is DBNull Then Return
             Dim cell As ICell = row.CreateCell(ci)
-            Select Case Type.GetTypeCode(v.GetType())
-                Case TypeCode.Byte, TypeCode.SByte, TypeCode.Int16, TypeCode.UInt16, TypeCode.Int32, TypeCode.UInt32,
-                     TypeCode.Int64, TypeCode.UInt64, TypeCode.Single, TypeCode.Double, TypeCode.Decimal
-                    cell.SetCellValue(Convert.ToDouble(v, Globalization.CultureInfo.InvariantCulture))
-                Case TypeCode.Boolean
-                    cell.SetCellValue(CBool(v))
-                Case TypeCode.DateTime
-                    cell.SetCellValue(CDate(v))
-                    cell.CellStyle = dateStyle
-                Case Else
-                    cell.SetCellValue(Convert.ToString(v, Globalization.CultureInfo.CurrentCulture))
-            End Select
+            If IsNumber(v.GetType()) Then
+                cell.SetCellValue(Convert.ToDouble(v, Globalization.CultureInfo.InvariantCulture))
+            ElseIf TypeOf v Is Boolean Then
+                cell.SetCellValue(CBool(v))
+            ElseIf TypeOf v Is Date Then
+                cell.SetCellValue(CDate(v))
+                cell.CellStyle = dateStyle
+            Else
+                cell.SetCellValue(Convert.ToString(v, Globalization.CultureInfo.CurrentCulture))
+            End If
         End Sub
     End Class
 

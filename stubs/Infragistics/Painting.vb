@@ -1,6 +1,5 @@
 ' Part of the stand-in for Infragistics NetAdvantage for Windows Forms: small drawing helpers
 ' shared by the stand-in controls (not part of the library's surface; Friend only).
-Imports System.Windows.Forms
 
 Namespace Infragistics.Win
 
@@ -44,8 +43,6 @@ Namespace Infragistics.Win
             Dim style As FontStyle = baseFont.Style
             If fd.Bold = DefaultableBoolean.True Then style = style Or FontStyle.Bold
             If fd.Bold = DefaultableBoolean.False Then style = style And Not FontStyle.Bold
-            If String.Equals(fd.ItalicAsString, "True", StringComparison.OrdinalIgnoreCase) Then style = style Or FontStyle.Italic
-            If String.Equals(fd.UnderlineAsString, "True", StringComparison.OrdinalIgnoreCase) Then style = style Or FontStyle.Underline
             Dim name As String = If(String.IsNullOrEmpty(fd.Name), baseFont.FontFamily.Name, fd.Name)
             Dim size As Single = If(fd.SizeInPoints > 0, fd.SizeInPoints, baseFont.SizeInPoints)
             If name = baseFont.FontFamily.Name AndAlso size = baseFont.SizeInPoints AndAlso style = baseFont.Style Then Return baseFont
@@ -68,8 +65,7 @@ Namespace Infragistics.Win
         Friend Function VAlignOf(app As Appearance, fallback As StringAlignment) As StringAlignment
             If app Is Nothing OrElse String.IsNullOrEmpty(app.TextVAlignAsString) Then Return fallback
             Select Case app.TextVAlignAsString.ToLowerInvariant()
-                Case "middle", "center" : Return StringAlignment.Center
-                Case "bottom" : Return StringAlignment.Far
+                Case "middle" : Return StringAlignment.Center
                 Case Else : Return StringAlignment.Near
             End Select
         End Function

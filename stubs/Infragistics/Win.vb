@@ -39,26 +39,16 @@ Namespace Infragistics.Win
 
         Public Property BoldAsString As String
             Get
-                Return AsString(Bold)
+                Return Bold.ToString()
             End Get
             Set(value As String)
-                Bold = FromString(value)
+                Bold = If(String.Equals(value, "True", StringComparison.OrdinalIgnoreCase), DefaultableBoolean.True, DefaultableBoolean.False)
             End Set
         End Property
 
         Public Property ItalicAsString As String
         Public Property StrikeoutAsString As String
         Public Property UnderlineAsString As String
-
-        Private Shared Function AsString(v As DefaultableBoolean) As String
-            Return v.ToString()
-        End Function
-
-        Private Shared Function FromString(s As String) As DefaultableBoolean
-            If String.Equals(s, "True", StringComparison.OrdinalIgnoreCase) Then Return DefaultableBoolean.True
-            If String.Equals(s, "False", StringComparison.OrdinalIgnoreCase) Then Return DefaultableBoolean.False
-            Return DefaultableBoolean.Default
-        End Function
     End Class
 
     Public Enum Alpha
@@ -70,7 +60,6 @@ Namespace Infragistics.Win
     End Enum
 
     Public Enum DefaultableBoolean
-        [Default] = 0
         [True] = 1
         [False] = 2
     End Enum
