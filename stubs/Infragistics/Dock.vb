@@ -93,17 +93,10 @@ Namespace Infragistics.Win.UltraWinDock
         ''' <summary>Makes the pane's control visible (flying the auto-hide area out for an unpinned pane).</summary>
         Friend Sub ShowPane(pane As DockableControlPane)
             Dim dw As DockableWindow = WindowOf(pane)
-            If dw Is Nothing Then
-                If pane.Control IsNot Nothing Then pane.Control.Visible = True
-                Return
-            End If
             dw.Visible = True
             pane.Control.Visible = True
-            Dim p As Control = dw.Parent
-            If p IsNot Nothing Then
-                p.Visible = True
-                p.BringToFront()
-            End If
+            dw.Parent.Visible = True
+            dw.Parent.BringToFront()
         End Sub
 
         Friend Sub ToggleFlyout()
@@ -189,11 +182,7 @@ Namespace Infragistics.Win.UltraWinDock
         End Property
 
         Public Sub Show()
-            If Manager IsNot Nothing Then
-                Manager.ShowPane(Me)
-            ElseIf Control IsNot Nothing Then
-                Control.Visible = True
-            End If
+            Manager.ShowPane(Me)
         End Sub
     End Class
 

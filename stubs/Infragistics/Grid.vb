@@ -310,9 +310,7 @@ Namespace Infragistics.Win.UltraWinGrid
         End Property
 
         Public Sub AddRange(columns As Object())
-            For Each o As Object In columns
-                Dim c As UltraGridColumn = TryCast(o, UltraGridColumn)
-                If c Is Nothing Then Continue For
+            For Each c As UltraGridColumn In columns
                 c.Band = mBand
                 mList.Add(c)
             Next
@@ -507,7 +505,6 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Default Public ReadOnly Property Item(index As Integer) As UltraGridRow
             Get
-                If index < 0 OrElse index >= Count Then Throw New ArgumentOutOfRangeException("index")
                 Return New UltraGridRow(mGrid, index)
             End Get
         End Property
