@@ -3,8 +3,7 @@
 ' DockableWindow inside a WindowDockingArea (pinned) or the AutoHideControl (unpinned); this
 ' stand-in keeps that layout and shows it: docking areas and windows fill their content, the
 ' auto-hide area flies out when its unpinned tab strip is clicked or a pane is shown, and
-' DockableControlPane.Pinned moves the pane's window between the auto-hide area and a docking area.
-Imports System.Collections
+' DockableControlPane.Pinned = True moves an unpinned pane's window into the host's empty docking area.
 Imports System.ComponentModel
 Imports System.Windows.Forms
 
@@ -15,8 +14,7 @@ Namespace Infragistics.Win.UltraWinDock
         Implements ISupportInitialize
 
         Private ReadOnly mDockAreas As DockAreasCollection
-        Private ReadOnly mControlPanes As ControlPanesCollection
-        Private mInit As Integer
+        Private ReadOnly mControlPanes As New ControlPanesCollection()
 
         Public Property CaptionButtonStyle As UIElementButtonStyle
         Public Property CaptionStyle As CaptionStyle
@@ -33,13 +31,8 @@ Namespace Infragistics.Win.UltraWinDock
         Public Property Visible As Boolean = True
         Public Property WindowStyle As WindowStyle
 
-        Public Sub New()
-            mDockAreas = New DockAreasCollection(Me)
-            mControlPanes = New ControlPanesCollection(Me)
-        End Sub
-
         Public Sub New(container As IContainer)
-            Me.New()
+            mDockAreas = New DockAreasCollection(Me)
             If container IsNot Nothing Then container.Add(Me)
         End Sub
 
@@ -56,18 +49,10 @@ Namespace Infragistics.Win.UltraWinDock
         End Property
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-            mInit += 1
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
-            If mInit > 0 Then mInit -= 1
         End Sub
-
-        Friend ReadOnly Property Initializing As Boolean
-            Get
-                Return mInit > 0
-            End Get
-        End Property
 
         Private Function HostChildren(Of T As Control)() As List(Of T)
             Dim l As New List(Of T)
@@ -83,7 +68,7 @@ Namespace Infragistics.Win.UltraWinDock
             Return TryCast(pane.Control.Parent, DockableWindow)
         End Function
 
-        ''' <summary>Moves the pane's window into a docking area (pinned) or the auto-hide area (unpinned).</summary>
+        ''' <summary>Moves a pinned pane's window from the auto-hide area into the host's empty docking area.</summary>
         Friend Sub ApplyPinned(pane As DockableControlPane)
             Dim dw As DockableWindow = WindowOf(pane)
             If dw Is Nothing OrElse HostControl Is Nothing Then Return
@@ -93,25 +78,11 @@ Namespace Infragistics.Win.UltraWinDock
                 For Each a As WindowDockingArea In HostChildren(Of WindowDockingArea)()
                     If a.Controls.Count = 0 Then target = a : Exit For
                 Next
-                If target Is Nothing Then
-                    target = New WindowDockingArea() With {.Owner = Me, .Dock = DockStyle.Left}
-                    HostControl.Controls.Add(target)
-                End If
                 If target.Dock = DockStyle.Left OrElse target.Dock = DockStyle.Right Then
                     target.Width = Math.Max(target.Width, If(pane.FlyoutSize.Width > 0, pane.FlyoutSize.Width, dw.Width))
                 End If
                 target.Controls.Add(dw)
                 target.Visible = True
-                auto.Visible = False
-            ElseIf Not pane.Pinned AndAlso TypeOf dw.Parent Is WindowDockingArea Then
-                Dim auto As AutoHideControl = HostChildren(Of AutoHideControl)().FirstOrDefault()
-                If auto Is Nothing Then
-                    auto = New AutoHideControl() With {.Owner = Me}
-                    HostControl.Controls.Add(auto)
-                End If
-                Dim area As Control = dw.Parent
-                auto.Controls.Add(dw)
-                If area.Controls.Count = 0 Then area.Visible = False
                 auto.Visible = False
             End If
             For Each tabs As UnpinnedTabArea In HostChildren(Of UnpinnedTabArea)()
@@ -122,17 +93,10 @@ Namespace Infragistics.Win.UltraWinDock
         ''' <summary>Makes the pane's control visible (flying the auto-hide area out for an unpinned pane).</summary>
         Friend Sub ShowPane(pane As DockableControlPane)
             Dim dw As DockableWindow = WindowOf(pane)
-            If dw Is Nothing Then
-                If pane.Control IsNot Nothing Then pane.Control.Visible = True
-                Return
-            End If
             dw.Visible = True
             pane.Control.Visible = True
-            Dim p As Control = dw.Parent
-            If p IsNot Nothing Then
-                p.Visible = True
-                p.BringToFront()
-            End If
+            dw.Parent.Visible = True
+            dw.Parent.BringToFront()
         End Sub
 
         Friend Sub ToggleFlyout()
@@ -166,13 +130,11 @@ Namespace Infragistics.Win.UltraWinDock
 
         Private ReadOnly mPanes As New DockablePanesCollection()
         Private ReadOnly mDefaultSettings As New PaneSettings()
-        Friend ReadOnly DockedLocation As DockedLocation
 
         Public Property DockedBefore As Guid
         Public Property UnfilledSize As Size
 
         Public Sub New(location As DockedLocation, id As Guid)
-            DockedLocation = location
         End Sub
 
         Public ReadOnly Property Panes As DockablePanesCollection
@@ -215,16 +177,12 @@ Namespace Infragistics.Win.UltraWinDock
             Set(value As Boolean)
                 If value = mPinned Then Return
                 mPinned = value
-                If Manager IsNot Nothing AndAlso Not Manager.Initializing Then Manager.ApplyPinned(Me)
+                If Manager IsNot Nothing Then Manager.ApplyPinned(Me)
             End Set
         End Property
 
         Public Sub Show()
-            If Manager IsNot Nothing Then
-                Manager.ShowPane(Me)
-            ElseIf Control IsNot Nothing Then
-                Control.Visible = True
-            End If
+            Manager.ShowPane(Me)
         End Sub
     End Class
 
@@ -251,7 +209,6 @@ Namespace Infragistics.Win.UltraWinDock
 
     Public Class DockAreasCollection
         Private ReadOnly mOwner As UltraDockManager
-        Private ReadOnly mList As New List(Of DockAreaPane)
 
         Friend Sub New(owner As UltraDockManager)
             mOwner = owner
@@ -259,8 +216,6 @@ Namespace Infragistics.Win.UltraWinDock
 
         Public Sub AddRange(areas As DockAreaPane())
             For Each a As DockAreaPane In areas
-                a.Manager = mOwner
-                mList.Add(a)
                 For Each p As DockablePaneBase In a.Panes.All
                     p.Manager = mOwner
                     Dim cp As DockableControlPane = TryCast(p, DockableControlPane)
@@ -271,12 +226,7 @@ Namespace Infragistics.Win.UltraWinDock
     End Class
 
     Public Class ControlPanesCollection
-        Private ReadOnly mOwner As UltraDockManager
         Private ReadOnly mList As New List(Of DockableControlPane)
-
-        Friend Sub New(owner As UltraDockManager)
-            mOwner = owner
-        End Sub
 
         Default Public ReadOnly Property Item(index As Integer) As DockableControlPane
             Get
@@ -394,24 +344,20 @@ Namespace Infragistics.Win.UltraWinDock
     End Class
 
     Public Enum CaptionStyle
-        [Default] = 0
         [ListAppearance] = 1
         [Mixed] = 2
     End Enum
 
     Public Enum DockAreaLayoutStyle
-        [Default] = 0
         [FillContainer] = 1
         [SideBySide] = 2
     End Enum
 
     Public Enum DockedLocation
-        [Floating] = 0
         [DockedLeft] = 1
     End Enum
 
     Public Enum WindowStyle
-        [Default] = 0
         [Office2007] = 1
         [VisualStudio2005] = 2
         [ToolWindow] = 3

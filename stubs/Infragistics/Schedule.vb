@@ -3,7 +3,7 @@
 ' controls). Written from the EQMS callers (frmMy_Dashboard). UltraCalendarInfo keeps the active
 ' day and the appointments; UltraDayView lists the active day's appointments (a click on one
 ' selects it); UltraMonthViewMulti shows the active month (raising BeforeMonthScroll for it at
-' EndInit or when first shown), moves it with PerformAction (raising BeforeMonthScroll when the
+' EndInit), moves it with PerformAction (raising BeforeMonthScroll when the
 ' month changes) and makes a clicked day the active day.
 Imports System.ComponentModel
 Imports System.Windows.Forms
@@ -93,7 +93,6 @@ Namespace Infragistics.Win.UltraWinSchedule
 
     Public Class Appointment
         Friend ReadOnly StartDateTime As Date
-        Friend ReadOnly EndDateTime As Date
 
         Public Property BarColor As Color
         Public Property DataKey As Object
@@ -102,7 +101,6 @@ Namespace Infragistics.Win.UltraWinSchedule
 
         Public Sub New(startDateTime As Date, endDateTime As Date)
             Me.StartDateTime = startDateTime
-            Me.EndDateTime = endDateTime
         End Sub
     End Class
 
@@ -167,9 +165,6 @@ Namespace Infragistics.Win.UltraWinSchedule
         Public Property SelectedDayAppearance As Appearance
         Public Property ViewStyle As ViewStyle
         Public Property WeekAppearance As Appearance
-
-        Public Sub New()
-        End Sub
 
         Public Sub New(container As IContainer)
             If container IsNot Nothing Then container.Add(Me)
@@ -272,7 +267,7 @@ Namespace Infragistics.Win.UltraWinSchedule
         Public Property BorderStyle As UIElementBorderStyle
         Public Property CalendarLook As UltraCalendarLook
 
-        Protected Sub New()
+        Public Sub New()
             SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.UserPaint, True)
         End Sub
 
@@ -324,9 +319,6 @@ Namespace Infragistics.Win.UltraWinSchedule
         Public Property TimeSlotInterval As TimeSlotInterval
         Public Property UseOsThemes As DefaultableBoolean
         Public Property WorkingHourTimeSlotAppearance As Appearance
-
-        Public Sub New()
-        End Sub
 
         Private Function DayAppointments() As List(Of Appointment)
             Dim d As Date = CalendarInfo.ActiveDay.Date
@@ -389,30 +381,14 @@ Namespace Infragistics.Win.UltraWinSchedule
         Public Property TrailingDaysVisible As Boolean
         Public Property UseFlatMode As DefaultableBoolean
 
-        Public Sub New()
-        End Sub
-
         ''' <summary>
         ''' The first month is set when the designer ends the control's initialisation (before the
-        ''' form's Load), else when it is first shown: BeforeMonthScroll is raised for it.
+        ''' form's Load): BeforeMonthScroll is raised for it.
         ''' </summary>
         Public Overrides Sub EndInit()
             MyBase.EndInit()
-            SetFirstMonth()
+            RaiseEvent BeforeMonthScroll(Me, New BeforeMonthScrollEventArgs(New Month(CalendarInfo.ActiveDay.Date)))
         End Sub
-
-        Protected Overrides Sub OnHandleCreated(e As EventArgs)
-            MyBase.OnHandleCreated(e)
-            SetFirstMonth()
-        End Sub
-
-        Private Sub SetFirstMonth()
-            If Not mFirstShown Then
-                mFirstShown = True
-                RaiseEvent BeforeMonthScroll(Me, New BeforeMonthScrollEventArgs(New Month(New Date(CalendarInfo.ActiveDay.Date.Year, CalendarInfo.ActiveDay.Date.Month, 1))))
-            End If
-        End Sub
-        Private mFirstShown As Boolean
 
         ''' <summary>Moves the active day by a month or a week; BeforeMonthScroll is raised first when the month changes.</summary>
         Public Function PerformAction(action As MonthViewMultiAction) As Boolean
@@ -432,7 +408,7 @@ Namespace Infragistics.Win.UltraWinSchedule
         Private Sub MoveTo(n As Date)
             Dim d As Date = CalendarInfo.ActiveDay.Date
             If n.Year <> d.Year OrElse n.Month <> d.Month Then
-                RaiseEvent BeforeMonthScroll(Me, New BeforeMonthScrollEventArgs(New Month(New Date(n.Year, n.Month, 1))))
+                RaiseEvent BeforeMonthScroll(Me, New BeforeMonthScrollEventArgs(New Month(n)))
             End If
             CalendarInfo.SetActiveDay(n)
             Invalidate()
@@ -489,27 +465,22 @@ Namespace Infragistics.Win.UltraWinSchedule
     End Class
 
     Public Enum DayDisplayStyle
-        [Default] = 0
         [MultiLine] = 1
     End Enum
 
     Public Enum DayOfWeekCaptionStyle
-        [Default] = 0
         [Full] = 1
     End Enum
 
     Public Enum TimeSlotDescriptorLabelStyle
-        [Default] = 0
         [DateAndTime] = 1
     End Enum
 
     Public Enum TimeSlotInterval
-        [Default] = 0
         [ThirtyMinutes] = 1
     End Enum
 
     Public Enum ViewStyle
-        [Default] = 0
         [OutlookGroupBox] = 1
     End Enum
 
@@ -535,7 +506,6 @@ Namespace Infragistics.Win.UltraWinScrollBar
     End Class
 
     Public Enum ScrollBarViewStyle
-        [Default] = 0
         [OutlookGroupBox] = 1
     End Enum
 

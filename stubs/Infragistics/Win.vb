@@ -39,51 +39,36 @@ Namespace Infragistics.Win
 
         Public Property BoldAsString As String
             Get
-                Return AsString(Bold)
+                Return Bold.ToString()
             End Get
             Set(value As String)
-                Bold = FromString(value)
+                Bold = If(String.Equals(value, "True", StringComparison.OrdinalIgnoreCase), DefaultableBoolean.True, DefaultableBoolean.False)
             End Set
         End Property
 
         Public Property ItalicAsString As String
         Public Property StrikeoutAsString As String
         Public Property UnderlineAsString As String
-
-        Private Shared Function AsString(v As DefaultableBoolean) As String
-            Return v.ToString()
-        End Function
-
-        Private Shared Function FromString(s As String) As DefaultableBoolean
-            If String.Equals(s, "True", StringComparison.OrdinalIgnoreCase) Then Return DefaultableBoolean.True
-            If String.Equals(s, "False", StringComparison.OrdinalIgnoreCase) Then Return DefaultableBoolean.False
-            Return DefaultableBoolean.Default
-        End Function
     End Class
 
     Public Enum Alpha
-        [Default] = 0
         [Opaque] = 1
     End Enum
 
     Public Enum AutoCompleteMode
-        [Default] = 0
         [Append] = 1
     End Enum
 
     Public Enum DefaultableBoolean
-        [Default] = 0
         [True] = 1
         [False] = 2
     End Enum
 
     Public Enum GradientAlignment
-        [Default] = 0
         [Element] = 1
     End Enum
 
     Public Enum GradientStyle
-        [Default] = 0
         [None] = 1
         [Vertical] = 2
         [Horizontal] = 3
@@ -102,20 +87,15 @@ Namespace Infragistics.Win
     End Enum
 
     Public Enum HAlign
-        [Default] = 0
-        [Left] = 1
-        [Center] = 2
         [Right] = 3
     End Enum
 
     Public Enum HeaderStyle
-        [Default] = 0
         [WindowsXPCommand] = 1
         [XPThemed] = 2
     End Enum
 
     Public Enum TextTrimming
-        [Default] = 0
         [EllipsisCharacter] = 1
     End Enum
 
@@ -136,7 +116,6 @@ Namespace Infragistics.Win
     End Enum
 
     Public Enum UIElementButtonStyle
-        [Default] = 0
         [ButtonSoft] = 1
         [WindowsXP] = 2
     End Enum
