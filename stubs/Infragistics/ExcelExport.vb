@@ -64,6 +64,9 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
                 Next
             End If
 
+            ' The callers make C:\Temp\EQMS themselves, but Mono maps a drive-letter path for a file
+            ' and for a folder differently: the file's own folder is made here.
+            Directory.CreateDirectory(Path.GetDirectoryName(Path.GetFullPath(fileName)))
             Using fs As New FileStream(fileName, FileMode.Create, FileAccess.Write)
                 wb.Write(fs)
             End Using
