@@ -40,8 +40,56 @@ Partial Public Class frmMain
         wp_Exit()
     End Sub
 
+    Private Sub frmMain_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    End Sub
+
     Private Sub tsmExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmExit.Click
         Me.Close()
+    End Sub
+
+    Private Sub tsmSelfEnquiry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmSelfEnquiry.Click
+        Try
+            If IsNothing(ObjectForm.ObjFrmSelfEnquiry) Then
+                ObjectForm.ObjFrmSelfEnquiry = New frmSelfEnquiry()
+                ObjectForm.ObjFrmSelfEnquiry.MdiParent = Me
+                ObjectForm.ObjFrmSelfEnquiry.Show()
+            Else
+                ObjectForm.ObjFrmSelfEnquiry.Focus()
+                ObjectForm.ObjFrmSelfEnquiry.WindowState = FormWindowState.Maximized
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        End Try
+    End Sub
+
+    Private Sub tsmPromotionCampaign_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmPromotionCampaign.Click
+        Try
+            If IsNothing(ObjectForm.ObjFrmPromotion) Then
+                ObjectForm.ObjFrmPromotion = New frmPromotion()
+                ObjectForm.ObjFrmPromotion.MdiParent = Me
+                ObjectForm.ObjFrmPromotion.Show()
+            Else
+                ObjectForm.ObjFrmPromotion.Focus()
+                ObjectForm.ObjFrmPromotion.WindowState = FormWindowState.Maximized
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        End Try
+    End Sub
+
+    Private Sub tsmColdCall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmColdCall.Click
+        Try
+            If IsNothing(ObjectForm.ObjFrmColdCallFollowUp) Then
+                ObjectForm.ObjFrmColdCallFollowUp = New frmColdCallFollowUp()
+                ObjectForm.ObjFrmColdCallFollowUp.MdiParent = Me
+                ObjectForm.ObjFrmColdCallFollowUp.Show()
+            Else
+                ObjectForm.ObjFrmColdCallFollowUp.Focus()
+                ObjectForm.ObjFrmColdCallFollowUp.WindowState = FormWindowState.Maximized
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        End Try
     End Sub
 
     ''' <summary>
