@@ -355,7 +355,7 @@ Public Class frmQuotationHeader
                                                              Ldr_QuotationTax("qtaxPercentage") & "," & Ldr_QuotationTax("qtaxAmount") & ")")
                     ElseIf Ldr_QuotationTax("qtaxid") > 0 Then
                         clsTransaction.UpdateStatement("UPDATE QuotationTax SET" & " qhid = " & wl_QhID & "," & "taxid=" & Ldr_QuotationTax("taxid") & _
-                                                       ",qtaxTaxableItem='" & Convert.ToString(Ldr_QuotationTax("qtaxTaxableItem")).Replace("'", "''") & "',qtaxPercentage=" & Ldr_QuotationTax("qtaxPercentage") & ",qtaxamount=" & Ldr_QuotationTax("qtaxAmount") & _
+                                                       ",qtaxTaxableItem='" & Convert.ToString(Ldr_QuotationTax("qtaxTaxableItem")).Replace("'", "''") & "',qtaxTaxableAmount=" & Ldr_QuotationTax("qtaxTaxableAmount") & ",qtaxPercentage=" & Ldr_QuotationTax("qtaxPercentage") & ",qtaxamount=" & Ldr_QuotationTax("qtaxAmount") & _
                                                        " WHERE qtaxID=" & Ldr_QuotationTax("qtaxid"))
                     End If
                 End If

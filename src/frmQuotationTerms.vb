@@ -371,9 +371,7 @@ Public Class frmQuotationTerms
                         ' bypass wf_Isvalid and the 100-character MaxLength of the text box.
                         If blnChkFile = True And line <> "<<Terms and Conditions>>" Then
                             dr = dt_Qterms.NewRow
-                            ' Apostrophes are doubled in the stored text, e.g. Buyer's becomes
-                            ' Buyer''s.
-                            dr("QTTerms") = line.Replace("'", "''")
+                            dr("QTTerms") = line
                             dt_Qterms.Rows.Add(dr)
                         End If
                     Next

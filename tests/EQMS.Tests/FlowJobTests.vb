@@ -162,6 +162,8 @@ Public Class FlowJobTests
                 Dim taxID As Long = NewID("Tax", "taxID", "INSERT INTO Tax (taxName, taxPercentage, taxAddDeduct, taxAmount, taxIsActive) VALUES (?, ?, ?, ?, ?)", "FJ VAT " & s, 10, 1, 0, 1)
                 wf_ExecuteStatement("INSERT INTO EnquiryProduct (enqID, prodID, epQuantity, epRate, epAmount) VALUES (?, ?, ?, ?, ?)", enqID, gadget, 4, 250, 1000)
                 Dim report As String = Nothing
+                Dim tac As String = Path.Combine(Path.GetTempPath(), "fj" & s & ".tac")
+                File.WriteAllLines(tac, {"<<Terms and Conditions>>", "Work at customer's site"})
                 Using dlg As New TestSetup.DialogAnswerer
                     dlg.Handlers(GetType(frmQuotationDetail)) =
                         Sub(f)
@@ -188,6 +190,9 @@ Public Class FlowJobTests
                             Dim t As frmQuotationTerms = CType(f, frmQuotationTerms)
                             t.txtTermsCondition.Text = "Delivery within 2 weeks"
                             t.btnSave.PerformClick()
+                            dlg.FileName = tac
+                            t.tsbUpload.PerformClick()
+                            dlg.FileName = Nothing
                             t.btnExit.PerformClick()
                         End Sub
                     dlg.Handlers(GetType(frmReport)) =
@@ -213,13 +218,28 @@ Public Class FlowJobTests
                     Assert.Equal(2, q.grdQuotationDetail.Rows.Count)
                     Assert.Equal("1430", q.txtBilledAmount.Text)
                     q.btnPrint.PerformClick()
+
+                    ' The saved tax line narrowed to the widget (300) is saved with its new taxable amount.
+                    TestSetup.Drive(Of frmQuotationTax)(dlg,
+                        Sub(t)
+                            ClickRow(t, t.grdtax, "grdtax_CellClick", 0)
+                            t.chklstboxProduct.SelectedIndex = 1
+                            t.chklstboxProduct.SetItemChecked(1, True)
+                            t.btnSave.PerformClick()
+                            t.btnClose.PerformClick()
+                        End Sub)
+                    q.btnAddTax.PerformClick()
+                    q.btnSave.PerformClick()
                 End Using
-                Assert.Equal(1430.0, CDbl(Scalar("SELECT qhNetAmount FROM QuotationHeader WHERE enqID = ?", enqID)))
+                Assert.Equal(1330.0, CDbl(Scalar("SELECT qhNetAmount FROM QuotationHeader WHERE enqID = ?", enqID)))
                 Assert.Equal(1300.0, CDbl(Scalar("SELECT SUM(qdAmount) FROM QuotationDetails d INNER JOIN QuotationHeader h ON d.qhID = h.qhID WHERE h.enqID = ?", enqID)))
-                Assert.Equal(130.0, CDbl(Scalar("SELECT SUM(qtaxAmount) FROM QuotationTax t INNER JOIN QuotationHeader h ON t.qhID = h.qhID WHERE h.enqID = ?", enqID)))
-                Assert.Equal(1L, CLng(Scalar("SELECT COUNT(*) FROM QuotationTerms t INNER JOIN QuotationHeader h ON t.qhID = h.qhID WHERE h.enqID = ?", enqID)))
+                Assert.Equal(30.0, CDbl(Scalar("SELECT SUM(qtaxAmount) FROM QuotationTax t INNER JOIN QuotationHeader h ON t.qhID = h.qhID WHERE h.enqID = ?", enqID)))
+                Assert.Equal(300.0, CDbl(Scalar("SELECT SUM(qtaxTaxableAmount) FROM QuotationTax t INNER JOIN QuotationHeader h ON t.qhID = h.qhID WHERE h.enqID = ?", enqID)))
+                Assert.Equal(2L, CLng(Scalar("SELECT COUNT(*) FROM QuotationTerms t INNER JOIN QuotationHeader h ON t.qhID = h.qhID WHERE h.enqID = ?", enqID)))
+                Assert.Equal(1L, CLng(Scalar("SELECT COUNT(*) FROM QuotationTerms t INNER JOIN QuotationHeader h ON t.qhID = h.qhID WHERE h.enqID = ? AND t.qtTerms = ?", enqID, "Work at customer's site")))
                 Assert.Contains("FJ Widget " & s, report)
                 Assert.Contains("Delivery within 2 weeks", report)
+                Assert.Contains("Work at customer's site", report)
                 Assert.Matches("Net Amount\s+1430\.00", report)
             End Sub)
     End Sub
