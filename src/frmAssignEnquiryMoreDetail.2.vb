@@ -36,7 +36,6 @@ Partial Public Class frmAssignEnquiryMoreDetail
             TabEnquiry.TabPages.Remove(TabStatus)
 
 
-            grdProductDetails.DataSource = dt_ProductDetail
             wp_Fill()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")

@@ -201,6 +201,7 @@ Partial Public Class frmAssignEnquiryMoreDetail
                          " WHERE EnquiryProduct.enqID=" & Me.wl_EnquiryNo
 
             clsDataStore.Access.FillStatement(ls_SQL, dt_ProductDetail)
+            grdProductDetails.DataSource = dt_ProductDetail
             ' The grid is styled only when at least one product row came back.
             If dt_ProductDetail.Rows.Count > 0 Then
                 wp_AddTableStylesToProduct()

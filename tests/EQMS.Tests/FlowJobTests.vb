@@ -52,11 +52,14 @@ Public Class FlowJobTests
                 Dim s As String = Stamp()
                 Dim enqID As Long = NewEnquiry("FJ Assign " & s, 0)
                 Dim empID As Long = NewEmployee("FJ Emp " & s)
+                Dim prodID As Long = NewID("Product", "prodID", "INSERT INTO Product (prodName, prodDescription, prodPrice, prodIsActive) VALUES (?, ?, ?, ?)", "FJ Part " & s, "A part", 500, 1)
+                wf_ExecuteStatement("INSERT INTO EnquiryProduct (enqID, prodID, epQuantity, epRate, epAmount) VALUES (?, ?, ?, ?, ?)", enqID, prodID, 2, 500, 1000)
                 Using dlg As New TestSetup.DialogAnswerer
                     Dim shown As String = Nothing
                     dlg.Handlers(GetType(frmAssignEnquiryMoreDetail)) =
                         Sub(f)
                             shown = CType(f, frmAssignEnquiryMoreDetail).txtName.Text
+                            shown &= " | " & CType(f, frmAssignEnquiryMoreDetail).grdProductDetails.Columns(0).HeaderText
                             CType(f, frmAssignEnquiryMoreDetail).btnClose.PerformClick()
                         End Sub
                     Dim a As frmAssgin = Open(Of frmAssgin)(main, "tsmOrg_AssignEnquiry")
@@ -69,7 +72,8 @@ Public Class FlowJobTests
                     ClickRow(a, a.grdAssginEnquiry, "grdAssginEnquiry_CellClick", row)
                     Assert.Empty(dlg.Seen)
                     a.MoreDetailsToolStripMenuItem.PerformClick()
-                    Assert.Equal("FJ Assign " & s, shown)
+                    Assert.Empty(dlg.Seen)
+                    Assert.Equal("FJ Assign " & s & " | Product Name", shown)
                     a.grdAssginEnquiry.Rows(row).Cells(0).Value = True
                     PickValue(a.cboEmployee, empID)
                     Invoke(a, "cboEmployee_SelectionChangeCommitted", a, EventArgs.Empty)
