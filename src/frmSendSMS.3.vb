@@ -331,10 +331,9 @@ Partial Public Class frmSendSMS
             ls_SMSUrl = ls_SMSUrl.Replace(ls_ReplaceUN, ls_UserName)
             ls_SMSUrl = ls_SMSUrl.Replace(ls_ReplacePwd, ls_Password)
             ls_SMSUrl = ls_SMSUrl.Replace(ls_ReplaceSid, ls_SenderName)
-            ls_SMSUrl = ls_SMSUrl.Replace(ls_ReplaceMsg, txtSMSContain.Text)
+            ls_SMSUrl = ls_SMSUrl.Replace(ls_ReplaceMsg, Uri.EscapeDataString(txtSMSContain.Text))
             ' Credentials, sender and message are put into the template once above. Only the
-            ' mobile number changes per row, so any "@mno@" in the message text is also replaced
-            ' by each number.
+            ' mobile number changes per row.
             For Each ldr_ProductEnquiry In dt_CustomerGrid.Rows
                 ' The per-row Try lets one failed send mark only that row as failed while the loop
                 ' goes on.

@@ -156,7 +156,7 @@ Public Class UtilityJobTests
                         sms.btnEnquiryNext.PerformClick()
                         sms.btnCustNext.PerformClick()
                         sms.btnProdNext.PerformClick()
-                        sms.txtSMSContain.Text = "Diwali offer: 10% off till Friday"
+                        sms.txtSMSContain.Text = "Price list & offer #2 ready"
                         sms.btnTypetxtNext.PerformClick()
                         Assert.Equal(3, sms.grdCustomerList.Rows.Count)
                         sms.btnSMSFinish.PerformClick()
@@ -167,7 +167,7 @@ Public Class UtilityJobTests
                     End Using
                     Dim lines As String() = File.ReadAllLines(ls_Log)
                     Assert.Equal({"9811111111", "9822222222", "9833333333"}, lines.Select(Function(l) l.Split(ControlChars.Tab)(1)).OrderBy(Function(n) n).ToArray())
-                    Assert.All(lines, Sub(l) Assert.EndsWith(vbTab & "EQMSCO" & vbTab & "eqms" & vbTab & "Diwali offer: 10% off till Friday", l))
+                    Assert.All(lines, Sub(l) Assert.EndsWith(vbTab & "EQMSCO" & vbTab & "eqms" & vbTab & "Price list & offer #2 ready", l))
                 Finally
                     TestSetup.CloseForms()
                     If Not gateway.HasExited Then gateway.Kill()
