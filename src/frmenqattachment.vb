@@ -106,7 +106,7 @@ Public Class frmEnqAttachment
                     lrow_EnqAttach("eaType_UsrcID") = cboAttachmentType.SelectedValue
                 End If
 
-                lrow_EnqAttach("eaRemarks") = IIf(IsDBNull(Trim(txtAttachRemarks.Text.Replace("'", "''"))) = True, "", Trim(txtAttachRemarks.Text.Replace("'", "''")))
+                lrow_EnqAttach("eaRemarks") = IIf(IsDBNull(Trim(txtAttachRemarks.Text)) = True, "", Trim(txtAttachRemarks.Text))
                 odt_EnqAttachment.Rows.Add(lrow_EnqAttach)
                 ' The dialog closes only after the row is added. The caller reads the new row from
                 ' EnquiryAttachment.
@@ -137,9 +137,14 @@ Public Class frmEnqAttachment
                     wf_GetFileSize(txtFileName.Text)
 
                     lrow_EnqFTP("efFilePath") = Trim(txtFileName.Text)
-                    lrow_EnqFTP("efFileName") = lstr_FileName.Replace("'", "''")
+                    lrow_EnqFTP("efFileName") = lstr_FileName
                     lrow_EnqFTP("efDate") = dtpAttchement.Value.Date
-                    lrow_EnqFTP("efRemarks") = IIf(IsDBNull(Trim(txtAttachRemarks.Text.Replace("'", "''"))) = True, "", Trim(txtAttachRemarks.Text.Replace("'", "''")))
+                    lrow_EnqFTP("efRemarks") = IIf(IsDBNull(Trim(txtAttachRemarks.Text)) = True, "", Trim(txtAttachRemarks.Text))
+                    If IsNothing(cboAttachmentType.SelectedValue) Then
+                        lrow_EnqFTP("efType_usrcID") = 0
+                    Else
+                        lrow_EnqFTP("efType_usrcID") = cboAttachmentType.SelectedValue
+                    End If
                     lrow_EnqFTP("efFilesize") = wd_Size
                     odt_EnqFTP.Rows.Add(lrow_EnqFTP)
 

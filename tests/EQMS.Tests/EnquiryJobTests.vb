@@ -306,7 +306,7 @@ Public Class EnquiryJobTests
                                         Sub(a)
                                             a.txtFileName.Text = file
                                             a.cboAttachmentType.SelectedValue = data.DocType
-                                            a.txtAttachRemarks.Text = "brochure"
+                                            a.txtAttachRemarks.Text = "Ivy's brochure"
                                             a.btnOK.PerformClick()
                                         End Sub)
                                     Press(f, "btnAddFile")
@@ -316,8 +316,8 @@ Public Class EnquiryJobTests
                                             l.btnOK.PerformClick()
                                         End Sub)
                                     Press(f, "btnAddLink")
-                                    Dim offer As String = data.File("offer")
-                                    AddFtpFile(dlg, f, offer)
+                                    Dim offer As String = data.File("bob's offer")
+                                    AddFtpFile(dlg, f, offer, data.DocType)
                                     Press(f, "btnSave")
 
                                     Dim enqID As Integer = CInt(Scalar("SELECT enqID FROM Enquiry WHERE enqName = ?", "UT Cus " & s))
@@ -327,7 +327,9 @@ Public Class EnquiryJobTests
                                     Assert.Equal(data.DocType, CInt(Scalar("SELECT eaType_usrcID FROM EnquiryAttachment WHERE enqID = ? AND eaFileName = ?", enqID, Path.GetFileName(file))))
                                     Assert.True(IO.File.Exists(data.DmsFile(enqID, file)))
                                     Assert.Equal("site-" & s, Scalar("SELECT elFileName FROM EnquiryLink WHERE enqID = ?", enqID))
-                                    Assert.Equal("UT offer " & s, FtpText(enqID, offer))
+                                    Assert.Equal("UT bob's offer " & s, FtpText(enqID, offer))
+                                    Assert.Equal(data.DocType, CInt(Scalar("SELECT efType_usrcID FROM EnquiryFTP WHERE enqID = ? AND efFileName = ? AND efRemarks = ?", enqID, Path.GetFileName(offer), "Ivy's notes")))
+                                    Assert.Equal("Ivy's brochure", Scalar("SELECT eaRemarks FROM EnquiryAttachment WHERE enqID = ?", enqID))
 
                                     ' Search by part of the name lists only this enquiry.
                                     Box(f, "txtSName").Text = "Cus " & s
@@ -349,7 +351,7 @@ Public Class EnquiryJobTests
                                         End Sub)
                                     Press(f, "btnProdEdit")
                                     Dim plan As String = data.File("plan")
-                                    AddFtpFile(dlg, f, plan)
+                                    AddFtpFile(dlg, f, plan, data.DocType)
                                     Press(f, "btnSave")
                                     Assert.Equal("call back friday", Scalar("SELECT enqRemarks FROM Enquiry WHERE enqID = ?", enqID))
                                     Assert.Equal(2L, CLng(Scalar("SELECT COUNT(1) FROM EnquiryProduct WHERE enqID = ?", enqID)))
@@ -403,11 +405,13 @@ Public Class EnquiryJobTests
         Press(F, "btnProdAdd")
     End Sub
 
-    ''' <summary>Attachment (S) > Add: the file typed, Ok; Save uploads it to the FTP site.</summary>
-    Private Shared Sub AddFtpFile(ByVal Dlg As DialogAnswerer, ByVal F As Form, ByVal File As String)
+    ''' <summary>Attachment (S) > Add: the file typed, a document type, remarks, Ok; Save uploads it to the FTP site.</summary>
+    Private Shared Sub AddFtpFile(ByVal Dlg As DialogAnswerer, ByVal F As Form, ByVal File As String, ByVal DocType As Integer)
         Drive(Of frmEnqAttachment)(Dlg,
             Sub(a)
                 a.txtFileName.Text = File
+                a.cboAttachmentType.SelectedValue = DocType
+                a.txtAttachRemarks.Text = "Ivy's notes"
                 a.btnOK.PerformClick()
             End Sub)
         Press(F, "btnAddFTP")
