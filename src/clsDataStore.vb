@@ -23,7 +23,7 @@ Public Class clsDataStore
     ''' SQL Server: the INI's server, database, user and password (modRestore.wf_SQLConnectionString).
     ''' Access: the Jet provider on the .mdb file.
     ''' </summary>
-    Friend Shared Function wf_ConnectionString() As String
+    Private Shared Function wf_ConnectionString() As String
         If wf_IsSQLServer() Then
             Return wf_SQLConnectionString(wf_Setting(wf_ReadINI_SQLServer()), wf_Setting(wf_ReadINI_SQLDBName()), _
                                           wf_Setting(wf_ReadINI_SQLUserID()), wf_Setting(wf_ReadINI_SQLPassword()))
@@ -78,7 +78,7 @@ Public Class clsDataStore
 
     ' DataAdapter.Fill into the given table: columns matched by name, missing ones added, the
     ' table's own AutoIncrement columns left to number the rows, nothing cleared.
-    Friend Shared Sub wp_Fill(ByVal SQL As String, ByVal dt As DataTable, ByVal ParamArray Values() As Object)
+    Private Shared Sub wp_Fill(ByVal SQL As String, ByVal dt As DataTable, ByVal ParamArray Values() As Object)
         Dim lo_Adapter As DbDataAdapter
         Using lo_Con As DbConnection = wf_OpenConnection()
             Using lo_Cmd As DbCommand = wf_Command(lo_Con, Nothing, SQL, Values)
@@ -122,9 +122,9 @@ Public Class clsDataStore
     Public Class Access
 
         ''' <summary>The rows of the query in a new table; column names are the SQL aliases.</summary>
-        Public Shared Function FillStatement(ByVal SQL As String) As DataTable
+        Public Shared Function FillStatement(ByVal SQL As String, ByVal ParamArray Values() As Object) As DataTable
             Dim lo_Table As New DataTable
-            wp_Fill(SQL, lo_Table)
+            wp_Fill(SQL, lo_Table, Values)
             Return lo_Table
         End Function
 

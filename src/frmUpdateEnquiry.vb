@@ -108,10 +108,10 @@ Public Class frmUpdateEnquiry
             End If
 
             ' The enquiry's products, as the order lines of a booking.
-            wdt_Product = clsDataStore.Access.FillStatement("SELECT EnquiryProduct.prodID, Product.prodName, EnquiryProduct.epQuantity AS opQuantity," & _
+            wdt_Product = wf_FillStatement("SELECT EnquiryProduct.prodID, Product.prodName, EnquiryProduct.epQuantity AS opQuantity," & _
                                                             " EnquiryProduct.epRate AS opRate, EnquiryProduct.epAmount AS opAmount" & _
                                                             " FROM EnquiryProduct LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID" & _
-                                                            " WHERE EnquiryProduct.enqID = " & wl_enqID & " ORDER BY EnquiryProduct.epID")
+                                                            " WHERE EnquiryProduct.enqID = ? ORDER BY EnquiryProduct.epID", wl_enqID)
             AddHandler wdt_Product.ColumnChanged, AddressOf wp_ProductChanged
             grdProduct.DataSource = wdt_Product
             grdProduct.Columns("prodID").Visible = False

@@ -133,9 +133,7 @@ Module modStart
     ''' Runs a SELECT with its ? placeholders bound to Values, in order, and returns the rows.
     ''' </summary>
     Public Function wf_FillStatement(ByVal Sql As String, ByVal ParamArray Values() As Object) As DataTable
-        Dim ldt_Result As New DataTable
-        clsDataStore.wp_Fill(Sql, ldt_Result, Values)
-        Return ldt_Result
+        Return clsDataStore.Access.FillStatement(Sql, Values)
     End Function
 
     ''' <summary>
