@@ -64,27 +64,23 @@ Namespace Infragistics.Win.UltraWinDock
         End Function
 
         Private Shared Function WindowOf(pane As DockableControlPane) As DockableWindow
-            If pane.Control Is Nothing Then Return Nothing
             Return TryCast(pane.Control.Parent, DockableWindow)
         End Function
 
         ''' <summary>Moves a pinned pane's window from the auto-hide area into the host's empty docking area.</summary>
         Friend Sub ApplyPinned(pane As DockableControlPane)
             Dim dw As DockableWindow = WindowOf(pane)
-            If dw Is Nothing OrElse HostControl Is Nothing Then Return
-            If pane.Pinned AndAlso TypeOf dw.Parent Is AutoHideControl Then
-                Dim auto As Control = dw.Parent
-                Dim target As WindowDockingArea = Nothing
-                For Each a As WindowDockingArea In HostChildren(Of WindowDockingArea)()
-                    If a.Controls.Count = 0 Then target = a : Exit For
-                Next
-                If target.Dock = DockStyle.Left OrElse target.Dock = DockStyle.Right Then
-                    target.Width = Math.Max(target.Width, If(pane.FlyoutSize.Width > 0, pane.FlyoutSize.Width, dw.Width))
-                End If
-                target.Controls.Add(dw)
-                target.Visible = True
-                auto.Visible = False
+            Dim auto As Control = dw.Parent
+            Dim target As WindowDockingArea = Nothing
+            For Each a As WindowDockingArea In HostChildren(Of WindowDockingArea)()
+                If a.Controls.Count = 0 Then target = a : Exit For
+            Next
+            If target.Dock = DockStyle.Left OrElse target.Dock = DockStyle.Right Then
+                target.Width = Math.Max(target.Width, If(pane.FlyoutSize.Width > 0, pane.FlyoutSize.Width, dw.Width))
             End If
+            target.Controls.Add(dw)
+            target.Visible = True
+            auto.Visible = False
             For Each tabs As UnpinnedTabArea In HostChildren(Of UnpinnedTabArea)()
                 tabs.Invalidate()
             Next

@@ -82,7 +82,6 @@ Namespace Infragistics.Win.UltraWinGrid
         End Property
 
         Friend Function CellValue(rowIndex As Integer, key As String) As Object
-            If mList Is Nothing OrElse mProps Is Nothing Then Return Nothing
             Return mProps.Find(key, True).GetValue(mList(rowIndex))
         End Function
 

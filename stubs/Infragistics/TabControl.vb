@@ -1,6 +1,6 @@
 ' Stands in for Infragistics.Win.UltraWinTabControl and Infragistics.Win.UltraWinTabs
 ' (Infragistics NetAdvantage for Windows Forms tab control). Written from the EQMS callers:
-' a header strip of the visible tabs; clicking a header, UltraTab.Selected = True or SelectedTab
+' a header strip of the visible tabs; clicking a header or UltraTab.Selected = True
 ' shows that tab's UltraTabPageControl and hides the others; UltraTab.Visible hides a tab.
 Imports System.Collections
 Imports System.ComponentModel
@@ -63,7 +63,7 @@ Namespace Infragistics.Win.UltraWinTabControl
         End Property
 
         ''' <summary>The tab whose page is shown.</summary>
-        Public Property SelectedTab As UltraTab
+        Friend Property SelectedTab As UltraTab
             Get
                 Return mSelected
             End Get
@@ -133,7 +133,7 @@ Namespace Infragistics.Win.UltraWinTabControl
 
         Protected Overrides Sub OnControlAdded(e As ControlEventArgs)
             MyBase.OnControlAdded(e)
-            If mInit = 0 Then LayoutPages()
+            LayoutPages()
         End Sub
 
         Private Function HeaderRects() As List(Of KeyValuePair(Of UltraTab, Rectangle))

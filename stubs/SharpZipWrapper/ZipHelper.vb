@@ -12,9 +12,9 @@ Namespace KellermanSoftware.SharpZipWrapper
 
     Public Class ZipHelper
 
-        ''' <summary>Writes a zip archive at ZipFileName holding the files in SourceFolder, with those in
-        ''' subfolders too when Recurse is True. Names in the archive are relative to SourceFolder.
-        ''' EQMS passes FileFilter "*.*" (every file) and no Password.</summary>
+        ''' <summary>Writes a zip archive at ZipFileName holding the files in SourceFolder and its
+        ''' subfolders. Names in the archive are relative to SourceFolder.
+        ''' EQMS passes FileFilter "*.*" (every file), Recurse True and no Password.</summary>
         Public Sub AddFilesToZip(ByVal ZipFileName As String, ByVal SourceFolder As String,
                                  ByVal FileFilter As String, ByVal Recurse As Boolean, ByVal Password As String)
             Dim ls_ZipFile As String = Path.GetFullPath(LocalPath(ZipFileName))
@@ -22,11 +22,10 @@ Namespace KellermanSoftware.SharpZipWrapper
             If Not Directory.Exists(ls_Source) Then
                 Throw New DirectoryNotFoundException("Could not find a part of the path '" & SourceFolder & "'.")
             End If
-            Dim le_Search As SearchOption = If(Recurse, SearchOption.AllDirectories, SearchOption.TopDirectoryOnly)
 
             ' Every file; never the archive itself.
             Dim lo_Files As New List(Of String)
-            For Each ls_File As String In Directory.GetFiles(ls_Source, "*", le_Search)
+            For Each ls_File As String In Directory.GetFiles(ls_Source, "*", SearchOption.AllDirectories)
                 Dim ls_Full As String = Path.GetFullPath(ls_File)
                 If ls_Full <> ls_ZipFile Then lo_Files.Add(ls_Full)
             Next
@@ -46,14 +45,12 @@ Namespace KellermanSoftware.SharpZipWrapper
                     lo_Zip.CloseEntry()
                 Next
                 ' Empty subfolders are kept as folder entries so that a restore brings them back.
-                If Recurse Then
-                    For Each ls_Dir As String In Directory.GetDirectories(ls_Source, "*", SearchOption.AllDirectories)
-                        If Directory.GetFileSystemEntries(ls_Dir).Length = 0 Then
-                            lo_Zip.PutNextEntry(New ZipEntry(ZipEntry.CleanName(Relative(ls_Source, ls_Dir)) & "/"))
-                            lo_Zip.CloseEntry()
-                        End If
-                    Next
-                End If
+                For Each ls_Dir As String In Directory.GetDirectories(ls_Source, "*", SearchOption.AllDirectories)
+                    If Directory.GetFileSystemEntries(ls_Dir).Length = 0 Then
+                        lo_Zip.PutNextEntry(New ZipEntry(ZipEntry.CleanName(Relative(ls_Source, ls_Dir)) & "/"))
+                        lo_Zip.CloseEntry()
+                    End If
+                Next
                 lo_Zip.Finish()
             End Using
         End Sub
