@@ -44,7 +44,7 @@ Public Class AdminJobTests
         Dim ls_Root As String = Path.Combine(Path.GetTempPath(), "eqms-j33-" & Stamp())
         Dim ls_Backup As String = Path.Combine(ls_Root, "backup")
         Dim ls_Quote As String = Path.Combine(ls_Root, "dms", "EQMS_DMS", "Enquiry", "1", "quote.txt")
-        Dim saved As DataTable = wf_FillStatement("SELECT sspID, sscYesNo1, sscText1 FROM SystemSettingsChild WHERE sspID IN (?, ?)", 2, 5)
+        Dim saved As DataTable = SaveSettings()
         Directory.CreateDirectory(ls_Backup)
         Directory.CreateDirectory(Path.GetDirectoryName(ls_Quote))
         File.WriteAllText(ls_Quote, "v1")
@@ -94,7 +94,7 @@ Public Class AdminJobTests
     <Fact>
     Public Sub J33_FirstBackup_AsksForTheFolder_AndBacksUpIntoIt()
         Dim ls_Root As String = Path.Combine(Path.GetTempPath(), "eqms-j33f-" & Stamp())
-        Dim saved As DataTable = wf_FillStatement("SELECT sspID, sscYesNo1, sscText1 FROM SystemSettingsChild WHERE sspID IN (?, ?)", 2, 5)
+        Dim saved As DataTable = SaveSettings()
         Directory.CreateDirectory(Path.Combine(ls_Root, "dms", "EQMS_DMS"))
         File.WriteAllText(Path.Combine(ls_Root, "dms", "EQMS_DMS", "quote.txt"), "v1")
         wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscYesNo1 = ?, sscText1 = ? WHERE sspID = ?", False, "", 5)
@@ -111,7 +111,7 @@ Public Class AdminJobTests
                                 f.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
                             End Sub
                         main.tsmBackUP.PerformClick()
-                        Assert.Equal(ls_Root, CStr(wf_FillStatement("SELECT sscText1 FROM SystemSettingsChild WHERE sspID = ?", 5).Rows(0)(0)))
+                        Assert.Equal(ls_Root, CStr(Scalar("SELECT sscText1 FROM SystemSettingsChild WHERE sspID = ?", 5)))
                         ' As on a fresh start, Attachment Backup asks too.
                         BasCommon.BackupPath = ""
                         main.tsmAttachmentBackup.PerformClick()
@@ -297,19 +297,17 @@ Public Class AdminJobTests
 
     ''' <summary>Puts back the attachment and backup settings J33 changed and removes its folder.</summary>
     Private Shared Sub Restore(ByVal Saved As DataTable, ByVal Root As String)
-        For Each row As DataRow In Saved.Rows
-            wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscYesNo1 = ?, sscText1 = ? WHERE sspID = ?", row("sscYesNo1"), row("sscText1"), row("sspID"))
-        Next
+        RestoreSettings(Saved)
         Directory.Delete(Root, True)
     End Sub
 
     Private Shared Function Session(ByVal EmpID As Long) As String
-        Dim value As Object = wf_FillStatement("SELECT usrSessionID FROM Employee WHERE empID = ?", EmpID).Rows(0)(0)
+        Dim value As Object = Scalar("SELECT usrSessionID FROM Employee WHERE empID = ?", EmpID)
         Return If(IsDBNull(value), "", CStr(value))
     End Function
 
     Private Shared Function MaxVersion() As Integer
-        Return CInt(wf_FillStatement("SELECT MAX(davID) FROM DataVersion").Rows(0)(0))
+        Return CInt(Scalar("SELECT MAX(davID) FROM DataVersion"))
     End Function
 
 End Class

@@ -302,14 +302,7 @@ Public Class EnquiryJobTests
                                     AddLine(dlg, f, data.ProductB, "1")
                                     Assert.Equal("450", Box(f, "txtAmount").Text)
 
-                                    Drive(Of frmEnqAttachment)(dlg,
-                                        Sub(a)
-                                            a.txtFileName.Text = file
-                                            a.cboAttachmentType.SelectedValue = data.DocType
-                                            a.txtAttachRemarks.Text = "Ivy's brochure"
-                                            a.btnOK.PerformClick()
-                                        End Sub)
-                                    Press(f, "btnAddFile")
+                                    AddFile(dlg, f, "btnAddFile", file, data.DocType, "Ivy's brochure")
                                     Drive(Of frmEnqLink)(dlg,
                                         Sub(l)
                                             l.txtFilePath.Text = "http://www.example.test/site-" & s
@@ -317,7 +310,7 @@ Public Class EnquiryJobTests
                                         End Sub)
                                     Press(f, "btnAddLink")
                                     Dim offer As String = data.File("bob's offer")
-                                    AddFtpFile(dlg, f, offer, data.DocType)
+                                    AddFile(dlg, f, "btnAddFTP", offer, data.DocType, "Ivy's notes")
                                     Press(f, "btnSave")
 
                                     Dim enqID As Integer = CInt(Scalar("SELECT enqID FROM Enquiry WHERE enqName = ?", "UT Cus " & s))
@@ -351,7 +344,7 @@ Public Class EnquiryJobTests
                                         End Sub)
                                     Press(f, "btnProdEdit")
                                     Dim plan As String = data.File("plan")
-                                    AddFtpFile(dlg, f, plan, data.DocType)
+                                    AddFile(dlg, f, "btnAddFTP", plan, data.DocType, "Ivy's notes")
                                     Press(f, "btnSave")
                                     Assert.Equal("call back friday", Scalar("SELECT enqRemarks FROM Enquiry WHERE enqID = ?", enqID))
                                     Assert.Equal(2L, CLng(Scalar("SELECT COUNT(1) FROM EnquiryProduct WHERE enqID = ?", enqID)))
@@ -405,16 +398,16 @@ Public Class EnquiryJobTests
         Press(F, "btnProdAdd")
     End Sub
 
-    ''' <summary>Attachment (S) > Add: the file typed, a document type, remarks, Ok; Save uploads it to the FTP site.</summary>
-    Private Shared Sub AddFtpFile(ByVal Dlg As DialogAnswerer, ByVal F As Form, ByVal File As String, ByVal DocType As Integer)
+    ''' <summary>Attachment (btnAddFile) or Attachment (S) (btnAddFTP) > Add: the file typed, a document type, remarks, Ok; Save copies it into the DMS folder or uploads it to the FTP site.</summary>
+    Private Shared Sub AddFile(ByVal Dlg As DialogAnswerer, ByVal F As Form, ByVal Button As String, ByVal File As String, ByVal DocType As Integer, ByVal Remarks As String)
         Drive(Of frmEnqAttachment)(Dlg,
             Sub(a)
                 a.txtFileName.Text = File
                 a.cboAttachmentType.SelectedValue = DocType
-                a.txtAttachRemarks.Text = "Ivy's notes"
+                a.txtAttachRemarks.Text = Remarks
                 a.btnOK.PerformClick()
             End Sub)
-        Press(F, "btnAddFTP")
+        Press(F, Button)
     End Sub
 
 #End Region
@@ -501,7 +494,7 @@ Public Class EnquiryJobTests
     ''' </summary>
     Private Shared Sub WithDms(ByVal Data As Seed, ByVal Body As Action)
         WriteIni()
-        Dim kept As DataTable = wf_FillStatement("SELECT sspID, sscYesNo1, sscYesNo2, sscYesNo3, sscText1, sscText2, sscText3 FROM SystemSettingsChild WHERE sspID IN (1, 2, 3)")
+        Dim kept As DataTable = SaveSettings()
         Try
             Data.Create()
             wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscYesNo1 = 1, sscYesNo2 = 1, sscYesNo3 = 1 WHERE sspID = 1")
@@ -510,9 +503,7 @@ Public Class EnquiryJobTests
             If Not FtpExists("/EQMS_DMS") Then FtpRequest("/EQMS_DMS", Net.WebRequestMethods.Ftp.MakeDirectory).Close()
             Body()
         Finally
-            For Each r As DataRow In kept.Rows
-                wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscYesNo1 = ?, sscYesNo2 = ?, sscYesNo3 = ?, sscText1 = ?, sscText2 = ?, sscText3 = ? WHERE sspID = ?", r(1), r(2), r(3), r(4), r(5), r(6), r(0))
-            Next
+            RestoreSettings(kept)
             Data.Remove()
         End Try
     End Sub

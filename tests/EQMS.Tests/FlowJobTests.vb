@@ -3,8 +3,6 @@
 ' rest on. Each test signs in (TestSetup.OpenMainWindow), makes its own rows, clicks the menu item
 ' and works the screen through its own controls and handlers; modal sub-screens are filled by
 ' DialogAnswerer.Handlers, message boxes answered by the DialogAnswerer.
-Imports System.Linq
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports EQMS
 Imports Xunit
@@ -345,11 +343,8 @@ Public Class FlowJobTests
     ''' <summary>Makes the row current and runs the screen's CellClick handler for it.</summary>
     Private Shared Sub ClickRow(ByVal Screen As Form, ByVal Grid As DataGridView, ByVal Handler As String, ByVal Row As Integer)
         Assert.True(Row >= 0, Grid.Name & " does not list the row")
-        Dim col As Integer = Grid.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Visible).Index
-        Grid.CurrentCell = Grid.Rows(Row).Cells(col)
-        Screen.GetType().GetMethod(Handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public) _
-            .Invoke(Screen, New Object() {Grid, New DataGridViewCellEventArgs(col, Row)})
-        Application.DoEvents()
+        CurrentRow(Grid, Row)
+        Invoke(Screen, Handler, Grid, New DataGridViewCellEventArgs(Grid.CurrentCell.ColumnIndex, Row))
     End Sub
 
 #End Region

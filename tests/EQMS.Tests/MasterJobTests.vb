@@ -105,15 +105,13 @@ Public Class MasterJobTests
                 emp.txtPassword.Text = "pw" & s
                 emp.cboProfile.SelectedValue = 13
                 ' Adhoc > Add: the team is picked in frmAdhocTeam and listed on the employee.
-                emp.utcEmployee.Tabs(1).Selected = True
-                Application.DoEvents()
                 Using dlg As New DialogAnswerer
                     Drive(Of frmAdhocTeam)(dlg,
                         Sub(d)
                             d.cboTeam.SelectedValue = teamID
                             d.btnSave.PerformClick()
                         End Sub)
-                    emp.btnAddTeam.PerformClick()
+                    Press(emp, "btnAddTeam")
                 End Using
                 Using dlg As New DialogAnswerer
                     Press(emp.btnSave)
@@ -417,15 +415,13 @@ Public Class MasterJobTests
 
     ''' <summary>Team Member > Add: the employee is picked in FrmTeamMember.</summary>
     Private Shared Sub AddMember(ByVal Team As frmTeam, ByVal EmpID As Integer)
-        Team.utcTeam.Tabs(1).Selected = True
-        Application.DoEvents()
         Using dlg As New DialogAnswerer
             Drive(Of FrmTeamMember)(dlg,
                 Sub(d)
                     d.cboTeamMember.SelectedValue = EmpID
                     d.btnSave.PerformClick()
                 End Sub)
-            Team.btnAdd.PerformClick()
+            Press(Team, "btnAdd")
         End Using
         Assert.Equal(1, Team.grdTeamMember.Rows.Count)
     End Sub

@@ -263,6 +263,17 @@ Public Module TestSetup
         Throw New Exception("row " & ID & " not in " & Grid.Name)
     End Sub
 
+    Public Function SaveSettings() As DataTable
+        Return wf_FillStatement("SELECT sspID, sscYesNo1, sscYesNo2, sscYesNo3, sscText1, sscText2, sscText3, sscText4 FROM SystemSettingsChild")
+    End Function
+
+    Public Sub RestoreSettings(ByVal Saved As DataTable)
+        For Each row As DataRow In Saved.Rows
+            wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscYesNo1 = ?, sscYesNo2 = ?, sscYesNo3 = ?, sscText1 = ?, sscText2 = ?, sscText3 = ?, sscText4 = ? WHERE sspID = ?",
+                                row("sscYesNo1"), row("sscYesNo2"), row("sscYesNo3"), row("sscText1"), row("sscText2"), row("sscText3"), row("sscText4"), row("sspID"))
+        Next
+    End Sub
+
     ''' <summary>The FTP site tests/run.sh starts.</summary>
     Public Const FtpSite As String = "ftp://127.0.0.1:2121"
 

@@ -98,7 +98,7 @@ Public Class UtilityJobTests
                         Next
                     End Using
                     ' Saved encrypted; the FTP check left no test file on the site.
-                    Assert.NotEqual("secret", CStr(wf_FillStatement("SELECT sscText3 FROM SystemSettingsChild WHERE sspID = ?", 6).Rows(0)(0)))
+                    Assert.NotEqual("secret", CStr(Scalar("SELECT sscText3 FROM SystemSettingsChild WHERE sspID = ?", 6)))
                     Assert.False(FtpExists("/EQMS_DMS/DMSTemp"))
 
                     ' The start loads them (modStart.wp_LoadSettings at sign-in).
@@ -478,7 +478,7 @@ Public Class UtilityJobTests
                         p.btnSave.PerformClick()
                         Assert.Contains(dlg.Seen, Function(t) t.Contains("Invalid URL please remove extra / from the end of the URL"))
                     End Using
-                    Assert.Equal("ftp://127.0.0.1:2121", CStr(wf_FillStatement("SELECT sscText1 FROM SystemSettingsChild WHERE sspID = ?", 3).Rows(0)(0)))
+                    Assert.Equal("ftp://127.0.0.1:2121", CStr(Scalar("SELECT sscText1 FROM SystemSettingsChild WHERE sspID = ?", 3)))
                 Finally
                     TestSetup.CloseForms()
                     RestoreSettings(saved)
@@ -493,17 +493,6 @@ Public Class UtilityJobTests
         Directory.CreateDirectory(ls_Dir)
         Return ls_Dir
     End Function
-
-    Private Shared Function SaveSettings() As DataTable
-        Return wf_FillStatement("SELECT sspID, sscYesNo1, sscYesNo2, sscYesNo3, sscText1, sscText2, sscText3, sscText4 FROM SystemSettingsChild")
-    End Function
-
-    Private Shared Sub RestoreSettings(ByVal Saved As DataTable)
-        For Each row As DataRow In Saved.Rows
-            wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscYesNo1 = ?, sscYesNo2 = ?, sscYesNo3 = ?, sscText1 = ?, sscText2 = ?, sscText3 = ?, sscText4 = ? WHERE sspID = ?",
-                                row("sscYesNo1"), row("sscYesNo2"), row("sscYesNo3"), row("sscText1"), row("sscText2"), row("sscText3"), row("sscText4"), row("sspID"))
-        Next
-    End Sub
 
     Private Shared Sub AddEnquiry(ByVal Name As String, ByVal Day As Date, ByVal Mobile As String, ByVal Email As String)
         wf_ExecuteStatement("INSERT INTO Enquiry (enqDate, empID, enqName, enqMoblie, enqEmail, enqStatus_syscID) VALUES (?, 1, ?, ?, ?, 0)", Day, Name, Mobile, Email)
