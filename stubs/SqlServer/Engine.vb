@@ -35,11 +35,8 @@ Public Class Session
         If Not File.Exists(p) AndAlso Not name.Equals("master", StringComparison.OrdinalIgnoreCase) Then
             Throw New SqlStandInException("Cannot open database """ & name & """ requested by the login. The login failed.")
         End If
-        Dim nd As New SqliteDb(p)
-        If Db IsNot Nothing Then Db.Dispose()
-        Db = nd
+        Db = New SqliteDb(p)
         DbName = name
-        dateCols = Nothing
     End Sub
 
     ''' <summary>Connection-pool reset: roll back an open transaction.</summary>
@@ -185,7 +182,6 @@ Public Class Session
             Next
         Next
         Dim q = """" & table & """"
-        Db.Run("DROP TRIGGER IF EXISTS ""tsql_dt_" & table & "_i""; DROP TRIGGER IF EXISTS ""tsql_dt_" & table & "_u""", Nothing)
         If cols.Count = 0 Then Return
         Dim sets = String.Join(", ", cols.ConvertAll(Function(c) c & " = tsql_dt(" & c & ")"))
         Db.Run("CREATE TRIGGER ""tsql_dt_" & table & "_i"" AFTER INSERT ON " & q & " BEGIN UPDATE " & q & " SET " & sets & " WHERE rowid = NEW.rowid; END", Nothing)
@@ -234,11 +230,7 @@ Public Class Session
     ''' <summary>Replaces every table of the database with the backup's (works while others are connected).</summary>
     Private Sub Restore(name As String, source As String)
         CheckBackupFile(source)
-        Dim p = DbPath(name)
-        If Not File.Exists(p) Then File.Copy(source, p) : Return
-        Dim target = If(name.Equals(DbName, StringComparison.OrdinalIgnoreCase), Db, New SqliteDb(p))
-        Try
-            If target.InTransaction Then Throw New SqlStandInException("RESTORE DATABASE cannot run inside a transaction.")
+        Using target As New SqliteDb(DbPath(name))
             target.Run("ATTACH DATABASE '" & source.Replace("'", "''") & "' AS bak", Nothing)
             Try
                 target.Run("BEGIN IMMEDIATE", Nothing)
@@ -252,7 +244,7 @@ Public Class Session
                             target.Run("INSERT INTO main.""" & CStr(row(0)) & """ SELECT * FROM bak.""" & CStr(row(0)) & """", Nothing)
                         Next
                     Next
-                    For Each s In target.Column("SELECT sql FROM bak.sqlite_master WHERE type IN ('index', 'trigger', 'view') AND sql IS NOT NULL")
+                    For Each s In target.Column("SELECT sql FROM bak.sqlite_master WHERE type = 'trigger'")
                         target.Run(CStr(s), Nothing)
                     Next
                     If target.Column("SELECT count(*) FROM bak.sqlite_master WHERE name = 'sqlite_sequence'")(0) > 0 Then
@@ -266,10 +258,7 @@ Public Class Session
             Finally
                 target.Run("DETACH DATABASE bak", Nothing)
             End Try
-        Finally
-            If target IsNot Db Then target.Dispose()
-        End Try
-        dateCols = Nothing
+        End Using
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -213,18 +213,14 @@ Public Module TSqlFunctions
     End Sub
 
     Private Function PartName(p As Object) As String
-        Select Case CStr(p).ToLowerInvariant().Trim("'"c)
+        Select Case CStr(p).ToLowerInvariant()
             Case "year", "yy", "yyyy" : Return "year"
-            Case "quarter", "qq", "q" : Return "quarter"
             Case "month", "mm", "m" : Return "month"
-            Case "dayofyear", "dy", "y" : Return "dayofyear"
             Case "day", "dd", "d" : Return "day"
             Case "week", "wk", "ww" : Return "week"
-            Case "weekday", "dw", "w" : Return "weekday"
             Case "hour", "hh" : Return "hour"
             Case "minute", "mi", "n" : Return "minute"
             Case "second", "ss", "s" : Return "second"
-            Case "millisecond", "ms" : Return "millisecond"
             Case Else : Throw New Exception("'" & CStr(p) & "' is not a recognized datepart option.")
         End Select
     End Function
@@ -232,16 +228,12 @@ Public Module TSqlFunctions
     Private Function Part(p As String, d As DateTime) As Long
         Select Case p
             Case "year" : Return d.Year
-            Case "quarter" : Return (d.Month - 1) \ 3 + 1
             Case "month" : Return d.Month
-            Case "dayofyear" : Return d.DayOfYear
             Case "day" : Return d.Day
             Case "week" : Return (d.DayOfYear + CInt(New DateTime(d.Year, 1, 1).DayOfWeek) - 1) \ 7 + 1
-            Case "weekday" : Return CInt(d.DayOfWeek) + 1
             Case "hour" : Return d.Hour
             Case "minute" : Return d.Minute
-            Case "second" : Return d.Second
-            Case Else : Return d.Millisecond
+            Case Else : Return d.Second
         End Select
     End Function
 
@@ -250,8 +242,6 @@ Public Module TSqlFunctions
         Dim p = PartName(a(0)), d = DateArg(a(1))
         If p = "month" Then
             Result(ctx, d.ToString("MMMM", Inv))
-        ElseIf p = "weekday" Then
-            Result(ctx, d.ToString("dddd", Inv))
         Else
             Result(ctx, Part(p, d).ToString())
         End If
@@ -267,13 +257,11 @@ Public Module TSqlFunctions
         Dim d = DateArg(a(2)), n = CInt(Math.Truncate(CDbl(If(TypeOf a(1) Is String, Double.Parse(CStr(a(1)), Inv), a(1)))))
         Select Case PartName(a(0))
             Case "year" : d = d.AddYears(n)
-            Case "quarter" : d = d.AddMonths(3 * n)
             Case "month" : d = d.AddMonths(n)
             Case "week" : d = d.AddDays(7 * n)
             Case "hour" : d = d.AddHours(n)
             Case "minute" : d = d.AddMinutes(n)
             Case "second" : d = d.AddSeconds(n)
-            Case "millisecond" : d = d.AddMilliseconds(n)
             Case Else : d = d.AddDays(n)
         End Select
         Result(ctx, d.ToString(IsoFormat, Inv))
@@ -285,13 +273,11 @@ Public Module TSqlFunctions
         Dim r As Long
         Select Case PartName(a(0))
             Case "year" : r = y.Year - x.Year
-            Case "quarter" : r = (y.Year - x.Year) * 4 + (y.Month - 1) \ 3 - (x.Month - 1) \ 3
             Case "month" : r = (y.Year - x.Year) * 12 + y.Month - x.Month
             Case "week" : r = CLng((y.Date.AddDays(-CInt(y.DayOfWeek)) - x.Date.AddDays(-CInt(x.DayOfWeek))).TotalDays) \ 7
             Case "hour" : r = CLng(Math.Floor((Trunc(y, 3600) - Trunc(x, 3600)).TotalHours))
             Case "minute" : r = CLng(Math.Floor((Trunc(y, 60) - Trunc(x, 60)).TotalMinutes))
             Case "second" : r = CLng(Math.Floor((Trunc(y, 1) - Trunc(x, 1)).TotalSeconds))
-            Case "millisecond" : r = CLng((y - x).TotalMilliseconds)
             Case Else : r = CLng((y.Date - x.Date).TotalDays)
         End Select
         Result(ctx, r)

@@ -454,7 +454,7 @@ Public Class TdsConnection
 
     Private Function ColumnName(name As String) As String
         If name Is Nothing Then Return ""
-        If name.Contains("(") OrElse name.StartsWith("'") OrElse name.Contains(" || ") OrElse ExprName.IsMatch(name) Then Return ""
+        If name.Contains("(") OrElse name.StartsWith("'") OrElse ExprName.IsMatch(name) Then Return ""
         If name.Length > 128 Then name = name.Substring(0, 128)
         Return name
     End Function

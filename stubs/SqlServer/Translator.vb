@@ -65,15 +65,15 @@ Public Module Translator
                 Dim s = i
                 While i < n AndAlso (Char.IsDigit(sql(i)) OrElse sql(i) = "."c) : i += 1 : End While
                 list.Add(New Node("n"c, sql.Substring(s, i - s)))
-            ElseIf Char.IsLetter(c) OrElse c = "_"c OrElse c = "#"c OrElse c = "@"c Then
+            ElseIf Char.IsLetter(c) OrElse c = "_"c OrElse c = "@"c Then
                 Dim s = i
                 i += 1
-                While i < n AndAlso (Char.IsLetterOrDigit(sql(i)) OrElse sql(i) = "_"c OrElse sql(i) = "@"c OrElse sql(i) = "#"c OrElse sql(i) = "$"c) : i += 1 : End While
+                While i < n AndAlso (Char.IsLetterOrDigit(sql(i)) OrElse sql(i) = "_"c OrElse sql(i) = "@"c) : i += 1 : End While
                 Dim w = sql.Substring(s, i - s)
                 list.Add(New Node(If(c = "@"c, "v"c, "w"c), w))
             Else
                 Dim two = If(i + 1 < n, sql.Substring(i, 2), "")
-                If two = "<=" OrElse two = ">=" OrElse two = "<>" OrElse two = "!=" OrElse two = "||" OrElse two = "!<" OrElse two = "!>" Then
+                If two = "<=" OrElse two = ">=" OrElse two = "<>" Then
                     list.Add(New Node("o"c, two)) : i += 2
                 Else
                     list.Add(New Node("o"c, c.ToString())) : i += 1
@@ -111,12 +111,12 @@ Public Module Translator
         Dim first = cur(0)
         Select Case t.Text.ToUpperInvariant()
             Case "SELECT"
-                If prev.IsWord("UNION", "ALL", "EXCEPT", "INTERSECT", "AS") OrElse prev.IsOp("(") Then Return False
+                If prev.IsWord("UNION", "ALL") Then Return False
                 Return Not (first.IsWord("INSERT") AndAlso Not cur.Exists(Function(x) x.IsWord("VALUES", "SELECT")))
             Case "INSERT", "UPDATE", "DELETE"
-                Return Not prev.IsWord("ON") AndAlso Not first.IsWord("CREATE")
+                Return True
             Case "SET"
-                Return Not first.IsWord("UPDATE") AndAlso Not prev.IsWord("ON")
+                Return Not first.IsWord("UPDATE")
             Case "CREATE", "DROP", "BACKUP", "RESTORE"
                 Return True
         End Select
@@ -232,7 +232,7 @@ Public Module Translator
                             If a(0).Count = 1 AndAlso a(0)(0).Kind = "w"c Then a(0)(0) = Lit(a(0)(0).Text)
                             repl = Call1("tsql_" & t.Text.ToLowerInvariant(), a)
                         End If
-                    Case "YEAR", "MONTH", "DAY"
+                    Case "YEAR", "MONTH"
                         If a.Count = 1 Then
                             a.Insert(0, New List(Of Node) From {Lit(t.Text.ToLowerInvariant())})
                             repl = Call1("tsql_datepart", a)
@@ -277,7 +277,7 @@ Public Module Translator
         Dim t = nodes(i)
         If Not DateLiteral.IsMatch(t.Text) Then Return
         Dim col As Node = Nothing
-        Dim cmp = Function(k As Integer) k >= 0 AndAlso k < nodes.Count AndAlso nodes(k).Kind = "o"c AndAlso "= < > <= >= <> !=".Split(" "c).Contains(nodes(k).Text)
+        Dim cmp = Function(k As Integer) k >= 0 AndAlso k < nodes.Count AndAlso nodes(k).Kind = "o"c AndAlso "= < > <= >= <>".Split(" "c).Contains(nodes(k).Text)
         If cmp(i - 1) AndAlso i >= 2 Then col = nodes(i - 2)
         If col Is Nothing AndAlso cmp(i + 1) AndAlso i + 2 < nodes.Count AndAlso Not (i + 3 < nodes.Count AndAlso nodes(i + 3).IsOp(".")) Then col = nodes(i + 2)
         If col Is Nothing AndAlso i >= 2 AndAlso nodes(i - 1).IsWord("BETWEEN") Then col = nodes(i - 2)
@@ -293,13 +293,12 @@ Public Module Translator
         While i < nodes.Count
             If nodes(i).IsWord("SELECT") Then
                 Dim k = i + 1
-                If k < nodes.Count AndAlso nodes(k).IsWord("DISTINCT", "ALL") Then k += 1
-                If k + 1 < nodes.Count AndAlso nodes(k).IsWord("TOP") AndAlso (nodes(k + 1).Kind = "n"c OrElse nodes(k + 1).Kind = "g"c OrElse nodes(k + 1).Kind = "v"c) Then
+                If k + 1 < nodes.Count AndAlso nodes(k).IsWord("TOP") AndAlso nodes(k + 1).Kind = "n"c Then
                     Dim count = nodes(k + 1)
                     nodes.RemoveRange(k, 2)
                     Dim e = i + 1
-                    While e < nodes.Count AndAlso Not nodes(e).IsWord("UNION", "EXCEPT", "INTERSECT") : e += 1 : End While
-                    Dim compound = e < nodes.Count OrElse (i > 0 AndAlso nodes.FindLastIndex(i - 1, Function(x) x.IsWord("UNION", "EXCEPT", "INTERSECT")) >= 0)
+                    While e < nodes.Count AndAlso Not nodes(e).IsWord("UNION") : e += 1 : End While
+                    Dim compound = e < nodes.Count OrElse (i > 0 AndAlso nodes.FindLastIndex(i - 1, Function(x) x.IsWord("UNION")) >= 0)
                     If compound Then
                         Dim member = nodes.GetRange(i, e - i)
                         member.Add(New Node("w"c, "LIMIT")) : member.Add(count)
