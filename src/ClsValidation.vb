@@ -26,6 +26,9 @@ Public Class ClsValidation
                             domain = fullAddr(1)
                             If (domain.Split(".".ToCharArray, 2).Length = 2) Then
                                 valid = True
+                            Else
+                                valid = False
+                                Exit For
                             End If
                         Else
                             valid = False
