@@ -14,8 +14,9 @@ Class FilteredFileNameEditor
         If gs_Dialog = "DMS" Then
             Dim D As New FolderBrowserDialog
             If Not value Is Nothing Then
-                D.ShowDialog()
+                D.SelectedPath = CStr(value)
             End If
+            D.ShowDialog()
 
             If Not D.SelectedPath = "" Then
                 Return D.SelectedPath
@@ -23,8 +24,9 @@ Class FilteredFileNameEditor
         ElseIf gs_Dialog = "Backup" Then
             Dim dig As New FolderBrowserDialog
             If Not value Is Nothing Then
-                dig.ShowDialog()
+                dig.SelectedPath = CStr(value)
             End If
+            dig.ShowDialog()
 
             If Not dig.SelectedPath = "" Then
                 Return dig.SelectedPath
