@@ -162,6 +162,10 @@ Partial Public Class frmNewEnquiry
             Dim sSql As String
             sSql = "SELECT Enquiry.enqID, Enquiry.enqDate, Enquiry.enqTime, Source.usrcName AS Source, Priority.usrcName AS Priority, Enquiry.enqRefferredBy, Enquiry.enqRemarks, Promotion.promNo, Enquiry.enqName, Enquiry.enqContactPerson, Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqMoblie, Enquiry.enqEmail, Enquiry.enqWebsite, Enquiry.enqAmount, Enquiry.CusID,Enquiry.enqCustType_usrcID,Enquiry.enqRegion_usrcID FROM ((Enquiry LEFT JOIN usrChild AS Source ON  Enquiry.enqSource_usrcID = Source.usrcID) LEFT JOIN usrChild AS Priority ON Enquiry.enqPriority_usrcID = Priority.usrcID)  LEFT JOIN Promotion ON Enquiry.promID = Promotion.promID WHERE (((Enquiry.enqID)=" & wl_enqNumber & "))"
             l_dt_Header = clsDataStore.Access.FillStatement(sSql)
+            If l_dt_Header.Rows.Count = 0 Then
+                MsgBox("Enquiry No. does not exits !", MsgBoxStyle.Exclamation, "Invalid Enquiry No.")
+                Exit Sub
+            End If
             If IsDBNull(l_dt_Header.Rows(0).Item("enqId")) Then
                 txtEnquiryNo.Text = "<<NEW>>"
             Else
@@ -202,7 +206,7 @@ Partial Public Class frmNewEnquiry
             If IsDBNull(l_dt_Header.Rows(0).Item("enqCustType_usrcID")) Then
                 cboCustType.Text = ""
             Else
-                cboCustType.Text = l_dt_Header.Rows(0).Item("enqCustType_usrcID")
+                cboCustType.SelectedValue = l_dt_Header.Rows(0).Item("enqCustType_usrcID")
             End If
             If IsDBNull(l_dt_Header.Rows(0).Item("Source")) Then
                 cboSource.Text = ""
@@ -416,7 +420,7 @@ Partial Public Class frmNewEnquiry
 
             odt_EnqLink.Columns.Add.ColumnName = "elFilePath"
             odt_EnqLink.Columns("elFilePath").DataType = GetType(String)
-            odt_EnqLink.Columns("elFilePath").DefaultValue = 0
+            odt_EnqLink.Columns("elFilePath").DefaultValue = ""
 
             odt_EnqLink.Columns.Add.ColumnName = "elFileName"
             odt_EnqLink.Columns("elFileName").DataType = GetType(String)
