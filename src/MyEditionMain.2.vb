@@ -223,9 +223,10 @@ Partial Public Class MyEditionMain
     ''' Returns whatever path is selected, even after Cancel.
     ''' </summary>
     Private Function wp_ShowBackupDialog() As String
-        Dim lfolderDlg As New FolderBrowserDialog
-        lfolderDlg.ShowDialog()
-        Return lfolderDlg.SelectedPath
+        Using lfolderDlg As New FolderBrowserDialog
+            lfolderDlg.ShowDialog()
+            Return lfolderDlg.SelectedPath
+        End Using
     End Function
     Private Function wp_CheckValidFileName(ByVal OldFileName As String, ByRef NewFileName As String) As String
         wp_CheckValidFileName = ""
@@ -372,7 +373,7 @@ Partial Public Class MyEditionMain
                 objCB_DBQuery.Add("Enquiry.empID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, ObjectForm.gl_EmpID, Nothing, True)
                 objCB_DBQuery.Add("Enquiry.enqStatus_syscID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, eEnum.clsPSM_enqStatus_syscID.Pending, Nothing, True)
 
-                lsSQL = objCB_DBQuery.GetQuery
+                lsSQL = objCB_DBQuery.GetQuery & " ORDER BY Enquiry.enqRemindOn"
                 ldTimeReminder = CDate(clsDataStore.Access.GetSingleValue(lsSQL))
                 ' Both values carry only a time of day (now cut to hours and minutes, the reminder
                 ' formatted hh:mm), so the gap stays within one day. For example, 10:15 now and a
