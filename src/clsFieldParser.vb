@@ -101,13 +101,13 @@ Public Class ClsFieldParser
         Try
             If lg_LicenseType = eLicenseType.Personal Or lg_Edition = Edition.Express Or lg_Edition = Edition.Standard_Edition Then
 
-                ' The Boolean is concatenated as the word True or False, not as 1 or 0.
+                ' The Boolean is written as 1 or 0, since SQL Server has no True or False literal.
                 If TrueCond = 0 Then
                     TrueCond = False
                 Else
                     TrueCond = True
                 End If
-                str = "ISNULL(" & Fieldname & "," & TrueCond & ")"
+                str = "ISNULL(" & Fieldname & "," & IIf(TrueCond, "1", "0") & ")"
             Else
                 If TrueCond = 0 Then
                     TrueCond = False
@@ -133,9 +133,9 @@ Public Class ClsFieldParser
 
         Dim str As String = Nothing
         Try
-            ' Within each case, Convert yields the date with slashes and Replace swaps them for
-            ' the separator. For example, style 103 gives dd/mm/yyyy, and with separator "-" this
-            ' becomes dd-mm-yyyy.
+            ' Within each case, Convert yields the date with slashes (spaces for styles 6 and 106)
+            ' and Replace swaps them for the separator. For example, style 103 gives dd/mm/yyyy,
+            ' and with separator "-" this becomes dd-mm-yyyy.
             If lg_LicenseType = eLicenseType.Personal Or lg_Edition = Edition.Express Or lg_Edition = Edition.Standard_Edition Then
                 Select Case dateformat
                     Case dateformat.ddMMyyyy
@@ -149,9 +149,9 @@ Public Class ClsFieldParser
                     Case dateformat.yyyyMMdd
                         str = "Replace(Convert(varchar," & Fieldname & ",111)," & "'/'" & ",'" & seperator & "')"
                     Case dateformat.ddMMMyy
-                        str = "Replace(Convert(varchar," & Fieldname & ",6)," & "'/'" & ",'" & seperator & "')"
+                        str = "Replace(Convert(varchar," & Fieldname & ",6)," & "' '" & ",'" & seperator & "')"
                     Case dateformat.ddMMMyyyy
-                        str = "Replace(Convert(varchar," & Fieldname & ",106)," & "'/'" & ",'" & seperator & "')"
+                        str = "Replace(Convert(varchar," & Fieldname & ",106)," & "' '" & ",'" & seperator & "')"
                 End Select
             Else
                 ' Access Format builds the pattern directly, so the separator is placed inside the
@@ -251,11 +251,11 @@ Public Class ClsFieldParser
             ' string, hence the extra quotes in the second branch.
             If lg_LicenseType = eLicenseType.Personal Or lg_Edition = Edition.Express Or lg_Edition = Edition.Standard_Edition Then
 
-                ' Number is turned into text with the current culture's formatting, and the
+                ' Number is turned into text with invariant formatting, and the
                 ' database receives it as that text.
-                strDateAdd = "DateAdd(" & ParseDateInterval(dateinterval) & "," & number & "," & value & ")"
+                strDateAdd = "DateAdd(" & DateAddInterval(dateinterval, True) & "," & number.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & value & ")"
             Else
-                strDateAdd = "DateAdd('" & ParseDateInterval(dateinterval) & "'," & number & "," & value & ")"
+                strDateAdd = "DateAdd('" & DateAddInterval(dateinterval, False) & "'," & number.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & value & ")"
             End If
 
 
@@ -263,6 +263,20 @@ Public Class ClsFieldParser
         Catch ex As Exception
             Throw ex
         End Try
+    End Function
+
+    Private Shared Function DateAddInterval(ByVal dateinterval As DateInterval, ByVal sqlServer As Boolean) As String
+        Select Case dateinterval
+            Case DateInterval.week
+                Return IIf(sqlServer, "wk", "ww")
+            Case DateInterval.hour
+                Return IIf(sqlServer, "hh", "h")
+            Case DateInterval.minute
+                Return IIf(sqlServer, "mi", "n")
+            Case DateInterval.seconds
+                Return IIf(sqlServer, "ss", "s")
+        End Select
+        Return ParseDateInterval(dateinterval)
     End Function
 
     Public Shared Function DbDatePart(ByVal dateinterval As DateInterval, ByVal value As String) As String
