@@ -59,14 +59,14 @@ Partial Public Class frmAdhocTeamEnquiry
                         txtName.Text = dtEnquiry.Rows(0).Item("enqName")
                         txtEnqName.Text = dtEnquiry.Rows(0).Item("enqName")
                     End If
-                    ' The test uses the text box length, but the label is cut from the raw column.
+                    ' The test uses the text box length, and the label is cut from the text box too.
                     ' A 25-character name shows its first 15 characters plus "...", 18 in all.
                     ' Names of 16 to 20 characters are shown whole.
                     If txtEnqName.Text.Length > 20 Then
-                        lblDisplay.Text = Mid(dtEnquiry.Rows(0).Item("enqName"), 1, 15)
+                        lblDisplay.Text = Mid(txtEnqName.Text, 1, 15)
                         lblDisplay.Text = lblDisplay.Text & "..."
                     Else
-                        lblDisplay.Text = dtEnquiry.Rows(0).Item("enqName")
+                        lblDisplay.Text = txtEnqName.Text
                     End If
 
 
@@ -186,9 +186,9 @@ Partial Public Class frmAdhocTeamEnquiry
                 Next
             End If
 
-            ' These three fields are read outside the row-count check. With no enquiry row,
-            ' Rows(0) throws here, the Catch shows the message, and none of the grids or status
-            ' fields below are loaded.
+            ' These three fields are read only when an enquiry row came back, so the grids and
+            ' status fields below are still loaded when it did not.
+            If dtEnquiry.Rows.Count > 0 Then
             If dtEnquiry.Rows(0).IsNull("enqNextFupDate") Then
                 txtNextFollowupDate.Text = ""
             Else
@@ -205,6 +205,7 @@ Partial Public Class frmAdhocTeamEnquiry
                 txtNextFollowupRemarks.Text = ""
             Else
                 txtNextFollowupRemarks.Text = dtEnquiry.Rows(0).Item("enqNextFupRemarks")
+            End If
             End If
 
             ' The one-argument FillStatement returns the table used as the list source. Only
@@ -251,7 +252,7 @@ Partial Public Class frmAdhocTeamEnquiry
             Call clsDataStore.Access.FillStatement(ls_SQL, odt_ReAssign)
             grdReAssign.DataSource = odt_ReAssign
 
-            ' Status and payment data come from a second query on the same enquiry. Unlike the
+            ' Status and payment data come from a second query on the same enquiry. Like the
             ' first, it is guarded by a row count, so an empty result leaves these fields
             ' untouched.
             ls_SQL = "SELECT Enquiry.enqID, Enquiry.enqStatusDate, Enquiry.enqStatusRemarks," & _
@@ -340,6 +341,7 @@ Partial Public Class frmAdhocTeamEnquiry
             ' Any failure while loading is shown as a message box and is not rethrown.
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         Finally
+            Me.Cursor = Cursors.Arrow
             dtEnquiry = Nothing
             drRow = Nothing
             ls_SQL = Nothing
