@@ -259,12 +259,9 @@ Partial Public Class frmAdhocTeamEnquiry
                         Directory.CreateDirectory("C:\Temp\EQMS_DMS")
                     End If
 
-                    ' File.Copy does not overwrite, so the copy runs only when no file of that
-                    ' name is in the local folder yet. An existing copy is opened as it is, and
-                    ' the folder is shared by all enquiries and by the FTP viewer.
-                    If Not File.Exists("C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells(0).Value) Then
-                        File.Copy(DMSfilepath, "C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells(0).Value)
-                    End If
+                    ' The copy overwrites any file of that name in the local folder, since the
+                    ' folder is shared by all enquiries and by the FTP viewer.
+                    File.Copy(DMSfilepath, "C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells(0).Value, True)
                     Process.Start("C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells(0).Value)
                 End If
             End If
@@ -319,6 +316,8 @@ Partial Public Class frmAdhocTeamEnquiry
         Dim ftpStream As Stream = Nothing
         Dim outputStream As FileStream = Nothing
         Dim sr As StreamReader = Nothing
+        Dim LocalFilePath As String = "C:\Temp\EQMS_DMS\" & wl_enqID & "\" & ViewFileName
+        Dim blnDownloaded As Boolean = False
         Try
             Dim strFTPURL, strPassword, strUserID As String
             strFTPURL = FTPURL
@@ -329,12 +328,12 @@ Partial Public Class frmAdhocTeamEnquiry
             ' it before anything is downloaded.
             If (strUserID <> "Not Defined" And strPassword <> "Not Defined" And strFTPURL <> "Not Defined") Then
 
-                If Not Directory.Exists("C:\Temp\EQMS_DMS") Then
-                    Directory.CreateDirectory("C:\Temp\EQMS_DMS")
+                If Not Directory.Exists("C:\Temp\EQMS_DMS\" & wl_enqID) Then
+                    Directory.CreateDirectory("C:\Temp\EQMS_DMS\" & wl_enqID)
                 End If
-                ' A file already downloaded is opened from the local folder and not fetched again.
-                If File.Exists("C:\Temp\EQMS_DMS\" & ViewFileName) = True Then
-                    Process.Start("C:\Temp\EQMS_DMS\" & ViewFileName)
+                ' A file already downloaded for this enquiry is opened from its local folder and not fetched again.
+                If File.Exists(LocalFilePath) = True Then
+                    Process.Start(LocalFilePath)
                 Else
                     ' The remote layout matches the DMS share. For enquiry 42 and file a.pdf the
                     ' URL ends in /EQMS_DMS/Enquiry/42/a.pdf.
@@ -342,7 +341,7 @@ Partial Public Class frmAdhocTeamEnquiry
                     request.Credentials = New System.Net.NetworkCredential(strUserID, strPassword)
                     Dim response As System.Net.FtpWebResponse = CType(request.GetResponse(), System.Net.FtpWebResponse)
                     ftpStream = response.GetResponseStream()
-                    outputStream = File.Create("C:\Temp\EQMS_DMS\" & ViewFileName)
+                    outputStream = File.Create(LocalFilePath)
                     ' New Byte(1024) sets the upper bound, not the length, so the buffer holds
                     ' 1025 bytes. Each Read fills up to buffer.Length of them.
                     Dim buffer As Byte() = New Byte(1024) {}
@@ -362,7 +361,8 @@ Partial Public Class frmAdhocTeamEnquiry
                     ' the file is not held open by this stream.
                     outputStream.Flush()
                     outputStream.Close()
-                    Process.Start("C:\Temp\EQMS_DMS\" & ViewFileName)
+                    blnDownloaded = True
+                    Process.Start(LocalFilePath)
                 End If
 
             Else
@@ -383,6 +383,9 @@ Partial Public Class frmAdhocTeamEnquiry
             End If
             If (Not (outputStream) Is Nothing) Then
                 outputStream.Close()
+                If Not blnDownloaded Then
+                    File.Delete(LocalFilePath)
+                End If
             End If
         End Try
     End Sub
