@@ -231,8 +231,8 @@ Public Class frmAdmin
                     If Not ls_mobileNo = "" Then
                         ' All values go into the query string, e.g.
                         ' url?username=u&password=p&sendername=s&mobileno=n&message=....
-                        ls_SmsUploadString = ls_smsURL & "?" & "username=" & ls_smsUserName & "&" & "password=" & ls_smsPassword & "&" & _
-                            "sendername=" & ls_smsSenderName & "&" & "mobileno=" & ls_mobileNo & "&" & "message=" & ls_smsMessage
+                        ls_SmsUploadString = ls_smsURL & "?" & "username=" & Uri.EscapeDataString(ls_smsUserName) & "&" & "password=" & Uri.EscapeDataString(ls_smsPassword) & "&" & _
+                            "sendername=" & Uri.EscapeDataString(ls_smsSenderName) & "&" & "mobileno=" & Uri.EscapeDataString(ls_mobileNo) & "&" & "message=" & Uri.EscapeDataString(ls_smsMessage)
                         wbrequest.UploadString(ls_SmsUploadString, "POST")
                         MsgBox("SMS sent successfully", MsgBoxStyle.Information, "EQMS")
                     End If
@@ -278,6 +278,8 @@ Public Class frmAdmin
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        Finally
+            Me.Cursor = Cursors.Arrow
         End Try
     End Sub
 
