@@ -179,6 +179,7 @@ Public Class frmAssgin
                 ' so the enquiries just assigned drop out of the list.
                 wp_Clear()
                 wp_Fill()
+                wp_AddTableStyles()
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
@@ -221,6 +222,7 @@ Public Class frmAssgin
         Try
             Dim dt As DataTable = clsDataStore.Access.FillStatement(ls_SQL)
             grdAssginEnquiry.DataSource = dt
+            wp_AddTableStyles()
             ' Leaves no row highlighted after rebinding. Ticks are not kept, because the rows are
             ' new.
             grdAssginEnquiry.ClearSelection()
@@ -618,6 +620,7 @@ Public Class frmAssgin
                 & " WHERE enqStatus_syscID=0 And empId =0 order By enqId desc"
 
             grdAssginEnquiry.DataSource = clsDataStore.Access.FillStatement(ls_Sql)
+            wp_AddTableStyles()
             grdAssginEnquiry.ClearSelection()
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
@@ -666,7 +669,7 @@ Public Class frmAssgin
         Try
             Select Case wl_ModID
                 Case 47
-                    ls_SQL = "SELECT Employee.empID,empName  FROM (Employee " _
+                    ls_SQL = "SELECT DISTINCT(Employee.empID),empName  FROM (Employee " _
                             & " LEFT JOIN TeamEmployee ON Employee.empID = TeamEmployee.empID)" _
                             & " LEFT JOIN Team ON Team.tID = TeamEmployee.tID" _
                             & " WHERE Team.empID = " & gl_EmpID _
@@ -735,6 +738,8 @@ Public Class frmAssgin
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        Finally
+            frmEnqMoreDetail.Dispose()
         End Try
     End Sub
 
