@@ -9,6 +9,7 @@ Public Class frmBackupControlPanel : Implements IMaster
 #Region "Declaration"
     Private ws_BkpPath As String
     Private objCB As New clsBakup
+    Private wb_FileTestOK As Boolean
 #End Region
 
 #Region "Interface"
@@ -110,8 +111,8 @@ Public Class frmBackupControlPanel : Implements IMaster
 
 
         Try
-            ' The test steps report their own errors and return nothing, so the OK message depends
-            ' only on the folder existing.
+            ' The test steps report their own errors, so the OK message depends on the folder
+            ' existing and the test file being written.
             If (Directory.Exists(objCB.Backup_Path) = True) Then
                 ' backup path exists; Create temp directory.
                 Call wp_CreateDirectory(objCB.Backup_Path)
@@ -120,8 +121,12 @@ Public Class frmBackupControlPanel : Implements IMaster
                 ' delete temp directory adn file
                 Call wp_DeleteDirectory(objCB.Backup_Path)
 
-                wbGenStatus = True
-                wsGenMsg = " Backup Path ...  OK " & vbNewLine
+                wbGenStatus = wb_FileTestOK
+                If wbGenStatus Then
+                    wsGenMsg = " Backup Path ...  OK " & vbNewLine
+                Else
+                    wsGenMsg = " Backup Path ...   Not OK" & vbNewLine
+                End If
             Else
                 wbGenStatus = False
                 wsGenMsg = " Backup Path ...   Not OK" & vbNewLine
@@ -164,6 +169,7 @@ Public Class frmBackupControlPanel : Implements IMaster
         Dim wsLine As String
 
         Try
+            wb_FileTestOK = False
             wsBkpPath = objCB.Backup_Path
             ' This path must match the one read back in wp_VerifyNotepadContent.
             wsLine = wsBkpPath & "\BkTemp\EQMS.txt"
@@ -176,6 +182,7 @@ Public Class frmBackupControlPanel : Implements IMaster
             ' Open the txt file for reading
             Call wp_VerifyNotepadContent()
             File.Delete(wsLine)
+            wb_FileTestOK = True
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
