@@ -260,13 +260,14 @@ Public Class frmControlPanel
             ' is switched on.
             Dim ofrmDms As New frmDMSControlPanel
             ofrmDms.ShowDialog()
+            ofrmDms.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
     End Sub
 
     ''' <summary>
-    ''' Same insert-or-toggle logic as the Attachment menu, but on the AttachmentS row. Enabling
+    ''' Same insert-or-toggle logic as the Attachment menu, but on the AttachmentS row. The toggle
     ''' also sets the global FTPEnable.
     ''' </summary>
     Private Sub tsmiFTPEnable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiFTPEnable.Click
@@ -303,6 +304,7 @@ Public Class frmControlPanel
                     clsDataStore.Access.UpdateStatement(ls_Sql)
                     tsmiFTPProperty.Enabled = False
                     tsmiFTPEnable.Text = "Enable"
+                    FTPEnable = False
                 End If
             End If
 
@@ -315,6 +317,7 @@ Public Class frmControlPanel
         Try
             Dim ofrmCalibrationControlPanel As New frmFTPControlPanel
             ofrmCalibrationControlPanel.ShowDialog()
+            ofrmCalibrationControlPanel.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
@@ -360,6 +363,7 @@ Public Class frmControlPanel
         Try
             Dim ofrmCalibrationControlPanel As New frmBackupControlPanel
             ofrmCalibrationControlPanel.ShowDialog()
+            ofrmCalibrationControlPanel.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
@@ -402,6 +406,7 @@ Public Class frmControlPanel
         Try
             Dim ofrmSMSCP As New frmSMSControlPanel
             ofrmSMSCP.ShowDialog()
+            ofrmSMSCP.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
@@ -415,6 +420,7 @@ Public Class frmControlPanel
         Try
             Dim ofrmSettings As New frmSettings
             ofrmSettings.ShowDialog()
+            ofrmSettings.Dispose()
             wp_Fill()
             wp_SetControlEdition()
         Catch ex As Exception
@@ -606,11 +612,10 @@ Public Class frmControlPanel
                 If ws_FileName = "Quotation_SQL.rpt" Then
 
 
-                    ' The old file is deleted before the copy. If the copy then fails, the error
-                    ' is shown and FilePath is left without the template.
+                    ' The old file is overwritten by the copy. If the copy fails, the error
+                    ' is shown and the existing template in FilePath is kept.
                     If System.IO.File.Exists(FilePath & "\Quotation_SQL.rpt") = True Then
-                        System.IO.File.Delete(FilePath & "\Quotation_SQL.rpt")
-                        System.IO.File.Copy(ws_FileFrom, FilePath & "\Quotation_SQL.rpt")
+                        System.IO.File.Copy(ws_FileFrom, FilePath & "\Quotation_SQL.rpt", True)
                         MsgBox("Report replaced successfully", MsgBoxStyle.Information, "EQMS")
                     End If
                 Else
@@ -622,8 +627,7 @@ Public Class frmControlPanel
                 If ws_FileName = "Quotation_Access.rpt" Then
                     If System.IO.File.Exists(FilePath & "\Quotation_Access.rpt") = True Then
 
-                        System.IO.File.Delete(FilePath & "\Quotation_Access.rpt")
-                        System.IO.File.Copy(ws_FileFrom, FilePath & "\Quotation_Access.rpt")
+                        System.IO.File.Copy(ws_FileFrom, FilePath & "\Quotation_Access.rpt", True)
                         MsgBox("Report replaced successfully", MsgBoxStyle.Information, "EQMS")
                     End If
                 Else
