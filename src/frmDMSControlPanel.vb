@@ -136,8 +136,10 @@ Public Class frmDMSControlPanel : Implements EQMS.IMaster
             ' This opens in append mode, so a file left from an earlier run gains another line.
             ' The read-back check still sees only the first line.
             sw = New System.IO.StreamWriter(ls_FilePath, True)
-            sw.WriteLine("EQMS DMS")
-            sw.Close()
+            Using sw
+                sw.WriteLine("EQMS DMS")
+                sw.Close()
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
@@ -194,6 +196,7 @@ Public Class frmDMSControlPanel : Implements EQMS.IMaster
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         Finally
+            If sr IsNot Nothing Then sr.Dispose()
             sr = Nothing
         End Try
     End Sub
