@@ -48,18 +48,17 @@ Partial Public Class frmDash_BookedEnquiry
                     End If
 
                 Case "Last Week"
-                    ' Subtracting DayOfWeek (Sunday = 0) lands on the latest Sunday, which is
-                    ' today itself on a Sunday. Example: Wednesday the 10th gives Monday the 1st
+                    ' Stepping back one to seven days lands on the latest Sunday before today,
+                    ' the previous one on a Sunday. Example: Wednesday the 10th gives Monday the 1st
                     ' to Sunday the 7th.
-                    Dim wkEnd As DateTime = Now.Date.AddDays(-CInt(Now.DayOfWeek))
+                    Dim wkEnd As DateTime = Now.Date.AddDays(-(((CInt(Now.DayOfWeek) + 6) Mod 7) + 1))
                     Dim wkBegin As DateTime = wkEnd.AddDays(-6)
                     dtpFromDate.Value = wkBegin
                     dtpToDate.Value = wkEnd
                 Case "This Month"
                     ws_Value = Now.Month
-                    ' Builds day 1 of the current month as a day/month/year string; assigning it
-                    ' to a Date converts it.
-                    weekFirstday = "01" & "/" & ws_Value & "/" & Now.Year
+                    ' Builds day 1 of the current month as a Date.
+                    weekFirstday = New Date(Now.Year, Now.Month, 1)
                     ws_Date = Now.Date
                     dtpFromDate.Value = weekFirstday
                     dtpToDate.Value = ws_Date
@@ -68,10 +67,10 @@ Partial Public Class frmDash_BookedEnquiry
                     ' in the earlier month does not matter.
                     weekFirstday = Now.Date.AddMonths(-1)
                     ws_FDate = "01" & "/" & weekFirstday.Month & "/" & weekFirstday.Year
-                    dtpFromDate.Value = ws_FDate
+                    dtpFromDate.Value = New Date(weekFirstday.Year, weekFirstday.Month, 1)
                     ' DaysInMonth supplies the last day, including 29 for a leap February.
                     ws_Date = System.DateTime.DaysInMonth(weekFirstday.Year, weekFirstday.Month) & "/" & weekFirstday.Month & "/" & weekFirstday.Year
-                    dtpToDate.Value = ws_Date
+                    dtpToDate.Value = New Date(weekFirstday.Year, weekFirstday.Month, System.DateTime.DaysInMonth(weekFirstday.Year, weekFirstday.Month))
                 Case "Today"
                     ws_Value = Now.Date
                     weekFirstday = CDate(ws_Value)
