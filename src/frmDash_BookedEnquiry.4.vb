@@ -73,7 +73,7 @@ Partial Public Class frmDash_BookedEnquiry
             lo_ConditionBuilder.BaseQuery = ls_SQL2
             lo_ConditionBuilder.Add("Enquiry.enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, dtpToDate.Value, True)
             ls_SQL2 = lo_ConditionBuilder.GetQuery()
-            ls_SQL2 = ls_SQL2 & " GROUP BY Enquiry.enqStatusDate,Enquiry.EmpID) GROUP BY Date"
+            ls_SQL2 = ls_SQL2 & " GROUP BY Enquiry.enqStatusDate,Enquiry.EmpID) AS T GROUP BY Date"
             ' ls_SQL1 ends in UNION ALL and leaves the derived table's parenthesis open. ls_SQL2
             ' closes it before the outer GROUP BY, so the two halves only form valid SQL when
             ' joined in this order.
@@ -116,8 +116,8 @@ Partial Public Class frmDash_BookedEnquiry
                                 " (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
                 Case 4, 7
                     ' ISNULL is this dialect's form of the same blank substitution. The %
-                    ' placeholder here is a plain 0.
-                    ls_SQL1 = "SELECT Reason,Sum(Enquiry1) AS [Enquiry],0 AS [%] FROM (SELECT isnull(usrChild.usrcName,' ') AS [Reason], Count(Enquiry.enqID) AS [Enquiry1],0 AS [%] " & _
+                    ' placeholder here is cast to float so the shares keep their decimals.
+                    ls_SQL1 = "SELECT Reason,Sum(Enquiry1) AS [Enquiry],CAST(0 AS float) AS [%] FROM (SELECT isnull(usrChild.usrcName,' ') AS [Reason], Count(Enquiry.enqID) AS [Enquiry1],0 AS [%] " & _
                             "FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqReason_usrcID = usrChild.usrcID " & _
                             "WHERE Enquiry.enqStatus_syscID = 1 And  Enquiry.empID IN " & _
                             " (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
@@ -147,7 +147,7 @@ Partial Public Class frmDash_BookedEnquiry
             lo_ConditionBuilder.BaseQuery = ls_SQL2
             lo_ConditionBuilder.Add("Enquiry.enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, dtpToDate.Value, True)
             ls_SQL2 = lo_ConditionBuilder.GetQuery()
-            ls_SQL2 = ls_SQL2 & " GROUP BY usrChild.usrcName) GROUP BY reason"
+            ls_SQL2 = ls_SQL2 & " GROUP BY usrChild.usrcName) AS T GROUP BY reason"
             ls_SQL = ls_SQL1 & ls_SQL2
 
             clsDataStore.Access.FillStatement(ls_SQL, ld_Reason)
@@ -203,7 +203,7 @@ Partial Public Class frmDash_BookedEnquiry
                                   "WHERE Enquiry.enqStatus_syscID = 1 And  Enquiry.empID IN " & _
                                    " (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
                 Case 4, 7
-                    ls_SQL1 = " SELECT ProductName,Sum(Count1) AS [Count],0 AS [%] FROM (SELECT isnull(Product.prodName,' ') AS [ProductName], Count(OrderProduct.enqID) AS [Count1],0 AS [%] " & _
+                    ls_SQL1 = " SELECT ProductName,Sum(Count1) AS [Count],CAST(0 AS float) AS [%] FROM (SELECT isnull(Product.prodName,' ') AS [ProductName], Count(OrderProduct.enqID) AS [Count1],0 AS [%] " & _
                                "FROM Product RIGHT JOIN (Enquiry RIGHT JOIN OrderProduct ON  Enquiry.enqID = OrderProduct.enqID) ON Product.prodID = OrderProduct.prodID " & _
                                "WHERE Enquiry.enqStatus_syscID = 1 And  Enquiry.empID IN " & _
                                 " (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
@@ -233,7 +233,7 @@ Partial Public Class frmDash_BookedEnquiry
             ls_SQL2 = lo_ConditionBuilder.GetQuery()
             ' The outer GROUP BY ProductName merges the two halves' rows for the same product,
             ' including the blank-labelled ones.
-            ls_SQL2 = ls_SQL2 & " GROUP BY Product.prodName) GROUP BY ProductName" '  EXPO-3128
+            ls_SQL2 = ls_SQL2 & " GROUP BY Product.prodName) AS T GROUP BY ProductName" '  EXPO-3128
             ls_SQL = ls_SQL1 & ls_SQL2
 
             clsDataStore.Access.FillStatement(ls_SQL, ld_Product)
@@ -278,7 +278,7 @@ Partial Public Class frmDash_BookedEnquiry
                                     "WHERE Enquiry.enqStatus_syscID = 1 And  Enquiry.empID IN " & _
                                      " (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
                 Case 4, 7
-                    ls_SQL1 = " SELECT Name, SUM(ProductValue) as [Value],0 AS [%] FROM ( SELECT isnull(Product.prodName,' ') AS [Name], Sum(OrderProduct.opAmount) AS [ProductValue],0 AS [%] " & _
+                    ls_SQL1 = " SELECT Name, SUM(ProductValue) as [Value],CAST(0 AS float) AS [%] FROM ( SELECT isnull(Product.prodName,' ') AS [Name], Sum(OrderProduct.opAmount) AS [ProductValue],0 AS [%] " & _
                                 "FROM Product RIGHT JOIN (Enquiry RIGHT JOIN OrderProduct ON Enquiry.enqID =  OrderProduct.enqID) ON Product.prodID = OrderProduct.prodID " & _
                                 "WHERE Enquiry.enqStatus_syscID = 1 And  Enquiry.empID IN " & _
                                  " (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
@@ -306,7 +306,7 @@ Partial Public Class frmDash_BookedEnquiry
             lo_ConditionBuilder.BaseQuery = ls_SQL2
             lo_ConditionBuilder.Add("Enquiry.enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, dtpToDate.Value, True)
             ls_SQL2 = lo_ConditionBuilder.GetQuery()
-            ls_SQL2 = ls_SQL2 & " GROUP BY Product.prodName) GROUP BY Name"
+            ls_SQL2 = ls_SQL2 & " GROUP BY Product.prodName) AS T GROUP BY Name"
             ls_SQL = ls_SQL1 & ls_SQL2
 
 
