@@ -91,7 +91,7 @@ Partial Public Class frmDash_BookedEnquiry
 
                 Case 4, 7
                     ls_SQL = "SELECT isnull(usrChild.usrcName,' ') AS [Reason],Count(Enquiry.enqID) AS [Enquiry]," & _
-                    "0 AS [%] FROM Enquiry LEFT JOIN usrChild ON " & _
+                    "cast(0 as float) AS [%] FROM Enquiry LEFT JOIN usrChild ON " & _
                         "Enquiry.enqReason_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 1 "
             End Select
             With lCon
@@ -145,7 +145,7 @@ Partial Public Class frmDash_BookedEnquiry
 
                 Case 4, 7
                     ls_SQL = "SELECT isnull(Product.prodName,' ')" & _
-                        " AS [Product Name],Count(OrderProduct.enqID) AS [Count],0 AS [%] FROM" & _
+                        " AS [Product Name],Count(OrderProduct.enqID) AS [Count],cast(0 as float) AS [%] FROM" & _
                         " Product RIGHT JOIN (Enquiry RIGHT JOIN OrderProduct ON " & _
                         " Enquiry.enqID = OrderProduct.enqID) ON Product.prodID =" & _
                         " OrderProduct.prodID WHERE Enquiry.enqStatus_syscID = 1 "
@@ -198,7 +198,7 @@ Partial Public Class frmDash_BookedEnquiry
                          " OrderProduct.prodID WHERE Enquiry.enqStatus_syscID = 1"
                 Case 4, 7
                     ls_SQL = "SELECT isnull(Product.prodName,' ') AS [Name],Sum(OrderProduct.opAmount) AS [ProductValue]," & _
-                    "0 AS [%] FROM Product RIGHT JOIN (Enquiry RIGHT JOIN OrderProduct ON Enquiry.enqID =  OrderProduct.enqID) " & _
+                    "cast(0 as float) AS [%] FROM Product RIGHT JOIN (Enquiry RIGHT JOIN OrderProduct ON Enquiry.enqID =  OrderProduct.enqID) " & _
                     "ON Product.prodID = OrderProduct.prodID WHERE Enquiry.enqStatus_syscID = 1"
             End Select
             With lCon
