@@ -96,7 +96,7 @@ Partial Public Class frmDash_CancelEnquiry
                     ls_SQL = "SELECT  iif(isnull(usrChild.usrcName)=true,' ',usrChild.usrcName) AS [Reason],Count(Enquiry.enqID) AS [Enquiry],cdbl(0) AS [%] FROM Enquiry RIGHT JOIN usrChild ON Enquiry.enqReason_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 3 And Enquiry.empID = " & wl_EmpID
 
                 Case 4, 7
-                    ls_SQL = "SELECT isnull(usrChild.usrcName,' ') AS [Reason],Count(Enquiry.enqID) AS [Enquiry],0 AS [%] FROM Enquiry RIGHT JOIN usrChild ON Enquiry.enqReason_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 3 And Enquiry.empID = " & wl_EmpID
+                    ls_SQL = "SELECT isnull(usrChild.usrcName,' ') AS [Reason],Count(Enquiry.enqID) AS [Enquiry],cast(0 as float) AS [%] FROM Enquiry RIGHT JOIN usrChild ON Enquiry.enqReason_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 3 And Enquiry.empID = " & wl_EmpID
 
             End Select
 
@@ -144,7 +144,7 @@ Partial Public Class frmDash_CancelEnquiry
             ' Rows come from EnquiryProduct, so an enquiry with two products is counted once under
             ' each product. The shares are of product lines, not of enquiries. Lines whose product
             ' is missing from Product are grouped under a null name.
-            ls_SQL = "SELECT  Product.prodName AS [Product Name],count(Enquiry.enqID) AS [Count],0 AS [%] FROM (Enquiry RIGHT JOIN EnquiryProduct ON Enquiry.enqID = EnquiryProduct.enqID) LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID = 3 And Enquiry.empID = " & wl_EmpID
+            ls_SQL = "SELECT  Product.prodName AS [Product Name],count(Enquiry.enqID) AS [Count],0.0 AS [%] FROM (Enquiry RIGHT JOIN EnquiryProduct ON Enquiry.enqID = EnquiryProduct.enqID) LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID = 3 And Enquiry.empID = " & wl_EmpID
             obj_SearchCriteria.BaseQuery = ls_SQL
             obj_SearchCriteria.Add("Enquiry.enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, dtpToDate.Value, True)
             ls_SQL = obj_SearchCriteria.GetQuery
@@ -179,7 +179,7 @@ Partial Public Class frmDash_CancelEnquiry
             obj_SearchCriteria = New ClsConditionBuilder
             ' The amount sum is aliased [Count] so the same Sum(Count) expression and cell indexes
             ' serve both product grids.
-            ls_SQL = "SELECT  Product.prodName AS [Product Name],Sum(EnquiryProduct.epAmount) AS [Count],0 AS [%] FROM (Enquiry RIGHT JOIN EnquiryProduct ON Enquiry.enqID = EnquiryProduct.enqID) LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID = 3 And Enquiry.empID = " & wl_EmpID
+            ls_SQL = "SELECT  Product.prodName AS [Product Name],Sum(EnquiryProduct.epAmount) AS [Count],0.0 AS [%] FROM (Enquiry RIGHT JOIN EnquiryProduct ON Enquiry.enqID = EnquiryProduct.enqID) LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID = 3 And Enquiry.empID = " & wl_EmpID
             obj_SearchCriteria.BaseQuery = ls_SQL
             obj_SearchCriteria.Add("Enquiry.enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, dtpToDate.Value, True)
             ls_SQL = obj_SearchCriteria.GetQuery
@@ -197,11 +197,13 @@ Partial Public Class frmDash_CancelEnquiry
 
                 ld_Total = 0
                 ' Example: amounts 600 and 400 give a total of 1000, so the shares are 60 and 40.
-                ld_Total = dt_ProductValue.Compute("Sum(Count)", "")
+                If Not IsDBNull(dt_ProductValue.Compute("Sum(Count)", "")) Then ld_Total = dt_ProductValue.Compute("Sum(Count)", "")
 
-                For Each _row As DataGridViewRow In grdProductValue.Rows
-                    _row.Cells(2).Value = Math.Round(((_row.Cells(1).Value / ld_Total) * 100), 2)
-                Next
+                If ld_Total <> 0 Then
+                    For Each _row As DataGridViewRow In grdProductValue.Rows
+                        _row.Cells(2).Value = Math.Round(((_row.Cells(1).Value / ld_Total) * 100), 2)
+                    Next
+                End If
             Else
                 ultraPieProductValue.DataSource = Nothing
                 grdProductValue.DataSource = Nothing
@@ -316,10 +318,10 @@ Partial Public Class frmDash_CancelEnquiry
                     End If
 
                 Case "Last Week"
-                    ' Subtracting DayOfWeek lands on the latest Sunday, or today if today is
-                    ' Sunday. Example: Wednesday the 10th gives Sunday the 7th, and the from date
+                    ' Subtracting DayOfWeek lands on the latest Sunday; on a Sunday a full week
+                    ' is subtracted. Example: Wednesday the 10th gives Sunday the 7th, and the from date
                     ' is Monday the 1st.
-                    ld_ToDate = Now.Date.AddDays(-Now.DayOfWeek)
+                    ld_ToDate = Now.Date.AddDays(-If(Now.DayOfWeek = DayOfWeek.Sunday, 7, CInt(Now.DayOfWeek)))
                     ld_FromDate = ld_ToDate.AddDays(-6)
 
                     dtpFromDate.Value = ld_FromDate
@@ -327,9 +329,9 @@ Partial Public Class frmDash_CancelEnquiry
 
                 Case "This Month"
                     ls_Month = CStr(Now.Month)
-                    ' The text is day/month/year, so the conversion to Date expects a culture that
-                    ' reads the day first.
-                    ld_MonthFirstDate = "01/" & ls_Month & "/" & Now.Year
+                    ' The first of the month is built from its parts, so it does not depend on the
+                    ' culture's date order.
+                    ld_MonthFirstDate = New Date(Now.Year, Now.Month, 1)
                     ls_CurrentDate = CStr(Now.Date)
 
                     dtpFromDate.Value = ld_MonthFirstDate
@@ -339,11 +341,11 @@ Partial Public Class frmDash_CancelEnquiry
                     ld_CurrentDate = Now.Date.AddMonths(-1)
                     ls_FirstDate = "01/" & ld_CurrentDate.Month & "/" & ld_CurrentDate.Year
 
-                    dtpFromDate.Value = CStr(ls_FirstDate)
+                    dtpFromDate.Value = New Date(ld_CurrentDate.Year, ld_CurrentDate.Month, 1)
                     ' The last day comes from DaysInMonth, so February 2024 ends on the 29th.
                     ls_CurrentDate = CStr(Date.DaysInMonth(ld_CurrentDate.Year, ld_CurrentDate.Month)) & "/" & CStr(ld_CurrentDate.Month) & "/" & CStr(ld_CurrentDate.Year)
 
-                    dtpToDate.Value = CStr(ls_CurrentDate)
+                    dtpToDate.Value = New Date(ld_CurrentDate.Year, ld_CurrentDate.Month, Date.DaysInMonth(ld_CurrentDate.Year, ld_CurrentDate.Month))
 
                 Case "Today"
 
