@@ -77,7 +77,7 @@ Partial Public Class frmDash_CancelEnquiry
             ' The closing bracket ends the derived table opened in the first half's FROM clause.
             ' The outer GROUP BY Date adds the team-employee counts and the Team counts together
             ' for each day.
-            ls_SubQuery2 = ls_SubQuery2 & " GROUP BY Enquiry.enqStatusDate,Enquiry.EmpID) GROUP BY Date"
+            ls_SubQuery2 = ls_SubQuery2 & " GROUP BY Enquiry.enqStatusDate,Enquiry.EmpID) AS T GROUP BY Date"
             ls_SQL = ls_SubQuery1 & ls_SubQuery2
 
             clsDataStore.Access.FillStatement(ls_SQL, ldt_Cancel_Enquiry)
@@ -112,7 +112,7 @@ Partial Public Class frmDash_CancelEnquiry
                      " WHERE Enquiry.enqStatus_syscID = 3 And " & _
                      " Enquiry.empID IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
                 Case eEditions.UK, eEditions.UKLifeBroker
-                    ls_SubQuery1 = "SELECT Reason,Sum(Enquiry1) AS [Enquiry],0 AS [%] FROM ( SELECT " & _
+                    ls_SubQuery1 = "SELECT Reason,Sum(Enquiry1) AS [Enquiry],CAST(0 AS float) AS [%] FROM ( SELECT " & _
                      " isnull(usrChild.usrcName,' ') AS [Reason]," & _
                      " Count(Enquiry.enqID) AS [Enquiry1],0 AS [%] FROM Enquiry RIGHT JOIN usrChild ON Enquiry.enqReason_usrcID = usrChild.usrcID" & _
                      " WHERE Enquiry.enqStatus_syscID = 3 And " & _
@@ -150,7 +150,7 @@ Partial Public Class frmDash_CancelEnquiry
 
             ls_SubQuery2 = lt_CB.GetQuery
 
-            ls_SubQuery2 = ls_SubQuery2 & " GROUP BY usrChild.usrcName) GROUP BY Reason"
+            ls_SubQuery2 = ls_SubQuery2 & " GROUP BY usrChild.usrcName) AS T GROUP BY Reason"
 
             ls_SQL = ls_SubQuery1 & ls_SubQuery2
 
@@ -158,7 +158,7 @@ Partial Public Class frmDash_CancelEnquiry
 
             If ldt_Cancel_Reason.Rows.Count > 0 Then
                 ultraPieReasonChart.DataSource = ldt_Cancel_Reason
-                ultraPieProductChart.DataBind()
+                ultraPieReasonChart.DataBind()
                 grdCancelReason.DataSource = ldt_Cancel_Reason
 
                 ' Column styles can only be set after binding, because the grid creates its
@@ -188,7 +188,7 @@ Partial Public Class frmDash_CancelEnquiry
             lt_CB = New ClsConditionBuilder
 
 
-            ls_SubQuery1 = "SELECT ProductName AS [Product Name], Sum(Count) AS [Count],0 AS [%] FROM ( SELECT " & _
+            ls_SubQuery1 = "SELECT ProductName AS [Product Name], Sum(Count) AS [Count],0.0 AS [%] FROM ( SELECT " & _
                     " Product.prodName AS [ProductName]," & _
                     "count(Enquiry.enqID) AS [Count],0 AS [%]" & _
                     " FROM (Enquiry RIGHT JOIN EnquiryProduct ON Enquiry.enqID = EnquiryProduct.enqID) LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID" & _
@@ -215,7 +215,7 @@ Partial Public Class frmDash_CancelEnquiry
             lt_CB.Add("Enquiry.enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, dtpToDate.Value, True)
             ls_SubQuery2 = lt_CB.GetQuery
 
-            ls_SubQuery2 = ls_SubQuery2 & " GROUP BY Product.prodName) GROUP BY ProductName"
+            ls_SubQuery2 = ls_SubQuery2 & " GROUP BY Product.prodName) AS T GROUP BY ProductName"
 
             ls_SQL = ls_SubQuery1 & ls_SubQuery2
 
@@ -248,7 +248,7 @@ Partial Public Class frmDash_CancelEnquiry
 
             '--------------------------------------------------------------------------Based On Value----------------------
 
-            ls_SubQuery1 = "SELECT ProductName AS [Product Name],Sum(Count) AS [Count],0 AS [%] FROM ( SELECT" & _
+            ls_SubQuery1 = "SELECT ProductName AS [Product Name],Sum(Count) AS [Count],0.0 AS [%] FROM ( SELECT" & _
                    " Product.prodName AS [ProductName]," & _
                    "Sum(EnquiryProduct.epAmount) AS [Count],0 AS [%]" & _
                    " FROM (Enquiry RIGHT JOIN EnquiryProduct ON Enquiry.enqID = EnquiryProduct.enqID) LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID" & _
@@ -276,7 +276,7 @@ Partial Public Class frmDash_CancelEnquiry
 
             ls_SubQuery2 = lt_CB.GetQuery
 
-            ls_SubQuery2 = ls_SubQuery2 & " GROUP BY Product.prodName) GROUP BY ProductName"
+            ls_SubQuery2 = ls_SubQuery2 & " GROUP BY Product.prodName) AS T GROUP BY ProductName"
 
             ls_SQL = ls_SubQuery1 & ls_SubQuery2
 
