@@ -95,7 +95,7 @@ Partial Public Class frmDash_LossEnquiry
                         "WHERE Enquiry.enqStatus_syscID = 2 And Enquiry.empID = " & wl_EmpID
                 Case 4, 7
                     ls_SQL = "SELECT isnull(usrChild.usrcName,' ') AS [Reason]," + _
-                        "Count(Enquiry.enqID) AS [Enquiry],0 AS [%] FROM Enquiry " + _
+                        "Count(Enquiry.enqID) AS [Enquiry],CAST(0 AS float) AS [%] FROM Enquiry " + _
                         "RIGHT JOIN usrChild ON Enquiry.enqReason_usrcID = usrChild.usrcID " + _
                         "WHERE Enquiry.enqStatus_syscID = 2 And Enquiry.empID = " & wl_EmpID
             End Select
@@ -149,7 +149,7 @@ Partial Public Class frmDash_LossEnquiry
             ' per product. Lines whose product is not in Product are grouped together under a null
             ' name.
             ls_SQL = "SELECT  Product.prodName AS [Product Name],count(Enquiry.enqID)" + _
-                                       " AS [Count],0 AS [%] FROM (Enquiry RIGHT JOIN EnquiryProduct ON " + _
+                                       " AS [Count],0.0 AS [%] FROM (Enquiry RIGHT JOIN EnquiryProduct ON " + _
                                        "Enquiry.enqID = EnquiryProduct.enqID) LEFT JOIN Product ON" + _
                                        " EnquiryProduct.prodID = Product.prodID WHERE" + _
                                        " Enquiry.enqStatus_syscID = 2 And Enquiry.empID = " & wl_EmpID
@@ -193,7 +193,7 @@ Partial Public Class frmDash_LossEnquiry
             ' The value total keeps the alias [Count], so the Sum(Count) used for the percentages
             ' below works for both product tables.
             ls_SQL = "SELECT  Product.prodName AS [Product Name],Sum(EnquiryProduct.epAmount)" + _
-                                       " AS [Count],0 AS [%] FROM (Enquiry RIGHT JOIN EnquiryProduct ON " + _
+                                       " AS [Count],0.0 AS [%] FROM (Enquiry RIGHT JOIN EnquiryProduct ON " + _
                                        "Enquiry.enqID = EnquiryProduct.enqID) LEFT JOIN Product ON" + _
                                        " EnquiryProduct.prodID = Product.prodID WHERE" + _
                                        " Enquiry.enqStatus_syscID = 2 And Enquiry.empID = " & wl_EmpID
