@@ -86,7 +86,7 @@ Partial Public Class frmDash_LossEnquiry
 
             ' The closing parenthesis ends the derived table opened in the first half. The outer
             ' GROUP BY then sums both halves per formatted date.
-            ls_SecondaryQuery = ls_SecondaryQuery & " GROUP BY Enquiry.enqStatusDate,Enquiry.EmpID) GROUP BY Date"
+            ls_SecondaryQuery = ls_SecondaryQuery & " GROUP BY Enquiry.enqStatusDate,Enquiry.EmpID) AS T1 GROUP BY Date"
 
             ' The order matters because the first half ends with UNION ALL and the second supplies
             ' the closing parenthesis.
@@ -132,7 +132,7 @@ Partial Public Class frmDash_LossEnquiry
                                "(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
 
                 Case 4, 7
-                    ls_Query = "SELECT Reason,Sum(Enquiry1) AS [Enquiry],0 AS [%] FROM (SELECT " & _
+                    ls_Query = "SELECT Reason,Sum(Enquiry1) AS [Enquiry],0.0 AS [%] FROM (SELECT " & _
                                "isnull(usrChild.usrcName,' ') AS [Reason], Count(Enquiry.enqID) AS [Enquiry1],0 AS [%] " & _
                                "FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqReason_usrcID = usrChild.usrcID " & _
                                "WHERE Enquiry.enqStatus_syscID = 2 And  Enquiry.empID IN  " & _
@@ -169,7 +169,7 @@ Partial Public Class frmDash_LossEnquiry
             ls_SecondaryQuery = lcls_Builder.GetQuery()
 
             ' This closes the derived table and sums both team halves per reason.
-            ls_SecondaryQuery = ls_SecondaryQuery & " GROUP BY usrChild.usrcName) GROUP BY reason"
+            ls_SecondaryQuery = ls_SecondaryQuery & " GROUP BY usrChild.usrcName) AS T1 GROUP BY reason"
 
             ls_SQL = ls_Query & ls_SecondaryQuery
 
@@ -226,7 +226,7 @@ Partial Public Class frmDash_LossEnquiry
                                "(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")"
 
                 Case 4, 7
-                    ls_Query = " SELECT ProductName,Sum(Count1) AS [Count],0 AS [%] FROM ( SELECT " & _
+                    ls_Query = " SELECT ProductName,Sum(Count1) AS [Count],0.0 AS [%] FROM ( SELECT " & _
                               "isnull(Product.prodName,' ') AS [ProductName], count(Enquiry.enqID) AS [Count1],0 AS [%] " & _
                               "FROM (Enquiry RIGHT JOIN EnquiryProduct ON Enquiry.enqID = EnquiryProduct.enqID) " & _
                               "LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID = 2 And  " & _
@@ -267,7 +267,7 @@ Partial Public Class frmDash_LossEnquiry
             lcls_Builder.Add("Enquiry.enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, dtpToDate.Value, True)
             ls_SecondaryQuery = lcls_Builder.GetQuery()
 
-            ls_SecondaryQuery = ls_SecondaryQuery & " GROUP BY Product.prodName) GROUP BY ProductName"
+            ls_SecondaryQuery = ls_SecondaryQuery & " GROUP BY Product.prodName) AS T1 GROUP BY ProductName"
 
             ls_SQL = ls_Query & ls_SecondaryQuery
 
@@ -309,7 +309,7 @@ Partial Public Class frmDash_LossEnquiry
                 ' There is no edition switch here, so both SQL dialects receive the same
                 ' statement. Product names are not null-replaced, so product lines with no Product
                 ' row form a group with a null name.
-                ls_Query = " SELECT ProductName,Sum(Count1) AS [Value],0 AS [%] FROM ( SELECT  " & _
+                ls_Query = " SELECT ProductName,Sum(Count1) AS [Value],0.0 AS [%] FROM ( SELECT  " & _
                            "Product.prodName AS [ProductName],Sum(EnquiryProduct.epAmount) AS [Count1], 0 AS [%] " & _
                            "FROM (Enquiry RIGHT JOIN EnquiryProduct ON Enquiry.enqID = EnquiryProduct.enqID) " & _
                            "LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID = 2 And  " & _
@@ -341,7 +341,7 @@ Partial Public Class frmDash_LossEnquiry
             ls_SecondaryQuery = lcls_Builder.GetQuery()
 
             ' [Value] is the sum of epAmount per product across both team halves.
-            ls_SecondaryQuery = ls_SecondaryQuery & " GROUP BY Product.prodName) GROUP BY ProductName"
+            ls_SecondaryQuery = ls_SecondaryQuery & " GROUP BY Product.prodName) AS T1 GROUP BY ProductName"
 
             ls_SQL = ls_Query & ls_SecondaryQuery
 
