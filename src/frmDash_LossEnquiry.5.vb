@@ -62,18 +62,17 @@ Partial Public Class frmDash_LossEnquiry
                     Dim dtSunday As DateTime
                     Dim dtMonday As DateTime
                     dtThisDay = Now.Date
-                    ' Sunday is DayOfWeek 0, so this steps back to the previous Sunday. For
+                    ' Sunday counts as 7 here, so this always steps back to the previous Sunday. For
                     ' example, a Wednesday the 10th gives Sunday the 7th and Monday the 1st.
-                    dtSunday = dtThisDay.AddDays(0 - Now.DayOfWeek)
+                    dtSunday = dtThisDay.AddDays(0 - If(dtThisDay.DayOfWeek = System.DayOfWeek.Sunday, 7, CInt(dtThisDay.DayOfWeek)))
                     dtMonday = dtSunday.AddDays(-6)
                     dtpFromDate.Value = dtMonday
                     dtpToDate.Value = dtSunday
                 Case "This Month"
                     sDateRange = Now.Month
-                    ' CDate parses this string in the current culture's date order, so
-                    ' "01/month/year" is read as the first of the month only where the day comes
-                    ' first.
-                    ldtdatedt = CDate("01/" & sDateRange & "/" & Now.Year)
+                    ' The date is built from its parts, so the first of the month does not depend
+                    ' on the current culture's date order.
+                    ldtdatedt = New DateTime(Now.Year, Now.Month, 1)
                     sToDate = Now.Date
                     dtpFromDate.Value = ldtdatedt
                     dtpToDate.Value = sToDate
@@ -85,11 +84,11 @@ Partial Public Class frmDash_LossEnquiry
                     ' year.
                     ldtLastMonth = ldtThisDay.AddMonths(-1)
                     sFromDate = "01/" & ldtLastMonth.Month & "/" & ldtLastMonth.Year
-                    dtpFromDate.Value = CDate(sFromDate)
+                    dtpFromDate.Value = New DateTime(ldtLastMonth.Year, ldtLastMonth.Month, 1)
                     ' DaysInMonth gives the last day of the month, for example 29 for February
                     ' 2024.
                     sToDate = System.DateTime.DaysInMonth(ldtLastMonth.Year, ldtLastMonth.Month) & "/" & ldtLastMonth.Month & "/" & ldtLastMonth.Year
-                    dtpToDate.Value = CDate(sToDate)
+                    dtpToDate.Value = New DateTime(ldtLastMonth.Year, ldtLastMonth.Month, System.DateTime.DaysInMonth(ldtLastMonth.Year, ldtLastMonth.Month))
                 Case "Today"
                     sDateRange = Now.Date
                     ldtdatedt = CDate(sDateRange)
