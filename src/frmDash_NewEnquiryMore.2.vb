@@ -193,10 +193,9 @@ Partial Public Class frmDash_NewEnquiryMore
 
                 Case "This Month"
                     ls_RangeDate = Now.Month
-                    ' The date is built as a day-first string and converted with the current
-                    ' culture. It only lands on the 1st when the short date format is
-                    ' day/month/year.
-                    Dim dt As Date = "01" & "/" & ls_RangeDate & "/" & Now.Year
+                    ' The date is built from its year, month and day parts, so it lands on the 1st
+                    ' whatever the short date format is.
+                    Dim dt As Date = New Date(Now.Year, Now.Month, 1)
                     ls_EndDate = Now.Date
                     dtpFromDate.Value = dt
                     dtpToDate.Value = ls_EndDate
@@ -209,16 +208,16 @@ Partial Public Class frmDash_NewEnquiryMore
                     ' previous year.
                     ld_getdate = ldt_Date.AddMonths(-1)
                     ls_GetMonth = "01" & "/" & ld_getdate.Month & "/" & ld_getdate.Year
-                    dtpFromDate.Value = ls_GetMonth
+                    dtpFromDate.Value = New Date(ld_getdate.Year, ld_getdate.Month, 1)
 
 
                     Dim ls_Getdays As String
                     ' DaysInMonth gives the last day of that month, for example 29 for February in
-                    ' a leap year. The same day-first string rule applies here as for the
-                    ' from-date.
+                    ' a leap year. As for the from-date, the picker is set from the date parts,
+                    ' not from the string.
                     ls_Getdays = System.DateTime.DaysInMonth(ld_getdate.Year, ld_getdate.Month) & "/" & ld_getdate.Month & "/" & ld_getdate.Year
                     ls_EndDate = ls_Getdays
-                    dtpToDate.Value = ls_EndDate
+                    dtpToDate.Value = New Date(ld_getdate.Year, ld_getdate.Month, System.DateTime.DaysInMonth(ld_getdate.Year, ld_getdate.Month))
 
                 Case "Today"
                     ls_RangeDate = Now.Date
