@@ -197,7 +197,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 l_strSelectField1 = CBL.GetQuery
                 ' This ")" closes the derived table opened in the first half. ORDER BY then sorts
                 ' the combined rows by enquiry number.
-                l_strSelectField1 = l_strSelectField1 & ") ORDER BY EnquiryNo"
+                l_strSelectField1 = l_strSelectField1 & ") AS EnqList ORDER BY EnquiryNo"
 
                 l_str = l_strSelectField + l_strSelectField1
             End If
@@ -369,7 +369,8 @@ Partial Public Class frmDash_NewEnquiryMore
                     txtRemarks.Text = odt_RetEnquiry.Rows(0)("enqRemarks")
                 End If
 
-                ' A null stored amount shows 0, but the product total further down overwrites it.
+                ' A null stored amount shows 0, but the product total further down overwrites it
+                ' when the enquiry has product lines.
                 If IsDBNull(odt_RetEnquiry.Rows(0)("enqAmount")) Then
                     txtAmount.Text = 0
                 Else
@@ -436,9 +437,13 @@ Partial Public Class frmDash_NewEnquiryMore
                 l_strSQL = " SELECT sum( EnquiryProduct.epAmount) as amount FROM Product INNER JOIN EnquiryProduct ON Product.prodID = EnquiryProduct.prodID" & _
                             " WHERE EnquiryProduct.enqID =" & wl_EnqID
 
-                ' This replaces the enqAmount shown above. The displayed total is the sum of
-                ' epAmount over the product lines; for example, lines of 100 and 30 show 130.
-                txtAmount.Text = clsDataStore.Access.GetSingleValue(l_strSQL).ToString
+                ' When there are product lines, this replaces the enqAmount shown above. The
+                ' displayed total is the sum of epAmount over the product lines; for example,
+                ' lines of 100 and 30 show 130.
+                Dim l_strTotal As String = clsDataStore.Access.GetSingleValue(l_strSQL).ToString
+                If l_strTotal <> "" Then
+                    txtAmount.Text = l_strTotal
+                End If
 
 
                 'Followup Details
