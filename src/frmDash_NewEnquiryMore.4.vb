@@ -216,7 +216,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 ls_ToQuery = lo_ClsConditionBuilder.GetQuery
                 ' The closing parenthesis ends the derived table opened in the first half. The
                 ' outer GROUP BY Source merges the rows for the same source from both halves.
-                ls_ToQuery = ls_ToQuery & " GROUP BY usrChild.usrcName) GROUP BY Source"
+                ls_ToQuery = ls_ToQuery & " GROUP BY usrChild.usrcName) AS A GROUP BY Source"
 
                 ls_SQL = ls_FromQuery & ls_ToQuery
             End If
@@ -244,7 +244,7 @@ Partial Public Class frmDash_NewEnquiryMore
                                     " Count(Enquiry.enqID) AS [Count],cdbl(0) AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID WHERE(Enquiry.empID = " & Me.wl_EmpID & ")"
                     Case Edition.Ultimate, Edition.Trial
                         ls_SQL = " SELECT isnull(usrChild.usrcName,' ') AS [Source Name], " & _
-                                " Count(Enquiry.enqID) AS [Count],0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID WHERE(Enquiry.empID = " & Me.wl_EmpID & ")"
+                                " Count(Enquiry.enqID) AS [Count],0.0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID WHERE(Enquiry.empID = " & Me.wl_EmpID & ")"
                 End Select
 
                 lo_ClsConditionBuilder.BaseQuery = ls_SQL
@@ -265,7 +265,7 @@ Partial Public Class frmDash_NewEnquiryMore
                         "WHERE Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & Me.wl_TeamID & ")"
 
                     Case Edition.Ultimate, Edition.Trial
-                        ls_FromQuery = "SELECT SourceName AS [Source Name],SUM(Count1) As [Count],0 AS [%] FROM ( SELECT isnull(usrChild.usrcName,' ') AS [SourceName],  " & _
+                        ls_FromQuery = "SELECT SourceName AS [Source Name],SUM(Count1) As [Count],0.0 AS [%] FROM ( SELECT isnull(usrChild.usrcName,' ') AS [SourceName],  " & _
                         "Count(Enquiry.enqID) AS [Count1],0 AS [%] " & _
                         "FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID " & _
                         "WHERE Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & Me.wl_TeamID & ")"
@@ -300,7 +300,7 @@ Partial Public Class frmDash_NewEnquiryMore
                                                 dtpFromDate.Value, dtpToDate.Value, True)
                 ls_ToQuery = lo_ClsConditionBuilder.GetQuery
 
-                ls_ToQuery = ls_ToQuery & " GROUP BY usrChild.usrcName) GROUP BY SourceName"
+                ls_ToQuery = ls_ToQuery & " GROUP BY usrChild.usrcName) AS A GROUP BY SourceName"
 
                 ls_SQL = ls_FromQuery & ls_ToQuery
             End If
@@ -365,7 +365,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 lo_ClsConditionBuilder = New ClsConditionBuilder
                 ' The team product count uses the same two-half union as the earlier blocks, and
                 ' the outer query sums the per-product counts from both halves.
-                ls_FromQuery = "SELECT Sum(TotalNumberofEnquiry) AS [Total Number of Enquiry],Product.prodName FROM ( SELECT Count(EnquiryProduct.enqID) AS [TotalNumberofEnquiry], Product.prodName FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  " & _
+                ls_FromQuery = "SELECT Sum(TotalNumberofEnquiry) AS [Total Number of Enquiry],prodName FROM ( SELECT Count(EnquiryProduct.enqID) AS [TotalNumberofEnquiry], Product.prodName FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  " & _
                          "LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & Me.wl_TeamID & ")"
                 lo_ClsConditionBuilder.BaseQuery = ls_FromQuery
                 lo_ClsConditionBuilder.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, _
@@ -384,7 +384,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 ls_ToQuery = lo_ClsConditionBuilder.GetQuery
 
 
-                ls_ToQuery = ls_ToQuery & " GROUP BY Product.prodName) GROUP BY Product.prodName"
+                ls_ToQuery = ls_ToQuery & " GROUP BY Product.prodName) AS A GROUP BY prodName"
 
                 ls_SQL = ls_FromQuery & ls_ToQuery
             End If
@@ -407,7 +407,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 lo_ClsConditionBuilder = New ClsConditionBuilder
                 ' The grid query returns the same counts as the chart query, with the name first
                 ' and the [%] placeholder last, to suit the positional grid code.
-                ls_SQL = "SELECT  Product.prodName AS [Product Name], Count(EnquiryProduct.enqID) AS [Count],0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  " & _
+                ls_SQL = "SELECT  Product.prodName AS [Product Name], Count(EnquiryProduct.enqID) AS [Count],0.0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  " & _
                          "LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE(Enquiry.empID = " & Me.wl_EmpID & ")"
 
                 lo_ClsConditionBuilder.BaseQuery = ls_SQL
@@ -418,7 +418,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 ls_SQL = ls_SQL & " GROUP BY Product.prodName"
             ElseIf Me.wl_TeamID <> 0 Then
                 lo_ClsConditionBuilder = New ClsConditionBuilder
-                ls_FromQuery = "SELECT ProductName AS [Product Name],Sum(Count1) AS [Count],0 AS [%] FROM ( SELECT  Product.prodName AS [ProductName], Count(EnquiryProduct.enqID) AS [Count1],0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  " & _
+                ls_FromQuery = "SELECT ProductName AS [Product Name],Sum(Count1) AS [Count],0.0 AS [%] FROM ( SELECT  Product.prodName AS [ProductName], Count(EnquiryProduct.enqID) AS [Count1],0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  " & _
                          "LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & Me.wl_TeamID & ")"
 
                 lo_ClsConditionBuilder.BaseQuery = ls_FromQuery
@@ -438,7 +438,7 @@ Partial Public Class frmDash_NewEnquiryMore
                                                 dtpFromDate.Value, dtpToDate.Value, True)
                 ls_ToQuery = lo_ClsConditionBuilder.GetQuery
 
-                ls_ToQuery = ls_ToQuery & " GROUP BY Product.prodName) GROUP BY ProductName"
+                ls_ToQuery = ls_ToQuery & " GROUP BY Product.prodName) AS A GROUP BY ProductName"
 
                 ls_SQL = ls_FromQuery & ls_ToQuery
 
@@ -503,7 +503,7 @@ Partial Public Class frmDash_NewEnquiryMore
                                                 dtpFromDate.Value, dtpToDate.Value, True)
                 ls_ToQuery = lo_ClsConditionBuilder.GetQuery
 
-                ls_ToQuery = ls_ToQuery & " GROUP BY Product.prodName) GROUP BY ProductName"
+                ls_ToQuery = ls_ToQuery & " GROUP BY Product.prodName) AS A GROUP BY ProductName"
                 ls_SQL = ls_FromQuery & ls_ToQuery
             End If
             clsDataStore.Access.FillStatement(ls_SQL, val_tbl)
@@ -528,7 +528,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 lo_ClsConditionBuilder = New ClsConditionBuilder
                 ' The [Value] alias is what the Sum(Value) computation below depends on. The team
                 ' branch keeps the same alias in its outer select.
-                ls_SQL = "SELECT Product.prodName AS [Product Name], Sum(EnquiryProduct.epAmount) AS [Value], 0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  " & _
+                ls_SQL = "SELECT Product.prodName AS [Product Name], Sum(EnquiryProduct.epAmount) AS [Value], 0.0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  " & _
                         "LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE (Enquiry.empID=" & Me.wl_EmpID & ")"
                 lo_ClsConditionBuilder.BaseQuery = ls_SQL
                 lo_ClsConditionBuilder.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, _
@@ -537,7 +537,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 ls_SQL = ls_SQL & " GROUP BY Product.prodName"
             ElseIf Me.wl_TeamID <> 0 Then
                 lo_ClsConditionBuilder = New ClsConditionBuilder
-                ls_FromQuery = "SELECT ProductName AS [Product Name],Sum(value1) AS [Value],0 AS [%] FROM ( SELECT Product.prodName AS [ProductName], Sum(EnquiryProduct.epAmount) AS [Value1], 0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  " & _
+                ls_FromQuery = "SELECT ProductName AS [Product Name],Sum(value1) AS [Value],0.0 AS [%] FROM ( SELECT Product.prodName AS [ProductName], Sum(EnquiryProduct.epAmount) AS [Value1], 0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  " & _
                         "LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & Me.wl_TeamID & ")"
                 lo_ClsConditionBuilder.BaseQuery = ls_FromQuery
                 lo_ClsConditionBuilder.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, _
@@ -552,7 +552,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 lo_ClsConditionBuilder.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, _
                                                 dtpFromDate.Value, dtpToDate.Value, True)
                 ls_ToQuery = lo_ClsConditionBuilder.GetQuery
-                ls_ToQuery = ls_ToQuery & " GROUP BY Product.prodName) GROUP BY ProductName"
+                ls_ToQuery = ls_ToQuery & " GROUP BY Product.prodName) AS A GROUP BY ProductName"
                 ls_SQL = ls_FromQuery & ls_ToQuery
             End If
             clsDataStore.Access.FillStatement(ls_SQL, valgrd_tbl)
@@ -639,7 +639,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 lo_ClsConditionBuilder.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, _
                                                 dtpFromDate.Value, dtpToDate.Value, True)
                 ls_ToQuery = lo_ClsConditionBuilder.GetQuery
-                ls_ToQuery = ls_ToQuery & " GROUP BY usrChild.usrcName) GROUP BY Region"
+                ls_ToQuery = ls_ToQuery & " GROUP BY usrChild.usrcName) AS A GROUP BY Region"
                 ls_SQL = ls_FromQuery & ls_ToQuery
             End If
             clsDataStore.Access.FillStatement(ls_SQL, lr_tbl)
@@ -661,7 +661,7 @@ Partial Public Class frmDash_NewEnquiryMore
                         ' position, and Compute only needs the [Value] column.
                         ls_SQL = "SELECT iif(isnull(usrChild.usrcName)=true,' ',usrChild.usrcName),Count(Enquiry.enqID) AS [Value],cdbl(0) AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqRegion_usrcID = usrChild.usrcID WHERE (Enquiry.empID=" & Me.wl_EmpID & ")"
                     Case Edition.Ultimate, Edition.Trial
-                        ls_SQL = "SELECT isnull(usrChild.usrcName,' '),Count(Enquiry.enqID) AS [Value],0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqRegion_usrcID = usrChild.usrcID WHERE (Enquiry.empID=" & Me.wl_EmpID & ")"
+                        ls_SQL = "SELECT isnull(usrChild.usrcName,' '),Count(Enquiry.enqID) AS [Value],0.0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqRegion_usrcID = usrChild.usrcID WHERE (Enquiry.empID=" & Me.wl_EmpID & ")"
                 End Select
 
                 lo_ClsConditionBuilder.BaseQuery = ls_SQL
@@ -677,7 +677,7 @@ Partial Public Class frmDash_NewEnquiryMore
                         ls_FromQuery = "SELECT Region,Sum(CountOfenqID) AS [Value],cdbl(0) AS [%] FROM ( SELECT iif(isnull(usrChild.usrcName)=true,' ',usrChild.usrcName) AS Region,Count(Enquiry.enqID) AS CountOfenqID,0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqRegion_usrcID = usrChild.usrcID " & _
                         "WHERE Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & Me.wl_TeamID & ")"
                     Case Edition.Ultimate, Edition.Trial
-                        ls_FromQuery = "SELECT Region,Sum(CountOfenqID) AS [Value],0 AS [%] FROM ( SELECT isnull(usrChild.usrcName,' ') AS Region,Count(Enquiry.enqID) AS CountOfenqID,0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqRegion_usrcID = usrChild.usrcID " & _
+                        ls_FromQuery = "SELECT Region,Sum(CountOfenqID) AS [Value],0.0 AS [%] FROM ( SELECT isnull(usrChild.usrcName,' ') AS Region,Count(Enquiry.enqID) AS CountOfenqID,0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqRegion_usrcID = usrChild.usrcID " & _
                         "WHERE Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & Me.wl_TeamID & ")"
                 End Select
 
@@ -703,7 +703,7 @@ Partial Public Class frmDash_NewEnquiryMore
                 lo_ClsConditionBuilder.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, _
                                                 dtpFromDate.Value, dtpToDate.Value, True)
                 ls_ToQuery = lo_ClsConditionBuilder.GetQuery
-                ls_ToQuery = ls_ToQuery & " GROUP BY usrChild.usrcName) GROUP BY Region"
+                ls_ToQuery = ls_ToQuery & " GROUP BY usrChild.usrcName) AS A GROUP BY Region"
                 ls_SQL = ls_FromQuery & ls_ToQuery
             End If
             clsDataStore.Access.FillStatement(ls_SQL, rgngrd_tbl)
