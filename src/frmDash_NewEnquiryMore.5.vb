@@ -240,7 +240,7 @@ Partial Public Class frmDash_NewEnquiryMore
                         ' the bare empID, so a team tag never equals an employee tag.
                         lc_TeamName.Tag = "T" & lc_TeamRow("tid")
 
-                        lc_Str = "SELECT Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID WHERE Team.empID =" & ObjectForm.gl_EmpID & "AND Team.tid=" & lc_TeamRow("tid")
+                        lc_Str = "SELECT Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID WHERE Team.empID =" & ObjectForm.gl_EmpID & " AND Team.tid=" & lc_TeamRow("tid")
 
                         ' The node is created with the employee ID as its text, and the next line
                         ' replaces that text with the owner's name.
