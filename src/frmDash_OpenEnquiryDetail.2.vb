@@ -215,7 +215,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                 clsDataStore.Access.FillStatement(ls_FillSQL, odt_RetData)
                 ls_FillSQL = Nothing
             End If
-            ' With no rows the grid is not rebound and the column setup is skipped.
+            ' With no rows the grid is bound to the empty table and the column setup is skipped.
             If odt_RetData.Rows.Count > 0 Then
                 grdEnquiry.DataSource = odt_RetData
                 ' Columns are addressed by position, so they must match the SELECT order in every
@@ -251,6 +251,8 @@ Partial Public Class frmDash_OpenEnquiryDetail
                     .Columns(4).Width = 190
                     .Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
                 End With
+            Else
+                grdEnquiry.DataSource = odt_RetData
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
