@@ -93,7 +93,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                                                 "WHERE Enquiry.enqStatus_syscID = 0 And Enquiry.empID = " & wl_EmpID & _
                                                 " GROUP BY usrChild.usrcName"
                     Case 4, 7
-                        ls_SQL = "SELECT isnull(usrChild.usrcName,' ') AS [Source Name], Count(Enquiry.enqID) AS [Count],0 AS [%] " & _
+                        ls_SQL = "SELECT isnull(usrChild.usrcName,' ') AS [Source Name], Count(Enquiry.enqID) AS [Count],convert(float,0) AS [%] " & _
                                            "FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID " & _
                                            "WHERE Enquiry.enqStatus_syscID = 0 And Enquiry.empID = " & wl_EmpID & _
                                            " GROUP BY usrChild.usrcName"
@@ -144,7 +144,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                     ultraProdCountChart.DataSource = Nothing
                 End If
                 'Product Count in Grid
-                ls_SQL = "SELECT  Product.prodName AS [Product Name], Count(EnquiryProduct.enqID) AS [Count],0 AS [%] " & _
+                ls_SQL = "SELECT  Product.prodName AS [Product Name], Count(EnquiryProduct.enqID) AS [Count],0.0 AS [%] " & _
                                 "FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID " & _
                                 "WHERE Enquiry.enqStatus_syscID = 0 And Enquiry.empID = " & wl_EmpID & _
                                 " GROUP BY Product.prodName"
@@ -190,7 +190,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                 End If
 
                 'Product Value in Grid
-                ls_SQL = "SELECT Product.prodName AS [Product Name], Sum(EnquiryProduct.epAmount) AS [Value], 0 AS [%] " & _
+                ls_SQL = "SELECT Product.prodName AS [Product Name], Sum(EnquiryProduct.epAmount) AS [Value], 0.0 AS [%] " & _
                                "FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID " & _
                                "WHERE Enquiry.enqStatus_syscID=0 AND Enquiry.empID=" & wl_EmpID & _
                                " GROUP BY Product.prodName"
@@ -233,7 +233,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                                                     "FROM Enquiry " & _
                                                     "WHERE Enquiry.enqStatus_syscID = 0 And Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" & _
                                                     " GROUP BY Enquiry.enqDate,Enquiry.EmpID)" & _
-                                                    " GROUP BY Enquiry1,Date"
+                                                    " GROUP BY Date"
                     Case 4, 7
                         ' Same two-part team query as the Access branch, with the SQL Server date
                         ' conversion.
@@ -245,8 +245,8 @@ Partial Public Class frmDash_OpenEnquiryDetail
                                                    "SELECT Count(Enquiry.enqID) AS [Enquiry1], convert(varchar,Enquiry.enqDate,111) AS [Date] " & _
                                                    "FROM Enquiry " & _
                                                    "WHERE Enquiry.enqStatus_syscID = 0 And Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" & _
-                                                   " GROUP BY Enquiry.enqDate,Enquiry.EmpID)" & _
-                                                   " GROUP BY Enquiry1,Date"
+                                                   " GROUP BY Enquiry.enqDate,Enquiry.EmpID) AS T" & _
+                                                   " GROUP BY Date"
                 End Select
                 clsDataStore.Access.FillStatement(ls_SQL, ldt_GrdData)
                 If ldt_GrdData.Rows.Count > 0 Then
@@ -285,7 +285,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                                               "SELECT Count(Enquiry.enqID) AS [TotalNumberofEnquiry],  isnull(usrChild.usrcName,' ') AS [Source] " & _
                                              "FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID " & _
                                              "WHERE Enquiry.enqStatus_syscID = 0 And  Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" & _
-                                             " GROUP BY usrChild.usrcName)" & _
+                                             " GROUP BY usrChild.usrcName) AS T" & _
                                              " GROUP BY Source"
                 End Select
                 clsDataStore.Access.FillStatement(ls_SQL, ldt_GrdTemp)
@@ -312,7 +312,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                     Case 4, 7
                         ' Same two-part source query as the Access branch, using the two-argument
                         ' isnull.
-                        ls_SQL = "SELECT SourceName AS [Source Name],SUM(Count1) AS [Count],0 AS [%] " & _
+                        ls_SQL = "SELECT SourceName AS [Source Name],SUM(Count1) AS [Count],convert(float,0) AS [%] " & _
                                              "FROM ( SELECT isnull(usrChild.usrcName,' ') AS [SourceName], Count(Enquiry.enqID) AS [Count1],0.0 AS [%] " & _
                                                      "FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID " & _
                                                      "WHERE Enquiry.enqStatus_syscID = 0 And Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") " & _
@@ -320,7 +320,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                                                      "SELECT isnull(usrChild.usrcName,' ') AS [SourceName], Count(Enquiry.enqID) AS [Count1],0.0 AS [%] " & _
                                                      "FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID " & _
                                                      "WHERE Enquiry.enqStatus_syscID = 0 And Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" & _
-                                                     " GROUP BY usrChild.usrcName)" & _
+                                                     " GROUP BY usrChild.usrcName) AS T" & _
                                              " GROUP BY SourceName"
                 End Select
                 clsDataStore.Access.FillStatement(ls_SQL, ldt_GrdSource)
@@ -357,7 +357,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                                 "SELECT Count(EnquiryProduct.enqID) AS [TotalNumberofEnquiry], Product.prodName AS [ProductName] " & _
                                 "FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID " & _
                                 "WHERE Enquiry.enqStatus_syscID = 0 And  Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" & _
-                                " GROUP BY Product.prodName) GROUP BY ProductName"
+                                " GROUP BY Product.prodName) AS T GROUP BY ProductName"
                 ' The outer SUM merges the product counts from both member lists by product name.
                 ' Rows with a null product name form their own group.
                 clsDataStore.Access.FillStatement(ls_SQL, ldt_GrdEnqProd)
@@ -368,7 +368,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                     ultraProdCountChart.DataSource = Nothing
                 End If
                 'Product Count in Grid
-                ls_SQL = "SELECT ProductName AS [Product Name],SUM(count1) AS [Count],0 AS [%] FROM ( " & _
+                ls_SQL = "SELECT ProductName AS [Product Name],SUM(count1) AS [Count],0.0 AS [%] FROM ( " & _
                               "SELECT  Product.prodName AS [ProductName],  Count(EnquiryProduct.enqID) AS [Count1],0 AS [%] " & _
                               "FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID " & _
                               "WHERE Enquiry.enqStatus_syscID = 0 And  Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")" & _
@@ -376,7 +376,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                                "SELECT  Product.prodName AS [ProductName],  Count(EnquiryProduct.enqID) AS [Count1],0 AS [%] " & _
                               "FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID " & _
                               "WHERE Enquiry.enqStatus_syscID = 0 And  Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") " & _
-                              " GROUP BY Product.prodName) GROUP BY ProductName"
+                              " GROUP BY Product.prodName) AS T GROUP BY ProductName"
                 ' The outer query renames SUM(count1) to [Count], which the Compute call below
                 ' depends on.
                 clsDataStore.Access.FillStatement(ls_SQL, ldt_GrdProductCount)
@@ -413,7 +413,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                                 "SELECT  Sum(EnquiryProduct.epAmount) AS SumOfepAmount,Product.prodName AS [ProductName] " & _
                                 "FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID " & _
                                 "WHERE Enquiry.enqStatus_syscID=0 AND  Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" & _
-                                " GROUP BY Product.prodName) GROUP BY ProductName"
+                                " GROUP BY Product.prodName) AS T GROUP BY ProductName"
                 ' The outer query returns the summed value first and the product name second,
                 ' matching the column order of the single-employee value chart.
                 clsDataStore.Access.FillStatement(ls_SQL, ldt_GrdEnqPurchase)
@@ -426,7 +426,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                 End If
 
                 'Product Value in Grid
-                ls_SQL = "SELECT ProductName AS [Product Name],SUM(Value1) AS [Value],0 AS [%] FROM ( " & _
+                ls_SQL = "SELECT ProductName AS [Product Name],SUM(Value1) AS [Value],0.0 AS [%] FROM ( " & _
                                "SELECT Product.prodName AS [ProductName], Sum(EnquiryProduct.epAmount) AS [Value1], 0 AS [%] " & _
                                "FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID " & _
                                "WHERE Enquiry.enqStatus_syscID=0 AND Enquiry.empID IN (SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ")" & _
@@ -434,8 +434,8 @@ Partial Public Class frmDash_OpenEnquiryDetail
                                 "SELECT Product.prodName AS [ProductName], Sum(EnquiryProduct.epAmount) AS [Value1], 0 AS [%] " & _
                                "FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID " & _
                                "WHERE Enquiry.enqStatus_syscID=0 AND Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")" & _
-                               " GROUP BY Product.prodName) GROUP BY ProductName"
-                ' The inner percentage columns are dropped. Only the outer 0 AS [%] reaches the
+                               " GROUP BY Product.prodName) AS T GROUP BY ProductName"
+                ' The inner percentage columns are dropped. Only the outer 0.0 AS [%] reaches the
                 ' grid.
                 clsDataStore.Access.FillStatement(ls_SQL, ldt_GrdProductValue)
                 If ldt_GrdProductValue.Rows.Count > 0 Then
