@@ -115,7 +115,7 @@ Partial Public Class frmDash_PendingFollowup
                         ' the Access result, so rounded fractions can be stored in it.
                         strSql = "SELECT iif(isnull(usrChild.usrcName)=true,' ',usrChild.usrcName)AS [Source Name], Count(Enquiry.enqID) AS [Count],cdbl(0)AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 0"
                     Case 4, 7
-                        strSql = "SELECT isnull(usrChild.usrcName,' ')AS [Source Name], Count(Enquiry.enqID) AS [Count],0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 0"
+                        strSql = "SELECT isnull(usrChild.usrcName,' ')AS [Source Name], Count(Enquiry.enqID) AS [Count],0.0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 0"
                 End Select
                 cb.BaseQuery = strSql
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
@@ -179,7 +179,7 @@ Partial Public Class frmDash_PendingFollowup
                 End If
                 strSql = String.Empty
                 cb = New ClsConditionBuilder
-                strSql = "SELECT  Product.prodName AS [Product Name], Count(EnquiryProduct.enqID) AS [Count],0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID = 0"
+                strSql = "SELECT  Product.prodName AS [Product Name], Count(EnquiryProduct.enqID) AS [Count],0.0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID = 0"
                 cb.BaseQuery = strSql
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 strSql = cb.GetQuery
@@ -234,7 +234,7 @@ Partial Public Class frmDash_PendingFollowup
                 End If
                 strSql = String.Empty
                 cb = New ClsConditionBuilder
-                strSql = "SELECT Product.prodName AS [Product Name], Sum(EnquiryProduct.epAmount) AS [Value], 0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID=0"
+                strSql = "SELECT Product.prodName AS [Product Name], Sum(EnquiryProduct.epAmount) AS [Value], 0.0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID=0"
                 cb.BaseQuery = strSql
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 strSql = cb.GetQuery
@@ -304,7 +304,7 @@ Partial Public Class frmDash_PendingFollowup
                         ' name. It is reached only by index here.
                         strSql = "SELECT iif(isnull(usrChild.usrcName)=true,' ',usrChild.usrcName),Count(Enquiry.enqID) AS [Count],cdbl(0) AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqRegion_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID=0"
                     Case 4, 7
-                        strSql = "SELECT isnull(usrChild.usrcName,' '),Count(Enquiry.enqID) AS [Count],0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqRegion_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID=0"
+                        strSql = "SELECT isnull(usrChild.usrcName,' '),Count(Enquiry.enqID) AS [Count],0.0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqRegion_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID=0"
                 End Select
 
                 cb.BaseQuery = strSql
@@ -455,7 +455,7 @@ Partial Public Class frmDash_PendingFollowup
                         ' column is not carried through.
                         SqlSub1 = "SELECT SourceName AS [Source Name],Sum(Count1) AS [Count],cdbl(0) AS [%] FROM ( SELECT iif(isnull(usrChild.usrcName)=true,' ',usrChild.usrcName)AS [SourceName], Count(Enquiry.enqID) AS [Count1],0.0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 0"
                     Case 4, 7
-                        SqlSub1 = "SELECT SourceName AS [Source Name],Sum(Count1) AS [Count],0 AS [%] FROM ( SELECT isnull(usrChild.usrcName,' ')AS [SourceName], Count(Enquiry.enqID) AS [Count1],0.0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 0"
+                        SqlSub1 = "SELECT SourceName AS [Source Name],Sum(Count1) AS [Count],0.0 AS [%] FROM ( SELECT isnull(usrChild.usrcName,' ')AS [SourceName], Count(Enquiry.enqID) AS [Count1],0.0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 0"
 
                 End Select
 
@@ -558,7 +558,7 @@ Partial Public Class frmDash_PendingFollowup
 
                 ' The outer columns keep the order name, Count, % because the grid and Compute
                 ' below depend on that order and on the alias Count.
-                SqlSub1 = "SELECT ProductName AS [Product Name],SUM(Count1) AS [Count],0 AS [%] FROM ( SELECT  Product.prodName AS [ProductName], Count(EnquiryProduct.enqID) AS [Count1],0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID = 0"
+                SqlSub1 = "SELECT ProductName AS [Product Name],SUM(Count1) AS [Count],0.0 AS [%] FROM ( SELECT  Product.prodName AS [ProductName], Count(EnquiryProduct.enqID) AS [Count1],0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID = 0"
 
                 cb.BaseQuery = SqlSub1
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
@@ -653,11 +653,11 @@ Partial Public Class frmDash_PendingFollowup
 
                 cb = New ClsConditionBuilder
 
-                SqlSub1 = " SELECT ProductName AS [Product Name],SUM(Value1) AS [Value],0 AS [%] FROM(  SELECT Product.prodName AS [ProductName], Sum(EnquiryProduct.epAmount) AS [Value1], 0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID=0"
+                SqlSub1 = " SELECT ProductName AS [Product Name],SUM(Value1) AS [Value],0.0 AS [%] FROM(  SELECT Product.prodName AS [ProductName], Sum(EnquiryProduct.epAmount) AS [Value1], 0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID=0"
                 cb.BaseQuery = SqlSub1
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub1 = cb.GetQuery
-                SqlSub1 = SqlSub1 + " AND Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") GROUP BY Product.prodName UNION "
+                SqlSub1 = SqlSub1 + " AND Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") GROUP BY Product.prodName UNION ALL"
 
                 cb = New ClsConditionBuilder
 
@@ -720,7 +720,7 @@ Partial Public Class frmDash_PendingFollowup
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub1 = cb.GetQuery
 
-                SqlSub1 = SqlSub1 + " AND Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") GROUP BY usrChild.usrcName UNION "
+                SqlSub1 = SqlSub1 + " AND Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") GROUP BY usrChild.usrcName UNION ALL"
 
                 cb = New ClsConditionBuilder
 
@@ -762,14 +762,14 @@ Partial Public Class frmDash_PendingFollowup
                     Case 1, 2, 3, 6
                         SqlSub1 = "SELECT  Region,SUM(CountOfenqID)AS [Value],cdbl(0) AS [%] FROM ( SELECT iif(isnull(usrChild.usrcName)=true,' ',usrChild.usrcName) AS [Region], Count(Enquiry.enqID) AS CountOfenqID,0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqRegion_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID=0"
                     Case 4, 7
-                        SqlSub1 = "SELECT  Region,SUM(CountOfenqID)AS [Value],0 AS [%] FROM ( SELECT isnull(usrChild.usrcName,' ') AS [Region], Count(Enquiry.enqID) AS CountOfenqID,0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqRegion_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID=0"
+                        SqlSub1 = "SELECT  Region,SUM(CountOfenqID)AS [Value],0.0 AS [%] FROM ( SELECT isnull(usrChild.usrcName,' ') AS [Region], Count(Enquiry.enqID) AS CountOfenqID,0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqRegion_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID=0"
 
                 End Select
 
                 cb.BaseQuery = SqlSub1
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub1 = cb.GetQuery
-                SqlSub1 = SqlSub1 + " AND Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") GROUP BY usrChild.usrcName UNION "
+                SqlSub1 = SqlSub1 + " AND Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") GROUP BY usrChild.usrcName UNION ALL"
 
                 cb = New ClsConditionBuilder
 
@@ -832,6 +832,7 @@ Partial Public Class frmDash_PendingFollowup
             dtProductValueChart.Clear()
             dtProductValue.Clear()
             dtGridRegion.Clear()
+            dtRegion.Clear()
             dtPendingEnq1.Clear()
         End Try
 
