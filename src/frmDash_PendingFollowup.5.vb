@@ -362,7 +362,7 @@ Partial Public Class frmDash_PendingFollowup
                 SQLQueryc = lobj_CondBuilder.GetQuery
                 ' The first ")" closes the IN subquery and the second closes the derived table.
                 ' ORDER BY then runs on the outer query, using the inner name EnquiryNo.
-                SQLQueryc = SQLQueryc & " AND Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & Me.wl_TeamID & "))" & _
+                SQLQueryc = SQLQueryc & " AND Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & Me.wl_TeamID & ")) AS PendingFollowup" & _
                             " ORDER BY EnquiryNo"
                 ' Joins the two halves into the single statement run below.
                 SQLQuerya = SQLQueryb & SQLQueryc
