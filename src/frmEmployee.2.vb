@@ -189,7 +189,7 @@ Partial Public Class frmEmployee
                                            & ld_LeavingDate & "," _
                                            & " '" & ls_LeaveReason & "', '" _
                                            & ls_remarks & "','" _
-                                           & txtLogin.Text.Replace("'", "''") & " ','" _
+                                           & txtLogin.Text.Replace("'", "''") & "','" _
                                            & txtPassword.Text.Replace("'", "''") & "'," _
                                            & cboProfile.SelectedValue & ",'" & chkIsActive.CheckState & "')")
 
