@@ -132,6 +132,8 @@ Partial Public Class frmEmployee
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "EQMS")
+        Finally
+            Me.Cursor = Cursors.Arrow
         End Try
     End Sub
 #End Region
