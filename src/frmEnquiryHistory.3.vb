@@ -293,7 +293,7 @@ Partial Public Class frmEnquiryHistory
                     End If
                     ' The ORDER BY sits after the whole union, so the combined list is sorted
                     ' newest enquiry ID first.
-                    ls_Query &= " ORDER BY Enquiry.enqID DESC"
+                    ls_Query &= " ORDER BY enqID DESC"
                     wp_FillSearchData(ls_Query)
                 Case Else
                     ' For modules 41 and 34 the builder result already holds the full SELECT. Only
@@ -329,6 +329,8 @@ Partial Public Class frmEnquiryHistory
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        Finally
+            Me.Cursor = Cursors.Arrow
         End Try
     End Sub
 
