@@ -40,15 +40,15 @@ Partial Public Class frmEnquiryHistory
                     Me.Text = "Team Enquiry History"
                     lblProDet.Text = lblProDet.Text + " (Team)"
                     ' The first half lists enquiries of employees in teams whose Team.empID is the
-                    ' signed-in employee, and the second half adds that employee's own. UNION ALL
-                    ' keeps duplicates, so an enquiry matching both halves is listed twice. The
+                    ' signed-in employee, and the second half adds that employee's own. UNION
+                    ' drops duplicate rows, so each enquiry is listed once. The
                     ' final ORDER BY sorts the combined result.
                     stSQL = "SELECT enqID,enqDate," & ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & " as enqtime,CusID,enqName, Employee.empName,enqContactPerson,enqAddress,enqmoblie,enqemail " & _
                             " FROM ((Enquiry " & _
                             " LEFT JOIN Employee ON Employee.empID = Enquiry.empID)" & _
                             " LEFT JOIN TeamEmployee ON Enquiry.empID = TeamEmployee.empID) " & _
                             " LEFT JOIN Team ON Team.tID = TeamEmployee.tID " & _
-                            " WHERE Team.empID = " & ObjectForm.gl_EmpID & " UNION ALL " & _
+                            " WHERE Team.empID = " & ObjectForm.gl_EmpID & " UNION " & _
                             " SELECT enqID,enqDate," & ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & " as enqtime,CusID,enqName, Employee.empName,enqContactPerson,enqAddress,enqmoblie,enqemail " & _
                             " FROM Enquiry " & _
                             " LEFT JOIN Employee ON Employee.empID = Enquiry.empID " & _
