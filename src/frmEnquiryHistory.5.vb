@@ -64,7 +64,7 @@ Partial Public Class frmEnquiryHistory
                         lblDisplay.Text = Mid(odtMaster.Rows(0).Item("enqName"), 1, 15)
                         lblDisplay.Text = lblDisplay.Text + "..."
                     Else
-                        lblDisplay.Text = odtMaster.Rows(0).Item("enqName")
+                        lblDisplay.Text = txtEnqName.Text
                     End If
 
                     If IsDBNull(odtMaster.Rows(0).Item("enqContactPerson")) = True Then
@@ -187,6 +187,7 @@ Partial Public Class frmEnquiryHistory
             End If
 
             ' The next follow-up fields come from the same enquiry row as the fields above.
+            If odtMaster.Rows.Count > 0 Then
             If odtMaster.Rows(0).IsNull("enqNextFupDate") = True Then
                 txtNextFollowupDate.Text = ""
             Else
@@ -203,6 +204,7 @@ Partial Public Class frmEnquiryHistory
                 txtNextFollowupRemarks.Text = ""
             Else
                 txtNextFollowupRemarks.Text = odtMaster.Rows(0).Item("enqNextFupRemarks")
+            End If
             End If
 
             ' The list is bound to a new table on every load and unbound in wp_Clear.
