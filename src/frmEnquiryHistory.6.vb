@@ -116,17 +116,18 @@ Partial Public Class frmEnquiryHistory
                     ' DMSPath\EQMS_DMS\Enquiry\42\a.pdf. Cells(0) is the File Name column of the
                     ' attachment query.
                     Dim sFileNameAndPath As String = DMSPath & "\EQMS_DMS\Enquiry\" & wl_enqID & "\" & grdAttachment.CurrentRow.Cells(0).Value
-                    ' C:\Temp\EQMS_DMS is the local copy folder shared by the DMS and FTP viewers.
-                    If Not System.IO.Directory.Exists("C:\Temp\EQMS_DMS") Then
-                        System.IO.Directory.CreateDirectory("C:\Temp\EQMS_DMS")
+                    ' C:\Temp\EQMS_DMS is the local copy folder shared by the DMS and FTP viewers,
+                    ' with one subfolder per enquiry.
+                    If Not System.IO.Directory.Exists("C:\Temp\EQMS_DMS\" & wl_enqID) Then
+                        System.IO.Directory.CreateDirectory("C:\Temp\EQMS_DMS\" & wl_enqID)
                     End If
-                    ' The local copy is looked up by file name only. When one exists, it is opened
+                    ' The local copy is looked up by enquiry and file name. When one exists, it is opened
                     ' as it is and is not copied again from the DMS folder.
-                    If System.IO.File.Exists("C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells(0).Value) Then
-                        System.Diagnostics.Process.Start("C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells(0).Value)
+                    If System.IO.File.Exists("C:\Temp\EQMS_DMS\" & wl_enqID & "\" & grdAttachment.CurrentRow.Cells(0).Value) Then
+                        System.Diagnostics.Process.Start("C:\Temp\EQMS_DMS\" & wl_enqID & "\" & grdAttachment.CurrentRow.Cells(0).Value)
                     Else
-                        System.IO.File.Copy(sFileNameAndPath, "C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells(0).Value)
-                        System.Diagnostics.Process.Start("C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells(0).Value)
+                        System.IO.File.Copy(sFileNameAndPath, "C:\Temp\EQMS_DMS\" & wl_enqID & "\" & grdAttachment.CurrentRow.Cells(0).Value)
+                        System.Diagnostics.Process.Start("C:\Temp\EQMS_DMS\" & wl_enqID & "\" & grdAttachment.CurrentRow.Cells(0).Value)
                     End If
 
 
@@ -194,6 +195,7 @@ Partial Public Class frmEnquiryHistory
         Dim b_Stream As IO.Stream = Nothing
         Dim b_File As IO.FileStream = Nothing
         Dim b_Reader As IO.StreamReader = Nothing
+        Dim b_Done As Boolean = False
 
         Try
             b_FTPURL = FTPURL
@@ -203,13 +205,13 @@ Partial Public Class frmEnquiryHistory
             ' "Not Defined" marks an unset setting. All three settings must be set before any
             ' download is tried.
             If b_FTPUserID <> "Not Defined" And b_FTPPassword <> "Not Defined" And b_FTPURL <> "Not Defined" Then
-                If Not System.IO.Directory.Exists("C:\Temp\EQMS_DMS") Then
-                    System.IO.Directory.CreateDirectory("C:\Temp\EQMS_DMS")
+                If Not System.IO.Directory.Exists("C:\Temp\EQMS_DMS\" & wl_enqID) Then
+                    System.IO.Directory.CreateDirectory("C:\Temp\EQMS_DMS\" & wl_enqID)
                 End If
-                ' As with DMS attachments, an existing copy in C:\Temp\EQMS_DMS is opened without
-                ' a new download.
-                If System.IO.File.Exists("C:\Temp\EQMS_DMS\" + ViewFileName) Then
-                    System.Diagnostics.Process.Start("C:\Temp\EQMS_DMS\" + ViewFileName)
+                ' As with DMS attachments, an existing copy in the enquiry's subfolder of
+                ' C:\Temp\EQMS_DMS is opened without a new download.
+                If System.IO.File.Exists("C:\Temp\EQMS_DMS\" & wl_enqID & "\" & ViewFileName) Then
+                    System.Diagnostics.Process.Start("C:\Temp\EQMS_DMS\" & wl_enqID & "\" & ViewFileName)
                 Else
                     ' For example, enquiry 42 with file a.pdf requests
                     ' FTPURL/EQMS_DMS/Enquiry/42/a.pdf.
@@ -217,7 +219,7 @@ Partial Public Class frmEnquiryHistory
                     request.Credentials = New Net.NetworkCredential(b_FTPUserID, b_FTPPassword)
                     Dim response As System.Net.FtpWebResponse = DirectCast(request.GetResponse, System.Net.FtpWebResponse)
                     b_Stream = response.GetResponseStream()
-                    b_File = System.IO.File.Create("C:\Temp\EQMS_DMS\" + ViewFileName)
+                    b_File = System.IO.File.Create("C:\Temp\EQMS_DMS\" & wl_enqID & "\" & ViewFileName)
                     ' An upper bound of 1024 gives 1025 bytes. Read can return fewer bytes than
                     ' asked for, so each pass writes only the count it returned.
                     Dim buffer(1024) As Byte
@@ -232,7 +234,8 @@ Partial Public Class frmEnquiryHistory
 
                     b_File.Flush()
                     b_File.Close()
-                    System.Diagnostics.Process.Start("C:\Temp\EQMS_DMS\" + ViewFileName)
+                    b_Done = True
+                    System.Diagnostics.Process.Start("C:\Temp\EQMS_DMS\" & wl_enqID & "\" & ViewFileName)
                 End If
             Else
                 MsgBox("Please verify the settings for" + vbNewLine + " - UserID" + vbNewLine + " - Password" + vbNewLine + " - Download Path", MsgBoxStyle.Information, "EQMS")
@@ -247,6 +250,7 @@ Partial Public Class frmEnquiryHistory
         Finally
             If b_Reader Is Nothing = False Then b_Reader.Close() Else If b_Stream Is Nothing = False Then b_Stream.Close()
             If b_File Is Nothing = False Then b_File.Close()
+            If b_File Is Nothing = False AndAlso Not b_Done Then System.IO.File.Delete(b_File.Name)
         End Try
     End Sub
     Private Sub wp_SetControlEdition()
