@@ -284,6 +284,7 @@ Public Class frmEnquiryStatus
             frmUE = New frmUpdateEnquiry
             frmUE.StaticID = CInt(grdOpenEnquiry.Item(0, grdOpenEnquiry.CurrentRow.Index).Value)
             frmUE.ShowDialog()
+            frmUE.Dispose()
             wp_Fill()
             wl_enqID = CStr(0)
             Me.lblDisplay.Text = ""
@@ -322,7 +323,11 @@ Public Class frmEnquiryStatus
                       " WHERE Enquiry.enqStatus_syscID = 0 AND Enquiry.empID = " & ObjectForm.gl_EmpID & ""
 
             End Select
-            lO_QO.BaseQuery = ls_Sql
+            If wl_ModID = 46 Then
+                lO_QO.BaseQuery = ""
+            Else
+                lO_QO.BaseQuery = ls_Sql
+            End If
 
             If (Trim(txtSEnquiryNo.Text.Replace("'", "''")) <> "") And (IsNumeric(txtSEnquiryNo.Text)) Then
                 If HasSpecialChr(txtSEnquiryNo.Text) Then
@@ -348,7 +353,13 @@ Public Class frmEnquiryStatus
             Else
                 errProvider.SetError(txtSName, "")
             End If
-            wp_FillSearchData(lO_QO.GetQuery() & " ORDER BY Enquiry.enqID desc")
+            If wl_ModID = 46 Then
+                Dim ls_Cond As String = lO_QO.GetQuery()
+                If ls_Cond <> "" Then ls_Cond = " AND " & ls_Cond
+                wp_FillSearchData(ls_Sql.Replace(" UNION ALL  ", ls_Cond & " UNION ALL  ") & ls_Cond & " ORDER BY Enquiry.enqID desc")
+            Else
+                wp_FillSearchData(lO_QO.GetQuery() & " ORDER BY Enquiry.enqID desc")
+            End If
             wl_enqID = CStr(0)
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
@@ -373,7 +384,9 @@ Public Class frmEnquiryStatus
 
                 Case 46
                     ls_Sql = "SELECT Enquiry.enqID, Enquiry.enqDate," & ClsFieldParser.FormatTimeField("Enquiry.enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & ", Enquiry.enqName,  Employee.empName,Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqEmail, usrChild.usrcName  FROM (((Enquiry  LEFT JOIN usrChild ON Enquiry.enqCustType_usrcID = usrChild.usrcID) LEFT JOIN Employee ON Employee.empID = Enquiry.empID)  LEFT JOIN TeamEmployee ON Enquiry.empID = TeamEmployee.empID)  LEFT JOIN Team ON Team.tID = TeamEmployee.tID " & _
-                     "WHERE Enquiry.enqStatus_syscID = 0 AND Team.empID = " & ObjectForm.gl_EmpID & " ORDER BY Enquiry.enqID DESC"
+                     "WHERE Enquiry.enqStatus_syscID = 0 AND Team.empID = " & ObjectForm.gl_EmpID & " UNION ALL  " & _
+                      "SELECT Enquiry.enqID, Enquiry.enqDate," & ClsFieldParser.FormatTimeField("Enquiry.enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & ", Enquiry.enqName,  Employee.empName,Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqEmail, usrChild.usrcName  FROM (Enquiry  LEFT JOIN usrChild ON Enquiry.enqCustType_usrcID = usrChild.usrcID) LEFT JOIN Employee ON Employee.empID = Enquiry.empID" & _
+                      " WHERE Enquiry.enqStatus_syscID = 0 AND Enquiry.empID = " & ObjectForm.gl_EmpID & " ORDER BY Enquiry.enqID DESC"
             End Select
             grdOpenEnquiry.DataSource = clsDataStore.Access.FillStatement(ls_Sql)
             grdOpenEnquiry.ClearSelection()
@@ -454,17 +467,19 @@ Public Class frmEnquiryStatus
 
                     ls_Sql = "SELECT Enquiry.enqID, Enquiry.enqDate," & ClsFieldParser.FormatTimeField("Enquiry.enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & ", Enquiry.enqName,  Employee.empName,Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqEmail, usrChild.usrcName  FROM (((Enquiry  LEFT JOIN usrChild ON Enquiry.enqCustType_usrcID = usrChild.usrcID) LEFT JOIN Employee ON Employee.empID = Enquiry.empID) LEFT JOIN TeamEmployee ON Enquiry.empID = TeamEmployee.empID)  LEFT JOIN Team ON Team.tID = TeamEmployee.tID " & _
                          "WHERE Enquiry.enqStatus_syscID = 0 AND Team.empID = " & ObjectForm.gl_EmpID & _
+                          " GROUP BY Enquiry.enqID, Enquiry.enqDate,Enquiry.enqTime,Enquiry.enqName, Employee.empName,Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqEmail, usrChild.usrcName " & _
                           " UNION ALL  " & _
                           "SELECT Enquiry.enqID, Enquiry.enqDate," & ClsFieldParser.FormatTimeField("Enquiry.enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & ", Enquiry.enqName,  Employee.empName,Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqEmail, usrChild.usrcName  FROM (Enquiry  LEFT JOIN usrChild ON Enquiry.enqCustType_usrcID = usrChild.usrcID) LEFT JOIN Employee ON Employee.empID = Enquiry.empID" & _
                           " WHERE Enquiry.enqStatus_syscID = 0 AND Enquiry.empID = " & ObjectForm.gl_EmpID & ""
                 Else
                     ls_Sql = "SELECT Enquiry.enqID, Enquiry.enqDate," & ClsFieldParser.FormatTimeField("Enquiry.enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & ", Enquiry.enqName,  Employee.empName,Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqEmail, usrChild.usrcName  FROM (((Enquiry  LEFT JOIN usrChild ON Enquiry.enqCustType_usrcID = usrChild.usrcID) LEFT JOIN Employee ON Employee.empID = Enquiry.empID) LEFT JOIN TeamEmployee ON Enquiry.empID = TeamEmployee.empID)  LEFT JOIN Team ON Team.tID = TeamEmployee.tID " & _
                        "WHERE Enquiry.enqStatus_syscID = 0 AND Team.empID = " & ObjectForm.gl_EmpID & " AND " & ls_who_sql & _
+                       " GROUP BY Enquiry.enqID, Enquiry.enqDate,Enquiry.enqTime,Enquiry.enqName, Employee.empName,Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqEmail, usrChild.usrcName " & _
                        " UNION ALL  " & _
                       "SELECT Enquiry.enqID, Enquiry.enqDate," & ClsFieldParser.FormatTimeField("Enquiry.enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & ", Enquiry.enqName,  Employee.empName,Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqEmail, usrChild.usrcName  FROM (Enquiry  LEFT JOIN usrChild ON Enquiry.enqCustType_usrcID = usrChild.usrcID) LEFT JOIN Employee ON Employee.empID = Enquiry.empID" & _
                      " WHERE Enquiry.enqStatus_syscID = 0 AND Enquiry.empID = " & ObjectForm.gl_EmpID & " AND " & ls_who_sql & ""
                 End If
-                ls_Sql = ls_Sql & " GROUP BY Enquiry.enqID, Enquiry.enqDate,Enquiry.enqTime,Enquiry.enqName, Employee.empName,Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqEmail, usrChild.usrcName "
+                ls_Sql = ls_Sql & " GROUP BY Enquiry.enqID, Enquiry.enqDate,Enquiry.enqTime,Enquiry.enqName, Employee.empName,Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqEmail, usrChild.usrcName  ORDER BY Enquiry.enqID DESC"
                 wp_FillSearchData(ls_Sql)
             Else
                 ls_Sql = lo_Query.GetQuery()
