@@ -61,10 +61,10 @@ Partial Public Class frmFollowUp
             ' 25-character name becomes 18 characters. Names of 16 to 20 characters are shown in
             ' full.
             If txtName.Text.Length > 20 Then
-                lblDisplay.Text = Mid(odt_fill.Rows(0).Item("enqName"), 1, 15)
+                lblDisplay.Text = Mid(txtName.Text, 1, 15)
                 lblDisplay.Text = lblDisplay.Text & "..."
             Else
-                lblDisplay.Text = odt_fill.Rows(0).Item("enqName")
+                lblDisplay.Text = txtName.Text
             End If
 
             If IsDBNull(odt_fill.Rows(0).Item("enqAddress")) Then
@@ -302,6 +302,8 @@ Partial Public Class frmFollowUp
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        Finally
+            Cursor = Cursors.Arrow
         End Try
     End Sub
 
