@@ -154,9 +154,12 @@ Partial Public Class frmFollowUp
                 ErrFollowUp.SetError(txtSTelephone, "")
             End If
             ''for enquiry no
-            If txtSEnquiryNo.Text <> "" And IsNumeric(txtSEnquiryNo.Text) Then
+            If txtSEnquiryNo.Text <> "" Then
                 If BasCommon.HasSpecialChr(txtSEnquiryNo.Text) = True Then
                     ErrFollowUp.SetError(txtSEnquiryNo, "A search string cannot contain any of the following characters:" & vbNewLine & "',*,[,]")
+                    Exit Sub
+                ElseIf Not IsNumeric(txtSEnquiryNo.Text) Then
+                    ErrFollowUp.SetError(txtSEnquiryNo, "The enquiry number must be numeric.")
                     Exit Sub
                 Else ErrFollowUp.SetError(txtSEnquiryNo, "")
                 End If
@@ -243,6 +246,8 @@ Partial Public Class frmFollowUp
             Cursor = Cursors.Arrow
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        Finally
+            Cursor = Cursors.Arrow
         End Try
     End Sub
     ''' <summary>
