@@ -198,21 +198,21 @@ Partial Public Class frmFollowUp
                         Exit Try
                     End If
                     ' A saved row (column 1 > 0) is copied from the DMS folder into
-                    ' C:\Temp\EQMS_DMS and opened from there. An existing temp copy is opened as
+                    ' C:\Temp\EQMS_DMS\<enquiry id> and opened from there. An existing temp copy is opened as
                     ' is and not copied again.
                     If grdAttachment.RowCount > 0 And grdAttachment.CurrentRow.Cells(1).Value > 0 Then
                         'check whether file exists in temp directory
                         ls_FileName = DMSPath & "\EQMS_DMS\Enquiry\" & wl_enqID & "\" & grdAttachment.CurrentRow.Cells(4).Value
 
-                        If System.IO.Directory.Exists("C:\Temp\EQMS_DMS") = False Then
-                            System.IO.Directory.CreateDirectory("C:\Temp\EQMS_DMS")
+                        If System.IO.Directory.Exists("C:\Temp\EQMS_DMS\" & wl_enqID) = False Then
+                            System.IO.Directory.CreateDirectory("C:\Temp\EQMS_DMS\" & wl_enqID)
                         End If
 
-                        If System.IO.File.Exists("C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells(4).Value) = True Then
-                            Process.Start("C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells(4).Value)
+                        If System.IO.File.Exists("C:\Temp\EQMS_DMS\" & wl_enqID & "\" & grdAttachment.CurrentRow.Cells(4).Value) = True Then
+                            Process.Start("C:\Temp\EQMS_DMS\" & wl_enqID & "\" & grdAttachment.CurrentRow.Cells(4).Value)
                         Else
-                            System.IO.File.Copy(ls_FileName, "C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells(4).Value)
-                            Process.Start("C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells(4).Value)
+                            System.IO.File.Copy(ls_FileName, "C:\Temp\EQMS_DMS\" & wl_enqID & "\" & grdAttachment.CurrentRow.Cells(4).Value)
+                            Process.Start("C:\Temp\EQMS_DMS\" & wl_enqID & "\" & grdAttachment.CurrentRow.Cells(4).Value)
                         End If
 
                     ElseIf grdAttachment.RowCount > 0 And grdAttachment.CurrentRow.Cells(1).Value = 0 Then
