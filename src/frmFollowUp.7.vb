@@ -611,7 +611,8 @@ Partial Public Class frmFollowUp
 
     Private Sub tsmiAddFile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiAddFile.Click
         Try
-            ' wb_IsFTP is not set here, so the value left by the previous add handler applies.
+            ' Files added from the FTP grid go to the FTP store.
+            wb_IsFTP = True
             wp_AddAttachFile()
             If wl_enqID > 0 Then
                 wp_Retrieve()
