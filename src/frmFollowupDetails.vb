@@ -123,7 +123,7 @@ Public Class frmFollowupDetails
                                                   & "'," & IIf(IsDBNull(r("fupType_usrcID")), 0, r("fupType_usrcID") & ",'" & r("fupRemarks") & "','" & Format(r("fupNextDate"), "yyyy/MM/dd") & "','" & FormatDateTime(CDate(ld_nextfupTime.ToShortTimeString), DateFormat.ShortTime) & "','" & r("fupNextRemarks") & "')"))
 
 
-                    If IsDBNull(dr("enqRemindOn")) Then
+                    If IsDBNull(r("enqRemindOn")) Then
                         ls_Sql = "Null"
                     Else
                         ls_Sql = "'" & Format(r("enqRemindOn"), "yyyy-MM-dd") & " " & FormatDateTime(r("enqRemindOn"), DateFormat.ShortTime) & "'"
@@ -152,6 +152,7 @@ Public Class frmFollowupDetails
             Next r
 
             'Update Follow Up Grid 
+            lo_Tran.CommitTransaction()
             dt_followup.PrimaryKey = New DataColumn() {dt_followup.Columns("Enquiry No")}
 
             rDatarow = dt_followup.Rows.Find(wl_enqId)
@@ -162,14 +163,14 @@ Public Class frmFollowupDetails
                     .Rows(LastPK)("Enquiry No") = wl_enqId
                     .Rows(LastPK)("Next Followup Date") = dtpNextFupDate.Value.Date
                     .Rows(LastPK)("Next Followup Time") = dtpNextFupTime.Value.ToShortTimeString
-                    .Rows(LastPK)("Next Followup Remarks") = Trim(txtNextFupRemarks.Text.Replace("'", "''"))
+                    .Rows(LastPK)("Next Followup Remarks") = Trim(txtNextFupRemarks.Text)
                 End With
             End If
             Me.Close()
-            lo_Tran.CommitTransaction()
 
             MsgBox("Record Saved", MsgBoxStyle.Information, "EQMS")
         Catch ex As Exception
+            If dr.RowState <> DataRowState.Detached Then dt_FollowUpDetail.Rows.Remove(dr)
             lo_Tran.RollbackTransaction()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
@@ -633,6 +634,7 @@ Public Class frmFollowupDetails
         Dim ldt_now As Date
         Dim ll_CalSec As New Long
         Dim ls_sql As String
+        Dim lb_TimerWasOn As Boolean
 
         Try
             txtNextFupRemarks.Focus()
@@ -652,6 +654,7 @@ Public Class frmFollowupDetails
                 ltim_reminder = frmMainProfessional.tmrReminder
             End If
 
+            lb_TimerWasOn = ltim_reminder.Enabled
             ltim_reminder.Enabled = False
 
             If wb_EditMode = False Then
@@ -703,6 +706,8 @@ Public Class frmFollowupDetails
                 End If
                 ltim_reminder.Enabled = True
 
+            Else
+                ltim_reminder.Enabled = lb_TimerWasOn
             End If
 
             td_RemindOn = Nothing
