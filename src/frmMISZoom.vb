@@ -104,7 +104,11 @@ Public Class frmMISZoom
                             ucLine.Axis.Y.RangeMax = (odt_MIS.Compute("Max(Value)", "")) * 2
 
                         Else
-                            ucLine.Axis.Y.RangeMin = odt_MIS.Compute("MIN(Value)", "")
+                            If odt_MIS.Compute("MIN(Value)", "") <> odt_MIS.Compute("MAX(Value)", "") Then
+                                ucLine.Axis.Y.RangeMin = odt_MIS.Compute("MIN(Value)", "")
+                            Else
+                                ucLine.Axis.Y.RangeMin = 0
+                            End If
                             ucLine.Axis.Y.RangeMax = odt_MIS.Compute("Max(Value)", "")
                         End If
                         Dim div As Long
@@ -114,6 +118,7 @@ Public Class frmMISZoom
                         ' Math.Round rounds halves to even by default, so 25 / 10 gives 2 and 35 /
                         ' 10 gives 4.
                         div = Math.Round(div / 10, 0)
+                        If div < 1 Then div = 1
                         ucLine.Axis.Y.TickmarkInterval = div
                     End If
                     ucLine.Data.SwapRowsAndColumns = True
@@ -177,6 +182,7 @@ Public Class frmMISZoom
                 ' Every white pixel becomes transparent, including white parts inside the chart.
                 chatImage.MakeTransparent(Color.White)
                 chatImage.Save(sfd_MIS.FileName, Imaging.ImageFormat.Png)
+                chatImage.Dispose()
                 MsgBox("MIS Save Sucessfully! FileName : - " & sfd_MIS.FileName, MsgBoxStyle.Information, "EQMS")
                 Call wp_openimage(sfd_MIS.FileName)
             End If
