@@ -224,7 +224,7 @@ Partial Public Class frmMain
     End Function
     ''' <summary>
     ''' Replaces the document store with the contents of a .bup archive the user picks. The existing
-    ''' folder is removed first, so files that are not in the archive do not survive the restore.
+    ''' folder is removed and replaced, so files that are not in the archive do not survive the restore.
     ''' </summary>
     Private Sub wp_DMS_Restore()
         Try
@@ -243,13 +243,15 @@ Partial Public Class frmMain
             Dim zh As KellermanSoftware.SharpZipWrapper.ZipHelper
             zh = New KellermanSoftware.SharpZipWrapper.ZipHelper
             Dim strZipfilename As String = open.FileName
-            ' Directory.Delete with recursive True removes the folder and everything in it. If the
-            ' folder does not exist it throws, and the outer Catch shows the error before anything
-            ' is extracted.
-            Directory.Delete(DMSPath & "\EQMS_DMS", True)
-            ' The folder is recreated empty so that extraction has a target directory.
-            Directory.CreateDirectory(DMSPath & "\EQMS_DMS")
-            zh.ExtractFilesFromZip(strZipfilename, DMSPath & "\EQMS_DMS", "")
+            ' The archive is extracted into a separate folder first, so the existing documents
+            ' are only removed once extraction has succeeded.
+            Dim tmpRestoreDir As String = DMSPath & "\EQMS_DMS_Restore"
+            If Directory.Exists(tmpRestoreDir) Then Directory.Delete(tmpRestoreDir, True)
+            Directory.CreateDirectory(tmpRestoreDir)
+            zh.ExtractFilesFromZip(strZipfilename, tmpRestoreDir, "")
+            ' Directory.Delete with recursive True removes the folder and everything in it.
+            If Directory.Exists(DMSPath & "\EQMS_DMS") Then Directory.Delete(DMSPath & "\EQMS_DMS", True)
+            Directory.Move(tmpRestoreDir, DMSPath & "\EQMS_DMS")
             MsgBox("File restoration successful. ", MsgBoxStyle.Information, "Restoration Successful")
             Try
                 zh = Nothing
