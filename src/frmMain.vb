@@ -322,9 +322,11 @@ Partial Public Class frmMain
                 clsDataStore.Access.DeleteStatement(SQLStr(iCounter))
             Next
 
-            ' The recursive delete removes every stored attachment. It throws if the folder does
-            ' not exist, and then the folder is not recreated.
-            System.IO.Directory.Delete(DMSPath & "\EQMS_DMS", True)
+            ' The recursive delete removes every stored attachment. It runs only when the folder
+            ' exists, and the folder is then created again.
+            If System.IO.Directory.Exists(DMSPath & "\EQMS_DMS") Then
+                System.IO.Directory.Delete(DMSPath & "\EQMS_DMS", True)
+            End If
             System.IO.Directory.CreateDirectory(DMSPath & "\EQMS_DMS")
 
 
@@ -379,7 +381,7 @@ Partial Public Class frmMain
                 lm_clsCondCollection.Add("Enquiry.empID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, gl_EmpID, Nothing, True)
                 lm_clsCondCollection.Add("Enquiry.enqStatus_syscID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, 0, Nothing, True)
 
-                ls_SQLString = lm_clsCondCollection.GetQuery()
+                ls_SQLString = lm_clsCondCollection.GetQuery() & " ORDER BY Enquiry.enqRemindOn"
 
                 ' The query returns the time as hh:mm, so CDate gives a time on the same base date
                 ' as lm_ToDayDate.
