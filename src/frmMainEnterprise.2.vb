@@ -187,7 +187,7 @@ Partial Public Class frmMainEnterprise
 
             ' The attachment folder is deleted with everything under it and then recreated empty,
             ' so the folder still exists for later attachment saves.
-            Directory.Delete(DMSPath & "\EQMS_DMS", True)
+            If Directory.Exists(DMSPath & "\EQMS_DMS") Then Directory.Delete(DMSPath & "\EQMS_DMS", True)
             Directory.CreateDirectory(DMSPath & "\EQMS_DMS")
 
             MsgBox("Database Zapped Successfully.", MsgBoxStyle.Information, "Database Maintainence Complete")
@@ -460,9 +460,10 @@ Partial Public Class frmMainEnterprise
     ''' string as no folder chosen.
     ''' </summary>
     Private Function wp_ShowBackupDialog() As String
-        Dim dlgFolderPath As New FolderBrowserDialog()
-        dlgFolderPath.ShowDialog()
-        Return dlgFolderPath.SelectedPath
+        Using dlgFolderPath As New FolderBrowserDialog()
+            dlgFolderPath.ShowDialog()
+            Return dlgFolderPath.SelectedPath
+        End Using
     End Function
 
     Private Sub wp_ProcessInfo(ByVal ProcessName As String)
