@@ -45,19 +45,28 @@ Partial Public Class frmMainEnterprise
             Dim ObjzipHlp As New ZipHelper
             Dim strfilepath As String = objOpenDialog.FileName
 
-            ' The existing folder and all of its subfolders are deleted before extraction, so
-            ' files that are not in the archive do not survive the restore. From here on, an error
-            ' in the archive leaves the folder with whatever was extracted up to that point.
+            ' The archive is first extracted into a separate folder beside EQMS_DMS. An error in
+            ' the archive removes that folder and leaves the existing attachments untouched.
+            Dim strTempPath As String = DMSPath & "\" & "EQMS_DMS_Restore"
+            If System.IO.Directory.Exists(strTempPath) Then
+                System.IO.Directory.Delete(strTempPath, True)
+            End If
+            System.IO.Directory.CreateDirectory(strTempPath)
+            Try
+                ObjzipHlp.ExtractFilesFromZip(strfilepath, strTempPath, "")
+            Catch
+                System.IO.Directory.Delete(strTempPath, True)
+                Throw
+            End Try
+
+            ' The existing folder and all of its subfolders are deleted only after extraction
+            ' succeeded, so files that are not in the archive do not survive the restore.
             If System.IO.Directory.Exists(DMSPath & "\" & "EQMS_DMS") Then
                 System.IO.Directory.Delete(DMSPath & "\" & "EQMS_DMS", True)
             End If
-            ' The folder is recreated empty so extraction always has a target, even on a first
-            ' restore where it never existed.
-            System.IO.Directory.CreateDirectory(DMSPath & "\" & "EQMS_DMS")
-
-            ' Files are written under DMSPath\EQMS_DMS, the same path that was just cleared. Any
-            ' change to this path must also change the delete and create steps above.
-            ObjzipHlp.ExtractFilesFromZip(strfilepath, DMSPath & "\" & "EQMS_DMS", "")
+            ' The extracted folder takes the place of DMSPath\EQMS_DMS. Any change to this path
+            ' must also change the delete step above.
+            System.IO.Directory.Move(strTempPath, DMSPath & "\" & "EQMS_DMS")
             ' This message appears only if the extraction call returned without throwing.
             MsgBox("File restoration successful. ", MsgBoxStyle.Information, "Restoration Successful")
             Try
