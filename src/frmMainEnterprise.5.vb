@@ -349,12 +349,13 @@ Partial Public Class frmMainEnterprise
             clsDataStore.Access.UpdateStatement(str_Qry)
             MsgBox("Backup done Successfully ! " & vbNewLine & "File Name: " & BackupFile, MsgBoxStyle.Information, "Backup Successful")
         Catch ex As Exception
-            ' Error number 5 is shown as a backup that can only be taken from the server. Any
-            ' other failure shows only its number.
+            ' Error number 5, which a failed BACKUP statement gives, is shown as a backup that can
+            ' only be taken from the server, followed by the server's own message. Any other
+            ' failure shows its own message.
             If Err.Number = 5 Then
-                MsgBox("Data backup failed Backup can be taken only from server ", MsgBoxStyle.Critical, gc_ApplicationName)
+                MsgBox("Data backup failed Backup can be taken only from server " & vbNewLine & ex.Message, MsgBoxStyle.Critical, gc_ApplicationName)
             Else
-                MsgBox("errornumber" & Err.Number, MsgBoxStyle.Critical)
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
             End If
         End Try
     End Sub
