@@ -11,7 +11,7 @@ Partial Public Class frmMainPremium
     ''' Builds the menu state for ObjectForm.gl_ProfileID. Every item in the reset list is disabled
     ''' first, and then each ProfileRights row for the profile turns its own item on or off. An item
     ''' with no row stays disabled. Items that are set in the loop but not in the reset list, such
-    ''' as tsmOrg_Report, tsmMy_Followup, tsmMy_Closure and the TeamManager items, keep their
+    ''' as tsmMy_Followup and tsmMy_Closure, keep their
     ''' current state when the profile has no row for them.
     ''' </summary>
     Public Sub wp_CheckViewRights()
@@ -56,6 +56,22 @@ Partial Public Class frmMainPremium
             tsmOrg_SMS.Enabled = False
             tsmOrg_Email.Enabled = False
             tsmMy_UploadEnquiry.Enabled = False
+            tsmOrg_ControlPanel.Enabled = False
+            tsmUpgradeDatabase.Enabled = False
+            tsmOrg_Report.Enabled = False
+            tsmMy_ReportsMain.Enabled = False
+            tsmiMyMonthlyReport.Enabled = False
+            tsmiTeamMonthlyReport.Enabled = False
+            tsmiOrgMonthlyReport.Enabled = False
+            tsmOrg_MIS.Enabled = False
+            tsmMy_MIS.Enabled = False
+            tsmTM_Closure.Enabled = False
+            tsmTM_AssignEnquiry.Enabled = False
+            tsmTM_ReAssignEnquiry.Enabled = False
+            tsmTM_ReOpenEnquiry.Enabled = False
+            tsmTM_TeamReport.Enabled = False
+            tsmTM_TeamMIS.Enabled = False
+            tsmTM_EnquiryHistory.Enabled = False
             ' The query returns only this profile's rows. An empty result leaves every item in the
             ' reset list disabled.
             Dim SQL As String = "SELECT modID, prCanView from ProfileRights WHERE profID = " & CStr(ObjectForm.gl_ProfileID)
