@@ -384,7 +384,7 @@ Partial Public Class frmMainProfessional
             stript = wf_ReadINI_SQLDBName()
             ' Gives every file its own timestamp, such as "2024Mar05_101530", so NOINIT only ever
             ' appends to a new file.
-            strStamp = Format(Now(), "yyyyMMMdd_hhmmss")
+            strStamp = Format(Now(), "yyyyMMMdd_HHmmss")
             ' The database name appears in three places, each escaped for its context. "]" is
             ' doubled inside the [ ] identifier, and "'" is doubled inside the two N'...'
             ' literals.
