@@ -147,13 +147,15 @@ Partial Public Class frmMainProfessional
             If dlgLoadDocument.FileName = "" Then Exit Sub
             Dim BUObj As New ZipHelper
             Dim strFile As String = dlgLoadDocument.FileName
-            ' The existing folder is deleted recursively before extraction. If extraction then
-            ' throws, the old files are already gone and the outer catch only shows the message.
+            ' The archive is first extracted into a separate folder. If extraction throws, the
+            ' existing folder is left untouched and the outer catch only shows the message.
+            Dim strTempPath As String = DMSPath + "\EQMS_DMS_Restore"
+            If Directory.Exists(strTempPath) Then Directory.Delete(strTempPath, True)
+            Directory.CreateDirectory(strTempPath)
+            BUObj.ExtractFilesFromZip(strFile, strTempPath, "")
+            ' Only after a successful extraction is the existing folder replaced.
             If Directory.Exists(DMSPath + "\EQMS_DMS") Then Directory.Delete(DMSPath + "\EQMS_DMS", True)
-            ' The folder is recreated empty so extraction always has a target, even on a first
-            ' restore.
-            Directory.CreateDirectory(DMSPath + "\EQMS_DMS")
-            BUObj.ExtractFilesFromZip(strFile, DMSPath + "\EQMS_DMS", "")
+            Directory.Move(strTempPath, DMSPath + "\EQMS_DMS")
 
             MsgBox("File restoration successful. ", MsgBoxStyle.Information, "Restoration Successful")
 
@@ -273,7 +275,7 @@ Partial Public Class frmMainProfessional
             tsmOrg_ReAssignEnquiry.Enabled = False
             tsmOrg_ReOpenEnquiry.Enabled = False
             tsmPromotionCampaign.Enabled = False
-            tsmQuotation.Enabled = False
+            tsmiQuotation.Enabled = False
             tsmColdCall.Enabled = False
             tsmMyTeamEnquiry.Enabled = False
 
