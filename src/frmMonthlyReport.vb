@@ -153,9 +153,9 @@ Public Class frmMonthlyReport
                     End If
                     ls_Where = lo_ConditionBuilder.GetQuery()
 
-                    ' Same shape as the module 59 query. Each inner select joins through
-                    ' TeamEmployee and Team so that the Team conditions in ls_Where can be
-                    ' checked.
+                    ' Same shape as the module 59 query. Each inner select checks the Team
+                    ' conditions in ls_Where through an EXISTS subquery over TeamEmployee and
+                    ' Team, so each enquiry counts once.
                     ls_SQL = "SELECT " & ClsFieldParser.GetMonthname(ClsFieldParser.FormatDateField(ClsFieldParser.ConvertToString("Yr") & " +  '-'  +  " & ClsFieldParser.ConvertToString("Month") & " + '-' + " & _
                     ClsFieldParser.ConvertToString("date"), ClsFieldParser.dateformat.yyyyMMdd, "-"), True) & "+" & ClsFieldParser.ConvertToString("Yr") & " as [Month]," & _
                     "SUM([New Count]) AS [New Count],SUM([New Amount]) AS [New Amount] ," & _
@@ -168,40 +168,40 @@ Public Class frmMonthlyReport
                     " COUNT(enqID) AS [New Count],SUM(enqAmount) AS [New Amount]," & _
                     " 0 AS [Booked Count],0 AS [Booked Amount],0 AS [Lost Count],0 AS [Lost Amount]," & _
                     " 0 AS [Cancelled Count],0 AS [Cancelled Amount] " & _
-                    " FROM (Enquiry " & _
-                    " LEFT JOIN TeamEmployee ON Enquiry.empID = TeamEmployee.empID) " & _
+                    " FROM Enquiry " & _
+                    " WHERE enqStatus_syscID <> -1 AND EXISTS (SELECT 1 FROM TeamEmployee " & _
                     " LEFT JOIN Team ON Team.tID = TeamEmployee.tID" & _
-                    " WHERE enqStatus_syscID <> -1 AND " & ls_Where & _
+                    " WHERE TeamEmployee.empID = Enquiry.empID AND " & ls_Where & ")" & _
                     " GROUP BY Month(enqDate),YEAR(enqDate)" & _
                     " UNION ALL " & _
                     " SELECT 1 as date, Month(enqDate) AS [Month], YEAR(enqDate) as Yr, " & _
                     " 0 AS [New Count],0 AS [New Amount],COUNT(enqID) AS [Booked Count]," & _
                     " SUM(enqBookedAmount) AS [Booked Amount],0 AS [Lost Count]," & _
                     " 0 AS [Lost Amount],0 AS [Cancelled Count],0 AS [Cancelled Amount] " & _
-                    " FROM (Enquiry " & _
-                    " LEFT JOIN TeamEmployee ON Enquiry.empID = TeamEmployee.empID) " & _
+                    " FROM Enquiry " & _
+                    " WHERE enqStatus_syscID = 1 AND EXISTS (SELECT 1 FROM TeamEmployee " & _
                     " LEFT JOIN Team ON Team.tID = TeamEmployee.tID" & _
-                    " WHERE enqStatus_syscID = 1 AND " & ls_Where & _
+                    " WHERE TeamEmployee.empID = Enquiry.empID AND " & ls_Where & ")" & _
                     " GROUP BY Month(enqDate),YEAR(enqDate)" & _
                     " UNION ALL " & _
                     " SELECT 1 as date, Month(enqDate) AS [Month], YEAR(enqDate) as Yr, " & _
                     " 0 AS [New Count],0 AS [New Amount],0 AS [Booked Count],0 AS [Booked Amount]," & _
                     " COUNT(enqID) AS [Lost Count],SUM(enqAmount) AS [Lost Amount]," & _
                     " 0 AS [Cancelled Count],0 AS [Cancelled Amount] " & _
-                    " FROM (Enquiry " & _
-                    " LEFT JOIN TeamEmployee ON Enquiry.empID = TeamEmployee.empID) " & _
+                    " FROM Enquiry " & _
+                    " WHERE enqStatus_syscID = 2 AND EXISTS (SELECT 1 FROM TeamEmployee " & _
                     " LEFT JOIN Team ON Team.tID = TeamEmployee.tID" & _
-                    " WHERE enqStatus_syscID = 2 AND " & ls_Where & _
+                    " WHERE TeamEmployee.empID = Enquiry.empID AND " & ls_Where & ")" & _
                     " GROUP BY Month(enqDate),YEAR(enqDate)" & _
                     " UNION ALL " & _
                     " SELECT 1 as date, Month(enqDate) AS [Month], YEAR(enqDate) as Yr, " & _
                     " 0 AS [New Count],0 AS [New Amount],0 AS [Booked Count]," & _
                     " 0 AS [Booked Amount],0 AS [Lost Count],0 AS [Lost Amount]," & _
                     " COUNT(enqID) AS [Cancelled Count],SUM(enqAmount) AS [Cancelled Amount]" & _
-                    " FROM (Enquiry " & _
-                    " LEFT JOIN TeamEmployee ON Enquiry.empID = TeamEmployee.empID) " & _
+                    " FROM Enquiry " & _
+                    " WHERE enqStatus_syscID = 3 AND EXISTS (SELECT 1 FROM TeamEmployee " & _
                     " LEFT JOIN Team ON Team.tID = TeamEmployee.tID" & _
-                    " WHERE enqStatus_syscID = 3 AND " & ls_Where & _
+                    " WHERE TeamEmployee.empID = Enquiry.empID AND " & ls_Where & ")" & _
                     " GROUP BY Month(enqDate),YEAR(enqDate)" & _
                     " )a GROUP BY yr,[Month],date ORDER BY yr"
 
@@ -555,7 +555,7 @@ Public Class frmMonthlyReport
             End With
 
             lo_Process.StartInfo = lo_ProcessStartInfo
-            Process.Start(lo_ProcessStartInfo)
+            lo_Process.Start()
             lo_Process.Dispose()
             lo_ProcessStartInfo = Nothing
             GC.Collect()
