@@ -393,9 +393,13 @@ Partial Public Class frmMyMIS
                             ucLine.Axis.Y.RangeMin = l_dt.Compute("MIN(Count)", "") / 2
                             ucLine.Axis.Y.RangeMax = l_dt.Compute("Max(Count)", "") * 2
                         Else
-                            ' With two or more rows, the axis runs exactly from the smallest to
-                            ' the largest daily count.
-                            ucLine.Axis.Y.RangeMin = l_dt.Compute("MIN(Count)", "")
+                            ' With two or more rows, the axis runs from the smallest to the
+                            ' largest daily count, or from 0 when every count is the same.
+                            If l_dt.Compute("MIN(Count)", "") <> l_dt.Compute("MAX(Count)", "") Then
+                                ucLine.Axis.Y.RangeMin = l_dt.Compute("MIN(Count)", "")
+                            Else
+                                ucLine.Axis.Y.RangeMin = 0
+                            End If
                             ucLine.Axis.Y.RangeMax = l_dt.Compute("Max(Count)", "")
                         End If
 
@@ -871,8 +875,7 @@ Partial Public Class frmMyMIS
                     clsDataStore.Access.FillStatement(l_SQL, l_dt)
                     grdMIS.DataSource = l_dt
 
-                    ' Unlike M1, this tests l_dt. Here the total row is added after the zero check
-                    ' instead of inside it.
+                    ' Unlike M1, this tests l_dt.
                     If l_dt.Rows.Count > 0 Then
                         ucLine.Visible = False
                         lblCount.Text = "Count"
@@ -888,23 +891,23 @@ Partial Public Class frmMyMIS
                                 l_Row.Cells(2).Value = Math.Round(l_Row.Cells(1).Value / l_int_GrandTotal * 100, 2)
 
                             Next
+                            ' The total row is appended only when the total is not zero.
+                            l_dr = l_dt.NewRow
+                            l_dr.Item("Count") = l_dt.Compute("SUM(Count)", "")
+                            l_dr.Item("Product") = "Total"
+                            l_dr.Item("%") = "100"
+                            l_dt.Rows.Add(l_dr)
+
+                            ' The last grid row is the total row just added.
+                            l_int_RowCnt = Me.grdMIS.RowCount - 1
+
+                            grdMIS.Rows(l_int_RowCnt).DefaultCellStyle = l_dc
                         Else
                             ' Sums of zero quantity leave nothing to chart.
                             ucMIS.DataSource = Nothing
                             grdMIS.DataSource = Nothing
                             ucMIS.EmptyChartText = "Data not available"
                         End If
-                        ' The total row is appended here whatever the total was.
-                        l_dr = l_dt.NewRow
-                        l_dr.Item("Count") = l_dt.Compute("SUM(Count)", "")
-                        l_dr.Item("Product") = "Total"
-                        l_dr.Item("%") = "100"
-                        l_dt.Rows.Add(l_dr)
-
-                        ' The last grid row is the total row just added.
-                        l_int_RowCnt = Me.grdMIS.RowCount - 1
-
-                        grdMIS.Rows(l_int_RowCnt).DefaultCellStyle = l_dc
                     Else
                         ucMIS.DataSource = Nothing
                         grdMIS.DataSource = Nothing
@@ -976,22 +979,22 @@ Partial Public Class frmMyMIS
 
                     If l_dt.Rows.Count > 0 Then
                         ucLine.Visible = False
-                        ' The percentages below divide by this rounded total. Values 10.4 and 20.4
-                        ' give a total of 31, so 10.4 shows as 33.55 and 20.4 as 65.81.
+                        ' The Long assignment rounds the value total; the percentages below use
+                        ' the unrounded sum held in l_dbl_GrandTotal.
                         l_int_GrandTotal = l_dt.Compute("SUM(Value)", "")
+                        Dim l_dbl_GrandTotal As Double = l_dt.Compute("SUM(Value)", "")
                         lblCount.Text = "Value"
 
                         ' The total box shows the rounded whole-number sum.
                         txtCount.Text = l_int_GrandTotal
                         ucMIS.DataSource = odt_Table
-                        ' Here the total row is added only inside this branch, unlike the count
-                        ' report.
-                        If Not l_int_GrandTotal = 0 Then
+                        ' Here the total row is added only inside this branch.
+                        If Not l_dbl_GrandTotal = 0 Then
 
                             For Each l_Row As DataGridViewRow In grdMIS.Rows
 
-                                ' Each product's share of the rounded value total.
-                                l_Row.Cells(2).Value = Math.Round(l_Row.Cells(1).Value / l_int_GrandTotal * 100, 2)
+                                ' Each product's share of the unrounded value total.
+                                l_Row.Cells(2).Value = Math.Round(l_Row.Cells(1).Value / l_dbl_GrandTotal * 100, 2)
 
                             Next
                             ' The grid's total is summed again from the table and is not rounded
@@ -2333,8 +2336,8 @@ Partial Public Class frmMyMIS
                         Else
                             ' When every day has the same count, the minimum equals the maximum,
                             ' so the axis starts at 0 instead. For example, counts 4, 4, 4 give an
-                            ' axis from 0 to 4. The M3 and O3 reports do not make this check and
-                            ' use the equal minimum and maximum as they are.
+                            ' axis from 0 to 4. The O3 report does not make this check and uses
+                            ' the equal minimum and maximum as they are.
                             If l_dt.Compute("MIN(Count)", "") <> l_dt.Compute("MAX(Count)", "") Then
                                 ucLine.Axis.Y.RangeMin = l_dt.Compute("MIN(Count)", "")
                             Else
