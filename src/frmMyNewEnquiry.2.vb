@@ -14,6 +14,7 @@ Partial Public Class frmMyNewEnquiry
         Dim ldr_tmp As DataRow
         Dim ll_CurrRow As Int64
         Dim ls_url, ls_pwd, ls_usr As String
+        Dim lo_DMSFiles As New System.Collections.Generic.List(Of Object)
         Try
             lo_DB.BeginTransaction()
 
@@ -35,12 +36,8 @@ Partial Public Class frmMyNewEnquiry
                 as_Path = as_Path & "\EQMS_DMS\Enquiry\" & wl_enqID
                 If odt_EnqAttachment.Rows.Count > 0 Then
                     For Each ldr_tmp In odt_EnqAttachment.Rows
-                        wp_DeleteDMS((ldr_tmp("eaFileName")))
+                        lo_DMSFiles.Add(ldr_tmp("eaFileName"))
                     Next
-                End If
-
-                If wp_CheckDirectory(as_Path) = True Then
-                    System.IO.Directory.Delete(as_Path)
                 End If
 
                 ls_SQL = "DELETE FROM EnquiryAttachment WHERE enqID=" & wl_enqID
@@ -62,6 +59,7 @@ Partial Public Class frmMyNewEnquiry
                     request.Method = Net.WebRequestMethods.Ftp.RemoveDirectory
                     request.Credentials = New System.Net.NetworkCredential(ls_usr, ls_pwd)
                     response = CType(request.GetResponse, Net.FtpWebResponse)
+                    response.Close()
                 End If
 
                 ls_SQL = "DELETE FROM EnquiryFTP WHERE enqID=" & wl_enqID
@@ -87,6 +85,14 @@ Partial Public Class frmMyNewEnquiry
             grdMyEnquiry.DataSource = odt_enquiry
             wp_Fill()
             lo_DB.CommitTransaction()
+            If DMSEnable = True Then
+                For Each lo_File As Object In lo_DMSFiles
+                    wp_DeleteDMS((lo_File))
+                Next
+                If wp_CheckDirectory(as_Path) = True Then
+                    System.IO.Directory.Delete(as_Path)
+                End If
+            End If
             MsgBox("Data Deleted Succesfully", MsgBoxStyle.Information, "EQMS")
             wp_Clear()
         Catch ex As Exception
