@@ -324,10 +324,10 @@ Partial Public Class frmMyNewEnquiry
                 ' Long names are shortened for the label. A 25-character name shows its first 15
                 ' characters plus "...", 18 in all. Names of 16 to 20 characters are shown whole.
                 If txtName.Text.Length > 20 Then
-                    lblDisplay.Text = Mid(odt_EnqDetail.Rows(0).Item("enqName"), 1, 15)
+                    lblDisplay.Text = Mid(txtName.Text, 1, 15)
                     lblDisplay.Text = lblDisplay.Text + "..."
                 Else
-                    lblDisplay.Text = odt_EnqDetail.Rows(0).Item("enqName")
+                    lblDisplay.Text = txtName.Text
                 End If
 
                 If IsDBNull(odt_EnqDetail.Rows(0).Item("enqContactPerson")) Then
@@ -411,9 +411,10 @@ Partial Public Class frmMyNewEnquiry
                     txtAmount.Text = odt_EnqDetail.Rows(0).Item("enqAmount").ToString
                 End If
 
-                ' lblCusname is only written when a customer is linked.
+                ' lblCusname is emptied when no customer is linked.
                 If IsDBNull(odt_EnqDetail.Rows(0).Item("cusID")) Then
                     wl_cusID = 0
+                    lblCusname.Text = ""
                 Else
                     wl_cusID = odt_EnqDetail.Rows(0).Item("cusid")
                     ls_sql = "SELECT cusName FROM Customer WHERE cusID=" & wl_cusID
@@ -456,8 +457,8 @@ Partial Public Class frmMyNewEnquiry
                 & " FROM Product INNER JOIN EnquiryProduct ON Product.prodID = EnquiryProduct.prodID" _
                 & " WHERE EnquiryProduct.enqID=" & wl_enqID
 
-                ' The product table is cleared before it is refilled. The attachment, link and FTP
-                ' tables below are filled without clearing.
+                ' The product table is cleared before it is refilled, as are the attachment, link
+                ' and FTP tables below.
                 dt_EnqProdDetail.Clear()
                 clsDataStore.Access.FillStatement(ls_sql, dt_EnqProdDetail)
                 ' The product grid is only rebound when the enquiry has product lines. Column 0
@@ -470,6 +471,7 @@ Partial Public Class frmMyNewEnquiry
                 ls_sql = "SELECT eaID,enqID,eaFileName,eaDate,eaType_usrcID,eaRemarks " _
                 & " FROM EnquiryAttachment WHERE enqID = " & wl_enqID
 
+                odt_EnqAttachment.Clear()
                 clsDataStore.Access.FillStatement(ls_sql, odt_EnqAttachment)
                 If odt_EnqAttachment.Rows.Count > 0 Then
                     ' Column 0 is the row id (eaID, elID or efID) and is hidden in each grid.
@@ -479,6 +481,7 @@ Partial Public Class frmMyNewEnquiry
                 ls_sql = "SELECT elID,enqID,elFileName,elFilePath,elDate,elType_usrcID,elRemarks " _
                 & " FROM EnquiryLink WHERE enqID = " & wl_enqID
 
+                odt_EnqLink.Clear()
                 clsDataStore.Access.FillStatement(ls_sql, odt_EnqLink)
                 If odt_EnqLink.Rows.Count > 0 Then
                     grdLink.Columns(0).Visible = False
@@ -487,6 +490,7 @@ Partial Public Class frmMyNewEnquiry
                 ls_sql = "SELECT efID,enqID,efFileName,efDate,efType_usrcID,efRemarks,efFilesize " _
                 & " FROM EnquiryFTP WHERE enqID = " & wl_enqID
 
+                odt_EnqFTP.Clear()
                 clsDataStore.Access.FillStatement(ls_sql, odt_EnqFTP)
                 If odt_EnqFTP.Rows.Count > 0 Then
                     grdFTP.Columns(0).Visible = False
@@ -498,7 +502,12 @@ Partial Public Class frmMyNewEnquiry
                 & " FROM Product INNER JOIN EnquiryProduct ON Product.prodID = EnquiryProduct.prodID" _
                 & " WHERE EnquiryProduct.enqID =" & wl_enqID
 
-                txtAmount.Text = clsDataStore.Access.GetSingleValue(ls_sql).ToString
+                Dim lo_Amount As Object = clsDataStore.Access.GetSingleValue(ls_sql)
+                If IsDBNull(lo_Amount) Then
+                    txtAmount.Text = "0"
+                Else
+                    txtAmount.Text = lo_Amount.ToString
+                End If
                 ErrNewEnquiry.SetError(txtName, "")
                 ErrNewEnquiry.SetError(cboCustType, "")
                 ErrNewEnquiry.SetError(cboRegion, "")
