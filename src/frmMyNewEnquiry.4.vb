@@ -306,7 +306,7 @@ Partial Public Class frmMyNewEnquiry
 
             odt_EnqLink.Columns.Add().ColumnName = "elFilePath"
             odt_EnqLink.Columns("elFilePath").DataType = GetType(System.String)
-            odt_EnqLink.Columns("elFilePath").DefaultValue = 0
+            odt_EnqLink.Columns("elFilePath").DefaultValue = ""
 
             odt_EnqLink.Columns.Add().ColumnName = "elFileName"
             odt_EnqLink.Columns("elFileName").DataType = GetType(System.String)
