@@ -89,6 +89,7 @@ Partial Public Class frmMyNewEnquiry
         Finally
             lValue = 0
             lRow = Nothing
+            frm.Dispose()
             frm = Nothing
         End Try
     End Sub
@@ -114,6 +115,7 @@ Partial Public Class frmMyNewEnquiry
         Finally
             lValue = 0
             lRow = Nothing
+            frm.Dispose()
             frm = Nothing
         End Try
     End Sub
@@ -382,10 +384,11 @@ Partial Public Class frmMyNewEnquiry
 
     Private Sub btnAddLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddLink.Click
         Try
-            Dim frm As New frmEnqLink
-            frm.StaticID = 0
-            frm.EnquiryLink = Me.odt_EnqLink
-            frm.ShowDialog()
+            Using frm As New frmEnqLink
+                frm.StaticID = 0
+                frm.EnquiryLink = Me.odt_EnqLink
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
