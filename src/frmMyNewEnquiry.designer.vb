@@ -386,7 +386,7 @@ Partial Class frmMyNewEnquiry
         'dtpNextFupTime
         '
         Me.dtpNextFupTime.CalendarForeColor = System.Drawing.Color.Black
-        Me.dtpNextFupTime.CustomFormat = "HH:mm tt"
+        Me.dtpNextFupTime.CustomFormat = "hh:mm tt"
         Me.dtpNextFupTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpNextFupTime.Location = New System.Drawing.Point(563, 311)
         Me.dtpNextFupTime.Name = "dtpNextFupTime"
@@ -442,7 +442,7 @@ Partial Class frmMyNewEnquiry
         'dtpEnqTime
         '
         Me.dtpEnqTime.CalendarForeColor = System.Drawing.Color.Black
-        Me.dtpEnqTime.CustomFormat = "HH:mm tt"
+        Me.dtpEnqTime.CustomFormat = "hh:mm tt"
         Me.dtpEnqTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpEnqTime.Location = New System.Drawing.Point(391, 10)
         Me.dtpEnqTime.Name = "dtpEnqTime"
