@@ -41,6 +41,7 @@ Partial Public Class frmMyNewEnquiry
                 ErrNewEnquiry.SetError(txtName, "")
             End If
 
+            ErrNewEnquiry.SetError(txtEmailId, "")
             If Trim(txtEmailId.Text) <> "" Then
                 If IsVaildEmailSeperator(txtEmailId.Text) = True Then
                     If IsValidEmail(txtEmailId.Text) = False Then
@@ -185,7 +186,7 @@ Partial Public Class frmMyNewEnquiry
                                             " enqAttendedBy,empid,enqNextFupDate,enqNextFupTime,enqNextFupRemarks) " & _
                                             "values('" & ws_Date & "','" & FormatDateTime(wd_Time, DateFormat.ShortTime) & "'," & wl_cusID & "," & wl_SourceID & "," & wl_PriID & "," & wl_PromoID & ",'" & ws_ReferredBy & "'," _
                                             & "'" & ws_Remarks & "','" & ws_Name & "','" & ws_ContactPerson & "','" & ws_Address & "','" & ws_TeleNo & "','" & ws_MobileNo & "'," _
-                                            & "'" & ws_EmailID & "','" & ws_WebSite & "'," & wl_amount & "," & IIf(IsNothing(cboCustType.SelectedValue) = True, 0, cboCustType.SelectedValue) & "," _
+                                            & "'" & ws_EmailID & "','" & ws_WebSite & "'," & wl_amount.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & IIf(IsNothing(cboCustType.SelectedValue) = True, 0, cboCustType.SelectedValue) & "," _
                                             & IIf(IsNothing(cboRegion.SelectedValue) = True, 0, cboRegion.SelectedValue) & ",'" & ws_AttendedBy & "'," & ObjectForm.gl_EmpID & ",'" & ws_NextDate & "','" & FormatDateTime(wd_NextTime, DateFormat.ShortTime) & "','" & ws_NFupRemarks & "')")
 
 
@@ -253,6 +254,9 @@ Partial Public Class frmMyNewEnquiry
 
         Catch Ex As Exception
             trans.RollbackTransaction()
+            If objDr IsNot Nothing AndAlso objDr.Table Is odt_enquiry AndAlso objDr.RowState = DataRowState.Added Then
+                odt_enquiry.Rows.Remove(objDr)
+            End If
             MsgBox(Ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
 
