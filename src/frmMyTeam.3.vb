@@ -315,9 +315,10 @@ Partial Public Class frmMyTeam
                 Next
             End If
 
-            ' These three reads sit outside the row-count check. When no enquiry matches wl_enqID,
-            ' Rows(0) throws and the catch shows the message. The product, order, attachment, FTP,
-            ' link and payment sections below are then not loaded.
+            ' These three reads are skipped when no enquiry matches wl_enqID, so the fields keep
+            ' their previous text and the product, order, attachment, FTP, link and payment
+            ' sections below are still loaded.
+            If dtblMasterEnquiry.Rows.Count > 0 Then
             If dtblMasterEnquiry.Rows(0).IsNull("enqNextFupDate") = True Then
                 txtNextFollowupDate.Text = ""
             Else
@@ -334,6 +335,7 @@ Partial Public Class frmMyTeam
                 txtNextFollowupRemarks.Text = ""
             Else
                 txtNextFollowupRemarks.Text = dtblMasterEnquiry.Rows(0)("enqNextFupRemarks")
+            End If
             End If
 
 
