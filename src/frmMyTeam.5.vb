@@ -220,6 +220,8 @@ Partial Public Class frmMyTeam
         Dim sUserName, sPassword, sURI As String
         Dim reader As StreamReader = Nothing
         Dim buffer As Byte()
+        Dim ftpResponse As Net.FtpWebResponse = Nothing
+        Dim partialPath As String = Nothing
         Try
             sURI = FTPURL
             sUserName = FTPUserID
@@ -227,21 +229,23 @@ Partial Public Class frmMyTeam
             ' Each of the three settings must be something other than "Not Defined". Otherwise
             ' only the settings message is shown.
             If sUserName <> "Not Defined" And sPassword <> "Not Defined" And sURI <> "Not Defined" Then
-                If Directory.Exists("C:\Temp\EQMS_DMS") = False Then
-                    Directory.CreateDirectory("C:\Temp\EQMS_DMS")
+                Dim localDir As String = "C:\Temp\EQMS_DMS\" & wl_enqID
+                If Directory.Exists(localDir) = False Then
+                    Directory.CreateDirectory(localDir)
                 End If
-                Dim localPath As String = wf_LocalViewPath("C:\Temp\EQMS_DMS", ViewFileName)
+                Dim localPath As String = wf_LocalViewPath(localDir, ViewFileName)
                 ' An existing local copy is opened as it is and is not fetched again. The local
-                ' name is the file name alone, so the same name under two enquiries maps to one
-                ' local file.
+                ' file sits in a folder per enquiry, so the same name under two enquiries maps
+                ' to two local files.
                 If File.Exists(localPath) = True Then
                     Diagnostics.Process.Start(localPath)
                 Else
                     Dim request As Net.FtpWebRequest = DirectCast(Net.WebRequest.Create(sURI & "/EQMS_DMS/Enquiry/" & wl_enqID & "/" & ViewFileName), Net.FtpWebRequest)
                     request.Credentials = New Net.NetworkCredential(sUserName, sPassword)
-                    Dim ftpResponse As Net.FtpWebResponse = DirectCast(request.GetResponse(), Net.FtpWebResponse)
+                    ftpResponse = DirectCast(request.GetResponse(), Net.FtpWebResponse)
                     ftpStream = ftpResponse.GetResponseStream()
                     downloadedFileStream = File.Create(localPath)
+                    partialPath = localPath
                     ' VB array bounds are inclusive, so this buffer holds 1025 bytes.
                     buffer = New Byte(1024) {}
                     While True
@@ -257,6 +261,7 @@ Partial Public Class frmMyTeam
                     ' whole file without a lock on it.
                     downloadedFileStream.Flush()
                     downloadedFileStream.Close()
+                    partialPath = Nothing
                     Diagnostics.Process.Start(localPath)
                 End If
             Else
@@ -280,6 +285,12 @@ Partial Public Class frmMyTeam
             End If
             If downloadedFileStream IsNot Nothing Then
                 downloadedFileStream.Close()
+            End If
+            If partialPath IsNot Nothing AndAlso File.Exists(partialPath) Then
+                File.Delete(partialPath)
+            End If
+            If ftpResponse IsNot Nothing Then
+                ftpResponse.Close()
             End If
         End Try
 
