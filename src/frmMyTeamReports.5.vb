@@ -98,12 +98,12 @@ Partial Public Class frmMyTeamReports
                     ' The bracketed AS aliases become the grid's column keys and headers when it
                     ' binds to this result. Renaming an alias renames the grid column.
                     ultragrdReports.DataSource = clsDataStore.Access.FillStatement(qry)
-                    ' Columns(19) is a position, counted from zero along the SELECT list above,
-                    ' not a column name. Adding, removing or reordering any of the first twenty
+                    ' Columns(20) is a position, counted from zero along the SELECT list above,
+                    ' not a column name. Adding, removing or reordering any of the first twenty-one
                     ' selected columns changes which column gets this date-and-time format. A
-                    ' result with fewer than twenty columns throws here, and the Catch below
+                    ' result with fewer than twenty-one columns throws here, and the Catch below
                     ' reports it after the grid has already been filled.
-                    ultragrdReports.DisplayLayout.Bands(0).Columns(19).Format = "dd/MM/yyyy hh:mm:ss tt"
+                    ultragrdReports.DisplayLayout.Bands(0).Columns(20).Format = "dd/MM/yyyy hh:mm:ss tt"
                     wp_SetControlEdition(ReportType.Enquiry_List)
 
                 Case ReportType.Followup_list
