@@ -33,6 +33,8 @@ Partial Public Class frmNewEnquiry
                     FtpRequest.Method = "MKD"
                     FtpRequest.Credentials = New System.Net.NetworkCredential(userName, passWord)
                     FtpResponse = FtpRequest.GetResponse()
+                    FtpResponse.Close()
+                    FtpResponse = Nothing
                 End If
 
                 UploadPath = host & "/EQMS_DMS/Enquiry/" & wl_enqID
@@ -42,6 +44,8 @@ Partial Public Class frmNewEnquiry
                     FtpRequest.Method = "MKD"
                     FtpRequest.Credentials = New System.Net.NetworkCredential(userName, passWord)
                     FtpResponse = FtpRequest.GetResponse()
+                    FtpResponse.Close()
+                    FtpResponse = Nothing
                 End If
 
                 'Copy the file on server(Create file if not exist)
@@ -51,12 +55,12 @@ Partial Public Class frmNewEnquiry
                 ' FtpWebRequest cannot upload through an HTTP proxy, so the request is sent
                 ' directly.
                 FtpRequest.Proxy = Nothing
-                stream = FtpRequest.GetRequestStream()
 
                 sourceFile = FileName
                 ' A missing source file raises FileNotFoundException, which is an IOException and
                 ' is caught below.
                 fs = IO.File.Open(sourceFile, FileMode.Open)
+                stream = FtpRequest.GetRequestStream()
                 ' VB declares the upper bound, so this buffer holds 1025 bytes.
                 Dim buffer(1024) As Byte
                 Dim bytesRead As Int32
@@ -393,6 +397,7 @@ Partial Public Class frmNewEnquiry
                 ErrNewEnquiry.SetError(txtName, "")
             End If
 
+            ErrNewEnquiry.SetError(txtEmailId, "")
             If Trim(txtEmailId.Text) <> "" Then
                 ' The separator check comes first. A badly separated list shows the separator
                 ' message, and the address check is not run.
