@@ -20,6 +20,7 @@ Partial Public Class frmNewEnquiry
         Dim objTransaction As New clsDataStore.Access.Transaction
         Try
             Dim wdr_GridRow As DataRow
+            Dim wlst_DelFiles As New System.Collections.Generic.List(Of Object)
             Dim ws_EnqDate As String = Format(dtpEnqDate.Value.Date, "yyyy/MM/dd")
             Dim wd_EnqTime As Date = dtpEnqTime.Value.ToShortTimeString
             Dim wl_Enquiry As Int64
@@ -162,7 +163,7 @@ Partial Public Class frmNewEnquiry
 
                         Dim ws_delAttachment As String = "DELETE FROM EnquiryAttachment WHERE eaID = " & wdr_GridRow("eaID")
                         objTransaction.DeleteStatement(ws_delAttachment)
-                        wp_DeleteDMS(wdr_GridRow("eaFileName"))
+                        wlst_DelFiles.Add(wdr_GridRow("eaFileName"))
 
                     End If
                 ElseIf wdr_GridRow("eaID") = 0 Then
@@ -207,9 +208,11 @@ Partial Public Class frmNewEnquiry
 
             For Each wdr_GridRow In odt_EnqFTP.Rows
                 If wdr_GridRow("IsDeleted") = True Then
-                    Dim ws_delFTPFile As String = "DELETE FROM EnquiryFTP WHERE efID = " & wdr_GridRow("efID")
-                    objTransaction.DeleteStatement(ws_delFTPFile)
-                    wf_DeleteFileFrom_FTP(wdr_GridRow("efFileName"))
+                    If wdr_GridRow("efID") > 0 Then
+                        Dim ws_delFTPFile As String = "DELETE FROM EnquiryFTP WHERE efID = " & wdr_GridRow("efID")
+                        objTransaction.DeleteStatement(ws_delFTPFile)
+                        wf_DeleteFileFrom_FTP(wdr_GridRow("efFileName"))
+                    End If
 
                 ElseIf wdr_GridRow("efID") = 0 Then
 
@@ -257,6 +260,9 @@ Partial Public Class frmNewEnquiry
             odt_enquiry.DefaultView.Sort = "enqID Desc"
             Me.grdNewEnquiry.DataSource = odt_enquiry
             objTransaction.CommitTransaction()
+            For Each wo_DelFile As Object In wlst_DelFiles
+                wp_DeleteDMS(wo_DelFile)
+            Next
             MsgBox("Enquiry No." & wl_enqID & " Saved !", MsgBoxStyle.Information, "EQMS")
         Catch ex As Exception
             objTransaction.RollbackTransaction()
