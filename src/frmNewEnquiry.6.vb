@@ -47,7 +47,7 @@ Partial Public Class frmNewEnquiry
                     Me.lblDisplay.Text = Mid(ldt_enqDetail.Rows(0).Item("enqName"), 1, 15)
                     Me.lblDisplay.Text = Me.lblDisplay.Text & "..."
                 Else
-                    Me.lblDisplay.Text = ldt_enqDetail.Rows(0).Item("enqName")
+                    Me.lblDisplay.Text = Me.txtName.Text
                 End If
                 If IsDBNull(ldt_enqDetail.Rows(0).Item("enqContactPerson")) Then
                     Me.txtContactPerson.Text = ""
@@ -151,6 +151,7 @@ Partial Public Class frmNewEnquiry
                 'Get Attachment List
                 ls_sql = "SELECT eaID,enqID,eaFileName,eaDate,eaType_usrcID,eaRemarks " & _
                         " FROM EnquiryAttachment WHERE enqID = " & wl_enqID
+                odt_EnqAttachment.Clear()
                 clsDataStore.Access.FillStatement(ls_sql, odt_EnqAttachment)
                 ' Column 0 is the eaID key, hidden once rows have loaded. The link and FTP grids
                 ' below follow the same rule with elID and efID.
@@ -160,6 +161,7 @@ Partial Public Class frmNewEnquiry
                 'Get Link List
                 ls_sql = "SELECT elID,enqID,elFileName,elFilePath,elDate,elType_usrcID,elRemarks " & _
                         " FROM EnquiryLink WHERE enqID = " & wl_enqID
+                odt_EnqLink.Clear()
                 clsDataStore.Access.FillStatement(ls_sql, odt_EnqLink)
                 If odt_EnqLink.Rows.Count > 0 Then
                     Me.grdLink.Columns(0).Visible = False
@@ -167,6 +169,7 @@ Partial Public Class frmNewEnquiry
                 'Get FTP List
                 ls_sql = "SELECT efID,enqID,efFileName,efDate,efType_usrcID,efRemarks,efFilesize " & _
                         " FROM EnquiryFTP WHERE enqID = " & wl_enqID
+                odt_EnqFTP.Clear()
                 clsDataStore.Access.FillStatement(ls_sql, odt_EnqFTP)
 
                 If odt_EnqFTP.Rows.Count > 0 Then
@@ -193,9 +196,10 @@ Partial Public Class frmNewEnquiry
                 wl_enqID = 0
                 wp_Clear()
             End If
-            Cursor = Cursors.Arrow
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        Finally
+            Cursor = Cursors.Arrow
         End Try
 
 
@@ -459,6 +463,8 @@ Partial Public Class frmNewEnquiry
             lfrm_Object.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        Finally
+            lfrm_Object.Dispose()
         End Try
 
     End Sub
