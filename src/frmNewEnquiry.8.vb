@@ -63,6 +63,7 @@ eventExit:
             End If
             grdNewEnquiry.ClearSelection()
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
     End Sub
 
