@@ -684,7 +684,7 @@ Partial Class frmNewEnquiry
         'dtpEnqTime
         '
         Me.dtpEnqTime.CalendarForeColor = System.Drawing.Color.Black
-        Me.dtpEnqTime.CustomFormat = "HH:mm tt"
+        Me.dtpEnqTime.CustomFormat = "hh:mm tt"
         Me.dtpEnqTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpEnqTime.Location = New System.Drawing.Point(398, 14)
         Me.dtpEnqTime.Name = "dtpEnqTime"
