@@ -530,8 +530,6 @@ Public Class frmParameter
                     ll_UsageCol.Add("SELECT COUNT(1) FROM Enquiry WHERE enqRegion_usrcID=" & wl_ParaID)
                     ll_UsageCol.Add("SELECT COUNT(1) FROM Enquiry WHERE enqSource_usrcID=" & wl_ParaID)
                     ll_UsageCol.Add("SELECT COUNT(1) FROM Enquiry WHERE enqPriority_usrcID=" & wl_ParaID)
-                    ll_UsageCol.Add("SELECT COUNT(1) FROM Enquiry WHERE enqRemindBefore_syscID=" & wl_ParaID)
-                    ll_UsageCol.Add("SELECT COUNT(1) FROM Enquiry WHERE enqStatus_syscID=" & wl_ParaID)
                     ll_UsageCol.Add("SELECT COUNT(1) FROM Enquiry WHERE enqReason_usrcID=" & wl_ParaID)
                     ll_UsageCol.Add("SELECT COUNT(1) FROM Followup WHERE fupType_usrcID=" & wl_ParaID)
                     ll_UsageCol.Add("select count(1) from enquiryAttachment where eaType_usrcID=" & wl_ParaID)
