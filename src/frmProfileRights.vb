@@ -74,6 +74,7 @@ Public Class frmProfileRights
             End If
         Catch ex As Exception
             oSQLTrans.RollbackTransaction()
+            lw_profID = 0
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
     End Sub
@@ -183,7 +184,7 @@ Public Class frmProfileRights
 
     Public Sub wp_Edit() Implements ITransaction.wp_Edit
         Try
-            If txtProfile.Text = "" Then
+            If Trim(txtProfile.Text) = "" Then
                 MsgBox("Please enter a Profile Name", MsgBoxStyle.Critical, "Error")
                 Exit Sub
             End If
@@ -391,6 +392,7 @@ Public Class frmProfileRights
 
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
     End Sub
