@@ -460,6 +460,7 @@ Public Class frmReAssignEnquiry
                     ' The reassigned enquiries no longer belong to the From employee, so the
                     ' refill drops them.
                     wp_FillGrdEnquiry()
+                    wp_AddTableStyles()
                     wp_CheckRightsOnLoad()
                     If cboEmployeeTo.Items.Count > 0 Then
                         cboEmployeeTo.SelectedIndex = 0
