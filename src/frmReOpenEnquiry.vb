@@ -73,7 +73,7 @@ Public Class frmReOpenEnquiry
             ' other value ls_sql stays empty.
             Select Case wl_ModID
                 Case enumModules.enumTeamEnquiry
-                    ' The team scope is two result sets joined by UNION ALL. The first holds
+                    ' The team scope is two result sets joined by UNION. The first holds
                     ' closed enquiries of employees in teams whose Team.empID is the user. The
                     ' second holds the user's own closed enquiries. GROUP BY collapses the repeats
                     ' caused by an employee appearing in several TeamEmployee rows. The final
@@ -84,7 +84,7 @@ Public Class frmReOpenEnquiry
                              " AND Team.empID = " & gl_EmpID & _
                              " GROUP BY Enquiry.enqID, Enquiry.enqDate,Enquiry.enqTime,Enquiry.enqName, sysChild.syscName, usrChild.usrcName, Enquiry.enqStatusDate, " & _
                              " Enquiry.enqRemarks, Employee.empName, Enquiry.enqBookedAmount, Enquiry.enqStatus_syscID" & _
-                             " UNION ALL " & _
+                             " UNION " & _
                              " SELECT Enquiry.enqID, Enquiry.enqDate," & ClsFieldParser.FormatTimeField("Enquiry.enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & ", Enquiry.enqName, sysChild.syscName, usrChild.usrcName, " & " Enquiry.enqStatusDate, Enquiry.enqRemarks, Employee.empName, Enquiry.enqBookedAmount,Enquiry.enqStatus_syscID" & _
                             " FROM ((Enquiry LEFT JOIN sysChild ON Enquiry.enqStatus_syscID = sysChild.syscID) LEFT JOIN usrChild ON Enquiry.enqReason_usrcID = usrChild.usrcID) LEFT JOIN Employee ON Enquiry.empID = Employee.empID" & _
                             " WHERE Enquiry.enqStatus_syscID <> 0 " & _
@@ -245,11 +245,11 @@ Public Class frmReOpenEnquiry
                     Me.TlStrip.Items(1).Enabled = True
                 End If
 
-                ' At load, Save follows the delete right. A grid click later re-applies it from
+                ' At load, Save follows the modify right. A grid click later re-applies it from
                 ' the modify right.
-                If bw_Delete = False Then
+                If bw_Modify = False Then
                     Me.TlStrip.Items(2).Enabled = False
-                ElseIf bw_Delete = True Then
+                ElseIf bw_Modify = True Then
                     Me.TlStrip.Items(2).Enabled = True
                 End If
             End If
@@ -345,7 +345,7 @@ Public Class frmReOpenEnquiry
                                 " AND Enquiry.enqID = " & Val(txtEnquiryNo.Text) & _
                                 " GROUP BY Enquiry.enqID, Enquiry.enqDate,Enquiry.enqTime,Enquiry.enqName, sysChild.syscName, usrChild.usrcName, Enquiry.enqStatusDate, " & _
                                 " Enquiry.enqRemarks, Employee.empName, Enquiry.enqBookedAmount, Enquiry.enqStatus_syscID" & _
-                                " UNION ALL " & _
+                                " UNION " & _
                                 " SELECT Enquiry.enqID, Enquiry.enqDate," & ClsFieldParser.FormatTimeField("Enquiry.enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & ", Enquiry.enqName, sysChild.syscName, usrChild.usrcName, " & " Enquiry.enqStatusDate, Enquiry.enqRemarks, Employee.empName, Enquiry.enqBookedAmount,Enquiry.enqStatus_syscID" & _
                                 " FROM ((Enquiry LEFT JOIN sysChild ON Enquiry.enqStatus_syscID = sysChild.syscID) LEFT JOIN usrChild ON Enquiry.enqReason_usrcID = usrChild.usrcID) LEFT JOIN Employee ON Enquiry.empID = Employee.empID" & _
                                 " WHERE Enquiry.enqStatus_syscID <> 0 " & _
@@ -365,6 +365,7 @@ Public Class frmReOpenEnquiry
                 dt_Enquiry = clsDataStore.Access.FillStatement(ls_SQL)
                 If dt_Enquiry.Rows.Count > 0 Then
                     grdEnquiry.DataSource = dt_Enquiry
+                    wp_AddTableStyles()
                     ' A successful search also selects the enquiry, so Save can run without
                     ' clicking the row.
                     wl_EnqID = Val(txtEnquiryNo.Text)
@@ -399,7 +400,7 @@ Public Class frmReOpenEnquiry
         Dim wl_EmpID As Long
         Dim ls_sql As String
         Try
-            ' wl_EnqID is 0 until a grid row is clicked or the Search button finds a match.
+            ' wl_EnqID is 0 until a grid row is clicked or a search finds a match.
             ' wp_Clear and btnNew_Click reset it to 0.
             If wl_EnqID <> 0 Then
                 ' wl_ContactID receives the enquiry's status id here, not a contact. A value above
@@ -511,7 +512,7 @@ Public Class frmReOpenEnquiry
                                      " AND Enquiry.enqID = " & Val(txtEnquiryNo.Text) & _
                                      " GROUP BY Enquiry.enqID, Enquiry.enqDate,Enquiry.enqTime,Enquiry.enqName, sysChild.syscName, usrChild.usrcName, Enquiry.enqStatusDate, " & _
                                      " Enquiry.enqRemarks, Employee.empName, Enquiry.enqBookedAmount, Enquiry.enqStatus_syscID" & _
-                                     " UNION ALL " & _
+                                     " UNION " & _
                                      " SELECT Enquiry.enqID, Enquiry.enqDate," & ClsFieldParser.FormatTimeField("Enquiry.enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & ", Enquiry.enqName, sysChild.syscName, usrChild.usrcName, " & " Enquiry.enqStatusDate, Enquiry.enqRemarks, Employee.empName, Enquiry.enqBookedAmount,Enquiry.enqStatus_syscID" & _
                                      " FROM ((Enquiry LEFT JOIN sysChild ON Enquiry.enqStatus_syscID = sysChild.syscID) LEFT JOIN usrChild ON Enquiry.enqReason_usrcID = usrChild.usrcID) LEFT JOIN Employee ON Enquiry.empID = Employee.empID" & _
                                      " WHERE Enquiry.enqStatus_syscID <> 0 " & _
@@ -527,9 +528,11 @@ Public Class frmReOpenEnquiry
                     End Select
                     dt_Enquiry = clsDataStore.Access.FillStatement(ls_SQL)
                     If dt_Enquiry.Rows.Count > 0 Then
-                        ' Unlike the Search button, this path leaves wl_EnqID unchanged. The row
-                        ' must be clicked before Save acts on it.
+                        ' As with the Search button, a successful search also selects the
+                        ' enquiry, so Save acts on the row shown.
                         grdEnquiry.DataSource = dt_Enquiry
+                        wp_AddTableStyles()
+                        wl_EnqID = Val(txtEnquiryNo.Text)
                         lblDisplay.Text = ""
                     Else
                         MsgBox("Cannot Find Enquiry No." & vbCrLf & vbCrLf & _
