@@ -171,11 +171,11 @@ Public Class frmSMSControlPanel : Implements IMaster
                     If fsms <> "" Then
                         ' Each token is replaced literally and case-sensitively; a token missing
                         ' from the template is skipped and leaves the URL unchanged.
-                        surl = surl.Replace(SMSUN, uname)
-                        surl = surl.Replace(SMSPWD, pwd)
-                        surl = surl.Replace(SMSSID, ssid)
-                        surl = surl.Replace(SMSMbN, fsms)
-                        surl = surl.Replace(SMSTXT, txt)
+                        surl = surl.Replace(SMSUN, Uri.EscapeDataString(uname))
+                        surl = surl.Replace(SMSPWD, Uri.EscapeDataString(pwd))
+                        surl = surl.Replace(SMSSID, Uri.EscapeDataString(ssid))
+                        surl = surl.Replace(SMSMbN, Uri.EscapeDataString(fsms))
+                        surl = surl.Replace(SMSTXT, Uri.EscapeDataString(txt))
                         Dim url As String = surl
                         ' The second argument is the request body, so the literal text "POST" is
                         ' sent and the settings travel only in the URL.
@@ -188,6 +188,8 @@ Public Class frmSMSControlPanel : Implements IMaster
             End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        Finally
+            client.Dispose()
         End Try
     End Sub
 
