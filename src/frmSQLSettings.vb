@@ -123,6 +123,8 @@ Public Class frmSQLSettings
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        Finally
+            Cursor = Cursors.Arrow
         End Try
 
     End Sub
@@ -309,7 +311,7 @@ Public Class frmSQLSettings
                     strMobileNo = InputBox("Please enter valid mobile number.", "Enter Mobile No.")
                     ' A cancelled InputBox returns an empty string, so nothing is sent.
                     If strMobileNo <> "" Then
-                        strURL1 = strUrl & "?username=" & strUserName & "&password=" & strPassword & "&sendername=" & strSenderName & "&mobileno=" & strMobileNo & "&message=" & strMessage
+                        strURL1 = strUrl & "?username=" & Uri.EscapeDataString(strUserName) & "&password=" & Uri.EscapeDataString(strPassword) & "&sendername=" & Uri.EscapeDataString(strSenderName) & "&mobileno=" & Uri.EscapeDataString(strMobileNo) & "&message=" & Uri.EscapeDataString(strMessage)
 
                         objWebClient.UploadString(strURL1, "POST")
 
@@ -325,6 +327,8 @@ Public Class frmSQLSettings
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        Finally
+            objWebClient.Dispose()
         End Try
 
     End Sub
@@ -385,8 +389,7 @@ Public Class frmSQLSettings
 
         Try
             'Open connection to the source database
-            sqlConn.ConnectionString = "Persist Security Info=False;User ID=" & txtuserid.Text & ";password=" & txtpwd.Text & _
-           ";Initial Catalog=" & txtdbname.Text & ";Data Source=" & txtServer.Text
+            sqlConn.ConnectionString = wf_SQLConnectionString(txtServer.Text, txtdbname.Text, txtuserid.Text, txtpwd.Text)
 
             sqlConn.Open()
             blnConnStatus = IIf(sqlConn.State <> ConnectionState.Closed, True, False)
