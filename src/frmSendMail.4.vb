@@ -171,10 +171,9 @@ Partial Public Class frmSendMail
     Private Sub wp_RemoveCustomerGrid()
         Try
             If grdCustomerList.Rows.Count > 0 Then
-                ' The grid's current row index is used directly as an index into
-                ' dt_CustomerGrid.Rows, so this only removes the right row while grid order
-                ' matches table order.
-                dt_CustomerGrid.Rows(grdCustomerList.CurrentRow.Index).Delete()
+                ' The grid's current row is mapped to its bound DataRowView, so the right
+                ' table row is removed whatever order the grid shows.
+                CType(grdCustomerList.CurrentRow.DataBoundItem, DataRowView).Row.Delete()
                 ' AcceptChanges removes the deleted row from the table outright. Otherwise it
                 ' would stay in Rows as Deleted, and reading its items in wp_SendMail or
                 ' wp_SplitEmailID would throw.
