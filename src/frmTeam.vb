@@ -100,6 +100,7 @@ Public Class frmTeam
             wp_Clear()
         Catch ex As Exception
             lo_Tran.RollbackTransaction()
+            wl_TeamID = 0
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
     End Sub
@@ -267,6 +268,7 @@ Public Class frmTeam
 
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
     End Sub
@@ -338,8 +340,8 @@ Public Class frmTeam
             odt_TeamMembers.Columns.Item("empID").DefaultValue = 0
 
             odt_TeamMembers.Columns.Add().ColumnName = "empName"
-            odt_TeamMembers.Columns.Item("empID").DataType = GetType(String)
-            odt_TeamMembers.Columns.Item("empID").DefaultValue = ""
+            odt_TeamMembers.Columns.Item("empName").DataType = GetType(String)
+            odt_TeamMembers.Columns.Item("empName").DefaultValue = ""
 
             odt_TeamMembers.Columns.Add().ColumnName = "IsDeleted"
             odt_TeamMembers.Columns.Item("IsDeleted").DataType = GetType(Boolean)
