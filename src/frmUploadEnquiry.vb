@@ -156,9 +156,13 @@ Public Class frmUploadEnquiry
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "EQMS")
         Finally
             xlSheet = Nothing
-            xlWB.Close()
+            If xlWB IsNot Nothing Then
+                xlWB.Close()
+            End If
             xlWB = Nothing
-            xlApp.Quit()
+            If xlApp IsNot Nothing Then
+                xlApp.Quit()
+            End If
             xlApp = Nothing
             sFileName = Nothing
             Result = False
@@ -292,6 +296,14 @@ Public Class frmUploadEnquiry
                     MsgBox("Data Mismatch.Please enter Date in EnquiryDate At the position A: " & i, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "EQMS")
                     Exit Try
                 End If
+                Select Case modLogin.lg_Edition
+                    Case 1, 2, 3, 4, 7
+                        If Not IsDBNull(row("NextFollowupDate")) AndAlso Not IsDate(row("NextFollowupDate")) Then
+                            Result = False
+                            MsgBox("Data Mismatch.Please enter Date in NextFollowupDate At the position J: " & i, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "EQMS")
+                            Exit Try
+                        End If
+                End Select
                 i = i + 1
             Next
             Return Result
