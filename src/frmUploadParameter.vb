@@ -57,6 +57,8 @@ Public Class frmUploadParameter
                 excelApp.Quit()
             End If
             excelApp = Nothing
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
         End Try
     End Function
 #End Region
@@ -363,6 +365,9 @@ Public Class frmUploadParameter
                         End If
                     End If
                 End If
+            Else
+                btnSave.Enabled = True
+                lbluploadingstatus.Visible = False
             End If
         Catch ex As Exception
             transaction.RollbackTransaction()
