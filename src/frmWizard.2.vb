@@ -258,8 +258,8 @@ Partial Public Class frmWizard
 
 
                 ''This is for the Team Creation
-                strTeam = Trim(txtTeam.Text.Replace("'", "''"))
-                strTeam = Mid(strTeam, 1, 50)
+                strTeam = Trim(txtTeam.Text)
+                strTeam = Mid(strTeam, 1, 50).Replace("'", "''")
 
                 strSQL = "INSERT INTO Team(tName,empID,tCreatedDate,tIsActive)" & "VALUES('" & strTeam & "'," & lngEmpID
                 strSQL &= ",'" & Format(Today, "yyyy-MM-dd") & "'," & ClsValueParser.BooleanValue(True) & ")"
@@ -283,7 +283,7 @@ Partial Public Class frmWizard
 
                 If strBoxName <> "" Then
                     strSp = strBoxName.Split(",")
-                    If strSp.Length = 2 Then
+                    If strSp.Length >= 2 Then
                         For y = 0 To strSp.Length - 1
                             strInput = strSp(0)
                             If IsNumeric(strSp(1)) Then
@@ -306,7 +306,7 @@ Partial Public Class frmWizard
 
                     ''This is for the Product Creation.
                     strSQL = "INSERT INTO Product(ProdName,ProdPrice,ProdIsActive)" & " VALUES('" & strInput.Replace("'", "''") & "',"
-                    strSQL &= dblPrice & "," & ClsValueParser.BooleanValue(True) & ")"
+                    strSQL &= dblPrice.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & ClsValueParser.BooleanValue(True) & ")"
                     OTrans.InsertStatement(strSQL)
 
                 End If
