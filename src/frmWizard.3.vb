@@ -151,7 +151,7 @@ Partial Public Class frmWizard
             MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "EQMS")
         End Try
     End Sub
-    Private Sub btnNxtStatus_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnNxtStatus.MouseMove
+    Private Sub btnNxtStatus_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNxtStatus.MouseLeave
         Try
             btnNxtStatus.BackgroundImage = My.Resources.next_gray
         Catch ex As Exception
