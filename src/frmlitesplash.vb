@@ -93,7 +93,7 @@ Public Class frmlitesplash
 
     Private Sub btnvideo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnvideo.Click
         Try
-            wp_ProcessInfo("http://www.videos.example\Eqms_Lite\Index.htm#video")
+            wp_ProcessInfo("http://www.videos.example/Eqms_Lite/Index.htm#video")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
