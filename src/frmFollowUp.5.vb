@@ -456,7 +456,7 @@ Partial Public Class frmFollowUp
 
             dt_FollowupLink.Columns.Add().ColumnName = "elFilePath"
             dt_FollowupLink.Columns("elFilePath").DataType = GetType(String)
-            dt_FollowupLink.Columns("elFilePath").DefaultValue = 0
+            dt_FollowupLink.Columns("elFilePath").DefaultValue = ""
 
             dt_FollowupLink.Columns.Add().ColumnName = "elFileName"
             dt_FollowupLink.Columns("elFileName").DataType = GetType(String)
