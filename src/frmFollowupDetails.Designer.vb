@@ -120,7 +120,7 @@ Partial Class frmFollowupDetails
         'dtpFupTime
         '
         Me.dtpFupTime.CalendarForeColor = System.Drawing.Color.Black
-        Me.dtpFupTime.CustomFormat = "HH:mm tt"
+        Me.dtpFupTime.CustomFormat = "hh:mm tt"
         Me.dtpFupTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpFupTime.Location = New System.Drawing.Point(157, 101)
         Me.dtpFupTime.Name = "dtpFupTime"
@@ -210,7 +210,7 @@ Partial Class frmFollowupDetails
         'dtpNextFupTime
         '
         Me.dtpNextFupTime.CalendarForeColor = System.Drawing.Color.Black
-        Me.dtpNextFupTime.CustomFormat = "HH:mm tt"
+        Me.dtpNextFupTime.CustomFormat = "hh:mm tt"
         Me.dtpNextFupTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpNextFupTime.Location = New System.Drawing.Point(155, 310)
         Me.dtpNextFupTime.Name = "dtpNextFupTime"
