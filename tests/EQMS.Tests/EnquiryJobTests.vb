@@ -240,6 +240,7 @@ Public Class EnquiryJobTests
                         RunOnUiThread(
                             Sub()
                                 Dim plain As Integer = data.Enquiry("UT Plain " & s, 0)
+                                wf_ExecuteStatement("INSERT INTO EnquiryLink (enqID, elFileName, elFilePath, elDate) VALUES (?, ?, ?, ?)", plain, "site", "http://www.example.test/site", Today)
                                 ' A file no attachment row names keeps the enquiry's DMS folder from going.
                                 Dim stray As Integer = data.Enquiry("UT Stray " & s, 0)
                                 Directory.CreateDirectory(Path.GetDirectoryName(data.DmsFile(stray, "stray.txt")))
@@ -248,6 +249,14 @@ Public Class EnquiryJobTests
                                 Dim f As frmNewEnquiry = Open(Of frmNewEnquiry)(main, "tsmOrg_Enquiry")
                                 Using dlg As New DialogAnswerer
                                     Press(f, "btnSerach")
+                                    ClickRow(f, f.grdNewEnquiry, "grdNewEnquiry_CellClick", plain)
+                                    ' A number typed with Enter loads that enquiry alone, also one stored without a name.
+                                    wf_ExecuteStatement("UPDATE Enquiry SET enqName = NULL WHERE enqID = ?", stray)
+                                    f.txtEnquiryNo.Text = CStr(stray)
+                                    Invoke(f, "txtEnquiryNo_KeyPress", f.txtEnquiryNo, New KeyPressEventArgs(ChrW(Keys.Enter)))
+                                    wf_ExecuteStatement("UPDATE Enquiry SET enqName = ? WHERE enqID = ?", "UT Stray " & s, stray)
+                                    Assert.DoesNotContain(dlg.Seen, Function(t) t.StartsWith("MessageBoxForm: EQMS"))
+                                    Assert.Equal(0, CType(Field(f, "odt_EnqLink"), DataTable).Rows.Count)
                                     ClickRow(f, f.grdNewEnquiry, "grdNewEnquiry_CellClick", plain)
                                     Press(f, "btnDelete")
                                     Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM Enquiry WHERE enqID = ?", plain)))
