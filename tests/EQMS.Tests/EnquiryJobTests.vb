@@ -174,6 +174,14 @@ Public Class EnquiryJobTests
                                         Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM Enquiry")))
                                         Assert.Equal("Enter a Name", CType(Field(f, "ErrNewEnquiry"), ErrorProvider).GetError(Box(f, "txtName")))
 
+                                        ' A list of e-mail addresses with a bad one after a good one is refused and marked.
+                                        Box(f, "txtName").Text = "UT Mail " & s
+                                        Box(f, "txtEmailId").Text = "ivy@example.test, bob@example"
+                                        Press(f, "btnSave")
+                                        Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM Enquiry")))
+                                        Assert.Equal("Please enter valid emailId", CType(Field(f, "ErrNewEnquiry"), ErrorProvider).GetError(Box(f, "txtEmailId")))
+                                        Box(f, "txtEmailId").Text = ""
+
                                         ' A product line needs a product: Ok keeps the dialog open, no line is added.
                                         Dim stayed As Boolean = False
                                         Drive(Of frmEnquiryProductDetail)(dlg,
