@@ -345,6 +345,7 @@ Partial Public Class frmFollowUp
         Dim sFTPStreamReader As System.IO.StreamReader = Nothing
         Dim ftpStream As Stream = Nothing
         Dim outputStream As FileStream = Nothing
+        Dim lb_Done As Boolean = False
 
 
         Try
@@ -361,13 +362,13 @@ Partial Public Class frmFollowUp
 
                 'Check if folder exists in C:\Temp
 
-                If Not System.IO.Directory.Exists("C:\Temp\EQMS_DMS") Then
-                    System.IO.Directory.CreateDirectory("C:\Temp\EQMS_DMS")
+                If Not System.IO.Directory.Exists("C:\Temp\EQMS_DMS\" & wl_enqID) Then
+                    System.IO.Directory.CreateDirectory("C:\Temp\EQMS_DMS\" & wl_enqID)
                 End If
 
                 'Check if file already exists
-                If System.IO.File.Exists("C:\Temp\EQMS_DMS\" & ViewFileName) Then
-                    System.Diagnostics.Process.Start("C:\Temp\EQMS_DMS\" & ViewFileName)
+                If System.IO.File.Exists("C:\Temp\EQMS_DMS\" & wl_enqID & "\" & ViewFileName) Then
+                    System.Diagnostics.Process.Start("C:\Temp\EQMS_DMS\" & wl_enqID & "\" & ViewFileName)
                 Else
 
                     'to download file from FTP
@@ -375,7 +376,7 @@ Partial Public Class frmFollowUp
                     requestFTP.Credentials = New NetworkCredential(ls_FTPUserID, ls_FTPPassword)
                     responseFTP = CType(requestFTP.GetResponse(), FtpWebResponse)
                     ftpStream = responseFTP.GetResponseStream()
-                    outputStream = File.Create("C:\Temp\EQMS_DMS\" & ViewFileName)
+                    outputStream = File.Create("C:\Temp\EQMS_DMS\" & wl_enqID & "\" & ViewFileName)
                     ' A VB array bound is the upper index, so this buffer holds 1025 bytes.
                     Dim buffer(1024) As Byte
                     Dim bytesRead As Int32
@@ -389,7 +390,8 @@ Partial Public Class frmFollowUp
                     ' gets the complete file with no write handle held on it.
                     outputStream.Flush()
                     outputStream.Close()
-                    System.Diagnostics.Process.Start("C:\Temp\EQMS_DMS\" & ViewFileName)
+                    lb_Done = True
+                    System.Diagnostics.Process.Start("C:\Temp\EQMS_DMS\" & wl_enqID & "\" & ViewFileName)
                 End If
 
             Else
@@ -408,9 +410,11 @@ Partial Public Class frmFollowUp
             ElseIf ftpStream IsNot Nothing Then
                 ftpStream.Close()
             End If
-            ' This covers the case where the copy loop threw before the explicit Close.
+            ' This covers the case where the copy loop threw before the explicit Close. A part
+            ' file is deleted, so it is not opened as complete on the next view.
             If outputStream IsNot Nothing Then
                 outputStream.Close()
+                If Not lb_Done Then File.Delete(outputStream.Name)
             End If
         End Try
 
