@@ -287,6 +287,7 @@ Public Class frmFollowupDetails
             Next r
 
             'Update Follow Up Grid
+            lo_Tran.CommitTransaction()
             dt_followup.PrimaryKey = New DataColumn() {dt_followup.Columns("Enquiry No")}
             wl_enqId = CStr(ll_enqid)
             rDatarow = dt_followup.Rows.Find(wl_enqId)
@@ -298,13 +299,12 @@ Public Class frmFollowupDetails
                     .Rows(LastPK)("Enquiry No") = wl_enqId
                     .Rows(LastPK)("Next Followup Date") = dtpNextFupDate.Value.Date
                     .Rows(LastPK)("Next Followup Time") = dtpNextFupTime.Value.ToShortTimeString
-                    .Rows(LastPK)("Next Followup Remarks") = Trim(txtNextFupRemarks.Text.Replace("'", "''"))
+                    .Rows(LastPK)("Next Followup Remarks") = Trim(txtNextFupRemarks.Text)
                 End With
             End If
 
 
             Me.Close()
-            lo_Tran.CommitTransaction()
             MsgBox("Record Saved", MsgBoxStyle.Information, "EQMS")
 
         Catch ex As Exception
