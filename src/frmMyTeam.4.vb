@@ -138,21 +138,20 @@ Partial Public Class frmMyTeam
                 ls_sfile = BasCommon.DMSPath & "\EQMS_DMS\Enquiry\" & wl_enqID & "\" & grdAttachment.CurrentRow.Cells(0).Value
 
                 ' CreateDirectory also creates C:\Temp if it does not exist.
-                If IO.Directory.Exists("C:\Temp\EQMS_DMS") = False Then
-                    Directory.CreateDirectory("C:\Temp\EQMS_DMS")
+                If IO.Directory.Exists("C:\Temp\EQMS_DMS\" & wl_enqID) = False Then
+                    Directory.CreateDirectory("C:\Temp\EQMS_DMS\" & wl_enqID)
                 End If
 
-                ' A copy is made only when no file of that name is already in the temp folder. An
-                ' existing file with the same name is opened as it is, whichever enquiry it came
-                ' from.
-                If IO.File.Exists("C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells(0).Value) = False Then
-                    IO.File.Copy(ls_sfile, "C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells(0).Value)
+                ' A copy is made only when no file of that name is already in the enquiry's temp
+                ' folder. An existing file with the same name there is opened as it is.
+                If IO.File.Exists("C:\Temp\EQMS_DMS\" & wl_enqID & "\" & grdAttachment.CurrentRow.Cells(0).Value) = False Then
+                    IO.File.Copy(ls_sfile, "C:\Temp\EQMS_DMS\" & wl_enqID & "\" & grdAttachment.CurrentRow.Cells(0).Value)
                 End If
 
 
                 ' Process.Start opens the copy with whatever program Windows associates with its
                 ' extension.
-                Process.Start("C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells(0).Value)
+                Process.Start("C:\Temp\EQMS_DMS\" & wl_enqID & "\" & grdAttachment.CurrentRow.Cells(0).Value)
             End If
 
         Catch ex As Exception
