@@ -77,6 +77,7 @@ Public Class EnquiryJobTests
                                     shownBefore = d.cboRemindBefore.SelectedValue
                                     d.cboFupType.SelectedValue = data.VisitType
                                     d.txtFupRemarks.Text = "demo booked"
+                                    d.txtNextFupRemarks.Text = "Ivy's visit"
                                     d.btnSave.PerformClick()
                                 End Sub)
                             fu.btnFupEdit.PerformClick()
@@ -86,6 +87,8 @@ Public Class EnquiryJobTests
                             Assert.Equal(CInt(RemindBefore.OneHour), CInt(shownBefore))
                             Assert.Equal(data.VisitType, CInt(Scalar("SELECT fupType_usrcID FROM Followup WHERE fupID = ?", fupID)))
                             Assert.Equal("demo booked", Scalar("SELECT fupRemarks FROM Followup WHERE fupID = ?", fupID))
+                            ' The list shows the next remarks as typed, not as escaped for SQL.
+                            Assert.Equal("Ivy's visit", CStr(ObjectForm.dt_followup.Rows.Find(enqID)("Next Followup Remarks")))
 
                             ' The grid's context menu: enquiry type, closure date, attachment, link.
                             ClickRow(fu, fu.grdEnquiry, "grdEnquiry_CellClick", enqID)
