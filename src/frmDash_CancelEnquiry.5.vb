@@ -294,9 +294,11 @@ Partial Public Class frmDash_CancelEnquiry
 
 
                 ' For example, products worth 150 and 350 give 30 and 70.
-                For Each lr_Dr As DataGridViewRow In grdProductValue.Rows
-                    lr_Dr.Cells.Item(2).Value = Math.Round(lr_Dr.Cells.Item(1).Value / ld_TotCount * 100, 2)
-                Next
+                If ld_TotCount <> 0.0 Then
+                    For Each lr_Dr As DataGridViewRow In grdProductValue.Rows
+                        lr_Dr.Cells.Item(2).Value = Math.Round(lr_Dr.Cells.Item(1).Value / ld_TotCount * 100, 2)
+                    Next
+                End If
             Else
                 ultraPieProductValue.DataSource = Nothing
                 grdProductValue.DataSource = Nothing
