@@ -189,6 +189,20 @@ Public Class ReportJobTests
                     Assert.Equal("Total", CStr(openRows.Rows(openRows.Rows.Count - 1)("Employee")))
                     Dim recent As DataTable = CType(team.grdRecentEnquiry.DataSource, DataTable)
                     Assert.Equal(2L, CLng(recent.Select("Employee = '" & d.Name & " emp'").Single()("Count")))
+
+                    ' The detail dashboards, opened as the dashboard window would: the member's lost
+                    ' product values 200 and 250 share 44.44 and 55.56 percent, and a cancelled
+                    ' enquiry whose lines total 0 keeps shares of 0, without an error.
+                    Dim emp As Long = CLng(Scalar("SELECT empID FROM Employee WHERE empName = ?", d.Name & " emp"))
+                    Dim loss As New frmDash_LossEnquiry With {.wlEmpID = emp, .wlTeamID = 0L, .FromDate = Today, .ToDate = Today, .MdiParent = main}
+                    loss.Show()
+                    Dim shares As DataTable = CType(loss.grdProductValue.DataSource, DataTable)
+                    Assert.Equal(44.44, CDbl(shares.Select("[Product Name] = 'RJ Pump " & d.Stamp & "'").Single()("%")))
+                    Dim cancelled As Long = Enquiry(d.Name & " cancelled", emp, Format(Today, "yyyy-MM-dd"), 3, 0, 0)
+                    wf_ExecuteStatement("INSERT INTO EnquiryProduct(enqID, prodID, epQuantity, epRate, epAmount) VALUES(?, ?, 1, 0, 0)", cancelled, Scalar("SELECT prodID FROM Product WHERE prodName = ?", "RJ Pump " & d.Stamp))
+                    Dim cancel As New frmDash_CancelEnquiry With {.wlEmpID = emp, .wlTeamID = 0L, .FromDate = Today, .ToDate = Today, .MdiParent = main}
+                    cancel.Show()
+                    Assert.Equal(0.0, CDbl(CType(cancel.grdProductValue.DataSource, DataTable).Rows(0)("%")))
                     Assert.Empty(dlg.Seen)
                 End Using
                 Forget()
