@@ -380,7 +380,7 @@ Partial Public Class frmDash_PendingFollowup
                 cb.BaseQuery = SqlSub2
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub2 = cb.GetQuery
-                SqlSub2 = SqlSub2 + " And Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Enquiry.enqDate,Enquiry.EmpID) GROUP BY Date"
+                SqlSub2 = SqlSub2 + " And Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Enquiry.enqDate,Enquiry.EmpID) AS T GROUP BY Date"
                 ' SqlSub1 ends inside an open parenthesis and with UNION ALL. It only becomes
                 ' valid SQL once SqlSub2 adds the second SELECT, the closing parenthesis and the
                 ' outer GROUP BY Date, so the two halves must be joined in this order. The same
@@ -431,7 +431,7 @@ Partial Public Class frmDash_PendingFollowup
                 cb.BaseQuery = SqlSub2
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub2 = cb.GetQuery
-                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY usrChild.usrcName) GROUP BY Source"
+                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY usrChild.usrcName) AS T GROUP BY Source"
                 strSql = SqlSub1 + SqlSub2
                 clsDataStore.Access.FillStatement(strSql, dtSourceChart)
                 If dtSourceChart.Rows.Count > 0 Then
@@ -477,7 +477,7 @@ Partial Public Class frmDash_PendingFollowup
                 cb.BaseQuery = SqlSub2
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub2 = cb.GetQuery
-                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY usrChild.usrcName) GROUP BY SourceName"
+                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY usrChild.usrcName) AS T GROUP BY SourceName"
 
                 strSql = SqlSub1 + SqlSub2
 
@@ -537,7 +537,7 @@ Partial Public Class frmDash_PendingFollowup
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub2 = cb.GetQuery
 
-                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Product.prodName) GROUP BY ProductName"
+                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Product.prodName) AS T GROUP BY ProductName"
                 strSql = SqlSub1 + SqlSub2
                 clsDataStore.Access.FillStatement(strSql, dtProductCountChart)
                 If dtProductCountChart.Rows.Count > 0 Then
@@ -572,7 +572,7 @@ Partial Public Class frmDash_PendingFollowup
                 cb.BaseQuery = SqlSub2
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub2 = cb.GetQuery
-                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Product.prodName) GROUP BY ProductName"
+                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Product.prodName) AS T GROUP BY ProductName"
 
                 strSql = SqlSub1 + SqlSub2
                 clsDataStore.Access.FillStatement(strSql, dtProductCount)
@@ -627,7 +627,7 @@ Partial Public Class frmDash_PendingFollowup
                 cb.BaseQuery = SqlSub2
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub2 = cb.GetQuery
-                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")  GROUP BY Product.prodName) GROUP BY ProductName"
+                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")  GROUP BY Product.prodName) AS T GROUP BY ProductName"
 
                 strSql = SqlSub1 + SqlSub2
 
@@ -666,7 +666,7 @@ Partial Public Class frmDash_PendingFollowup
                 cb.BaseQuery = SqlSub2
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub2 = cb.GetQuery
-                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Product.prodName) GROUP BY ProductName"
+                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Product.prodName) AS T GROUP BY ProductName"
 
                 strSql = SqlSub1 + SqlSub2
 
@@ -737,7 +737,7 @@ Partial Public Class frmDash_PendingFollowup
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub2 = cb.GetQuery
 
-                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY usrChild.usrcName) GROUP BY Region"
+                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY usrChild.usrcName) AS T GROUP BY Region"
 
                 strSql = SqlSub1 + SqlSub2
 
@@ -785,7 +785,7 @@ Partial Public Class frmDash_PendingFollowup
                 cb.BaseQuery = SqlSub2
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub2 = cb.GetQuery
-                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY usrChild.usrcName)  GROUP BY Region"
+                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY usrChild.usrcName) AS T GROUP BY Region"
                 strSql = SqlSub1 + SqlSub2
 
                 clsDataStore.Access.FillStatement(strSql, dtGridRegion)
