@@ -210,7 +210,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                                      " substring(convert(varchar,Enquiry.enqNextFupTime,108),1,5) AS [NextFollowupTime], " & _
                                      "Enquiry.enqNextFupRemarks AS [NextFollowupRemarks] " & _
                                      "FROM Enquiry WHERE Enquiry.enqStatus_syscID=0" & _
-                                     " AND Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")) ORDER BY EnquiryNo"
+                                     " AND Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")) AS T ORDER BY EnquiryNo"
                 End Select
                 clsDataStore.Access.FillStatement(ls_FillSQL, odt_RetData)
                 ls_FillSQL = Nothing
