@@ -144,8 +144,8 @@ Partial Public Class frmDash_PendingFollowup
                         txtRemarks.Text = .Rows(0).Item("enqRemarks")
                     End If
 
-                    ' This stored amount is shown only briefly. It is replaced below by the sum of
-                    ' the product lines.
+                    ' This stored amount is shown only briefly when the enquiry has product lines.
+                    ' It is replaced below by the sum of the product lines.
                     If (IsDBNull(.Rows(0).Item("enqAmount"))) Then
                         txtAmount.Text = 0
                     Else
@@ -217,9 +217,12 @@ Partial Public Class frmDash_PendingFollowup
                                         "FROM Product INNER JOIN EnquiryProduct ON Product.prodID = EnquiryProduct.prodID " & _
                                         "WHERE EnquiryProduct.enqID =" & wl_enqID
 
-                    ' This overwrites the enqAmount value set earlier, so the form shows the
-                    ' product total and not the stored amount.
-                    txtAmount.Text = clsDataStore.Access.GetSingleValue(ls_productSQL).ToString
+                    ' When there are product lines, this overwrites the enqAmount value set
+                    ' earlier, so the form shows the product total and not the stored amount.
+                    Dim ls_Total As String = clsDataStore.Access.GetSingleValue(ls_productSQL).ToString
+                    If ls_Total <> "" Then
+                        txtAmount.Text = ls_Total
+                    End If
 
                     ' Same edition split as the enquiry query. 'Short Time' is an Access named
                     ' format, and CONVERT 108 trimmed to 5 characters gives hh:mm on SQL Server.
