@@ -169,7 +169,8 @@ Partial Public Class frmDash_OpenEnquiryDetail
                     txtRemarks.Text = odt_RetEnquiry.Rows(0).Item("enqRemarks")
                 End If
 
-                ' Only a fallback; the product total computed below replaces this value.
+                ' Only a fallback; the product total computed below replaces this value when the
+                ' enquiry has product lines.
                 If IsDBNull(odt_RetEnquiry.Rows(0).Item("enqAmount")) Then
                     txtAmount.Text = 0
                 Else
@@ -242,12 +243,15 @@ Partial Public Class frmDash_OpenEnquiryDetail
                                & " FROM Product" _
                                & " INNER JOIN EnquiryProduct ON Product.prodID = EnquiryProduct.prodID" _
                                & " WHERE EnquiryProduct.enqID =" & wl_EnqID
-                ' Overwrites the enqAmount shown above with the sum of the product line amounts,
-                ' so the total on screen follows EnquiryProduct and not the stored header amount.
-                ' For example, lines of 2 x 50 = 100 and 1 x 30 = 30 show 130. It uses the same
-                ' inner join as the grid, so a line without a matching product is left out of
-                ' both.
-                txtAmount.Text = clsDataStore.Access.GetSingleValue(ls_FromClause).ToString
+                ' When there are product lines, overwrites the enqAmount shown above with the sum
+                ' of the product line amounts, so the total on screen follows EnquiryProduct and
+                ' not the stored header amount. For example, lines of 2 x 50 = 100 and 1 x 30 = 30
+                ' show 130. It uses the same inner join as the grid, so a line without a matching
+                ' product is left out of both.
+                Dim ls_Total As String = clsDataStore.Access.GetSingleValue(ls_FromClause).ToString
+                If ls_Total <> "" Then
+                    txtAmount.Text = ls_Total
+                End If
 
 
                 '-------------------FollowUp--------
