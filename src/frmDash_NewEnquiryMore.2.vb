@@ -185,8 +185,8 @@ Partial Public Class frmDash_NewEnquiryMore
                     Dim dts As Date = Now.Date
                     ' Subtracting DayOfWeek lands on the most recent Sunday. On a Wednesday (3)
                     ' that is 3 days back, and the from-date is the Monday 6 days before it. On a
-                    ' Sunday the range ends today.
-                    dt = dts.AddDays(0 - Now.DayOfWeek)
+                    ' Sunday a full week is subtracted, so the range ends on the previous Sunday.
+                    dt = dts.AddDays(0 - If(Now.DayOfWeek = DayOfWeek.Sunday, 7, CInt(Now.DayOfWeek)))
                     dt1 = dt.AddDays(-6)
                     dtpFromDate.Value = dt1
                     dtpToDate.Value = dt
