@@ -60,7 +60,7 @@ Partial Public Class frmDash_PendingFollowup
                         'show owner employee of the each team
                         strsql = "SELECT Employee.empName FROM Team LEFT JOIN " & _
                                  "Employee ON Team.empID = Employee.empID WHERE " & _
-                                 "Team.empID =" & gl_EmpID & "AND Team.tid=" & drowteam("tid")
+                                 "Team.empID =" & gl_EmpID & " AND Team.tid=" & drowteam("tid")
 
                         'adding owner of team into tree
                         Dim tNodeEmployee As TreeNode = tNodeEmpReportingTo.Nodes.Add(gl_EmpID)
