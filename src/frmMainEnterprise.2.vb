@@ -232,7 +232,7 @@ Partial Public Class frmMainEnterprise
                 cBuilder.Add("Enquiry.empID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, gl_EmpID, , True)
                 cBuilder.Add("Enquiry.enqStatus_syscID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, 0, , True)
 
-                ls_Sql = cBuilder.GetQuery
+                ls_Sql = cBuilder.GetQuery & " ORDER BY Enquiry.enqRemindOn"
                 ldt_remind = Access.GetSingleValue(ls_Sql)
                 ' ld_Now holds today's date with the time cut to whole minutes, so the wait is
                 ' counted from the start of the current minute. For example, a reminder at
