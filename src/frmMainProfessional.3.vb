@@ -551,7 +551,7 @@ Partial Public Class frmMainProfessional
                 lm_clsCondCollection.Add("Enquiry.enqIsReminderNeeded", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.BooleanType, True, Nothing, True)
                 lm_clsCondCollection.Add("Enquiry.empID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, gl_EmpID, Nothing, True)
                 lm_clsCondCollection.Add("Enquiry.enqStatus_syscID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, 0, Nothing, True)
-                lm_secondsdiff = DateDiff(DateInterval.Second, lm_ToDayDate, CDate(clsDataStore.Access.GetSingleValue(lm_clsCondCollection.GetQuery())))
+                lm_secondsdiff = DateDiff(DateInterval.Second, lm_ToDayDate, CDate(clsDataStore.Access.GetSingleValue(lm_clsCondCollection.GetQuery() & " ORDER BY Enquiry.enqRemindOn")))
                 If lm_secondsdiff <= 0 Then
                     tmrReminder.Interval = 2 * 60 * 60 * 1000 '2hours
                 Else
