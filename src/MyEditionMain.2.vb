@@ -323,7 +323,7 @@ Partial Public Class MyEditionMain
                 clsDataStore.Access.DeleteStatement(arrsQueryList(i))
             Next
             ' The document store folder is removed with everything under it and recreated empty.
-            Directory.Delete((BasCommon.DMSPath & "\EQMS_DMS"), True)
+            If Directory.Exists(BasCommon.DMSPath & "\EQMS_DMS") Then Directory.Delete((BasCommon.DMSPath & "\EQMS_DMS"), True)
             Directory.CreateDirectory(BasCommon.DMSPath & "\EQMS_DMS")
 
             MsgBox("Database Zapped Successfully.", MsgBoxStyle.Information, "Database Maintainence Complete")
