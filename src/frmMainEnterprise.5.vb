@@ -338,9 +338,9 @@ Partial Public Class frmMainEnterprise
                 wp_CreateDirectory(BackupPath)
             End If
             DB = modConnection.wf_ReadINI_SQLDBName()
-            ' The file name is the database name, then the date, then the time with a 12-hour hour
+            ' The file name is the database name, then the date, then the time with a 24-hour hour
             ' field.
-            BackupFile = BackupPath & "\" & DB & "_" & Format(Now, "yyyyMMMdd_hhmmss") & ".bak"
+            BackupFile = BackupPath & "\" & DB & "_" & Format(Now, "yyyyMMMdd_HHmmss") & ".bak"
             ' A "]" in the database name is doubled inside the bracketed identifier, and a "'" is
             ' doubled inside the N'' literals, so each name stays one token. NOINIT appends to an
             ' existing file instead of overwriting it, and STATS = 10 reports progress every ten
