@@ -394,12 +394,12 @@ Partial Public Class frmMainProfessional
             MsgBox("Backup done Successfully ! " & vbCrLf & _
                       "File Name: " & BackupPath & "\" & stript & "_" & strStamp & ".bak", MsgBoxStyle.Information, "Backup Successful")
         Catch ex As Exception
-            ' Err.Number 5 is reported as a server-only failure. Every other error only shows its
-            ' number.
+            ' Err.Number 5, which a failed BACKUP statement gives, is reported as a server-only
+            ' failure, followed by the server's own message. Every other error shows its message.
             If Err.Number = 5 Then
-                MsgBox("Data backup failed Backup can be taken only from server ", MsgBoxStyle.Critical, "EQMS")
+                MsgBox("Data backup failed Backup can be taken only from server " & vbCrLf & ex.Message, MsgBoxStyle.Critical, "EQMS")
             Else
-                MsgBox("errornumber" & Err.Number, MsgBoxStyle.Critical)
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
             End If
         End Try
     End Sub
