@@ -371,7 +371,7 @@ Partial Public Class frmMain
             tsmOrg_ReAssignEnquiry.Enabled = False
             tsmOrg_ReOpenEnquiry.Enabled = False
             tsmPromotionCampaign.Enabled = False
-            tsmQuotation.Enabled = False
+            tsmiQuotation.Enabled = False
             tsmColdCall.Enabled = False
             tsmMyTeamEnquiry.Enabled = False
             tsmOrg_Upload_Product.Enabled = False
@@ -393,6 +393,23 @@ Partial Public Class frmMain
             tsmOrg_SMS.Enabled = False
             tsmOrg_Email.Enabled = False
             tsmiforcelogout.Enabled = False
+            tsmOrg_ControlPanel.Enabled = False
+            tsmOrg_UpgradeDataVersion.Enabled = False
+            tsmOrg_Report.Enabled = False
+            tsmMy_ReportsMain.Enabled = False
+            tsmiMyMonthlyReport.Enabled = False
+            tsmiTeamMonthlyReport.Enabled = False
+            tsmiOrgMonthlyReport.Enabled = False
+            tsmOrg_MIS.Enabled = False
+            tsmMy_MIS.Enabled = False
+            tsmTM_Closure.Enabled = False
+            tsmTM_AssignEnquiry.Enabled = False
+            tsmTM_ReAssignEnquiry.Enabled = False
+            tsmTM_ReOpenEnquiry.Enabled = False
+            tsmTM_TeamReport.Enabled = False
+            tsmTM_TeamMIS.Enabled = False
+            tsmTM_EnquiryHistory.Enabled = False
+            tsmiTMRepDashboard.Enabled = False
 
             ' One row per module is expected. If a module appears more than once, the last row
             ' read decides the item's state.
