@@ -303,6 +303,22 @@ Partial Public Class frmMainProfessional
             tsmMy_UploadEnquiry.Enabled = False
             tsmiTeamRepDash.Enabled = False
             tsmiforcelogout.Enabled = False
+            tsmOrg_ControlPanel.Enabled = False
+            tsmUpgradeDatabase.Enabled = False
+            tsmOrg_Report.Enabled = False
+            tsmMy_ReportsMain.Enabled = False
+            tsmiMyMonthlyReport.Enabled = False
+            tsmiTeamMonthlyReport.Enabled = False
+            tsmiOrgMonthlyReport.Enabled = False
+            tsmOrg_MIS.Enabled = False
+            tsmMy_MIS.Enabled = False
+            tsmTM_Closure.Enabled = False
+            tsmTM_AssignEnquiry.Enabled = False
+            tsmTM_ReAssignEnquiry.Enabled = False
+            tsmTM_ReOpenEnquiry.Enabled = False
+            tsmTM_TeamReport.Enabled = False
+            tsmTM_TeamMIS.Enabled = False
+            tsmTM_EnquiryHistory.Enabled = False
 
             ' Exceptions, including a missing or non-numeric profile ID, are shown in a message
             ' box. Menu items already disabled above stay disabled.
