@@ -268,6 +268,9 @@ Partial Public Class frmMainEnterprise
             tsmiOrgMonthlyReport.Enabled = False
             tsmiTeamRepDash.Enabled = False
             tsmiforcelogout.Enabled = False
+            tsmUpgradeDatabase.Enabled = False
+            tsmOrg_Report.Enabled = False
+            tsmMy_ReportsMain.Enabled = False
             ' gl_ProfileID is concatenated into the SQL text, so it must hold a number.
             Dim strSQL As String = "SELECT modID, prCanView from ProfileRights WHERE profID = " & gl_ProfileID
             objDT = clsDataStore.Access.FillStatement(strSQL)
