@@ -209,7 +209,7 @@ Public Class WindowTests
                             w.txtTeam.Text = "WT Sales North"
                             w.cboTM.SelectedIndex = 0
                             w.btnNxtProduct.PerformClick()
-                            w.txtProduct.Lines = New String() {"WT Pump,2500", "WT Valve"}
+                            w.txtProduct.Lines = New String() {"WT Pump,2500", "WT Valve", "WT Gear,300,"}
                             w.btnNxtRegion.PerformClick()
                             w.txtRegion.Lines = New String() {"WT North"}
                             w.btnNxtFollwup.PerformClick()
@@ -230,8 +230,8 @@ Public Class WindowTests
                     Assert.Equal(CLng(emp.Rows(0)("empID")), CLng(team.Rows(0)("empID")))
                     Assert.Equal(CLng(emp.Rows(1)("empID")), CLng(wf_FillStatement("SELECT empID FROM TeamEmployee WHERE tID = ?", team.Rows(0)("tID")).Rows(0)(0)))
                     Dim product As DataTable = wf_FillStatement("SELECT ProdName, ProdPrice FROM Product WHERE prodID > ? ORDER BY prodID", before(2))
-                    Assert.Equal({"WT Pump", "WT Valve"}, {CStr(product.Rows(0)(0)), CStr(product.Rows(1)(0))})
-                    Assert.Equal({2500.0, 1.0}, {CDbl(product.Rows(0)(1)), CDbl(product.Rows(1)(1))})
+                    Assert.Equal({"WT Pump", "WT Valve", "WT Gear"}, product.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
+                    Assert.Equal({2500.0, 1.0, 300.0}, product.Rows.Cast(Of DataRow)().Select(Function(r) CDbl(r(1))).ToArray())
                     Dim child As DataTable = wf_FillStatement("SELECT usrpID, COUNT(*) FROM usrChild WHERE usrcID > ? GROUP BY usrpID ORDER BY usrpID", before(3))
                     Assert.Equal({4L, 5L, 6L, 7L, 8L}, child.Rows.Cast(Of DataRow)().Select(Function(r) CLng(r(0))).ToArray())
                     Assert.Equal("WT North", wf_FillStatement("SELECT usrcName FROM usrChild WHERE usrpID = ? AND usrcID > ?", 8, before(3)).Rows(0)(0))
