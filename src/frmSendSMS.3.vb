@@ -328,9 +328,9 @@ Partial Public Class frmSendSMS
             ls_UserName = BasCommon.SMSUserName
             ls_Password = BasCommon.SMSPassword
             ls_SenderName = BasCommon.SMSSenderName
-            ls_SMSUrl = ls_SMSUrl.Replace(ls_ReplaceUN, ls_UserName)
-            ls_SMSUrl = ls_SMSUrl.Replace(ls_ReplacePwd, ls_Password)
-            ls_SMSUrl = ls_SMSUrl.Replace(ls_ReplaceSid, ls_SenderName)
+            ls_SMSUrl = ls_SMSUrl.Replace(ls_ReplaceUN, Uri.EscapeDataString(ls_UserName))
+            ls_SMSUrl = ls_SMSUrl.Replace(ls_ReplacePwd, Uri.EscapeDataString(ls_Password))
+            ls_SMSUrl = ls_SMSUrl.Replace(ls_ReplaceSid, Uri.EscapeDataString(ls_SenderName))
             ls_SMSUrl = ls_SMSUrl.Replace(ls_ReplaceMsg, Uri.EscapeDataString(txtSMSContain.Text))
             ' Credentials, sender and message are put into the template once above. Only the
             ' mobile number changes per row.
@@ -342,7 +342,7 @@ Partial Public Class frmSendSMS
                     ' neither success nor failure.
                     If CBool(ldr_ProductEnquiry("Mobile No") <> "" And ldr_ProductEnquiry("IsDeleted") = False) Then
                         lWebClient = New Net.WebClient()
-                        ls_Surl = ls_SMSUrl.Replace(ls_ReplaceMno, ldr_ProductEnquiry("Mobile No"))
+                        ls_Surl = ls_SMSUrl.Replace(ls_ReplaceMno, Uri.EscapeDataString(ldr_ProductEnquiry("Mobile No")))
                         ' Success means only that the POST returned without an exception. The
                         ' response body in ls_result is not checked.
                         ls_result = lWebClient.UploadString(ls_Surl, "POST")
