@@ -138,7 +138,7 @@ Public Class UtilityJobTests
         wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscYesNo1 = ?, sscText1 = ?, sscText2 = ?, sscText3 = ?, sscText4 = ? WHERE sspID = ?", True,
                             "http://127.0.0.1:" & li_Port & "/send?username=@un@&password=@pwd@&sendername=@sID@&mobileno=@mno@&message=@msg@",
                             "eqms", ClsEncryptDecrypt.Encrypt("secret"), "EQMSCO", 6)
-        AddEnquiry("UT J10 Asha", ld_Day, "9811111111", "")
+        AddEnquiry("UT J10 Asha", ld_Day, "+919811111111", "")
         AddEnquiry("UT J10 Bala", ld_Day, "9822222222,9833333333", "")
         AddEnquiry("UT J10 No phone", ld_Day, "", "")
         AddEnquiry("UT J10 Other day", ld_Day.AddDays(-1), "9844444444", "")
@@ -166,7 +166,7 @@ Public Class UtilityJobTests
                         Assert.Empty(dlg.Seen)
                     End Using
                     Dim lines As String() = File.ReadAllLines(ls_Log)
-                    Assert.Equal({"9811111111", "9822222222", "9833333333"}, lines.Select(Function(l) l.Split(ControlChars.Tab)(1)).OrderBy(Function(n) n).ToArray())
+                    Assert.Equal({"+919811111111", "9822222222", "9833333333"}, lines.Select(Function(l) l.Split(ControlChars.Tab)(1)).OrderBy(Function(n) n, StringComparer.Ordinal).ToArray())
                     Assert.All(lines, Sub(l) Assert.EndsWith(vbTab & "EQMSCO" & vbTab & "eqms" & vbTab & "Price list & offer #2 ready", l))
                 Finally
                     TestSetup.CloseForms()
