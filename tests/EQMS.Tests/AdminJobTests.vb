@@ -24,6 +24,11 @@ Public Class AdminJobTests
 
                         settings.btnVerify.PerformClick()
                         Assert.Contains(dlg.Seen, Function(t) t.Contains("SQL Connection ...  OK"))
+                        ' A password may hold a semicolon.
+                        settings.txtpwd.Text = "x;y"
+                        settings.btnVerify.PerformClick()
+                        Assert.DoesNotContain(dlg.Seen, Function(t) t.Contains("Not OK"))
+                        settings.txtpwd.Text = "x"
 
                         settings.txtuserid.Text = "eqms"
                         settings.btnSave.PerformClick()
