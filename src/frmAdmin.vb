@@ -242,6 +242,8 @@ Public Class frmAdmin
             End Try
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        Finally
+            wbrequest.Dispose()
         End Try
     End Sub
 
