@@ -1,6 +1,7 @@
 Public Class frmDMSControlPanel : Implements EQMS.IMaster
     Dim ws_DMSPath As String
     Dim objCB As New EQMS.Customer
+    Dim wb_FileTestOK As Boolean
 
     Private Function wf_Isvalid() As Boolean Implements EQMS.IMaster.wf_Isvalid
 
@@ -94,13 +95,17 @@ Public Class frmDMSControlPanel : Implements EQMS.IMaster
         ls_Details = ""
         Try
             ' Verification looks for the EQMS_DMS subfolder under the configured path, not the
-            ' path itself. The OK result does not depend on the rights check, which reports its
-            ' own failures.
+            ' path itself. The rights check reports its own failures; the OK result also needs
+            ' the test file to be written.
             If System.IO.Directory.Exists(objCB.DMS_Path & "\EQMS_DMS") = True Then
                 'check folder write permissions
                 Call wp_RightsVerify()
-                lb_Verification = True
-                ls_Details &= " DMS Path ...  OK " & vbCrLf
+                lb_Verification = wb_FileTestOK
+                If lb_Verification Then
+                    ls_Details &= " DMS Path ...  OK " & vbCrLf
+                Else
+                    ls_Details &= " DMS Path ...   Not OK" & vbCrLf
+                End If
             Else
                 lb_Verification = False
                 ls_Details &= " DMS Path ...   Not OK" & vbCrLf
@@ -126,6 +131,7 @@ Public Class frmDMSControlPanel : Implements EQMS.IMaster
 
     Private Sub wp_MkNotePadFile()
         Try
+            wb_FileTestOK = False
             Dim ls_DMSPath As String = objCB.DMS_Path
             Dim sw As System.IO.StreamWriter
             Dim ls_FilePath As String
@@ -140,6 +146,7 @@ Public Class frmDMSControlPanel : Implements EQMS.IMaster
                 sw.WriteLine("EQMS DMS")
                 sw.Close()
             End Using
+            wb_FileTestOK = True
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
