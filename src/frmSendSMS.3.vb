@@ -176,9 +176,9 @@ Partial Public Class frmSendSMS
     Private Sub wp_RemoveCustomerGrid()
         Try
             If grdCustomerList.Rows.Count > 0 Then
-                ' The grid's current row index is used as a position in dt_CustomerGrid.Rows. This
-                ' holds only while the grid shows the table rows in the same order.
-                dt_CustomerGrid.Rows(grdCustomerList.CurrentRow.Index).Delete()
+                ' The grid's current row is mapped to its bound DataRowView, so the right
+                ' table row is removed whatever order the grid shows.
+                CType(grdCustomerList.CurrentRow.DataBoundItem, DataRowView).Row.Delete()
                 ' AcceptChanges removes the deleted row physically, so later rows move up one
                 ' position.
                 dt_CustomerGrid.AcceptChanges()
