@@ -274,6 +274,7 @@ Public Class UtilityJobTests
     Public Sub J11_SendMail_FromMyMenuInEdition3_ListsOnlyOwnEnquiries()
         Dim ld_Day As New Date(2021, 4, 21)
         AddEnquiry("UT J11 Own", ld_Day, "", "own@example.com")
+        AddEnquiry("UT J11 Own 2", ld_Day, "", "own2@example.com")
         wf_ExecuteStatement("INSERT INTO Enquiry (enqDate, empID, enqName, enqMoblie, enqEmail, enqStatus_syscID) VALUES (?, 2, ?, '', ?, 0)", ld_Day, "UT J11 Others", "others@example.com")
         RunOnUiThread(
             Sub()
@@ -285,7 +286,12 @@ Public Class UtilityJobTests
                         mail.txtSubject.Text = "Offer"
                         mail.txtMsgText.Text = "Plain text offer"
                         mail.btnTypetxtNext.PerformClick()
-                        Assert.Equal({"UT J11 Own"}, mail.grdCustomerList.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Customer Name").Value)).ToArray())
+                        Assert.Equal({"UT J11 Own", "UT J11 Own 2"}, mail.grdCustomerList.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Customer Name").Value)).OrderBy(Function(n) n).ToArray())
+                        ' Remove takes the customer the sorted grid shows as current.
+                        mail.grdCustomerList.Sort(mail.grdCustomerList.Columns("Customer Name"), System.ComponentModel.ListSortDirection.Descending)
+                        mail.grdCustomerList.CurrentCell = mail.grdCustomerList.Rows(1).Cells("Customer Name")
+                        mail.btnRemove.PerformClick()
+                        Assert.Equal({"UT J11 Own 2"}, mail.grdCustomerList.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Customer Name").Value)).ToArray())
                     End Using
                 Finally
                     TestSetup.CloseForms()
