@@ -519,7 +519,11 @@ Partial Public Class frmMyMIS
                             ucLine.Axis.Y.RangeMin = l_dt.Compute("MIN(Value)", "") / 2
                             ucLine.Axis.Y.RangeMax = l_dt.Compute("Max(Value)", "") * 2
                         Else
-                            ucLine.Axis.Y.RangeMin = l_dt.Compute("MIN(Value)", "")
+                            If l_dt.Compute("MIN(Value)", "") <> l_dt.Compute("MAX(Value)", "") Then
+                                ucLine.Axis.Y.RangeMin = l_dt.Compute("MIN(Value)", "")
+                            Else
+                                ucLine.Axis.Y.RangeMin = 0
+                            End If
                             ucLine.Axis.Y.RangeMax = l_dt.Compute("Max(Value)", "")
                         End If
 
@@ -527,13 +531,13 @@ Partial Public Class frmMyMIS
                         ' The tick interval aims for about twenty steps across the axis. A range
                         ' from 1000 to 5000 gives 4000 / 20 = 200. Math.Round rounds halves to the
                         ' even neighbour, so a range of 10 gives 0.5, which rounds to 0. Any range
-                        ' below 11 therefore yields an interval of 0.
+                        ' below 11 therefore gets the smallest interval, 1.
                         l_interval = Math.Round(ucLine.Axis.Y.RangeMax - ucLine.Axis.Y.RangeMin, 0)
                         ' The range is rounded before dividing, and the result is rounded again to
                         ' a whole tick step.
                         l_interval = Math.Round(l_interval / 20, 0)
 
-                        ' This interval may be 0 for small ranges; see the calculation above.
+                        If l_interval < 1 Then l_interval = 1
                         ucLine.Axis.Y.TickmarkInterval = l_interval
                         ucLine.Data.SwapRowsAndColumns = True
                         ucLine.Axis.X.ScrollScale.Visible = True
@@ -1378,14 +1382,18 @@ Partial Public Class frmMyMIS
                         ucLine.Axis.Y.TickmarkInterval = 1
 
                         ' A single row widens the axis to half and double its value. With two or
-                        ' more rows the range runs from the smallest to the largest count, even
-                        ' when they are equal.
+                        ' more rows the range runs from the smallest to the largest count, or from
+                        ' 0 when they are equal.
                         If l_dt.Rows.Count = 1 Then
 
                             ucLine.Axis.Y.RangeMin = l_dt.Compute("MIN(Count)", "") / 2
                             ucLine.Axis.Y.RangeMax = l_dt.Compute("Max(Count)", "") * 2
                         Else
-                            ucLine.Axis.Y.RangeMin = l_dt.Compute("MIN(Count)", "")
+                            If l_dt.Compute("MIN(Count)", "") <> l_dt.Compute("MAX(Count)", "") Then
+                                ucLine.Axis.Y.RangeMin = l_dt.Compute("MIN(Count)", "")
+                            Else
+                                ucLine.Axis.Y.RangeMin = 0
+                            End If
                             ucLine.Axis.Y.RangeMax = l_dt.Compute("Max(Count)", "")
                         End If
 
@@ -1489,7 +1497,11 @@ Partial Public Class frmMyMIS
                             ucLine.Axis.Y.RangeMin = l_dt.Compute("MIN(Value)", "") / 2
                             ucLine.Axis.Y.RangeMax = l_dt.Compute("Max(Value)", "") * 2
                         Else
-                            ucLine.Axis.Y.RangeMin = l_dt.Compute("MIN(Value)", "")
+                            If l_dt.Compute("MIN(Value)", "") <> l_dt.Compute("MAX(Value)", "") Then
+                                ucLine.Axis.Y.RangeMin = l_dt.Compute("MIN(Value)", "")
+                            Else
+                                ucLine.Axis.Y.RangeMin = 0
+                            End If
                             ucLine.Axis.Y.RangeMax = l_dt.Compute("Max(Value)", "")
                         End If
                         ' Tick interval derived from the axis range, as in M4.
@@ -1497,8 +1509,9 @@ Partial Public Class frmMyMIS
                         ' The range is rounded to a whole number first.
                         l_interval = Math.Round(ucLine.Axis.Y.RangeMax - ucLine.Axis.Y.RangeMin, 0)
                         ' For example, a range of 2000 gives an interval of 100; ranges below 11
-                        ' give 0.
+                        ' give 1.
                         l_interval = Math.Round(l_interval / 20, 0)
+                        If l_interval < 1 Then l_interval = 1
                         ucLine.Axis.Y.TickmarkInterval = l_interval
                         ucLine.Data.SwapRowsAndColumns = True
                         ucLine.Axis.X.ScrollScale.Visible = True
@@ -1823,20 +1836,20 @@ Partial Public Class frmMyMIS
                                 l_Row.Cells(2).Value = Math.Round(l_Row.Cells(1).Value / l_int_GrandTotal * 100, 2)
 
                             Next
+                            l_dr = l_dt.NewRow
+                            l_dr.Item("Count") = l_dt.Compute("SUM(Count)", "")
+                            l_dr.Item("Product") = "Total"
+                            l_dr.Item("%") = "100"
+                            l_dt.Rows.Add(l_dr)
+
+                            l_int_RowCnt = Me.grdMIS.RowCount - 1
+
+                            grdMIS.Rows(l_int_RowCnt).DefaultCellStyle = l_dc
                         Else
                             ucMIS.DataSource = Nothing
                             grdMIS.DataSource = Nothing
                             ucMIS.EmptyChartText = "Data not available"
                         End If
-                        l_dr = l_dt.NewRow
-                        l_dr.Item("Count") = l_dt.Compute("SUM(Count)", "")
-                        l_dr.Item("Product") = "Total"
-                        l_dr.Item("%") = "100"
-                        l_dt.Rows.Add(l_dr)
-
-                        l_int_RowCnt = Me.grdMIS.RowCount - 1
-
-                        grdMIS.Rows(l_int_RowCnt).DefaultCellStyle = l_dc
                     Else
                         ucMIS.DataSource = Nothing
                         grdMIS.DataSource = Nothing
@@ -1908,17 +1921,19 @@ Partial Public Class frmMyMIS
 
                     If l_dt.Rows.Count > 0 Then
                         ucLine.Visible = False
-                        ' The Long assignment rounds the value total.
+                        ' The Long assignment rounds the value total; the percentages below use
+                        ' the unrounded sum held in l_dbl_GrandTotal.
                         l_int_GrandTotal = l_dt.Compute("SUM(Value)", "")
+                        Dim l_dbl_GrandTotal As Double = l_dt.Compute("SUM(Value)", "")
                         lblCount.Text = "Value"
 
                         txtCount.Text = l_int_GrandTotal
                         ucMIS.DataSource = odt_Table
-                        If Not l_int_GrandTotal = 0 Then
+                        If Not l_dbl_GrandTotal = 0 Then
                             For Each l_Row As DataGridViewRow In grdMIS.Rows
 
-                                ' Each product's share of the rounded total.
-                                l_Row.Cells(2).Value = Math.Round(l_Row.Cells(1).Value / l_int_GrandTotal * 100, 2)
+                                ' Each product's share of the unrounded total.
+                                l_Row.Cells(2).Value = Math.Round(l_Row.Cells(1).Value / l_dbl_GrandTotal * 100, 2)
 
                             Next
                             l_dr = l_dt.NewRow
@@ -2336,8 +2351,7 @@ Partial Public Class frmMyMIS
                         Else
                             ' When every day has the same count, the minimum equals the maximum,
                             ' so the axis starts at 0 instead. For example, counts 4, 4, 4 give an
-                            ' axis from 0 to 4. The O3 report does not make this check and uses
-                            ' the equal minimum and maximum as they are.
+                            ' axis from 0 to 4.
                             If l_dt.Compute("MIN(Count)", "") <> l_dt.Compute("MAX(Count)", "") Then
                                 ucLine.Axis.Y.RangeMin = l_dt.Compute("MIN(Count)", "")
                             Else
@@ -2453,7 +2467,11 @@ Partial Public Class frmMyMIS
                             ucLine.Axis.Y.RangeMin = l_dt.Compute("MIN(Value)", "") / 2
                             ucLine.Axis.Y.RangeMax = l_dt.Compute("Max(Value)", "") * 2
                         Else
-                            ucLine.Axis.Y.RangeMin = l_dt.Compute("MIN(Value)", "")
+                            If l_dt.Compute("MIN(Value)", "") <> l_dt.Compute("MAX(Value)", "") Then
+                                ucLine.Axis.Y.RangeMin = l_dt.Compute("MIN(Value)", "")
+                            Else
+                                ucLine.Axis.Y.RangeMin = 0
+                            End If
                             ucLine.Axis.Y.RangeMax = l_dt.Compute("Max(Value)", "")
                         End If
 
@@ -2465,6 +2483,7 @@ Partial Public Class frmMyMIS
                         l_interval = Math.Round(ucLine.Axis.Y.RangeMax - ucLine.Axis.Y.RangeMin, 0)
                         l_interval = Math.Round(l_interval / 20, 0)
 
+                        If l_interval < 1 Then l_interval = 1
                         ucLine.Axis.Y.TickmarkInterval = l_interval
                         ucLine.Data.SwapRowsAndColumns = True
                         ucLine.Axis.X.ScrollScale.Visible = True
@@ -2836,20 +2855,20 @@ Partial Public Class frmMyMIS
                                 l_Row.Cells(2).Value = Math.Round(l_Row.Cells(1).Value / l_int_GrandTotal * 100, 2)
 
                             Next
+                            l_dr = l_dt.NewRow
+                            l_dr.Item("Count") = l_dt.Compute("SUM(Count)", "")
+                            l_dr.Item("Product") = "Total"
+                            l_dr.Item("%") = "100"
+                            l_dt.Rows.Add(l_dr)
+
+                            l_int_RowCnt = Me.grdMIS.RowCount - 1
+
+                            grdMIS.Rows(l_int_RowCnt).DefaultCellStyle = l_dc
                         Else
                             ucMIS.DataSource = Nothing
                             grdMIS.DataSource = Nothing
                             ucMIS.EmptyChartText = "Data not available"
                         End If
-                        l_dr = l_dt.NewRow
-                        l_dr.Item("Count") = l_dt.Compute("SUM(Count)", "")
-                        l_dr.Item("Product") = "Total"
-                        l_dr.Item("%") = "100"
-                        l_dt.Rows.Add(l_dr)
-
-                        l_int_RowCnt = Me.grdMIS.RowCount - 1
-
-                        grdMIS.Rows(l_int_RowCnt).DefaultCellStyle = l_dc
                     Else
                         ucMIS.DataSource = Nothing
                         grdMIS.DataSource = Nothing
@@ -2935,32 +2954,34 @@ Partial Public Class frmMyMIS
 
                     If l_dt.Rows.Count > 0 Then
                         ucLine.Visible = False
-                        ' The Long assignment rounds the value total.
+                        ' The Long assignment rounds the value total; the percentages below use
+                        ' the unrounded sum held in l_dbl_GrandTotal.
                         l_int_GrandTotal = l_dt.Compute("SUM(Value)", "")
+                        Dim l_dbl_GrandTotal As Double = l_dt.Compute("SUM(Value)", "")
                         lblCount.Text = "Value"
 
                         txtCount.Text = l_int_GrandTotal
                         ucMIS.DataSource = odt_Table
-                        If Not l_int_GrandTotal = 0 Then
+                        If Not l_dbl_GrandTotal = 0 Then
                             For Each l_Row As DataGridViewRow In grdMIS.Rows
 
-                                l_Row.Cells(2).Value = Math.Round(l_Row.Cells(1).Value / l_int_GrandTotal * 100, 2)
+                                l_Row.Cells(2).Value = Math.Round(l_Row.Cells(1).Value / l_dbl_GrandTotal * 100, 2)
 
                             Next
+                            l_dr = l_dt.NewRow
+                            l_dr.Item("Value") = l_dt.Compute("SUM(Value)", "")
+                            l_dr.Item("Product") = "Total"
+                            l_dr.Item("%") = "100"
+                            l_dt.Rows.Add(l_dr)
+
+                            l_int_RowCnt = Me.grdMIS.RowCount - 1
+
+                            grdMIS.Rows(l_int_RowCnt).DefaultCellStyle = l_dc
                         Else
                             ucMIS.DataSource = Nothing
                             grdMIS.DataSource = Nothing
                             ucMIS.EmptyChartText = "Data not available"
                         End If
-                        l_dr = l_dt.NewRow
-                        l_dr.Item("Value") = l_dt.Compute("SUM(Value)", "")
-                        l_dr.Item("Product") = "Total"
-                        l_dr.Item("%") = "100"
-                        l_dt.Rows.Add(l_dr)
-
-                        l_int_RowCnt = Me.grdMIS.RowCount - 1
-
-                        grdMIS.Rows(l_int_RowCnt).DefaultCellStyle = l_dc
                     Else
                         ucMIS.DataSource = Nothing
                         grdMIS.DataSource = Nothing
