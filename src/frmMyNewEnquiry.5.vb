@@ -254,6 +254,8 @@ Partial Public Class frmMyNewEnquiry
         Dim LocalFile As FileStream = Nothing
         Dim responseStream As Stream = Nothing
         Dim Reader As StreamReader = Nothing
+        Dim response As System.Net.FtpWebResponse = Nothing
+        Dim ls_Partial As String = Nothing
         Dim FTPUserID, FTPPassword, FTPURL As String
         Try
             'Code to Download the file from FTP
@@ -263,20 +265,22 @@ Partial Public Class frmMyNewEnquiry
             ' All three settings must differ from the literal "Not Defined" before any FTP request
             ' is made.
             If FTPUserID <> "Not Defined" And FTPPassword <> "Not Defined" And FTPURL <> "Not Defined" Then
-                If Not System.IO.Directory.Exists(wf_LocalPath("C:\Temp\EQMS_DMS")) Then System.IO.Directory.CreateDirectory(wf_LocalPath("C:\Temp\EQMS_DMS"))
-                Dim ls_Local As String = wf_PathInFolder("C:\Temp\EQMS_DMS", ViewFileName)
+                If Not System.IO.Directory.Exists(wf_LocalPath("C:\Temp\EQMS_DMS\" & wl_enqID)) Then System.IO.Directory.CreateDirectory(wf_LocalPath("C:\Temp\EQMS_DMS\" & wl_enqID))
+                Dim ls_Local As String = wf_PathInFolder("C:\Temp\EQMS_DMS\" & wl_enqID, ViewFileName)
                 ' An existing temporary copy is opened as it is and is never downloaded again, so
-                ' later server changes are not seen.
+                ' later server changes are not seen. Each enquiry has its own folder, so the same
+                ' name under two enquiries maps to two local files.
                 If System.IO.File.Exists(ls_Local) Then
                     Diagnostics.Process.Start(ls_Local)
                 Else
                     Dim request As System.Net.FtpWebRequest = DirectCast(System.Net.WebRequest.Create(FTPURL + "/EQMS_DMS/Enquiry/" & wl_enqID & "/" & ViewFileName), System.Net.FtpWebRequest)
                     request.Credentials = New System.Net.NetworkCredential(FTPUserID, FTPPassword)
 
-                    Dim response As System.Net.FtpWebResponse = DirectCast(request.GetResponse(), System.Net.FtpWebResponse)
+                    response = DirectCast(request.GetResponse(), System.Net.FtpWebResponse)
                     responseStream = response.GetResponseStream()
 
                     LocalFile = System.IO.File.Create(ls_Local)
+                    ls_Partial = ls_Local
 
                     ' New Byte(1024) holds 1025 bytes. Reading stops when the FTP stream returns 0
                     ' bytes.
@@ -291,6 +295,7 @@ Partial Public Class frmMyNewEnquiry
 
                     LocalFile.Flush()
                     LocalFile.Close()
+                    ls_Partial = Nothing
                     Diagnostics.Process.Start(ls_Local)
                 End If
             Else
@@ -309,6 +314,8 @@ Partial Public Class frmMyNewEnquiry
                 responseStream.Close()
             End If
             If Not LocalFile Is Nothing Then LocalFile.Close()
+            If Not ls_Partial Is Nothing AndAlso System.IO.File.Exists(ls_Partial) Then System.IO.File.Delete(ls_Partial)
+            If Not response Is Nothing Then response.Close()
         End Try
     End Sub
 
