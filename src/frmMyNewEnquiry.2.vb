@@ -232,7 +232,7 @@ Partial Public Class frmMyNewEnquiry
                     " enqMoblie='" & ls_enqMobileNo & "'," & _
                     " enqEmail='" & ls_Email_Id & "'," & _
                     " enqWebsite='" & ls_enqWebsite & "'," & _
-                    " enqAmount=" & ldb_Amount & ",cusID=" & wl_cusID & " ,enqCustType_usrcID =" & IIf(IsNothing(cboCustType.SelectedValue) = True, 0, cboCustType.SelectedValue) & _
+                    " enqAmount=" & ldb_Amount.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",cusID=" & wl_cusID & " ,enqCustType_usrcID =" & IIf(IsNothing(cboCustType.SelectedValue) = True, 0, cboCustType.SelectedValue) & _
                        ",enqRegion_usrcID=" & IIf(IsNothing(cboRegion.SelectedValue) = True, 0, cboRegion.SelectedValue) & _
                     ",enqAttendedBy='" & txtAttendedBy.Text.Replace("'", "''") & "'" & _
                     " WHERE enqID = " & wl_enqID)
