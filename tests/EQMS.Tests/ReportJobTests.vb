@@ -229,6 +229,20 @@ Public Class ReportJobTests
                     Assert.Equal(900.0, CDbl(g.Rows(0).Cells("New Amount").Value))
                     Assert.Equal(1.0, CDbl(g.Rows(0).Cells("Lost Count").Value))
                     Assert.Equal(0.0, CDbl(g.Rows(0).Cells("Booked Count").Value))
+                    ' With <<All>> teams, a member of two of the leader's teams counts once.
+                    rep.cboTeam.SelectedIndex = rep.cboTeam.FindStringExact("<<All>>")
+                    Dim newCount As Func(Of Double) =
+                        Function()
+                            rep.btnShow.PerformClick()
+                            For i As Integer = 0 To g.Rows.Count - 1
+                                If CStr(g.Rows(i).Cells("Month").Value) = MonthName(Today.Month) & Today.Year Then Return CDbl(g.Rows(i).Cells("New Count").Value)
+                            Next
+                            Return 0
+                        End Function
+                    Dim before As Double = newCount()
+                    Dim team2 As Long = NewID("Team", "tID", "INSERT INTO Team(tName, empID, tCreatedDate, tIsActive) VALUES(?, 1, '2020-01-01', 1)", "RJ Team2 " & d.Stamp)
+                    wf_ExecuteStatement("INSERT INTO TeamEmployee(tID, empID) VALUES(?, ?)", team2, Scalar("SELECT empID FROM Employee WHERE empName = ?", d.Name & " emp"))
+                    Assert.Equal(before, newCount())
                     Assert.Empty(dlg.Seen)
                 End Using
                 Forget()
