@@ -228,9 +228,16 @@ Public Class EnquiryJobTests
                         Dim main As Form = OpenMainWindow()
                         Dim f As frmMyNewEnquiry = Open(Of frmMyNewEnquiry)(main, "tsmMyEnquiry")
                         Using dlg As New DialogAnswerer
+                            ' An enquiry retrieved before leaves none of its links behind.
+                            Dim linked As Integer = data.Enquiry("UT Linked " & s, 0)
+                            wf_ExecuteStatement("INSERT INTO EnquiryLink(enqID, elFileName, elDate, elType_usrcID, elRemarks, elFilePath) VALUES(?, 'a.txt', ?, 0, '', 'a.txt')", linked, Format(Today, "yyyy-MM-dd"))
+                            f.txtEnquiryNo.Text = CStr(linked)
+                            Invoke(f, "txtEnquiryNo_KeyPress", f.txtEnquiryNo, New KeyPressEventArgs(ChrW(Keys.Enter)))
+                            Assert.Equal(1, CType(Field(f, "odt_EnqLink"), DataTable).Rows.Count)
                             f.txtEnquiryNo.Text = CStr(enqID)
                             Invoke(f, "txtEnquiryNo_KeyPress", f.txtEnquiryNo, New KeyPressEventArgs(ChrW(Keys.Enter)))
                             Assert.Equal("UT Booked " & s, f.txtName.Text)
+                            Assert.Equal(0, CType(Field(f, "odt_EnqLink"), DataTable).Rows.Count)
                             Press(f, "btnDelete")
                             Assert.Contains(dlg.Seen, Function(t) t.Contains("already Booked/Lost/Cancelled"))
                         End Using
