@@ -61,11 +61,13 @@ Public Class FlowJobTests
                             CType(f, frmAssignEnquiryMoreDetail).btnClose.PerformClick()
                         End Sub
                     Dim a As frmAssgin = Open(Of frmAssgin)(main, "tsmOrg_AssignEnquiry")
-                    ' Search rebinds the grid: its columns come back under the query's names.
+                    ' Search rebinds the grid: its columns keep their headers and hidden ones.
                     a.ultragrpSearch.Expanded = True
                     a.txtCusName.Text = "FJ Assign " & s
                     a.btnSearch.PerformClick()
                     Assert.Equal(1, a.grdAssginEnquiry.Rows.Count)
+                    Assert.Equal("Enquiry No.", a.grdAssginEnquiry.Columns(1).HeaderText)
+                    Assert.False(a.grdAssginEnquiry.Columns(8).Visible)
                     Dim row As Integer = RowOf(a.grdAssginEnquiry, 1, enqID)
                     ClickRow(a, a.grdAssginEnquiry, "grdAssginEnquiry_CellClick", row)
                     Assert.Empty(dlg.Seen)
@@ -112,14 +114,20 @@ Public Class FlowJobTests
         TestSetup.RunOnUiThread(
             Sub()
                 Dim main As frmMainEnterprise = OpenMainWindow()
-                Dim enqID As Long = NewBooking("FJ ReOpen " & Stamp())
+                Dim s As String = Stamp()
+                Dim kept As Long = NewBooking("FJ Kept " & s)
+                Dim enqID As Long = NewBooking("FJ ReOpen " & s)
                 Using dlg As New TestSetup.DialogAnswerer
                     Dim r As frmReOpenEnquiry = Open(Of frmReOpenEnquiry)(main, "tsmOrg_ReOpenEnquiry")
+                    ' A row clicked first, then another enquiry found with Enter: Save takes the one found.
+                    ClickRow(r, r.grdEnquiry, "grdEnquiry_CellClick", RowOf(r.grdEnquiry, 0, kept))
                     r.txtEnquiryNo.Text = CStr(enqID)
-                    r.btnEnquiryNo.PerformClick()
+                    Invoke(r, "txtEnquiryNo_KeyPress", r.txtEnquiryNo, New KeyPressEventArgs(ChrW(Keys.Enter)))
+                    Assert.Equal("Enquiry No", r.grdEnquiry.Columns(0).HeaderText)
                     r.btnSave.PerformClick()
                     Assert.Contains(dlg.Seen, Function(t) t.Contains("Enquiry No. " & enqID & "  Is Re Open"))
                 End Using
+                Assert.Equal(1L, CLng(Scalar("SELECT enqStatus_syscID FROM Enquiry WHERE enqID = ?", kept)))
                 Assert.Equal(0L, CLng(Scalar("SELECT enqStatus_syscID FROM Enquiry WHERE enqID = ?", enqID)))
                 Assert.Equal(0.0, CDbl(Scalar("SELECT enqBookedAmount FROM Enquiry WHERE enqID = ?", enqID)))
                 Assert.Equal(0L, CLng(Scalar("SELECT COUNT(*) FROM OrderProduct WHERE enqID = ?", enqID)))
