@@ -119,6 +119,7 @@ Public Class MasterJobTests
                 End Using
                 Dim id As Integer = CInt(Scalar("SELECT empID FROM Employee WHERE empName = ?", "UT Emp " & s))
                 Assert.Equal(13, CInt(Scalar("SELECT profID FROM Employee WHERE empID = ?", id)))
+                Assert.Equal("ut" & s, CStr(Scalar("SELECT empLoginID FROM Employee WHERE empID = ?", id)))
                 Assert.True(CBool(Scalar("SELECT empIsActive FROM Employee WHERE empID = ?", id)))
                 Assert.Equal(teamID, CInt(Scalar("SELECT tID FROM AdhocTeam WHERE attReportingTo_EmpID = ?", id)))
                 ' The edition-4 licence type is none (0), where the code applies no user limit.
