@@ -574,10 +574,9 @@ Public Class frmReAssignEnquiry
            
             Select Case wl_ModID
                 Case 48
-                    ' Without DISTINCT, an employee on more than one of the leader's teams is
-                    ' listed once per team.
+                    ' DISTINCT lists an employee on more than one of the leader's teams once.
                     ls_Sql = "SELECT " & _
-                             "Employee.empID," & _
+                             "DISTINCT(Employee.empID)," & _
                              "empName " & _
                              " FROM (Employee " & _
                              " LEFT JOIN TeamEmployee ON Employee.empID = TeamEmployee.empID) " & _
