@@ -303,6 +303,7 @@ Partial Public Class frmEmployee
             ls_sql = " SELECT empID, empName, empAddress, empMobileNo, empEmail " & _
                       " FROM Employee ORDER BY empName"
             grdEmployee.DataSource = clsDataStore.Access.FillStatement(ls_sql)
+            wp_AddtableStyles()
             grdEmployee.ClearSelection()
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
