@@ -92,6 +92,7 @@ Partial Public Class frmEmployee
             Dim ldt_Resultset As DataTable
             ldt_Resultset = clsDataStore.Access.FillStatement(ls_SQL)
             grdEmployee.DataSource = ldt_Resultset
+            wp_AddtableStyles()
             ' The first row is not left selected after binding.
             grdEmployee.ClearSelection()
         Catch ex As Exception
