@@ -97,6 +97,7 @@ Public Class frmTeam
             lo_Tran.CommitTransaction()
             MsgBox("Record Saved !", MsgBoxStyle.Information, "EQMS")
             wp_Fill()
+            wp_AddTableStyles()
             wp_Clear()
         Catch ex As Exception
             lo_Tran.RollbackTransaction()
@@ -197,6 +198,7 @@ Public Class frmTeam
             lo_Tran.CommitTransaction()
             MsgBox("Record Saved !", MsgBoxStyle.Information, "EQMS")
             wp_Fill()
+            wp_AddTableStyles()
             wp_Clear()
         Catch ex As Exception
             lo_Tran.RollbackTransaction()
@@ -365,6 +367,7 @@ Public Class frmTeam
         Try
             Dim dt_Dept As DataTable = clsDataStore.Access.FillStatement(ls_SQL)
             grdTeam.DataSource = dt_Dept
+            wp_AddTableStyles()
             grdTeam.ClearSelection()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
@@ -628,6 +631,7 @@ Public Class frmTeam
             Me.Cursor = Cursors.WaitCursor
             ls_Sql = " SELECT Team.tID,Team.tName, Team.empID, Team.tCreatedDate,Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID order by team.tname "
             grdTeam.DataSource = clsDataStore.Access.FillStatement(ls_Sql)
+            wp_AddTableStyles()
             grdTeam.ClearSelection()
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
