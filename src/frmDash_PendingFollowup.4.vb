@@ -115,7 +115,7 @@ Partial Public Class frmDash_PendingFollowup
                         ' the Access result, so rounded fractions can be stored in it.
                         strSql = "SELECT iif(isnull(usrChild.usrcName)=true,' ',usrChild.usrcName)AS [Source Name], Count(Enquiry.enqID) AS [Count],cdbl(0)AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 0"
                     Case 4, 7
-                        strSql = "SELECT isnull(usrChild.usrcName,' ')AS [Source Name], Count(Enquiry.enqID) AS [Count],0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 0"
+                        strSql = "SELECT isnull(usrChild.usrcName,' ')AS [Source Name], Count(Enquiry.enqID) AS [Count],0.0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 0"
                 End Select
                 cb.BaseQuery = strSql
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
@@ -179,7 +179,7 @@ Partial Public Class frmDash_PendingFollowup
                 End If
                 strSql = String.Empty
                 cb = New ClsConditionBuilder
-                strSql = "SELECT  Product.prodName AS [Product Name], Count(EnquiryProduct.enqID) AS [Count],0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID = 0"
+                strSql = "SELECT  Product.prodName AS [Product Name], Count(EnquiryProduct.enqID) AS [Count],0.0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID = 0"
                 cb.BaseQuery = strSql
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 strSql = cb.GetQuery
@@ -234,7 +234,7 @@ Partial Public Class frmDash_PendingFollowup
                 End If
                 strSql = String.Empty
                 cb = New ClsConditionBuilder
-                strSql = "SELECT Product.prodName AS [Product Name], Sum(EnquiryProduct.epAmount) AS [Value], 0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID=0"
+                strSql = "SELECT Product.prodName AS [Product Name], Sum(EnquiryProduct.epAmount) AS [Value], 0.0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID=0"
                 cb.BaseQuery = strSql
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 strSql = cb.GetQuery
@@ -304,7 +304,7 @@ Partial Public Class frmDash_PendingFollowup
                         ' name. It is reached only by index here.
                         strSql = "SELECT iif(isnull(usrChild.usrcName)=true,' ',usrChild.usrcName),Count(Enquiry.enqID) AS [Count],cdbl(0) AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqRegion_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID=0"
                     Case 4, 7
-                        strSql = "SELECT isnull(usrChild.usrcName,' '),Count(Enquiry.enqID) AS [Count],0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqRegion_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID=0"
+                        strSql = "SELECT isnull(usrChild.usrcName,' '),Count(Enquiry.enqID) AS [Count],0.0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqRegion_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID=0"
                 End Select
 
                 cb.BaseQuery = strSql
@@ -380,7 +380,7 @@ Partial Public Class frmDash_PendingFollowup
                 cb.BaseQuery = SqlSub2
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub2 = cb.GetQuery
-                SqlSub2 = SqlSub2 + " And Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Enquiry.enqDate,Enquiry.EmpID) GROUP BY Date"
+                SqlSub2 = SqlSub2 + " And Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Enquiry.enqDate,Enquiry.EmpID) AS T GROUP BY Date"
                 ' SqlSub1 ends inside an open parenthesis and with UNION ALL. It only becomes
                 ' valid SQL once SqlSub2 adds the second SELECT, the closing parenthesis and the
                 ' outer GROUP BY Date, so the two halves must be joined in this order. The same
@@ -431,7 +431,7 @@ Partial Public Class frmDash_PendingFollowup
                 cb.BaseQuery = SqlSub2
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub2 = cb.GetQuery
-                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY usrChild.usrcName) GROUP BY Source"
+                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY usrChild.usrcName) AS T GROUP BY Source"
                 strSql = SqlSub1 + SqlSub2
                 clsDataStore.Access.FillStatement(strSql, dtSourceChart)
                 If dtSourceChart.Rows.Count > 0 Then
@@ -455,7 +455,7 @@ Partial Public Class frmDash_PendingFollowup
                         ' column is not carried through.
                         SqlSub1 = "SELECT SourceName AS [Source Name],Sum(Count1) AS [Count],cdbl(0) AS [%] FROM ( SELECT iif(isnull(usrChild.usrcName)=true,' ',usrChild.usrcName)AS [SourceName], Count(Enquiry.enqID) AS [Count1],0.0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 0"
                     Case 4, 7
-                        SqlSub1 = "SELECT SourceName AS [Source Name],Sum(Count1) AS [Count],0 AS [%] FROM ( SELECT isnull(usrChild.usrcName,' ')AS [SourceName], Count(Enquiry.enqID) AS [Count1],0.0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 0"
+                        SqlSub1 = "SELECT SourceName AS [Source Name],Sum(Count1) AS [Count],0.0 AS [%] FROM ( SELECT isnull(usrChild.usrcName,' ')AS [SourceName], Count(Enquiry.enqID) AS [Count1],0.0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqSource_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID = 0"
 
                 End Select
 
@@ -477,7 +477,7 @@ Partial Public Class frmDash_PendingFollowup
                 cb.BaseQuery = SqlSub2
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub2 = cb.GetQuery
-                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY usrChild.usrcName) GROUP BY SourceName"
+                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY usrChild.usrcName) AS T GROUP BY SourceName"
 
                 strSql = SqlSub1 + SqlSub2
 
@@ -537,7 +537,7 @@ Partial Public Class frmDash_PendingFollowup
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub2 = cb.GetQuery
 
-                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Product.prodName) GROUP BY ProductName"
+                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Product.prodName) AS T GROUP BY ProductName"
                 strSql = SqlSub1 + SqlSub2
                 clsDataStore.Access.FillStatement(strSql, dtProductCountChart)
                 If dtProductCountChart.Rows.Count > 0 Then
@@ -558,7 +558,7 @@ Partial Public Class frmDash_PendingFollowup
 
                 ' The outer columns keep the order name, Count, % because the grid and Compute
                 ' below depend on that order and on the alias Count.
-                SqlSub1 = "SELECT ProductName AS [Product Name],SUM(Count1) AS [Count],0 AS [%] FROM ( SELECT  Product.prodName AS [ProductName], Count(EnquiryProduct.enqID) AS [Count1],0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID = 0"
+                SqlSub1 = "SELECT ProductName AS [Product Name],SUM(Count1) AS [Count],0.0 AS [%] FROM ( SELECT  Product.prodName AS [ProductName], Count(EnquiryProduct.enqID) AS [Count1],0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID = 0"
 
                 cb.BaseQuery = SqlSub1
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
@@ -572,7 +572,7 @@ Partial Public Class frmDash_PendingFollowup
                 cb.BaseQuery = SqlSub2
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub2 = cb.GetQuery
-                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Product.prodName) GROUP BY ProductName"
+                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Product.prodName) AS T GROUP BY ProductName"
 
                 strSql = SqlSub1 + SqlSub2
                 clsDataStore.Access.FillStatement(strSql, dtProductCount)
@@ -627,7 +627,7 @@ Partial Public Class frmDash_PendingFollowup
                 cb.BaseQuery = SqlSub2
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub2 = cb.GetQuery
-                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")  GROUP BY Product.prodName) GROUP BY ProductName"
+                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN (SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ")  GROUP BY Product.prodName) AS T GROUP BY ProductName"
 
                 strSql = SqlSub1 + SqlSub2
 
@@ -653,11 +653,11 @@ Partial Public Class frmDash_PendingFollowup
 
                 cb = New ClsConditionBuilder
 
-                SqlSub1 = " SELECT ProductName AS [Product Name],SUM(Value1) AS [Value],0 AS [%] FROM(  SELECT Product.prodName AS [ProductName], Sum(EnquiryProduct.epAmount) AS [Value1], 0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID=0"
+                SqlSub1 = " SELECT ProductName AS [Product Name],SUM(Value1) AS [Value],0.0 AS [%] FROM(  SELECT Product.prodName AS [ProductName], Sum(EnquiryProduct.epAmount) AS [Value1], 0 AS [%] FROM (EnquiryProduct LEFT JOIN Enquiry ON EnquiryProduct.enqID = Enquiry.enqID)  LEFT JOIN Product ON EnquiryProduct.prodID = Product.prodID WHERE Enquiry.enqStatus_syscID=0"
                 cb.BaseQuery = SqlSub1
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub1 = cb.GetQuery
-                SqlSub1 = SqlSub1 + " AND Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") GROUP BY Product.prodName UNION "
+                SqlSub1 = SqlSub1 + " AND Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") GROUP BY Product.prodName UNION ALL"
 
                 cb = New ClsConditionBuilder
 
@@ -666,7 +666,7 @@ Partial Public Class frmDash_PendingFollowup
                 cb.BaseQuery = SqlSub2
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub2 = cb.GetQuery
-                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Product.prodName) GROUP BY ProductName"
+                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY Product.prodName) AS T GROUP BY ProductName"
 
                 strSql = SqlSub1 + SqlSub2
 
@@ -720,7 +720,7 @@ Partial Public Class frmDash_PendingFollowup
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub1 = cb.GetQuery
 
-                SqlSub1 = SqlSub1 + " AND Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") GROUP BY usrChild.usrcName UNION "
+                SqlSub1 = SqlSub1 + " AND Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") GROUP BY usrChild.usrcName UNION ALL"
 
                 cb = New ClsConditionBuilder
 
@@ -737,7 +737,7 @@ Partial Public Class frmDash_PendingFollowup
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub2 = cb.GetQuery
 
-                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY usrChild.usrcName) GROUP BY Region"
+                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY usrChild.usrcName) AS T GROUP BY Region"
 
                 strSql = SqlSub1 + SqlSub2
 
@@ -762,14 +762,14 @@ Partial Public Class frmDash_PendingFollowup
                     Case 1, 2, 3, 6
                         SqlSub1 = "SELECT  Region,SUM(CountOfenqID)AS [Value],cdbl(0) AS [%] FROM ( SELECT iif(isnull(usrChild.usrcName)=true,' ',usrChild.usrcName) AS [Region], Count(Enquiry.enqID) AS CountOfenqID,0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqRegion_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID=0"
                     Case 4, 7
-                        SqlSub1 = "SELECT  Region,SUM(CountOfenqID)AS [Value],0 AS [%] FROM ( SELECT isnull(usrChild.usrcName,' ') AS [Region], Count(Enquiry.enqID) AS CountOfenqID,0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqRegion_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID=0"
+                        SqlSub1 = "SELECT  Region,SUM(CountOfenqID)AS [Value],0.0 AS [%] FROM ( SELECT isnull(usrChild.usrcName,' ') AS [Region], Count(Enquiry.enqID) AS CountOfenqID,0 AS [%] FROM Enquiry LEFT JOIN usrChild ON Enquiry.enqRegion_usrcID = usrChild.usrcID WHERE Enquiry.enqStatus_syscID=0"
 
                 End Select
 
                 cb.BaseQuery = SqlSub1
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub1 = cb.GetQuery
-                SqlSub1 = SqlSub1 + " AND Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") GROUP BY usrChild.usrcName UNION "
+                SqlSub1 = SqlSub1 + " AND Enquiry.empID IN(SELECT empID FROM TeamEmployee WHERE TID =" & wl_TeamID & ") GROUP BY usrChild.usrcName UNION ALL"
 
                 cb = New ClsConditionBuilder
 
@@ -785,7 +785,7 @@ Partial Public Class frmDash_PendingFollowup
                 cb.BaseQuery = SqlSub2
                 cb.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.Less_Than_Equal_To, ClsConditionBuilder.DataType.String, Now.Date, , True)
                 SqlSub2 = cb.GetQuery
-                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY usrChild.usrcName)  GROUP BY Region"
+                SqlSub2 = SqlSub2 + " AND Enquiry.empID IN(SELECT empID FROM Team WHERE TID  =" & wl_TeamID & ") GROUP BY usrChild.usrcName) AS T GROUP BY Region"
                 strSql = SqlSub1 + SqlSub2
 
                 clsDataStore.Access.FillStatement(strSql, dtGridRegion)
@@ -832,6 +832,7 @@ Partial Public Class frmDash_PendingFollowup
             dtProductValueChart.Clear()
             dtProductValue.Clear()
             dtGridRegion.Clear()
+            dtRegion.Clear()
             dtPendingEnq1.Clear()
         End Try
 

@@ -132,6 +132,8 @@ Partial Public Class frmEmployee
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "EQMS")
+        Finally
+            Me.Cursor = Cursors.Arrow
         End Try
     End Sub
 #End Region
@@ -301,6 +303,7 @@ Partial Public Class frmEmployee
             ls_sql = " SELECT empID, empName, empAddress, empMobileNo, empEmail " & _
                       " FROM Employee ORDER BY empName"
             grdEmployee.DataSource = clsDataStore.Access.FillStatement(ls_sql)
+            wp_AddtableStyles()
             grdEmployee.ClearSelection()
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception

@@ -285,15 +285,15 @@ Partial Public Class frmEnquiryHistory
                     If ls_str = "" Then
                         ' The first half takes enquiries owned by members of teams headed by the
                         ' signed-in employee. The second half takes that employee's own enquiries.
-                        ls_Query = "SELECT enqID,enqDate," & ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & " as enqtime,CusID,enqName, Employee.empName,enqContactPerson,enqAddress,enqmoblie,enqemail  FROM ((Enquiry  LEFT JOIN Employee ON Employee.empID = Enquiry.empID) LEFT JOIN TeamEmployee ON Enquiry.empID = TeamEmployee.empID)  LEFT JOIN Team ON Team.tID = TeamEmployee.tID  WHERE Team.empID = " & gl_EmpID & " UNION ALL  SELECT enqID,enqDate," & ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & " as enqtime,CusID,enqName, Employee.empName,enqContactPerson,enqAddress,enqmoblie,enqemail  FROM Enquiry LEFT JOIN Employee ON Employee.empID = Enquiry.empID  WHERE Enquiry.empID = " & gl_EmpID & ""
+                        ls_Query = "SELECT enqID,enqDate," & ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & " as enqtime,CusID,enqName, Employee.empName,enqContactPerson,enqAddress,enqmoblie,enqemail  FROM ((Enquiry  LEFT JOIN Employee ON Employee.empID = Enquiry.empID) LEFT JOIN TeamEmployee ON Enquiry.empID = TeamEmployee.empID)  LEFT JOIN Team ON Team.tID = TeamEmployee.tID  WHERE Team.empID = " & gl_EmpID & " UNION  SELECT enqID,enqDate," & ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & " as enqtime,CusID,enqName, Employee.empName,enqContactPerson,enqAddress,enqmoblie,enqemail  FROM Enquiry LEFT JOIN Employee ON Employee.empID = Enquiry.empID  WHERE Enquiry.empID = " & gl_EmpID & ""
                     Else
                         ' The same condition string goes into both halves of the union, so both
                         ' sets are filtered alike.
-                        ls_Query = "SELECT enqID,enqDate," & ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & " as enqtime,CusID,enqName, Employee.empName,enqContactPerson,enqAddress,enqmoblie,enqemail  FROM ((Enquiry  LEFT JOIN Employee ON Employee.empID = Enquiry.empID) LEFT JOIN TeamEmployee ON Enquiry.empID = TeamEmployee.empID)  LEFT JOIN Team ON Team.tID = TeamEmployee.tID  WHERE Team.empID = " & gl_EmpID & " AND " & ls_str & " UNION ALL  SELECT enqID,enqDate," & ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & " as enqtime,CusID,enqName, Employee.empName,enqContactPerson,enqAddress,enqmoblie,enqemail  FROM Enquiry LEFT JOIN Employee ON Employee.empID = Enquiry.empID  WHERE Enquiry.empID = " & gl_EmpID & " AND " & ls_str & ""
+                        ls_Query = "SELECT enqID,enqDate," & ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & " as enqtime,CusID,enqName, Employee.empName,enqContactPerson,enqAddress,enqmoblie,enqemail  FROM ((Enquiry  LEFT JOIN Employee ON Employee.empID = Enquiry.empID) LEFT JOIN TeamEmployee ON Enquiry.empID = TeamEmployee.empID)  LEFT JOIN Team ON Team.tID = TeamEmployee.tID  WHERE Team.empID = " & gl_EmpID & " AND " & ls_str & " UNION  SELECT enqID,enqDate," & ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & " as enqtime,CusID,enqName, Employee.empName,enqContactPerson,enqAddress,enqmoblie,enqemail  FROM Enquiry LEFT JOIN Employee ON Employee.empID = Enquiry.empID  WHERE Enquiry.empID = " & gl_EmpID & " AND " & ls_str & ""
                     End If
                     ' The ORDER BY sits after the whole union, so the combined list is sorted
                     ' newest enquiry ID first.
-                    ls_Query &= " ORDER BY Enquiry.enqID DESC"
+                    ls_Query &= " ORDER BY enqID DESC"
                     wp_FillSearchData(ls_Query)
                 Case Else
                     ' For modules 41 and 34 the builder result already holds the full SELECT. Only
@@ -320,7 +320,7 @@ Partial Public Class frmEnquiryHistory
                 Case 34
                     ls_str = "SELECT enqID,enqDate," & ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & " as enqtime, CusID,enqName,Employee.empName, enqContactPerson,enqAddress,enqmoblie,enqemail  FROM Enquiry LEFT JOIN Employee ON Employee.empID = Enquiry.empID  ORDER BY enqID desc"
                 Case 52
-                    ls_str = "SELECT enqID,enqDate," & ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & " as enqtime,CusID,enqName, Employee.empName,enqContactPerson,enqAddress,enqmoblie,enqemail  FROM ((Enquiry  LEFT JOIN Employee ON Employee.empID = Enquiry.empID)  LEFT JOIN TeamEmployee ON Enquiry.empID = TeamEmployee.empID)  LEFT JOIN Team ON Team.tID = TeamEmployee.tID  WHERE Team.empID = " & gl_EmpID & " UNION ALL  SELECT enqID,enqDate," & ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & " as enqtime,CusID,enqName, Employee.empName,enqContactPerson,enqAddress,enqmoblie,enqemail  FROM Enquiry  LEFT JOIN Employee ON Employee.empID = Enquiry.empID  WHERE Enquiry.empID = " & gl_EmpID & " ORDER BY EnqID DESC"
+                    ls_str = "SELECT enqID,enqDate," & ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & " as enqtime,CusID,enqName, Employee.empName,enqContactPerson,enqAddress,enqmoblie,enqemail  FROM ((Enquiry  LEFT JOIN Employee ON Employee.empID = Enquiry.empID)  LEFT JOIN TeamEmployee ON Enquiry.empID = TeamEmployee.empID)  LEFT JOIN Team ON Team.tID = TeamEmployee.tID  WHERE Team.empID = " & gl_EmpID & " UNION  SELECT enqID,enqDate," & ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & " as enqtime,CusID,enqName, Employee.empName,enqContactPerson,enqAddress,enqmoblie,enqemail  FROM Enquiry  LEFT JOIN Employee ON Employee.empID = Enquiry.empID  WHERE Enquiry.empID = " & gl_EmpID & " ORDER BY EnqID DESC"
 
             End Select
             ' Show All ignores every search field and any error marks left on them. It lists the
@@ -329,6 +329,8 @@ Partial Public Class frmEnquiryHistory
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+        Finally
+            Me.Cursor = Cursors.Arrow
         End Try
     End Sub
 

@@ -224,7 +224,7 @@ Partial Public Class frmMain
     End Function
     ''' <summary>
     ''' Replaces the document store with the contents of a .bup archive the user picks. The existing
-    ''' folder is removed first, so files that are not in the archive do not survive the restore.
+    ''' folder is removed and replaced, so files that are not in the archive do not survive the restore.
     ''' </summary>
     Private Sub wp_DMS_Restore()
         Try
@@ -243,13 +243,15 @@ Partial Public Class frmMain
             Dim zh As KellermanSoftware.SharpZipWrapper.ZipHelper
             zh = New KellermanSoftware.SharpZipWrapper.ZipHelper
             Dim strZipfilename As String = open.FileName
-            ' Directory.Delete with recursive True removes the folder and everything in it. If the
-            ' folder does not exist it throws, and the outer Catch shows the error before anything
-            ' is extracted.
-            Directory.Delete(DMSPath & "\EQMS_DMS", True)
-            ' The folder is recreated empty so that extraction has a target directory.
-            Directory.CreateDirectory(DMSPath & "\EQMS_DMS")
-            zh.ExtractFilesFromZip(strZipfilename, DMSPath & "\EQMS_DMS", "")
+            ' The archive is extracted into a separate folder first, so the existing documents
+            ' are only removed once extraction has succeeded.
+            Dim tmpRestoreDir As String = DMSPath & "\EQMS_DMS_Restore"
+            If Directory.Exists(tmpRestoreDir) Then Directory.Delete(tmpRestoreDir, True)
+            Directory.CreateDirectory(tmpRestoreDir)
+            zh.ExtractFilesFromZip(strZipfilename, tmpRestoreDir, "")
+            ' Directory.Delete with recursive True removes the folder and everything in it.
+            If Directory.Exists(DMSPath & "\EQMS_DMS") Then Directory.Delete(DMSPath & "\EQMS_DMS", True)
+            Directory.Move(tmpRestoreDir, DMSPath & "\EQMS_DMS")
             MsgBox("File restoration successful. ", MsgBoxStyle.Information, "Restoration Successful")
             Try
                 zh = Nothing
@@ -369,7 +371,7 @@ Partial Public Class frmMain
             tsmOrg_ReAssignEnquiry.Enabled = False
             tsmOrg_ReOpenEnquiry.Enabled = False
             tsmPromotionCampaign.Enabled = False
-            tsmQuotation.Enabled = False
+            tsmiQuotation.Enabled = False
             tsmColdCall.Enabled = False
             tsmMyTeamEnquiry.Enabled = False
             tsmOrg_Upload_Product.Enabled = False
@@ -391,6 +393,23 @@ Partial Public Class frmMain
             tsmOrg_SMS.Enabled = False
             tsmOrg_Email.Enabled = False
             tsmiforcelogout.Enabled = False
+            tsmOrg_ControlPanel.Enabled = False
+            tsmOrg_UpgradeDataVersion.Enabled = False
+            tsmOrg_Report.Enabled = False
+            tsmMy_ReportsMain.Enabled = False
+            tsmiMyMonthlyReport.Enabled = False
+            tsmiTeamMonthlyReport.Enabled = False
+            tsmiOrgMonthlyReport.Enabled = False
+            tsmOrg_MIS.Enabled = False
+            tsmMy_MIS.Enabled = False
+            tsmTM_Closure.Enabled = False
+            tsmTM_AssignEnquiry.Enabled = False
+            tsmTM_ReAssignEnquiry.Enabled = False
+            tsmTM_ReOpenEnquiry.Enabled = False
+            tsmTM_TeamReport.Enabled = False
+            tsmTM_TeamMIS.Enabled = False
+            tsmTM_EnquiryHistory.Enabled = False
+            tsmiTMRepDashboard.Enabled = False
 
             ' One row per module is expected. If a module appears more than once, the last row
             ' read decides the item's state.

@@ -187,7 +187,7 @@ Partial Public Class frmMainEnterprise
 
             ' The attachment folder is deleted with everything under it and then recreated empty,
             ' so the folder still exists for later attachment saves.
-            Directory.Delete(DMSPath & "\EQMS_DMS", True)
+            If Directory.Exists(DMSPath & "\EQMS_DMS") Then Directory.Delete(DMSPath & "\EQMS_DMS", True)
             Directory.CreateDirectory(DMSPath & "\EQMS_DMS")
 
             MsgBox("Database Zapped Successfully.", MsgBoxStyle.Information, "Database Maintainence Complete")
@@ -232,7 +232,7 @@ Partial Public Class frmMainEnterprise
                 cBuilder.Add("Enquiry.empID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, gl_EmpID, , True)
                 cBuilder.Add("Enquiry.enqStatus_syscID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, 0, , True)
 
-                ls_Sql = cBuilder.GetQuery
+                ls_Sql = cBuilder.GetQuery & " ORDER BY Enquiry.enqRemindOn"
                 ldt_remind = Access.GetSingleValue(ls_Sql)
                 ' ld_Now holds today's date with the time cut to whole minutes, so the wait is
                 ' counted from the start of the current minute. For example, a reminder at
@@ -460,9 +460,10 @@ Partial Public Class frmMainEnterprise
     ''' string as no folder chosen.
     ''' </summary>
     Private Function wp_ShowBackupDialog() As String
-        Dim dlgFolderPath As New FolderBrowserDialog()
-        dlgFolderPath.ShowDialog()
-        Return dlgFolderPath.SelectedPath
+        Using dlgFolderPath As New FolderBrowserDialog()
+            dlgFolderPath.ShowDialog()
+            Return dlgFolderPath.SelectedPath
+        End Using
     End Function
 
     Private Sub wp_ProcessInfo(ByVal ProcessName As String)

@@ -338,9 +338,9 @@ Partial Public Class frmMainEnterprise
                 wp_CreateDirectory(BackupPath)
             End If
             DB = modConnection.wf_ReadINI_SQLDBName()
-            ' The file name is the database name, then the date, then the time with a 12-hour hour
+            ' The file name is the database name, then the date, then the time with a 24-hour hour
             ' field.
-            BackupFile = BackupPath & "\" & DB & "_" & Format(Now, "yyyyMMMdd_hhmmss") & ".bak"
+            BackupFile = BackupPath & "\" & DB & "_" & Format(Now, "yyyyMMMdd_HHmmss") & ".bak"
             ' A "]" in the database name is doubled inside the bracketed identifier, and a "'" is
             ' doubled inside the N'' literals, so each name stays one token. NOINIT appends to an
             ' existing file instead of overwriting it, and STATS = 10 reports progress every ten
@@ -349,12 +349,13 @@ Partial Public Class frmMainEnterprise
             clsDataStore.Access.UpdateStatement(str_Qry)
             MsgBox("Backup done Successfully ! " & vbNewLine & "File Name: " & BackupFile, MsgBoxStyle.Information, "Backup Successful")
         Catch ex As Exception
-            ' Error number 5 is shown as a backup that can only be taken from the server. Any
-            ' other failure shows only its number.
+            ' Error number 5, which a failed BACKUP statement gives, is shown as a backup that can
+            ' only be taken from the server, followed by the server's own message. Any other
+            ' failure shows its own message.
             If Err.Number = 5 Then
-                MsgBox("Data backup failed Backup can be taken only from server ", MsgBoxStyle.Critical, gc_ApplicationName)
+                MsgBox("Data backup failed Backup can be taken only from server " & vbNewLine & ex.Message, MsgBoxStyle.Critical, gc_ApplicationName)
             Else
-                MsgBox("errornumber" & Err.Number, MsgBoxStyle.Critical)
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
             End If
         End Try
     End Sub

@@ -384,7 +384,7 @@ Partial Public Class frmMainProfessional
             stript = wf_ReadINI_SQLDBName()
             ' Gives every file its own timestamp, such as "2024Mar05_101530", so NOINIT only ever
             ' appends to a new file.
-            strStamp = Format(Now(), "yyyyMMMdd_hhmmss")
+            strStamp = Format(Now(), "yyyyMMMdd_HHmmss")
             ' The database name appears in three places, each escaped for its context. "]" is
             ' doubled inside the [ ] identifier, and "'" is doubled inside the two N'...'
             ' literals.
@@ -394,12 +394,12 @@ Partial Public Class frmMainProfessional
             MsgBox("Backup done Successfully ! " & vbCrLf & _
                       "File Name: " & BackupPath & "\" & stript & "_" & strStamp & ".bak", MsgBoxStyle.Information, "Backup Successful")
         Catch ex As Exception
-            ' Err.Number 5 is reported as a server-only failure. Every other error only shows its
-            ' number.
+            ' Err.Number 5, which a failed BACKUP statement gives, is reported as a server-only
+            ' failure, followed by the server's own message. Every other error shows its message.
             If Err.Number = 5 Then
-                MsgBox("Data backup failed Backup can be taken only from server ", MsgBoxStyle.Critical, "EQMS")
+                MsgBox("Data backup failed Backup can be taken only from server " & vbCrLf & ex.Message, MsgBoxStyle.Critical, "EQMS")
             Else
-                MsgBox("errornumber" & Err.Number, MsgBoxStyle.Critical)
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
             End If
         End Try
     End Sub
@@ -551,7 +551,7 @@ Partial Public Class frmMainProfessional
                 lm_clsCondCollection.Add("Enquiry.enqIsReminderNeeded", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.BooleanType, True, Nothing, True)
                 lm_clsCondCollection.Add("Enquiry.empID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, gl_EmpID, Nothing, True)
                 lm_clsCondCollection.Add("Enquiry.enqStatus_syscID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, 0, Nothing, True)
-                lm_secondsdiff = DateDiff(DateInterval.Second, lm_ToDayDate, CDate(clsDataStore.Access.GetSingleValue(lm_clsCondCollection.GetQuery())))
+                lm_secondsdiff = DateDiff(DateInterval.Second, lm_ToDayDate, CDate(clsDataStore.Access.GetSingleValue(lm_clsCondCollection.GetQuery() & " ORDER BY Enquiry.enqRemindOn")))
                 If lm_secondsdiff <= 0 Then
                     tmrReminder.Interval = 2 * 60 * 60 * 1000 '2hours
                 Else

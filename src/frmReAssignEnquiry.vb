@@ -460,6 +460,7 @@ Public Class frmReAssignEnquiry
                     ' The reassigned enquiries no longer belong to the From employee, so the
                     ' refill drops them.
                     wp_FillGrdEnquiry()
+                    wp_AddTableStyles()
                     wp_CheckRightsOnLoad()
                     If cboEmployeeTo.Items.Count > 0 Then
                         cboEmployeeTo.SelectedIndex = 0
@@ -573,10 +574,9 @@ Public Class frmReAssignEnquiry
            
             Select Case wl_ModID
                 Case 48
-                    ' Without DISTINCT, an employee on more than one of the leader's teams is
-                    ' listed once per team.
+                    ' DISTINCT lists an employee on more than one of the leader's teams once.
                     ls_Sql = "SELECT " & _
-                             "Employee.empID," & _
+                             "DISTINCT(Employee.empID)," & _
                              "empName " & _
                              " FROM (Employee " & _
                              " LEFT JOIN TeamEmployee ON Employee.empID = TeamEmployee.empID) " & _

@@ -97,9 +97,11 @@ Public Class frmTeam
             lo_Tran.CommitTransaction()
             MsgBox("Record Saved !", MsgBoxStyle.Information, "EQMS")
             wp_Fill()
+            wp_AddTableStyles()
             wp_Clear()
         Catch ex As Exception
             lo_Tran.RollbackTransaction()
+            wl_TeamID = 0
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
     End Sub
@@ -196,6 +198,7 @@ Public Class frmTeam
             lo_Tran.CommitTransaction()
             MsgBox("Record Saved !", MsgBoxStyle.Information, "EQMS")
             wp_Fill()
+            wp_AddTableStyles()
             wp_Clear()
         Catch ex As Exception
             lo_Tran.RollbackTransaction()
@@ -267,6 +270,7 @@ Public Class frmTeam
 
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
     End Sub
@@ -338,8 +342,8 @@ Public Class frmTeam
             odt_TeamMembers.Columns.Item("empID").DefaultValue = 0
 
             odt_TeamMembers.Columns.Add().ColumnName = "empName"
-            odt_TeamMembers.Columns.Item("empID").DataType = GetType(String)
-            odt_TeamMembers.Columns.Item("empID").DefaultValue = ""
+            odt_TeamMembers.Columns.Item("empName").DataType = GetType(String)
+            odt_TeamMembers.Columns.Item("empName").DefaultValue = ""
 
             odt_TeamMembers.Columns.Add().ColumnName = "IsDeleted"
             odt_TeamMembers.Columns.Item("IsDeleted").DataType = GetType(Boolean)
@@ -363,6 +367,7 @@ Public Class frmTeam
         Try
             Dim dt_Dept As DataTable = clsDataStore.Access.FillStatement(ls_SQL)
             grdTeam.DataSource = dt_Dept
+            wp_AddTableStyles()
             grdTeam.ClearSelection()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
@@ -626,6 +631,7 @@ Public Class frmTeam
             Me.Cursor = Cursors.WaitCursor
             ls_Sql = " SELECT Team.tID,Team.tName, Team.empID, Team.tCreatedDate,Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID order by team.tname "
             grdTeam.DataSource = clsDataStore.Access.FillStatement(ls_Sql)
+            wp_AddTableStyles()
             grdTeam.ClearSelection()
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception

@@ -77,6 +77,7 @@ Public Class EnquiryJobTests
                                     shownBefore = d.cboRemindBefore.SelectedValue
                                     d.cboFupType.SelectedValue = data.VisitType
                                     d.txtFupRemarks.Text = "demo booked"
+                                    d.txtNextFupRemarks.Text = "Ivy's visit"
                                     d.btnSave.PerformClick()
                                 End Sub)
                             fu.btnFupEdit.PerformClick()
@@ -86,6 +87,8 @@ Public Class EnquiryJobTests
                             Assert.Equal(CInt(RemindBefore.OneHour), CInt(shownBefore))
                             Assert.Equal(data.VisitType, CInt(Scalar("SELECT fupType_usrcID FROM Followup WHERE fupID = ?", fupID)))
                             Assert.Equal("demo booked", Scalar("SELECT fupRemarks FROM Followup WHERE fupID = ?", fupID))
+                            ' The list shows the next remarks as typed, not as escaped for SQL.
+                            Assert.Equal("Ivy's visit", CStr(ObjectForm.dt_followup.Rows.Find(enqID)("Next Followup Remarks")))
 
                             ' The grid's context menu: enquiry type, closure date, attachment, link.
                             ClickRow(fu, fu.grdEnquiry, "grdEnquiry_CellClick", enqID)
@@ -174,6 +177,14 @@ Public Class EnquiryJobTests
                                         Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM Enquiry")))
                                         Assert.Equal("Enter a Name", CType(Field(f, "ErrNewEnquiry"), ErrorProvider).GetError(Box(f, "txtName")))
 
+                                        ' A list of e-mail addresses with a bad one after a good one is refused and marked.
+                                        Box(f, "txtName").Text = "UT Mail " & s
+                                        Box(f, "txtEmailId").Text = "ivy@example.test, bob@example"
+                                        Press(f, "btnSave")
+                                        Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM Enquiry")))
+                                        Assert.Equal("Please enter valid emailId", CType(Field(f, "ErrNewEnquiry"), ErrorProvider).GetError(Box(f, "txtEmailId")))
+                                        Box(f, "txtEmailId").Text = ""
+
                                         ' A product line needs a product: Ok keeps the dialog open, no line is added.
                                         Dim stayed As Boolean = False
                                         Drive(Of frmEnquiryProductDetail)(dlg,
@@ -217,9 +228,16 @@ Public Class EnquiryJobTests
                         Dim main As Form = OpenMainWindow()
                         Dim f As frmMyNewEnquiry = Open(Of frmMyNewEnquiry)(main, "tsmMyEnquiry")
                         Using dlg As New DialogAnswerer
+                            ' An enquiry retrieved before leaves none of its links behind.
+                            Dim linked As Integer = data.Enquiry("UT Linked " & s, 0)
+                            wf_ExecuteStatement("INSERT INTO EnquiryLink(enqID, elFileName, elDate, elType_usrcID, elRemarks, elFilePath) VALUES(?, 'a.txt', ?, 0, '', 'a.txt')", linked, Format(Today, "yyyy-MM-dd"))
+                            f.txtEnquiryNo.Text = CStr(linked)
+                            Invoke(f, "txtEnquiryNo_KeyPress", f.txtEnquiryNo, New KeyPressEventArgs(ChrW(Keys.Enter)))
+                            Assert.Equal(1, CType(Field(f, "odt_EnqLink"), DataTable).Rows.Count)
                             f.txtEnquiryNo.Text = CStr(enqID)
                             Invoke(f, "txtEnquiryNo_KeyPress", f.txtEnquiryNo, New KeyPressEventArgs(ChrW(Keys.Enter)))
                             Assert.Equal("UT Booked " & s, f.txtName.Text)
+                            Assert.Equal(0, CType(Field(f, "odt_EnqLink"), DataTable).Rows.Count)
                             Press(f, "btnDelete")
                             Assert.Contains(dlg.Seen, Function(t) t.Contains("already Booked/Lost/Cancelled"))
                         End Using
@@ -240,6 +258,7 @@ Public Class EnquiryJobTests
                         RunOnUiThread(
                             Sub()
                                 Dim plain As Integer = data.Enquiry("UT Plain " & s, 0)
+                                wf_ExecuteStatement("INSERT INTO EnquiryLink (enqID, elFileName, elFilePath, elDate) VALUES (?, ?, ?, ?)", plain, "site", "http://www.example.test/site", Today)
                                 ' A file no attachment row names keeps the enquiry's DMS folder from going.
                                 Dim stray As Integer = data.Enquiry("UT Stray " & s, 0)
                                 Directory.CreateDirectory(Path.GetDirectoryName(data.DmsFile(stray, "stray.txt")))
@@ -248,6 +267,14 @@ Public Class EnquiryJobTests
                                 Dim f As frmNewEnquiry = Open(Of frmNewEnquiry)(main, "tsmOrg_Enquiry")
                                 Using dlg As New DialogAnswerer
                                     Press(f, "btnSerach")
+                                    ClickRow(f, f.grdNewEnquiry, "grdNewEnquiry_CellClick", plain)
+                                    ' A number typed with Enter loads that enquiry alone, also one stored without a name.
+                                    wf_ExecuteStatement("UPDATE Enquiry SET enqName = NULL WHERE enqID = ?", stray)
+                                    f.txtEnquiryNo.Text = CStr(stray)
+                                    Invoke(f, "txtEnquiryNo_KeyPress", f.txtEnquiryNo, New KeyPressEventArgs(ChrW(Keys.Enter)))
+                                    wf_ExecuteStatement("UPDATE Enquiry SET enqName = ? WHERE enqID = ?", "UT Stray " & s, stray)
+                                    Assert.DoesNotContain(dlg.Seen, Function(t) t.StartsWith("MessageBoxForm: EQMS"))
+                                    Assert.Equal(0, CType(Field(f, "odt_EnqLink"), DataTable).Rows.Count)
                                     ClickRow(f, f.grdNewEnquiry, "grdNewEnquiry_CellClick", plain)
                                     Press(f, "btnDelete")
                                     Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM Enquiry WHERE enqID = ?", plain)))
