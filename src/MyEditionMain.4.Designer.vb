@@ -1,4 +1,0 @@
-Partial Class MyEditionMain
-    Inherits System.Windows.Forms.Form
-
-End Class
