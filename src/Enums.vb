@@ -1,5 +1,5 @@
 ' Global enums the screens use unqualified. Module ids are ProfileRights.modID (1-63) from the
-' Select Case in frmMainEnterprise.3.vb; screen modes are the same ids the forms test as literals;
+' Select Case in frmMainEnterprise.ViewRightsAndMyMenus.vb; screen modes are the same ids the forms test as literals;
 ' edition and licence values are lg_Edition (1 Basic, 2 Standard, 3 Professional, 4 Enterprise,
 ' 6 My, 7 Premium; 4 and 7 on SQL Server) and lg_LicenseType (0 none, 1 Trial, 2 Subscribe,
 ' 3 Online, 4 Buy, 5 Dealer Copy). Where one name stands for one of several numbers, the number is

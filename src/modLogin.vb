@@ -20,7 +20,7 @@ Module modLogin
     Public Const log_DataLock As Long = 10
 
 #Region "Module ids (ProfileRights.modID)"
-    ' The ids come from the Select Case on module ids in frmMainEnterprise.3.vb, matched to
+    ' The ids come from the Select Case on module ids in frmMainEnterprise.ViewRightsAndMyMenus.vb, matched to
     ' frmMain.ViewRightsAndOrganisationMenus.vb through the menu item each case enables.
     Public Const Enquiry_Parameter As Long = 1
     Public Const Enquiry_Employee As Long = 2
@@ -75,7 +75,7 @@ Module modLogin
     Public Const Enquiry_Adhoc_EnquiryHistory As Long = 53
     Public Const Enquiry_MIS As Long = 54
     Public Const Enquiry_ControlPanel As Long = 55
-    ' 56 is matched in frmMainEnterprise.3.vb between the control panel (55) and the upgrade (57),
+    ' 56 is matched in frmMainEnterprise.ViewRightsAndMyMenus.vb between the control panel (55) and the upgrade (57),
     ' the place Create Database takes in frmMain.ViewRightsAndOrganisationMenus.vb.
     Public Const Enquiry_CreateDatabase As Long = 56
     Public Const Enquiry_UpgradeDatabase As Long = 57

@@ -1,4 +1,0 @@
-Partial Class frmMainEnterprise
-    Inherits System.Windows.Forms.Form
-
-End Class
