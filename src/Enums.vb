@@ -389,7 +389,7 @@ End Enum
 
 ''' <summary>
 ''' Enterprise, Professional, Premium and LifeBroker build Access SQL, UK and UKLifeBroker SQL
-''' Server SQL (frmDash_CancelEnquiry.5.vb).
+''' Server SQL (frmDash_CancelEnquiry.TeamChartsAndGridStyles.vb).
 ''' </summary>
 Public Enum eEditions
     Enterprise = 1
