@@ -367,7 +367,7 @@ End Enum
 
 ''' <summary>
 ''' frontline, Growth, Enterprise and enterpriseMOD build Access SQL, Entrprisesmall and
-''' EnterpriseTal SQL Server SQL (frmDash_NewEnquiryMore.3.vb). In frmMyTeamReports STA and VAL
+''' EnterpriseTal SQL Server SQL (frmDash_NewEnquiryMore.EnquiryListAndDetails.vb). In frmMyTeamReports STA and VAL
 ''' get the basic personal report with no team report: the single-user editions 1 and 6. The
 ''' code gives no more than that split for the rest; EXP, the one that keeps toolbar item 3, is
 ''' taken as 4.
