@@ -1,4 +1,0 @@
-Partial Class frmEnquiryHistory
-    Inherits System.Windows.Forms.Form
-
-End Class
