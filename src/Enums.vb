@@ -313,7 +313,7 @@ Public Enum clsPSM_Random
 End Enum
 
 ''' <summary>
-''' frmMyTeamReports tree-node tags (frmMyTeamReports.3.vb), matched by each report's query. The
+''' frmMyTeamReports tree-node tags (frmMyTeamReports.EditionColumnsAndTrees.vb), matched by each report's query. The
 ''' three reports that run no query take group-node tags, which also only clear the grid.
 ''' </summary>
 Public Enum ReportType
