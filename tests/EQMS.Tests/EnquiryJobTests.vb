@@ -1,4 +1,4 @@
-' The enquiry jobs (issue 13 part 1) run from frmMainEnterprise's menus as a user would: J2 enquiry
+' The enquiry jobs run from frmMainEnterprise's menus as a user would: J2 enquiry
 ' entry on both screens, My > Enquiry / Lead (frmMyNewEnquiry) and Organization > Enquiry / Lead
 ' (frmNewEnquiry): a customer picked (frmEnquiryCustomer), two product lines
 ' (frmEnquiryProductDetail), a DMS and an FTP attachment (frmEnqAttachment) and a link (frmEnqLink),

@@ -1,4 +1,4 @@
-' The master jobs (issue 15 part 1) run from frmMainEnterprise's menus as a user would:
+' The master jobs run from frmMainEnterprise's menus as a user would:
 ' J16 the parameter master and its "+" quick add from enquiry entry (frmParameter), J19 the
 ' employee master with login, profile and adhoc team (frmEmployee, frmAdhocTeam), J20 the team
 ' master (frmTeam, FrmTeamMember), J22 profile rights applied at the next sign-in

@@ -1,4 +1,4 @@
-' The report jobs (issue 15 part 2) run from frmMainEnterprise's menus on enquiries the test
+' The report jobs run from frmMainEnterprise's menus on enquiries the test
 ' enters in the columns the program writes: J23 My / Team reports (frmMyTeamReports) and the
 ' Organisation report (frmReports), J24 enquiry history (frmEnquiryHistory, frmAdhocTeamEnquiry),
 ' J25 MIS (frmMyMIS, frmMISZoom), J26 dashboards (frmMy_Dashboard, frmTeamDashboard), J27 the

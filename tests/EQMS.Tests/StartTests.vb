@@ -1,4 +1,4 @@
-' The start (issue 8): frmLogin against Employee in the SQL Server stand-in, the globals and
+' The start: frmLogin against Employee in the SQL Server stand-in, the globals and
 ' settings it sets, the licence notice the refusing licence leaves in place, and behind it the
 ' route to the first-run wizard or the edition's main window (TestSetup).
 Imports System.Windows.Forms

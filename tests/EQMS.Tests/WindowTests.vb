@@ -1,5 +1,5 @@
 ' The edition main windows behind the licence notice (J1), the first-run wizard (J36) and the
-' screens that build Infragistics controls (issue 6). Menus are walked as a user offers them:
+' screens that build Infragistics controls. Menus are walked as a user offers them:
 ' every leaf item that is visible and enabled (with its parents) for the signed-in admin.
 ' A message box captioned "EQMS" is the program's error box (MsgBox(ex.Message, ..., "EQMS")).
 Imports System.Drawing
