@@ -213,7 +213,7 @@ Partial Public Class frmDash_BookedEnquiry
             ls_SQL1 = lo_ConditionBuilder.GetQuery()
             ' This uses the same two-half structure as the bar chart: this half covers
             ' TeamEmployee members and the next covers Team members.
-            ls_SQL1 = ls_SQL1 & " GROUP BY Product.prodName UNION ALL " '  EXPO-3128
+            ls_SQL1 = ls_SQL1 & " GROUP BY Product.prodName UNION ALL "
 
             lo_ConditionBuilder = New ClsConditionBuilder
             Select Case lg_Edition
@@ -233,7 +233,7 @@ Partial Public Class frmDash_BookedEnquiry
             ls_SQL2 = lo_ConditionBuilder.GetQuery()
             ' The outer GROUP BY ProductName merges the two halves' rows for the same product,
             ' including the blank-labelled ones.
-            ls_SQL2 = ls_SQL2 & " GROUP BY Product.prodName) AS T GROUP BY ProductName" '  EXPO-3128
+            ls_SQL2 = ls_SQL2 & " GROUP BY Product.prodName) AS T GROUP BY ProductName"
             ls_SQL = ls_SQL1 & ls_SQL2
 
             clsDataStore.Access.FillStatement(ls_SQL, ld_Product)
