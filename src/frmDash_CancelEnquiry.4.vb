@@ -60,7 +60,7 @@ Partial Public Class frmDash_CancelEnquiry
                         treeNodeTeam.Tag = ("T" & dr1("tid")) 'added the letter T cause if we have a team with the tid 12 and an employee with the ID 12 it will get confused.
 
                         'teamemloyee
-                        str1 = "SELECT Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID WHERE Team.empID =" & gl_EmpID & "AND Team.tid=" & dr1("tid")
+                        str1 = "SELECT Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID WHERE Team.empID =" & gl_EmpID & " AND Team.tid=" & dr1("tid")
 
                         ' The ID passed here is only the initial text; the next line replaces it,
                         ' and the Tag keeps the ID.
