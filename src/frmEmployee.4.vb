@@ -112,9 +112,9 @@ Partial Public Class frmEmployee
                     TlStrip.Items(0).Enabled = True
                     TlStrip.Items(2).Enabled = True
                 End If
-                ' Item 2 is enabled only when both add and modify are allowed. With add False and
-                ' modify True, the first block has already disabled it and this block leaves it
-                ' that way.
+                ' Item 2 is disabled when both add and modify are missing and enabled when both are
+                ' allowed. With only one of them allowed this block leaves it as the first block set
+                ' it from add alone.
                 If bw_Modify = False And bw_Add = False Then
                     TlStrip.Items(2).Enabled = False
                 ElseIf bw_Modify = True And bw_Add = True Then
