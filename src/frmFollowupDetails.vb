@@ -348,7 +348,7 @@ Public Class frmFollowupDetails
             Dim dr As DataRow = dt_FollowUpDeatil.Rows.Find(wl_enqId)
             dtpFupDate.Text = dr.Item("fupDate")
             ' The times ("22:16") are read as DateTimePicker.Text reads them on .NET (DateTime.Parse,
-            ' today at that time); Mono's Text parses only the picker's own format ("HH:mm tt").
+            ' today at that time); Mono's Text parses only the picker's own format ("hh:mm tt").
             dtpFupTime.Value = DateTime.Parse(dr.Item("fupTime"))
             ' The ids are Int64 in the detail table and Int32 in the lists; Mono's SelectedValue
             ' matches only the same type (.NET converts), so they are given as Int32.
