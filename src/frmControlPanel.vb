@@ -315,9 +315,9 @@ Public Class frmControlPanel
 
     Private Sub tsmiFTPProperty_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiFTPProperty.Click
         Try
-            Dim ofrmCalibrationControlPanel As New frmFTPControlPanel
-            ofrmCalibrationControlPanel.ShowDialog()
-            ofrmCalibrationControlPanel.Dispose()
+            Dim ofrmFTPControlPanel As New frmFTPControlPanel
+            ofrmFTPControlPanel.ShowDialog()
+            ofrmFTPControlPanel.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
@@ -361,9 +361,9 @@ Public Class frmControlPanel
 
     Private Sub tsmiBkProperties_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiBkProperties.Click
         Try
-            Dim ofrmCalibrationControlPanel As New frmBackupControlPanel
-            ofrmCalibrationControlPanel.ShowDialog()
-            ofrmCalibrationControlPanel.Dispose()
+            Dim ofrmBackupControlPanel As New frmBackupControlPanel
+            ofrmBackupControlPanel.ShowDialog()
+            ofrmBackupControlPanel.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
