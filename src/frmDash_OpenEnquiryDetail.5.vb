@@ -41,7 +41,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
             Dim dtTeamEmployee As DataTable
             Dim empRow As DataRow
             Dim myteam As DataRow
-            Dim inetamEmployee As DataRow
+            Dim memberRow As DataRow
             Dim myemployee As TreeNode
 
             Try
@@ -85,14 +85,14 @@ Partial Public Class frmDash_OpenEnquiryDetail
 
                         dtTeamEmployee = clsDataStore.Access.FillStatement(ls_sql)
 
-                        For Each inetamEmployee In dtTeamEmployee.Rows
+                        For Each memberRow In dtTeamEmployee.Rows
 
                             ' Members come after the owner node, so the owner stays first under
                             ' each team.
-                            Dim intemEmployee As TreeNode = wl_Team.Nodes.Add(inetamEmployee.Item("empid"))
+                            Dim memberNode As TreeNode = wl_Team.Nodes.Add(memberRow.Item("empid"))
 
-                            intemEmployee.Text = inetamEmployee.Item("empName")
-                            intemEmployee.Tag = inetamEmployee.Item("empid")
+                            memberNode.Text = memberRow.Item("empName")
+                            memberNode.Tag = memberRow.Item("empid")
 
                         Next
                     Next
@@ -136,12 +136,12 @@ Partial Public Class frmDash_OpenEnquiryDetail
 
                         dtTeamEmployee = clsDataStore.Access.FillStatement(ls_sql)
 
-                        For Each inetamEmployee In dtTeamEmployee.Rows
+                        For Each memberRow In dtTeamEmployee.Rows
 
-                            Dim intemEmployee As TreeNode = wl_Team.Nodes.Add(inetamEmployee.Item("empid"))
+                            Dim memberNode As TreeNode = wl_Team.Nodes.Add(memberRow.Item("empid"))
 
-                            intemEmployee.Text = inetamEmployee.Item("empName")
-                            intemEmployee.Tag = inetamEmployee.Item("empid")
+                            memberNode.Text = memberRow.Item("empName")
+                            memberNode.Tag = memberRow.Item("empid")
 
                         Next
                     Next
@@ -157,12 +157,12 @@ Partial Public Class frmDash_OpenEnquiryDetail
 
                     Dim dtMyAdhocEmp As DataTable = clsDataStore.Access.FillStatement(ls_sql)
 
-                    For Each inetamEmployee In dtMyAdhocEmp.Rows
+                    For Each memberRow In dtMyAdhocEmp.Rows
 
-                        Dim intemEmployee As TreeNode = wl_MyAdhocEmp.Nodes.Add(inetamEmployee.Item("empid"))
+                        Dim memberNode As TreeNode = wl_MyAdhocEmp.Nodes.Add(memberRow.Item("empid"))
 
-                        intemEmployee.Text = inetamEmployee.Item("empName")
-                        intemEmployee.Tag = inetamEmployee.Item("empid")
+                        memberNode.Text = memberRow.Item("empName")
+                        memberNode.Tag = memberRow.Item("empid")
 
                     Next
                 Next
@@ -172,7 +172,7 @@ Partial Public Class frmDash_OpenEnquiryDetail
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
             Finally
                 myteam = Nothing
-                inetamEmployee = Nothing
+                memberRow = Nothing
                 empRow = Nothing
                 ls_sql = Nothing
                 dtMyTeam = Nothing
