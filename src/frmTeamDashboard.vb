@@ -27,7 +27,7 @@ Public Class frmTeamDashboard
         Dim dsSource As New DataTable
         Dim dtPFFup As New DataTable
         Dim bobj As New ClsConditionBuilder
-        Dim strGRBFr As Object
+        Dim ld_FromDate As Object
         Try
             Dim strQuery As String
             Dim strQuery2 As String, strQuery3 As String, strFullQry As String
@@ -118,11 +118,11 @@ Public Class frmTeamDashboard
 
             ' The document window starts seven days before today and is shared by all three
             ' attachment queries.
-            strGRBFr = Today.AddDays(-7)
+            ld_FromDate = Today.AddDays(-7)
             bobj = New ClsConditionBuilder
             strQuery = "SELECT Employee.empName AS [Employee],Enquiry.enqID AS [Enquiry No], eaDate AS [Date],usrChild.usrcName AS [Type],eaRemarks AS [Remarks] FROM ((((EnquiryAttachment  LEFT JOIN usrChild ON usrChild.usrcID = EnquiryAttachment.eaType_usrcID )  LEFT JOIN Enquiry ON Enquiry.enqID = EnquiryAttachment.enqID) LEFT JOIN Employee ON Employee.empID = Enquiry.empID) LEFT JOIN TeamEmployee ON Enquiry.empID = TeamEmployee.empID) LEFT JOIN Team ON Team.tID = TeamEmployee.tID WHERE Team.empID = " & gl_EmpID & ""
             bobj.BaseQuery = strQuery
-            bobj.Add("eaDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, strGRBFr, Today, True)
+            bobj.Add("eaDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ld_FromDate, Today, True)
             strQuery = bobj.GetQuery()
             ' UNION ALL needs the three SELECTs to return the same five columns in the same order.
             ' The widths below index them by position.
@@ -130,13 +130,13 @@ Public Class frmTeamDashboard
             strQuery2 = " SELECT Employee.empName AS [Employee],Enquiry.enqID AS [Enquiry No], efDate AS [Date],usrChild.usrcName AS [Type],efRemarks AS [Remarks] FROM ((((EnquiryFTP  LEFT JOIN usrChild ON usrChild.usrcID = EnquiryFTP.efType_usrcID )  LEFT JOIN Enquiry ON Enquiry.enqID = EnquiryFTP.enqID) LEFT JOIN Employee ON Employee.empID = Enquiry.empID) LEFT JOIN TeamEmployee ON Enquiry.empID = TeamEmployee.empID) LEFT JOIN Team ON Team.tID = TeamEmployee.tID WHERE Team.empID = " & gl_EmpID & ""
             bobj = New ClsConditionBuilder
             bobj.BaseQuery = strQuery2
-            bobj.Add("efDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, strGRBFr, Today, True)
+            bobj.Add("efDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ld_FromDate, Today, True)
             strQuery2 = bobj.GetQuery()
             strQuery2 += " UNION ALL "
             strQuery3 = " SELECT Employee.empName AS [Employee],Enquiry.enqID AS [Enquiry No], elDate AS [Date],usrChild.usrcName AS [Type],elRemarks AS [Remarks] FROM ((((EnquiryLink  LEFT JOIN usrChild ON usrChild.usrcID = EnquiryLink.elType_usrcID )  LEFT JOIN Enquiry ON Enquiry.enqID = EnquiryLink.enqID) LEFT JOIN Employee ON Employee.empID = Enquiry.empID) LEFT JOIN TeamEmployee ON Enquiry.empID = TeamEmployee.empID) LEFT JOIN Team ON Team.tID = TeamEmployee.tID WHERE Team.empID = " & gl_EmpID
             bobj = New ClsConditionBuilder
             bobj.BaseQuery = strQuery3
-            bobj.Add("elDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, strGRBFr, Today, True)
+            bobj.Add("elDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ld_FromDate, Today, True)
             strQuery3 = bobj.GetQuery()
             strFullQry = strQuery + strQuery2 + strQuery3
             ' No Total row is added to this grid, which is why the LostFocus handler leaves it
