@@ -372,7 +372,7 @@ Partial Public Class frmMainProfessional
     Private Sub wp_SqlBackup(ByVal BackupPath As String)
         Try
             Dim strQuery As String
-            Dim stript As String
+            Dim strDBName As String
             Dim strStamp As String
             ' The "/" in the format is the culture's date separator, and the Replace stops it from
             ' becoming a nested path. With a "/" separator, March 2024 gives the folder
@@ -381,18 +381,18 @@ Partial Public Class frmMainProfessional
             If wp_CheckDirectory(BackupPath) = False Then
                 wp_CreateDirectory(BackupPath)
             End If
-            stript = wf_ReadINI_SQLDBName()
+            strDBName = wf_ReadINI_SQLDBName()
             ' Gives every file its own timestamp, such as "2024Mar05_101530", so NOINIT only ever
             ' appends to a new file.
             strStamp = Format(Now(), "yyyyMMMdd_HHmmss")
             ' The database name appears in three places, each escaped for its context. "]" is
             ' doubled inside the [ ] identifier, and "'" is doubled inside the two N'...'
             ' literals.
-            strQuery = "Backup Database[" & stript.Replace("]", "]]") & "] TO DISK = N'" & (BackupPath & "\" & stript & "_" & strStamp).Replace("'", "''") & ".bak' WITH NOFORMAT, NOINIT, NAME = N'" & stript.Replace("'", "''") & _
+            strQuery = "Backup Database[" & strDBName.Replace("]", "]]") & "] TO DISK = N'" & (BackupPath & "\" & strDBName & "_" & strStamp).Replace("'", "''") & ".bak' WITH NOFORMAT, NOINIT, NAME = N'" & strDBName.Replace("'", "''") & _
                         "-Full Database Backup', SKIP, NOREWIND, NOUNLOAD, STATS = 10"
             clsDataStore.Access.UpdateStatement(strQuery)
             MsgBox("Backup done Successfully ! " & vbCrLf & _
-                      "File Name: " & BackupPath & "\" & stript & "_" & strStamp & ".bak", MsgBoxStyle.Information, "Backup Successful")
+                      "File Name: " & BackupPath & "\" & strDBName & "_" & strStamp & ".bak", MsgBoxStyle.Information, "Backup Successful")
         Catch ex As Exception
             ' Err.Number 5, which a failed BACKUP statement gives, is reported as a server-only
             ' failure, followed by the server's own message. Every other error shows its message.
