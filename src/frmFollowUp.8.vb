@@ -54,17 +54,17 @@ Partial Public Class frmFollowUp
     End Sub
 
     Private Sub wp_GetReport()
-        Dim lfrm_Receipt As New frmReport
+        Dim lfrm_Report As New frmReport
 
         Try
-            lfrm_Receipt.wl_ID = wl_QhID
-            lfrm_Receipt.ShowDialog()
+            lfrm_Report.wl_ID = wl_QhID
+            lfrm_Report.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         Finally
             ' A form shown with ShowDialog is not disposed on close, so it is disposed here even
             ' after an error.
-            lfrm_Receipt.Dispose()
+            lfrm_Report.Dispose()
         End Try
     End Sub
 
