@@ -48,7 +48,7 @@ Public Class FrmTeamMember
 
         Try
             lo_Row.Item("empID") = cboTeamMember.SelectedValue
-            lo_Row.Item("empName") = CStr(cboTeamMember.Text)
+            lo_Row.Item("empName") = cboTeamMember.Text
 
             odt_Team.Rows.Add(lo_Row)
 
@@ -82,7 +82,7 @@ Public Class FrmTeamMember
             ll_TMemberIndex = odt_Team.Rows.IndexOf(lo_Row)
 
             odt_Team.Rows(CInt(ll_TMemberIndex)).Item("empID") = cboTeamMember.SelectedValue
-            odt_Team.Rows(CInt(ll_TMemberIndex)).Item("empName") = CStr(cboTeamMember.Text)
+            odt_Team.Rows(CInt(ll_TMemberIndex)).Item("empName") = cboTeamMember.Text
 
             Me.Close()
         Catch lo_ex As Exception

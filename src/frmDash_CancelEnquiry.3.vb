@@ -277,12 +277,12 @@ Partial Public Class frmDash_CancelEnquiry
             li_Negative = 0
             li_DayOfWeek = 0
 
-            ls_Month = CStr(cboDateRange.Text)
+            ls_Month = cboDateRange.Text
 
 
             Select Case ls_Month
                 Case "This Week"
-                    ls_Month = CStr(cboDateRange.Text)
+                    ls_Month = cboDateRange.Text
                     ls_CurrentDate = Now.Date
                     ld_CurrentDate = Now.Date
                     ' DayOfWeek counts Sunday as 0, Monday as 1 and so on.

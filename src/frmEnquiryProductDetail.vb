@@ -193,7 +193,7 @@ Public Class frmEnquiryProductDetail
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, gs_PROGRAMNAME)
         Finally
-            llng_Position = CLng(0)
+            llng_Position = 0
         End Try
 
     End Sub
@@ -280,7 +280,7 @@ Public Class frmEnquiryProductDetail
     Private Sub frmEnquiryProductDetail_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles Me.Closing
 
         Try
-            wl_EPStaticID = CLng(0)
+            wl_EPStaticID = 0
             ' Clearing the shared reference means the next request builds a new instance instead
             ' of reusing this closed one.
             ObjectForm.ObjFrmEnquiryProductDetail = Nothing
