@@ -415,11 +415,11 @@ Partial Public Class frmFollowUp
                 '--------------------------------------------------------------------------------
                 'Purpose: Add linked file
                 '--------------------------------------------------------------------------------
-                Dim wfrmfurtherDetals As frmFollowupLink
-                wfrmfurtherDetals = New frmFollowupLink
-                wfrmfurtherDetals.StaticID = wl_enqID
-                wfrmfurtherDetals.dt_FollowUpEnqLink = dt_FollowupLink
-                wfrmfurtherDetals.ShowDialog()
+                Dim lfrmLink As frmFollowupLink
+                lfrmLink = New frmFollowupLink
+                lfrmLink.StaticID = wl_enqID
+                lfrmLink.dt_FollowUpEnqLink = dt_FollowupLink
+                lfrmLink.ShowDialog()
             Catch ex As Exception
                 MsgBox(ex.Message, vbCritical, "EQMS")
             End Try
