@@ -41,14 +41,14 @@ Partial Public Class frmMainEnterprise
         Try
             ' No field holds this form, so every click creates a new window. Several reassign
             ' screens, in the same or different modes, can be open inside the main window at once.
-            Dim objFrmAssign As frmReAssignEnquiry
-            objFrmAssign = New frmReAssignEnquiry
-            objFrmAssign.MdiParent = Me
+            Dim objFrmReAssign As frmReAssignEnquiry
+            objFrmReAssign = New frmReAssignEnquiry
+            objFrmReAssign.MdiParent = Me
             ' LoadReAssign is set before Show so the value is in place when Show raises Load. The
             ' same form class serves both the team and the organisation reassign items, and this
             ' value is the only difference between them.
-            objFrmAssign.LoadReAssign = clsEnumerators.Re_AssignEnquiry.TMReassignEnq
-            objFrmAssign.Show()
+            objFrmReAssign.LoadReAssign = clsEnumerators.Re_AssignEnquiry.TMReassignEnq
+            objFrmReAssign.Show()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
@@ -56,11 +56,11 @@ Partial Public Class frmMainEnterprise
 
     Private Sub tsmOrg_ReAssignEnquiry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmOrg_ReAssignEnquiry.Click
         Try
-            Dim objFrmAssign As frmReAssignEnquiry
-            objFrmAssign = New frmReAssignEnquiry
-            objFrmAssign.MdiParent = Me
-            objFrmAssign.LoadReAssign = clsEnumerators.Re_AssignEnquiry.OrgReassignEnq
-            objFrmAssign.Show()
+            Dim objFrmReAssign As frmReAssignEnquiry
+            objFrmReAssign = New frmReAssignEnquiry
+            objFrmReAssign.MdiParent = Me
+            objFrmReAssign.LoadReAssign = clsEnumerators.Re_AssignEnquiry.OrgReassignEnq
+            objFrmReAssign.Show()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
