@@ -140,12 +140,12 @@ Partial Public Class frmMain
 
     Private Sub tsmOrg_MIS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_MIS.Click
         Try
-            Dim objfrmTeamMIS As frmMyMIS
+            Dim objfrmOrgMIS As frmMyMIS
 
-            objfrmTeamMIS = New frmMyMIS
-            objfrmTeamMIS.MdiParent = Me
-            objfrmTeamMIS.LoadMIS = EnumDisplay.OrgMIS
-            objfrmTeamMIS.Show()
+            objfrmOrgMIS = New frmMyMIS
+            objfrmOrgMIS.MdiParent = Me
+            objfrmOrgMIS.LoadMIS = EnumDisplay.OrgMIS
+            objfrmOrgMIS.Show()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         End Try
