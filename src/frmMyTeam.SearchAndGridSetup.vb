@@ -236,7 +236,7 @@ Partial Public Class frmMyTeam
                     nodeTeam.Tag = "T" & dr_TeamRow.Item("tid")
 
                     ls_SQL = "SELECT Employee.empName FROM Team LEFT JOIN Employee ON Team.empID = Employee.empID WHERE Team.empID =" & ObjectForm.gl_EmpID & _
-                                "AND Team.tid=" & dr_TeamRow.Item("tid")
+                                " AND Team.tid=" & dr_TeamRow.Item("tid")
                     ' The owner's name is looked up separately and marked "(Owner)". The node is
                     ' tagged with the plain empID like any member.
                     nodeTeamEmployee = nodeTeam.Nodes.Add(ObjectForm.gl_EmpID)
