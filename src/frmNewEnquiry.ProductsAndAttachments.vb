@@ -387,25 +387,17 @@ Partial Public Class frmNewEnquiry
 
                 Dim ls_ViewFileName As String = ls_EnquiryFolderID & grdAttachment.CurrentRow.Cells("eaFileName").Value
 
-                ' C:\Temp\EQMS_DMS is the same temp folder the FTP view uses. A copy there is
-                ' found by file name alone. A file already present under that name is opened as it
-                ' is, whichever enquiry it came from. wf_LocalPath names the folder the file calls
-                ' below reach where "/" separates (Mono, MONO_IOMAP).
+                ' C:\Temp\EQMS_DMS is the same temp folder the FTP view uses, shared by all
+                ' enquiries, so the copy overwrites any file of that name there. wf_LocalPath names
+                ' the folder the file calls below reach where "/" separates (Mono, MONO_IOMAP).
                 If Not System.IO.Directory.Exists(wf_LocalPath("C:\Temp\EQMS_DMS")) Then
                     System.IO.Directory.CreateDirectory(wf_LocalPath("C:\Temp\EQMS_DMS"))
                 End If
 
-                'Check if the file is already exist in the temp folder.
-                'If exist, just show out the file from temp folder.
-                If System.IO.File.Exists("C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells("eaFileName").Value) Then
-                    Process.Start("C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells("eaFileName").Value)
-                Else
-                    System.IO.File.Copy(ls_ViewFileName, "C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells("eaFileName").Value)
+                System.IO.File.Copy(ls_ViewFileName, "C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells("eaFileName").Value, True)
 
-                    'Open the file in the temp folder
-                    Process.Start("C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells("eaFileName").Value)
-
-                End If
+                'Open the file in the temp folder
+                Process.Start("C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells("eaFileName").Value)
             End If
 
         Catch ex As Exception
@@ -466,6 +458,8 @@ Partial Public Class frmNewEnquiry
         Dim lfs_OutStream As Stream = Nothing
         Dim lsr_FileInfo As StreamReader = Nothing
         Dim lfs_File As FileStream = Nothing
+        Dim ls_LocalFile As String = "C:\Temp\EQMS_DMS\" & wl_enqID & "\" & ViewFileName
+        Dim lb_Downloaded As Boolean = False
 
         Dim ConstFTPWebRequest As Net.FtpWebRequest
         Dim ConstFTPWebResponse As Net.FtpWebResponse
@@ -482,12 +476,12 @@ Partial Public Class frmNewEnquiry
                 'Check if the file is already exist in the temp folder.
                 'If exist, just show out the file from temp folder.
 
-                If Not System.IO.Directory.Exists("C:\Temp\EQMS_DMS") Then
-                    System.IO.Directory.CreateDirectory("C:\Temp\EQMS_DMS")
+                If Not System.IO.Directory.Exists("C:\Temp\EQMS_DMS\" & wl_enqID) Then
+                    System.IO.Directory.CreateDirectory("C:\Temp\EQMS_DMS\" & wl_enqID)
                 End If
 
-                If System.IO.File.Exists("C:\Temp\EQMS_DMS\" & ViewFileName) Then
-                    Process.Start("C:\Temp\EQMS_DMS\" & ViewFileName)
+                If System.IO.File.Exists(ls_LocalFile) Then
+                    Process.Start(ls_LocalFile)
                 Else
                     ' The remote path mirrors the DMS folder layout: for enquiry 42 it is FTPURL &
                     ' "/EQMS_DMS/Enquiry/42/quote.pdf".
@@ -497,7 +491,7 @@ Partial Public Class frmNewEnquiry
                     ConstFTPWebResponse = ConstFTPWebRequest.GetResponse()
                     lfs_OutStream = ConstFTPWebResponse.GetResponseStream()
 
-                    lfs_File = File.Create("C:\Temp\EQMS_DMS\" & ViewFileName)
+                    lfs_File = File.Create(ls_LocalFile)
                     ' New Byte(1024) gives a 1025-byte buffer, because VB takes the upper bound,
                     ' not the length. Read can return fewer bytes than asked, so only bytesRead
                     ' bytes are written. A return of 0 marks the end of the download.
@@ -513,9 +507,10 @@ Partial Public Class frmNewEnquiry
                     lfs_File.Flush()
 
                     lfs_File.Close()
+                    lb_Downloaded = True
 
                     'Open the file in the temp folder
-                    Process.Start("C:\Temp\EQMS_DMS\" & ViewFileName)
+                    Process.Start(ls_LocalFile)
                 End If
             Else
                 MsgBox("Please verify the settings for" & vbNewLine & _
@@ -542,6 +537,7 @@ Partial Public Class frmNewEnquiry
                 lfs_OutStream.Close()
             End If
             If Not lfs_File Is Nothing Then lfs_File.Close()
+            If Not lfs_File Is Nothing And Not lb_Downloaded Then File.Delete(ls_LocalFile)
 
         End Try
     End Sub
