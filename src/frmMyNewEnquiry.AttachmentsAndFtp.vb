@@ -187,15 +187,10 @@ Partial Public Class frmMyNewEnquiry
                     Dim ls_Path As String = wf_PathInFolder(BasCommon.DMSPath + "\EQMS_DMS\Enquiry\" + CStr(wl_enqID), ls_Name)
                     If Not System.IO.Directory.Exists(wf_LocalPath("C:\Temp\EQMS_DMS")) Then System.IO.Directory.CreateDirectory(wf_LocalPath("C:\Temp\EQMS_DMS"))
                     Dim ls_Local As String = wf_PathInFolder("C:\Temp\EQMS_DMS", ls_Name)
-                    ' Once a file has been copied to the temporary folder, later views open that
-                    ' copy. File.Copy without overwrite would throw if the copy already existed,
-                    ' so the check must stay before it.
-                    If System.IO.File.Exists(ls_Local) Then
-                        Diagnostics.Process.Start(ls_Local)
-                    Else
-                        File.Copy(ls_Path, ls_Local)
-                        Diagnostics.Process.Start(ls_Local)
-                    End If
+                    ' The temporary folder is shared by all enquiries, so the copy overwrites any
+                    ' file of that name there.
+                    File.Copy(ls_Path, ls_Local, True)
+                    Diagnostics.Process.Start(ls_Local)
                 End If
             End If
         Catch ex As Exception
