@@ -245,10 +245,10 @@ Partial Public Class frmMyNewEnquiry
                     End If
                 Else
                     If ldr_editEnquiry("epID") = 0 Then
-                        ll_Flag = lo_DB.InsertStatement("INSERT INTO EnquiryProduct(enqID,ProdID,epQuantity,epRate,epAmount) VALUES(" & wl_enqID & "," & ldr_editEnquiry("ProdID") & "," & ldr_editEnquiry("Qty") & "," & ldr_editEnquiry("Rate") & "," & ldr_editEnquiry("Amount") & ")")
+                        ll_Flag = lo_DB.InsertStatement("INSERT INTO EnquiryProduct(enqID,ProdID,epQuantity,epRate,epAmount) VALUES(" & wl_enqID & "," & ldr_editEnquiry("ProdID") & "," & ldr_editEnquiry("Qty") & "," & Convert.ToString(ldr_editEnquiry("Rate"), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(ldr_editEnquiry("Amount"), System.Globalization.CultureInfo.InvariantCulture) & ")")
                     ElseIf ldr_editEnquiry("epID") > 0 Then
                         lo_DB.UpdateStatement(" UPDATE EnquiryProduct SET enqID = " & wl_enqID & "," & " ProdID = " & ldr_editEnquiry("ProdID") & _
-                       ", epQuantity=" & ldr_editEnquiry("Qty") & ",epRate=" & ldr_editEnquiry("Rate") & ",epAmount =" & ldr_editEnquiry("Amount") & _
+                       ", epQuantity=" & ldr_editEnquiry("Qty") & ",epRate=" & Convert.ToString(ldr_editEnquiry("Rate"), System.Globalization.CultureInfo.InvariantCulture) & ",epAmount =" & Convert.ToString(ldr_editEnquiry("Amount"), System.Globalization.CultureInfo.InvariantCulture) & _
                        " WHERE epID = " & ldr_editEnquiry("epID") & " ")
                     End If
                 End If

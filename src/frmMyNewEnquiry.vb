@@ -193,7 +193,7 @@ Partial Public Class frmMyNewEnquiry
             For Each objDr In dt_EnqProdDetail.Rows
                 If objDr("IsDeleted") = False Then
                     Dim wl_EPId As Long
-                    wl_EPId = trans.InsertStatement("INSERT INTO EnquiryProduct(enqID,ProdID,epQuantity,epRate,epAmount) VALUES(" & wl_enqID & "," & objDr("ProdID") & "," & objDr("Qty") & "," & objDr("Rate") & "," & objDr("Amount") & ")")
+                    wl_EPId = trans.InsertStatement("INSERT INTO EnquiryProduct(enqID,ProdID,epQuantity,epRate,epAmount) VALUES(" & wl_enqID & "," & objDr("ProdID") & "," & objDr("Qty") & "," & Convert.ToString(objDr("Rate"), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(objDr("Amount"), System.Globalization.CultureInfo.InvariantCulture) & ")")
 
                 End If
             Next

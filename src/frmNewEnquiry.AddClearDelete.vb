@@ -105,10 +105,10 @@ Partial Public Class frmNewEnquiry
                                                 ",enqaddress,enqtelephone,enqMoblie,enqemail,enqwebsite,enqamount,enqCustType_usrcID,enqRegion_usrcID, enqAttendedBy) values('" & ls_date & _
                                                 "','" & FormatDateTime(dtEnqTime, DateFormat.ShortTime) & "'," & wl_cusID & "," & ls_Source & "," & ls_cpriorityId & "," & ls_promID & ",'" & ls_ReferredBy & "'," & "'" & ls_Remarks & _
                                      "','" & ls_Name & "','" & ls_ContactPerson & "','" & ls_Address & "','" & ls_Telephone & "','" & ls_Mobile & "','" & ls_Email & "','" & ls_Website & "'," & _
-                                     ld_Amount & "," & IIf(IsNothing(cboCustType.SelectedValue), 0, cboCustType.SelectedValue) & "," & IIf(IsNothing(cboRegion.SelectedValue), 0, cboRegion.SelectedValue) & ",'" & ls_AttendedBy & "')")
+                                     ld_Amount.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & IIf(IsNothing(cboCustType.SelectedValue), 0, cboCustType.SelectedValue) & "," & IIf(IsNothing(cboRegion.SelectedValue), 0, cboRegion.SelectedValue) & ",'" & ls_AttendedBy & "')")
             For Each ldr_row In dt_EnqProdDetail.Rows
                 If ldr_row("IsDeleted") = False Then
-                    Dim li_id As Long = objTrans.InsertStatement("INSERT INTO EnquiryProduct(enqID,ProdID,epQuantity,epRate,epAmount) VALUES(" & wl_enqID & "," & ldr_row("ProdID") & "," & ldr_row("Qty") & "," & ldr_row("Rate") & "," & ldr_row("Amount") & ")")
+                    Dim li_id As Long = objTrans.InsertStatement("INSERT INTO EnquiryProduct(enqID,ProdID,epQuantity,epRate,epAmount) VALUES(" & wl_enqID & "," & ldr_row("ProdID") & "," & ldr_row("Qty") & "," & Convert.ToString(ldr_row("Rate"), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(ldr_row("Amount"), System.Globalization.CultureInfo.InvariantCulture) & ")")
                 End If
             Next
 

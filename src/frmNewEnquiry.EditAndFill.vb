@@ -127,7 +127,7 @@ Partial Public Class frmNewEnquiry
                            " enqName='" & ws_Name & "'," & " enqContactPerson='" & ws_ContPerson & "'," & _
                            " enqAddress='" & ws_Address & "'," & " enqTelephone='" & ws_TelNo & "'," & _
                            " enqMoblie='" & ws_Mobile & "'," & " enqEmail='" & ws_Email & "'," & _
-                           " enqWebsite='" & ws_Website & "'," & " enqAmount=" & wd_Amount & ",cusID=" & wl_cusID & " ," & _
+                           " enqWebsite='" & ws_Website & "'," & " enqAmount=" & wd_Amount.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",cusID=" & wl_cusID & " ," & _
                            "enqCustType_usrcID =" & IIf(IsNothing(cboCustType.SelectedValue), 0, cboCustType.SelectedValue) & _
                            ",enqRegion_usrcID=" & IIf(IsNothing(cboRegion.SelectedValue), 0, cboRegion.SelectedValue) & _
                            ",enqAttendedBy='" & txtAttendedBy.Text.Replace("'", "''") & "'" & _
@@ -145,14 +145,14 @@ Partial Public Class frmNewEnquiry
                                                                 "VALUES(" & wl_enqID & "," & _
                                                                 wdr_GridRow("ProdID") & "," & _
                                                                 wdr_GridRow("Qty") & "," & _
-                                                                wdr_GridRow("Rate") & "," & _
-                                                                wdr_GridRow("Amount") & ")")
+                                                                Convert.ToString(wdr_GridRow("Rate"), System.Globalization.CultureInfo.InvariantCulture) & "," & _
+                                                                Convert.ToString(wdr_GridRow("Amount"), System.Globalization.CultureInfo.InvariantCulture) & ")")
                 ElseIf wdr_GridRow("epID") > 0 Then
                     objTransaction.UpdateStatement(" UPDATE EnquiryProduct SET enqID = " & wl_enqID & "," & _
                                             " ProdID = " & wdr_GridRow("ProdID") & ", " & _
                                             "epQuantity=" & wdr_GridRow("Qty") & "," & _
-                                            "epRate=" & wdr_GridRow("Rate") & "," & _
-                                            "epAmount =" & wdr_GridRow("Amount") & _
+                                            "epRate=" & Convert.ToString(wdr_GridRow("Rate"), System.Globalization.CultureInfo.InvariantCulture) & "," & _
+                                            "epAmount =" & Convert.ToString(wdr_GridRow("Amount"), System.Globalization.CultureInfo.InvariantCulture) & _
                                             " WHERE epID = " & wdr_GridRow("epID") & " ")
                 End If
             Next
