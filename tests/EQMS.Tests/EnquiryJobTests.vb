@@ -366,13 +366,22 @@ Public Class EnquiryJobTests
                                     Drive(Of frmEnquiryProductDetail)(dlg,
                                         Sub(p)
                                             p.txtQty.Text = "4"
+                                            p.txtRate.Text = "12.5"
                                             p.btnSave.PerformClick()
                                             If p.Visible Then p.btnClose.PerformClick()
                                         End Sub)
                                     Press(f, "btnProdEdit")
                                     Dim plan As String = data.File("plan")
                                     AddFile(dlg, f, "btnAddFTP", plan, data.DocType, "Ivy's notes")
-                                    Press(f, "btnSave")
+                                    ' Saved where the decimal separator is a comma: the rate still reaches the database.
+                                    Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+                                    Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-FR")
+                                    Try
+                                        Press(f, "btnSave")
+                                    Finally
+                                        Threading.Thread.CurrentThread.CurrentCulture = culture
+                                    End Try
+                                    Assert.Equal(12.5, CDbl(Scalar("SELECT epRate FROM EnquiryProduct WHERE enqID = ? AND epQuantity = 4", enqID)))
                                     Assert.Equal("call back friday", Scalar("SELECT enqRemarks FROM Enquiry WHERE enqID = ?", enqID))
                                     Assert.Equal(2L, CLng(Scalar("SELECT COUNT(1) FROM EnquiryProduct WHERE enqID = ?", enqID)))
                                     Assert.Equal(1L, CLng(Scalar("SELECT COUNT(1) FROM EnquiryProduct WHERE enqID = ? AND epQuantity = 4", enqID)))
