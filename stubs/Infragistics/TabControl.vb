@@ -267,6 +267,8 @@ Namespace Infragistics.Win.UltraWinTabControl
         End Function
     End Class
 
+    ' The tabs in display order, hidden ones included, as the real collection holds them: a tab
+    ' keeps its position when another is hidden.
     Public Class VisibleTabsCollection
         Private ReadOnly mOwner As UltraTabControl
         Private mList As New List(Of UltraTab)
@@ -278,7 +280,7 @@ Namespace Infragistics.Win.UltraWinTabControl
         Friend Sub Refresh()
             Dim l As New List(Of UltraTab)
             For Each t As UltraTab In mOwner.Tabs
-                If t.Visible Then l.Add(t)
+                l.Add(t)
             Next
             mList = l
         End Sub
