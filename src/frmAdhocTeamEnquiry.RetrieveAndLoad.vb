@@ -336,7 +336,6 @@ Partial Public Class frmAdhocTeamEnquiry
                     txtIncentive.Text = dtTemp.Rows(0).Item("enqIncentive")
                 End If
             End If
-            Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             ' Any failure while loading is shown as a message box and is not rethrown.
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")

@@ -277,7 +277,6 @@ Public Class frmAdmin
                 FileCopy(sl_INIPath, ls_dlgObj.SelectedPath & "\" & Path.GetFileName(sl_INIPath))
                 MsgBox("File Exported Successfully at " + vbCrLf + ls_dlgObj.SelectedPath & "\" & Path.GetFileName(sl_INIPath), MsgBoxStyle.Information)
             End If
-            Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         Finally

@@ -129,7 +129,6 @@ Partial Public Class frmEmployee
                     bw_flag = True
                 End If
             End If
-            Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "EQMS")
         Finally

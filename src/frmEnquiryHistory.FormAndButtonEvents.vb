@@ -326,7 +326,6 @@ Partial Public Class frmEnquiryHistory
             ' Show All ignores every search field and any error marks left on them. It lists the
             ' whole scope of the current module.
             grdEnquiry.DataSource = clsDataStore.Access.FillStatement(ls_str)
-            Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         Finally

@@ -297,7 +297,6 @@ Partial Public Class frmFollowUp
             End If
 
 
-            Cursor = Cursors.Arrow
             stl_sql = vbNullString
 
         Catch ex As Exception

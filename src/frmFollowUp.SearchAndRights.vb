@@ -243,7 +243,6 @@ Partial Public Class frmFollowUp
             grdEnquiry.DataSource = ObjectForm.dt_followup
             grdEnquiry.ClearSelection()
             wp_AddTableStyles()
-            Cursor = Cursors.Arrow
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         Finally

@@ -119,8 +119,6 @@ Public Class frmSQLSettings
 
             End If
 
-            Cursor = Cursors.Arrow
-
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
         Finally
