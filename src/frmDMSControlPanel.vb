@@ -144,7 +144,6 @@ Public Class frmDMSControlPanel : Implements EQMS.IMaster
             sw = New System.IO.StreamWriter(ls_FilePath, True)
             Using sw
                 sw.WriteLine("EQMS DMS")
-                sw.Close()
             End Using
             wb_FileTestOK = True
         Catch ex As Exception
