@@ -384,7 +384,8 @@ Public Class frmEnquiryStatus
 
                 Case 46
                     ls_Sql = "SELECT Enquiry.enqID, Enquiry.enqDate," & ClsFieldParser.FormatTimeField("Enquiry.enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & ", Enquiry.enqName,  Employee.empName,Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqEmail, usrChild.usrcName  FROM (((Enquiry  LEFT JOIN usrChild ON Enquiry.enqCustType_usrcID = usrChild.usrcID) LEFT JOIN Employee ON Employee.empID = Enquiry.empID)  LEFT JOIN TeamEmployee ON Enquiry.empID = TeamEmployee.empID)  LEFT JOIN Team ON Team.tID = TeamEmployee.tID " & _
-                     "WHERE Enquiry.enqStatus_syscID = 0 AND Team.empID = " & ObjectForm.gl_EmpID & " UNION ALL  " & _
+                     "WHERE Enquiry.enqStatus_syscID = 0 AND Team.empID = " & ObjectForm.gl_EmpID & _
+                     " GROUP BY Enquiry.enqID, Enquiry.enqDate,Enquiry.enqTime,Enquiry.enqName, Employee.empName,Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqEmail, usrChild.usrcName  UNION ALL  " & _
                       "SELECT Enquiry.enqID, Enquiry.enqDate," & ClsFieldParser.FormatTimeField("Enquiry.enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & ", Enquiry.enqName,  Employee.empName,Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqEmail, usrChild.usrcName  FROM (Enquiry  LEFT JOIN usrChild ON Enquiry.enqCustType_usrcID = usrChild.usrcID) LEFT JOIN Employee ON Employee.empID = Enquiry.empID" & _
                       " WHERE Enquiry.enqStatus_syscID = 0 AND Enquiry.empID = " & ObjectForm.gl_EmpID & " ORDER BY Enquiry.enqID DESC"
             End Select
