@@ -164,6 +164,8 @@ Public Class frmUploadEnquiry
                 xlApp.Quit()
             End If
             xlApp = Nothing
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
             sFileName = Nothing
             Result = False
         End Try
