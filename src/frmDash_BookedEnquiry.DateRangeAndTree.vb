@@ -16,7 +16,6 @@ Partial Public Class frmDash_BookedEnquiry
         Try
             Dim weekFirstday As Date
             Dim ws_Date As String = ""
-            Dim ws_FDate As String = ""
             Dim wl_DayOfWeek As Integer = 0
             Dim wl_Day As Integer = 0
             Dim ws_Value As String = cboDateRange.Text
@@ -51,12 +50,11 @@ Partial Public Class frmDash_BookedEnquiry
                     ' Stepping back one to seven days lands on the latest Sunday before today,
                     ' the previous one on a Sunday. Example: Wednesday the 10th gives Monday the 1st
                     ' to Sunday the 7th.
-                    Dim wkEnd As DateTime = Now.Date.AddDays(-(((CInt(Now.DayOfWeek) + 6) Mod 7) + 1))
+                    Dim wkEnd As DateTime = Now.Date.AddDays(-If(Now.DayOfWeek = DayOfWeek.Sunday, 7, CInt(Now.DayOfWeek)))
                     Dim wkBegin As DateTime = wkEnd.AddDays(-6)
                     dtpFromDate.Value = wkBegin
                     dtpToDate.Value = wkEnd
                 Case "This Month"
-                    ws_Value = Now.Month
                     ' Builds day 1 of the current month as a Date.
                     weekFirstday = New Date(Now.Year, Now.Month, 1)
                     ws_Date = Now.Date
@@ -66,10 +64,8 @@ Partial Public Class frmDash_BookedEnquiry
                     ' Only the month and year of this date are used, so a day that does not exist
                     ' in the earlier month does not matter.
                     weekFirstday = Now.Date.AddMonths(-1)
-                    ws_FDate = "01" & "/" & weekFirstday.Month & "/" & weekFirstday.Year
                     dtpFromDate.Value = New Date(weekFirstday.Year, weekFirstday.Month, 1)
                     ' DaysInMonth supplies the last day, including 29 for a leap February.
-                    ws_Date = System.DateTime.DaysInMonth(weekFirstday.Year, weekFirstday.Month) & "/" & weekFirstday.Month & "/" & weekFirstday.Year
                     dtpToDate.Value = New Date(weekFirstday.Year, weekFirstday.Month, System.DateTime.DaysInMonth(weekFirstday.Year, weekFirstday.Month))
                 Case "Today"
                     ws_Value = Now.Date

@@ -328,7 +328,6 @@ Partial Public Class frmDash_CancelEnquiry
                     dtpToDate.Value = ld_ToDate
 
                 Case "This Month"
-                    ls_Month = CStr(Now.Month)
                     ' The first of the month is built from its parts, so it does not depend on the
                     ' culture's date order.
                     ld_MonthFirstDate = New Date(Now.Year, Now.Month, 1)
@@ -339,11 +338,9 @@ Partial Public Class frmDash_CancelEnquiry
 
                 Case "Last Month"
                     ld_CurrentDate = Now.Date.AddMonths(-1)
-                    ls_FirstDate = "01/" & ld_CurrentDate.Month & "/" & ld_CurrentDate.Year
 
                     dtpFromDate.Value = New Date(ld_CurrentDate.Year, ld_CurrentDate.Month, 1)
                     ' The last day comes from DaysInMonth, so February 2024 ends on the 29th.
-                    ls_CurrentDate = CStr(Date.DaysInMonth(ld_CurrentDate.Year, ld_CurrentDate.Month)) & "/" & CStr(ld_CurrentDate.Month) & "/" & CStr(ld_CurrentDate.Year)
 
                     dtpToDate.Value = New Date(ld_CurrentDate.Year, ld_CurrentDate.Month, Date.DaysInMonth(ld_CurrentDate.Year, ld_CurrentDate.Month))
 

@@ -19,7 +19,6 @@ Partial Public Class frmDash_LossEnquiry
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim sToDate As String = ""
-            Dim sFromDate As String = ""
             Dim lDateDiff As Integer = 0
             Dim lDay As Integer = 0
             Dim sDateRange As String = cboDateRange.Text
@@ -69,7 +68,6 @@ Partial Public Class frmDash_LossEnquiry
                     dtpFromDate.Value = dtMonday
                     dtpToDate.Value = dtSunday
                 Case "This Month"
-                    sDateRange = Now.Month
                     ' The date is built from its parts, so the first of the month does not depend
                     ' on the current culture's date order.
                     ldtdatedt = New DateTime(Now.Year, Now.Month, 1)
@@ -83,11 +81,9 @@ Partial Public Class frmDash_LossEnquiry
                     ' AddMonths also crosses the year, so January gives December of the previous
                     ' year.
                     ldtLastMonth = ldtThisDay.AddMonths(-1)
-                    sFromDate = "01/" & ldtLastMonth.Month & "/" & ldtLastMonth.Year
                     dtpFromDate.Value = New DateTime(ldtLastMonth.Year, ldtLastMonth.Month, 1)
                     ' DaysInMonth gives the last day of the month, for example 29 for February
                     ' 2024.
-                    sToDate = System.DateTime.DaysInMonth(ldtLastMonth.Year, ldtLastMonth.Month) & "/" & ldtLastMonth.Month & "/" & ldtLastMonth.Year
                     dtpToDate.Value = New DateTime(ldtLastMonth.Year, ldtLastMonth.Month, System.DateTime.DaysInMonth(ldtLastMonth.Year, ldtLastMonth.Month))
                 Case "Today"
                     sDateRange = Now.Date

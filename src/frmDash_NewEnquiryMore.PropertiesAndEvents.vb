@@ -192,7 +192,6 @@ Partial Public Class frmDash_NewEnquiryMore
                     dtpToDate.Value = dt
 
                 Case "This Month"
-                    ls_RangeDate = Now.Month
                     ' The date is built from its year, month and day parts, so it lands on the 1st
                     ' whatever the short date format is.
                     Dim dt As Date = New Date(Now.Year, Now.Month, 1)
@@ -202,21 +201,15 @@ Partial Public Class frmDash_NewEnquiryMore
 
                 Case "Last Month"
                     Dim ldt_Date As Date = Now.Date
-                    Dim ls_GetMonth As String
                     Dim ld_getdate As Date
                     ' AddMonths(-1) carries the year back, so January gives December of the
                     ' previous year.
                     ld_getdate = ldt_Date.AddMonths(-1)
-                    ls_GetMonth = "01" & "/" & ld_getdate.Month & "/" & ld_getdate.Year
                     dtpFromDate.Value = New Date(ld_getdate.Year, ld_getdate.Month, 1)
 
 
-                    Dim ls_Getdays As String
                     ' DaysInMonth gives the last day of that month, for example 29 for February in
-                    ' a leap year. As for the from-date, the picker is set from the date parts,
-                    ' not from the string.
-                    ls_Getdays = System.DateTime.DaysInMonth(ld_getdate.Year, ld_getdate.Month) & "/" & ld_getdate.Month & "/" & ld_getdate.Year
-                    ls_EndDate = ls_Getdays
+                    ' a leap year.
                     dtpToDate.Value = New Date(ld_getdate.Year, ld_getdate.Month, System.DateTime.DaysInMonth(ld_getdate.Year, ld_getdate.Month))
 
                 Case "Today"
