@@ -216,8 +216,8 @@ Partial Public Class frmDash_OpenEnquiryDetail
                 ls_FillSQL = Nothing
             End If
             ' With no rows the grid is bound to the empty table and the column setup is skipped.
+            grdEnquiry.DataSource = odt_RetData
             If odt_RetData.Rows.Count > 0 Then
-                grdEnquiry.DataSource = odt_RetData
                 ' Columns are addressed by position, so they must match the SELECT order in every
                 ' query above.
                 With grdEnquiry
@@ -251,8 +251,6 @@ Partial Public Class frmDash_OpenEnquiryDetail
                     .Columns(4).Width = 190
                     .Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
                 End With
-            Else
-                grdEnquiry.DataSource = odt_RetData
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
