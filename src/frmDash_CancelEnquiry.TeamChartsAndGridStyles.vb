@@ -290,7 +290,7 @@ Partial Public Class frmDash_CancelEnquiry
 
                 wp_AddTableStyles_ProductValue()
                 ld_TotCount = 0.0
-                ld_TotCount = ldt_Cancel_Prod_Value.Compute("Sum(Count)", "")
+                If Not IsDBNull(ldt_Cancel_Prod_Value.Compute("Sum(Count)", "")) Then ld_TotCount = ldt_Cancel_Prod_Value.Compute("Sum(Count)", "")
 
 
                 ' For example, products worth 150 and 350 give 30 and 70.
