@@ -43,8 +43,8 @@ Namespace Infragistics.Win.UltraWinTabControl
         End Property
 
         ''' <summary>
-        ''' The tabs shown, in order. The list is taken again when the control paints its headers
-        ''' (and when tabs are added), so several Visible changes made in one go index the same list.
+        ''' Every tab in display order, hidden ones included, so a position does not shift when
+        ''' another tab is hidden. The list is taken again when tabs are added.
         ''' </summary>
         Public ReadOnly Property VisibleTabs As VisibleTabsCollection
             Get
@@ -163,7 +163,6 @@ Namespace Infragistics.Win.UltraWinTabControl
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
-            mVisibleTabs.Refresh()
             FillBack(e.Graphics, ClientRectangle, Appearance, BackColor)
             FillBack(e.Graphics, New Rectangle(0, 0, Width, HeaderHeight), TabHeaderAreaAppearance, SystemColors.Control)
             For Each kv As KeyValuePair(Of UltraTab, Rectangle) In HeaderRects()
@@ -267,8 +266,6 @@ Namespace Infragistics.Win.UltraWinTabControl
         End Function
     End Class
 
-    ' The tabs in display order, hidden ones included, as the real collection holds them: a tab
-    ' keeps its position when another is hidden.
     Public Class VisibleTabsCollection
         Private ReadOnly mOwner As UltraTabControl
         Private mList As New List(Of UltraTab)
