@@ -260,7 +260,7 @@ Partial Public Class frmAdhocTeamEnquiry
                     End If
 
                     ' The copy overwrites any file of that name in the local folder, since the
-                    ' folder is shared by all enquiries and by the FTP viewer.
+                    ' folder is shared by all enquiries.
                     File.Copy(DMSfilepath, "C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells(0).Value, True)
                     Process.Start("C:\Temp\EQMS_DMS\" & grdAttachment.CurrentRow.Cells(0).Value)
                 End If

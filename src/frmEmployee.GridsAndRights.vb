@@ -281,8 +281,8 @@ Partial Public Class frmEmployee
                     ' hide only the tab.
                     btnAddProfile.Visible = False
                     btnProfileRefresh.Visible = False
-                    ' VisibleTabs counts only the tabs now shown, so index 1 is the second visible
-                    ' tab. Editions not listed keep all tabs and buttons.
+                    ' Index 1 is the second tab in display order. Editions not listed keep all
+                    ' tabs and buttons.
                     Me.utcEmployee.VisibleTabs(1).Visible = False
                 Case 2
                     Me.utcEmployee.VisibleTabs(1).Visible = False

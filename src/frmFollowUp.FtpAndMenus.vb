@@ -227,9 +227,8 @@ Partial Public Class frmFollowUp
                 Case 1 To 7
                     Select Case lg_Edition
                         Case 1, 6 'SME, Starter
-                            ' VisibleTabs holds only the tabs currently shown, so Item(n) is a
-                            ' position among visible tabs, not the fixed tab Tabs(n). Hiding a tab
-                            ' shifts later positions, so the order of these lines matters.
+                            ' VisibleTabs holds every tab, hidden ones included, so Item(n) keeps its
+                            ' position when another tab is hidden.
                             utcFollowup.VisibleTabs.Item(1).Visible = False
                             Label21.Visible = False
                             txtMobile.Visible = False
@@ -311,8 +310,7 @@ Partial Public Class frmFollowUp
                     Case 3 To 7
                         Select Case lg_Edition
                             Case 3, 4, 7
-                                ' Tab 4, a visible-tab position, is shown only when wb_FTP_Unable
-                                ' is True.
+                                ' Tab 4 is shown only when wb_FTP_Unable is True.
                                 If wb_FTP_Unable Then
                                     utcFollowup.VisibleTabs.Item(4).Visible = True
                                 Else

@@ -52,8 +52,8 @@ Partial Public Class frmMyNewEnquiry
                     SearchBox.Height = 172 : lblStatus.Location = New Point(425, 153)
                     txtStatus.Location = New Point(487, 150) : SearchBox.ExpandedSize = New System.Drawing.Size(316, 250)
                     Me.utcMyEnquiry.Size = New System.Drawing.Size(888, 350)
-                    ' The indices address VisibleTabs, so each one depends on which tabs are
-                    ' visible when it runs. Keep the order of these lines.
+                    ' The indices address VisibleTabs, the tabs in display order, hidden ones
+                    ' included.
                     Me.utcMyEnquiry.VisibleTabs(3).Visible = False
                 ' Edition 2 keeps customer type and region visible and stacks them below the
                 ' e-mail row, with the amount row moved beneath region.
@@ -80,8 +80,7 @@ Partial Public Class frmMyNewEnquiry
                     SearchBox.Height = 172 : lblStatus.Location = New Point(425, 153)
                     txtStatus.Location = New Point(487, 150) : SearchBox.ExpandedSize = New System.Drawing.Size(316, 300)
 
-                    ' Tab 2 is hidden before tab 3. The indices refer to VisibleTabs at that
-                    ' moment, so swapping these lines changes which tabs disappear.
+                    ' The indices refer to VisibleTabs, which keeps hidden tabs in their places.
                     Me.utcMyEnquiry.VisibleTabs(2).Visible = False
                     Me.utcMyEnquiry.VisibleTabs(3).Visible = False
                     lblAmount.Location = New Point(15, 310) : txtAmount.Location = New Point(98, 305)

@@ -387,8 +387,8 @@ Partial Public Class frmNewEnquiry
 
                 Dim ls_ViewFileName As String = ls_EnquiryFolderID & grdAttachment.CurrentRow.Cells("eaFileName").Value
 
-                ' C:\Temp\EQMS_DMS is the same temp folder the FTP view uses, shared by all
-                ' enquiries, so the copy overwrites any file of that name there. wf_LocalPath names
+                ' C:\Temp\EQMS_DMS is shared by all enquiries, so the copy overwrites any file
+                ' of that name there. wf_LocalPath names
                 ' the folder the file calls below reach where "/" separates (Mono, MONO_IOMAP).
                 If Not System.IO.Directory.Exists(wf_LocalPath("C:\Temp\EQMS_DMS")) Then
                     System.IO.Directory.CreateDirectory(wf_LocalPath("C:\Temp\EQMS_DMS"))
