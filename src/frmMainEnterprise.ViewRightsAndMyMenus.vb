@@ -46,18 +46,13 @@ Partial Public Class frmMainEnterprise
             Dim strfilepath As String = objOpenDialog.FileName
 
             ' The archive is first extracted into a separate folder beside EQMS_DMS. An error in
-            ' the archive removes that folder and leaves the existing attachments untouched.
+            ' the archive leaves the existing attachments untouched.
             Dim strTempPath As String = DMSPath & "\" & "EQMS_DMS_Restore"
             If System.IO.Directory.Exists(strTempPath) Then
                 System.IO.Directory.Delete(strTempPath, True)
             End If
             System.IO.Directory.CreateDirectory(strTempPath)
-            Try
-                ObjzipHlp.ExtractFilesFromZip(strfilepath, strTempPath, "")
-            Catch
-                System.IO.Directory.Delete(strTempPath, True)
-                Throw
-            End Try
+            ObjzipHlp.ExtractFilesFromZip(strfilepath, strTempPath, "")
 
             ' The existing folder and all of its subfolders are deleted only after extraction
             ' succeeded, so files that are not in the archive do not survive the restore.
