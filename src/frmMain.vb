@@ -607,9 +607,10 @@ Partial Public Class frmMain
     ''' If the dialog is cancelled, SelectedPath stays empty, which callers treat as no selection.
     ''' </summary>
     Private Function wp_ShowBackupDialog() As String
-        Dim folderDlg As New System.Windows.Forms.FolderBrowserDialog
-        folderDlg.ShowDialog()
-        Return folderDlg.SelectedPath
+        Using folderDlg As New System.Windows.Forms.FolderBrowserDialog
+            folderDlg.ShowDialog()
+            Return folderDlg.SelectedPath
+        End Using
     End Function
     ''' <summary>
     ''' UseShellExecute must be True so that a web address opens in the default browser instead of

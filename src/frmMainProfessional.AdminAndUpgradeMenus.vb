@@ -471,9 +471,10 @@ Partial Public Class frmMainProfessional
                 If (MessageBox.Show("DMS path not set." & vbCrLf & _
                                     "To continue with backup please select a Backup Path" & vbCrLf & vbCrLf & _
                                     "Do you wish to continue ?", "DMS path not defined", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes) Then
-                    Dim folderDlg As New System.Windows.Forms.FolderBrowserDialog
-                    folderDlg.ShowDialog()
-                    ls_BackupPath = folderDlg.SelectedPath
+                    Using folderDlg As New System.Windows.Forms.FolderBrowserDialog
+                        folderDlg.ShowDialog()
+                        ls_BackupPath = folderDlg.SelectedPath
+                    End Using
                     If ls_BackupPath <> "" Then
                         clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscYesNo1 = ? WHERE sspID = ?", ClsValueParser.BooleanValue(True), CInt(eSystemSettingsParent.Backup))
                         clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscText1 = ? WHERE sspID = ?", ls_BackupPath, CInt(eSystemSettingsParent.Backup))
