@@ -111,6 +111,7 @@ Partial Public Class frmNewEnquiry
                 End If
                 If IsDBNull(ldt_enqDetail.Rows(0).Item("cusID")) Then
                     wl_cusID = 0
+                    Me.lblCusname.Text = ""
                 Else
                     wl_cusID = ldt_enqDetail.Rows(0).Item("cusid")
                     ls_sql = "SELECT cusName FROM Customer WHERE cusID=" & wl_cusID
@@ -181,8 +182,13 @@ Partial Public Class frmNewEnquiry
                         " FROM Product INNER JOIN EnquiryProduct ON Product.prodID = EnquiryProduct.prodID" & _
                         " WHERE EnquiryProduct.enqID =" & wl_enqID
                 ' This replaces the stored enqAmount shown above with the sum of this enquiry's
-                ' product line amounts. For example, lines of 100 and 30 show 130.
-                Me.txtAmount.Text = clsDataStore.Access.GetSingleValue(ls_sql).ToString
+                ' product line amounts. For example, lines of 100 and 30 show 130; no lines show 0.
+                Dim lo_Amount As Object = clsDataStore.Access.GetSingleValue(ls_sql)
+                If IsDBNull(lo_Amount) Then
+                    Me.txtAmount.Text = "0"
+                Else
+                    Me.txtAmount.Text = lo_Amount.ToString
+                End If
 
                 ' Clears error markers left on these fields by an earlier validation, since the
                 ' loaded values replace the ones that were flagged.
