@@ -298,6 +298,7 @@ Partial Public Class frmEmployee
                 If i > 0 Then
                     MsgBox("Record Deleted Succesfully.", MsgBoxStyle.Information)
                     wp_Fill()
+                    wp_AddtableStyles()
                     'Call the Cls Procedure
                     wp_Clear()
                 End If

@@ -140,6 +140,7 @@ Public Class frmTeam
             If li_Count > 0 Then
                 MsgBox("Record Deleted Succesfully.", MsgBoxStyle.Information)
                 wp_Fill()
+                wp_AddTableStyles()
                 wp_Clear()
             End If
         Catch ex As Exception
