@@ -617,6 +617,8 @@ Public Class frmReminder
 
             ' The grid row is removed at the current index without reloading from the database.
             dt_Reminder.Rows.RemoveAt(grdReminder.CurrentRow.Index)
+            ' The current row has moved to another enquiry, so the next action asks for a pick.
+            wl_enqno = 0
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
@@ -711,6 +713,7 @@ Public Class frmReminder
             clsDataStore.Access.UpdateStatement(ls_SqlUpdate)
 
             dt_Reminder.Rows.RemoveAt(grdReminder.CurrentRow.Index)
+            wl_enqno = 0
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")

@@ -316,6 +316,43 @@ Public Class FlowJobTests
             End Sub)
     End Sub
 
+    ''' <summary>After a dismiss or a snooze the next row becomes current but no enquiry is picked:
+    ''' Do Not Remind pressed again without a click asks for one and changes nothing.</summary>
+    <Fact>
+    Public Sub J9_Reminder_DoNotRemindAgainWithoutAPick_AsksForOne()
+        TestSetup.RunOnUiThread(
+            Sub()
+                Dim main As frmMainEnterprise = OpenMainWindow()
+                Dim s As String = Stamp()
+                Dim firstID As Long = NewEnquiry("FJ Off1 " & s, 1)
+                Dim secondID As Long = NewEnquiry("FJ Off2 " & s, 1)
+                Dim thirdID As Long = NewEnquiry("FJ Off3 " & s, 1)
+                Due(firstID, Now.AddMinutes(-3))
+                Due(secondID, Now.AddMinutes(-2))
+                Due(thirdID, Now.AddDays(-1))
+                Using dlg As New TestSetup.DialogAnswerer
+                    Dim r As frmReminder = Open(Of frmReminder)(main, "tsmMy_Reminder")
+                    ClickRow(r, r.grdReminder, "grdReminder_CellClick", RowOf(r.grdReminder, 0, firstID))
+                    r.tsmDonotRemind.PerformClick()
+                    Dim listed As Integer = r.grdReminder.Rows.Count
+                    r.tsmDonotRemind.PerformClick()
+                    Assert.Equal("Please select enquiry", r.errProvider.GetError(r.grdReminder))
+                    Assert.Equal(listed, r.grdReminder.Rows.Count)
+                    ' A snoozed reminder stays on when Do Not Remind follows without a pick.
+                    ClickRow(r, r.grdReminder, "grdReminder_CellClick", RowOf(r.grdReminder, 0, secondID))
+                    r.tsm10Min.PerformClick()
+                    listed = r.grdReminder.Rows.Count
+                    r.tsmDonotRemind.PerformClick()
+                    Assert.Equal(listed, r.grdReminder.Rows.Count)
+                    Assert.Empty(dlg.Seen)
+                    Assert.False(CBool(Scalar("SELECT enqIsReminderNeeded FROM Enquiry WHERE enqID = ?", firstID)))
+                    Assert.True(CBool(Scalar("SELECT enqIsReminderNeeded FROM Enquiry WHERE enqID = ?", secondID)))
+                    Assert.True(CBool(Scalar("SELECT enqIsReminderNeeded FROM Enquiry WHERE enqID = ?", thirdID)))
+                    Assert.True(RowOf(r.grdReminder, 0, thirdID) >= 0)
+                End Using
+            End Sub)
+    End Sub
+
 #Region "Helpers"
     Private Shared Function NewEnquiry(ByVal Name As String, ByVal EmpID As Long) As Long
         Return NewID("Enquiry", "enqID", "INSERT INTO Enquiry (enqDate, enqTime, empID, enqName, enqAddress, enqStatus_syscID) VALUES (?, ?, ?, ?, ?, 0)",
