@@ -268,6 +268,7 @@ Partial Public Class frmAssignEnquiryMoreDetail
                          " FROM Product INNER JOIN EnquiryProduct ON Product.prodID = EnquiryProduct.prodID" & _
                          " WHERE 1 <> 1"
             clsDataStore.Access.FillStatement(ls_SQL, dt_ProductDetail)
+            grdProductDetails.DataSource = dt_ProductDetail
 
             wp_AddTableStylesToProduct()
 
