@@ -305,7 +305,8 @@ Public Class frmFollowupAttacment
                 wp_CopyFlieClientToServer(ls_FilePath)
             End If
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+            ' Rethrown, so that btnSave_Click rolls the row back and shows the error.
+            Throw
         End Try
     End Sub
     Private Function wp_CheckDirectory(ByVal FilePath As String) As Boolean
@@ -331,7 +332,7 @@ Public Class frmFollowupAttacment
             ls_FileName = Nothing
             i_FileAttach = Nothing
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "EQMS")
+            Throw
         End Try
     End Sub
     Private Sub wp_CheckRightsOnLoad()

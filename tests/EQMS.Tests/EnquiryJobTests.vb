@@ -156,6 +156,39 @@ Public Class EnquiryJobTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A follow-up attachment whose file cannot be copied into the DMS folder (its path mistyped)
+    ''' leaves no row and is not reported saved.
+    ''' </summary>
+    <Fact>
+    Public Sub J3_FollowUpAttachment_ThatCannotBeCopied_LeavesNoRow()
+        Dim s As String = Stamp()
+        Dim data As New Seed(s)
+        WithDms(data,
+            Sub()
+                RunOnUiThread(
+                    Sub()
+                        Dim enqID As Integer = data.Enquiry("UT Fup " & s, data.TypeA)
+                        Dim fu As frmFollowUp = Open(Of frmFollowUp)(OpenMainWindow(), "tsmMy_Followup")
+                        Using dlg As New DialogAnswerer
+                            ClickRow(fu, fu.grdEnquiry, "grdEnquiry_CellClick", enqID)
+                            Drive(Of frmFollowupAttacment)(dlg,
+                                Sub(d)
+                                    d.txtFileName.Text = Path.Combine(data.Dir, "no such quote.txt")
+                                    d.btnSave.PerformClick()
+                                    If d.Visible Then d.btnClose.PerformClick()
+                                End Sub)
+                            fu.AddAttachmentToolStripMenuItem.PerformClick()
+                            Application.DoEvents()
+                            Assert.DoesNotContain(dlg.Seen, Function(t) t.Contains("Record Saved"))
+                            Assert.Contains(dlg.Seen, Function(t) t.Contains("no such quote.txt"))
+                        End Using
+                        Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM EnquiryAttachment WHERE enqID = ?", enqID)))
+                        Forget()
+                    End Sub)
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub EnquirySave_RefusedWithoutName_AndAtTheTrialLimit_LineRefusedWithoutProduct()
         Dim s As String = Stamp()
