@@ -192,7 +192,7 @@ Public Class frmFollowupAttacment
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Dim dr As DataRow
         Dim lr_row As DataRow() = Nothing
-        Dim lr_newrow As DataRow = dt_FollowUpAttachment.NewRow
+        Dim lr_newrow As DataRow = Nothing
         Dim ll_RowsAffected As Long
         Dim lt_transaction As New clsDataStore.Access.Transaction
         ' The file name is the part after the last separator ("\" on Windows, "/" under Mono).
@@ -201,6 +201,9 @@ Public Class frmFollowupAttacment
         Cursor = Cursors.WaitCursor
         Try
             If wf_Isvalid() = True Then
+                ' Inside the Try: frmFollowUp passes no table while FTP is off, and Save then shows
+                ' the error.
+                lr_newrow = dt_FollowUpAttachment.NewRow
                 If dt_FollowUpAttachment.Rows.Count > 0 Then
                     If wb_IsFTP = False Then
                         lr_row = dt_FollowUpAttachment.Select("eafilename = '" & ls_FileName(ls_FileAttach).Replace("'", "''") & "' And IsDeleted=False")
@@ -266,6 +269,11 @@ Public Class frmFollowupAttacment
 
                                         Call wp_Upload_File_On_FTP(ls_FileFrom)
                                         lt_transaction.CommitTransaction()
+                                    Else
+                                        ' FTP was disabled after the follow-up screen opened. An
+                                        ' ArgumentException is Err 5, which the Catch below shows as
+                                        ' "Please Check Attachment's Setting".
+                                        Throw New ArgumentException("FTP is disabled.")
                                     End If
                                 End If
                             End If

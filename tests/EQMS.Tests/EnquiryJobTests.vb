@@ -189,6 +189,63 @@ Public Class EnquiryJobTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A follow-up FTP attachment (Add Attachment(S)) while FTP is off is neither uploaded nor
+    ''' reported saved: switched off after the follow-up screen opened (the control panel's
+    ''' Attachment(S) > Disable sets FTPEnable), or off from the sign-in (the screen then opens the
+    ''' dialog without its table, which Save reports rather than failing unhandled).
+    ''' </summary>
+    <Fact>
+    Public Sub J3_FollowUpFtpAttachment_WithFtpOff_IsNotReportedSaved()
+        Dim s As String = Stamp()
+        Dim data As New Seed(s)
+        WithDms(data,
+            Sub()
+                RunOnUiThread(
+                    Sub()
+                        Dim enqID As Integer = data.Enquiry("UT Fup " & s, data.TypeA)
+                        Dim terms As String = data.File("terms")
+                        Dim fu As frmFollowUp = Open(Of frmFollowUp)(OpenMainWindow(), "tsmMy_Followup")
+                        Using dlg As New DialogAnswerer
+                            ClickRow(fu, fu.grdEnquiry, "grdEnquiry_CellClick", enqID)
+                            BasCommon.FTPEnable = False
+                            Drive(Of frmFollowupAttacment)(dlg,
+                                Sub(d)
+                                    d.txtFileName.Text = terms
+                                    d.btnSave.PerformClick()
+                                    If d.Visible Then d.btnClose.PerformClick()
+                                End Sub)
+                            fu.tsmAddFTPFile_contextmenu.PerformClick()
+                            Application.DoEvents()
+                            Assert.DoesNotContain(dlg.Seen, Function(t) t.Contains("Record Saved"))
+                            Assert.Contains(dlg.Seen, Function(t) t.Contains("Please Check Attachment's Setting"))
+                        End Using
+                        Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM EnquiryFTP WHERE enqID = ?", enqID)))
+
+                        wf_ExecuteStatement("UPDATE SystemSettingsChild SET sscYesNo2 = 0 WHERE sspID = 1")
+                        fu = Open(Of frmFollowUp)(OpenMainWindow(), "tsmMy_Followup")
+                        Assert.False(BasCommon.FTPEnable)
+                        Using dlg As New DialogAnswerer
+                            ClickRow(fu, fu.grdEnquiry, "grdEnquiry_CellClick", enqID)
+                            Assert.True(fu.tsmAddFTPFile_contextmenu.Available)
+                            Drive(Of frmFollowupAttacment)(dlg,
+                                Sub(d)
+                                    d.txtFileName.Text = terms
+                                    d.btnSave.PerformClick()
+                                    If d.Visible Then d.btnClose.PerformClick()
+                                End Sub)
+                            fu.tsmAddFTPFile_contextmenu.PerformClick()
+                            Application.DoEvents()
+                            Assert.DoesNotContain(dlg.Seen, Function(t) t.Contains("handler failed") OrElse t.Contains("Record Saved"))
+                            Assert.Contains(dlg.Seen, Function(t) t.StartsWith("MessageBoxForm: EQMS"))
+                        End Using
+                        Assert.Equal(0L, CLng(Scalar("SELECT COUNT(1) FROM EnquiryFTP WHERE enqID = ?", enqID)))
+                        Assert.False(FtpExists("/EQMS_DMS/Enquiry/" & enqID & "/" & Path.GetFileName(terms)))
+                        Forget()
+                    End Sub)
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub EnquirySave_RefusedWithoutName_AndAtTheTrialLimit_LineRefusedWithoutProduct()
         Dim s As String = Stamp()
