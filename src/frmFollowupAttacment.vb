@@ -410,7 +410,7 @@ Public Class frmFollowupAttacment
                 fr.Proxy = Nothing
                 s1 = fr.GetRequestStream()
                 ls_FileName = FileName
-                fin = File.Open(ls_FileName, FileMode.Open)
+                fin = File.Open(ls_FileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                 Dim buffer As Byte() = New Byte(1024) {}
                 Dim bytesRead As Integer
                 While True

@@ -357,7 +357,7 @@ Partial Public Class frmMyNewEnquiry
                 objStream = request.GetRequestStream
                 str_Path = FileName
                 ''Open the file
-                fileStream = File.Open(str_Path, FileMode.Open)
+                fileStream = File.Open(str_Path, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
 
                 'read till end of file
                 Dim buffer As Byte()

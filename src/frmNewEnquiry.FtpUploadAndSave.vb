@@ -59,7 +59,7 @@ Partial Public Class frmNewEnquiry
                 sourceFile = FileName
                 ' A missing source file raises FileNotFoundException, which is an IOException and
                 ' is caught below.
-                fs = IO.File.Open(sourceFile, FileMode.Open)
+                fs = IO.File.Open(sourceFile, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
                 stream = FtpRequest.GetRequestStream()
                 ' VB declares the upper bound, so this buffer holds 1025 bytes.
                 Dim buffer(1024) As Byte

@@ -246,6 +246,56 @@ Public Class EnquiryJobTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' An FTP attachment that another program has open (here held open for reading) is uploaded
+    ''' from each screen that uploads: Follow-up, My Enquiry and Organization Enquiry.
+    ''' </summary>
+    <Fact>
+    Public Sub FtpAttachment_OfAFileAnotherProgramHasOpen_IsUploaded()
+        Dim s As String = Stamp()
+        Dim data As New Seed(s)
+        WithDms(data,
+            Sub()
+                WithFewEnquiries(
+                    Sub()
+                        RunOnUiThread(
+                            Sub()
+                                Dim enqID As Integer = data.Enquiry("UT Fup " & s, data.TypeA)
+                                Dim terms As String = data.File("terms")
+                                Dim fu As frmFollowUp = Open(Of frmFollowUp)(OpenMainWindow(), "tsmMy_Followup")
+                                Using dlg As New DialogAnswerer, held As New FileStream(terms, FileMode.Open, FileAccess.Read, FileShare.Read)
+                                    ClickRow(fu, fu.grdEnquiry, "grdEnquiry_CellClick", enqID)
+                                    Drive(Of frmFollowupAttacment)(dlg,
+                                        Sub(d)
+                                            d.txtFileName.Text = terms
+                                            d.btnSave.PerformClick()
+                                            If d.Visible Then d.btnClose.PerformClick()
+                                        End Sub)
+                                    fu.tsmAddFTPFile_contextmenu.PerformClick()
+                                    Application.DoEvents()
+                                    Assert.Contains(dlg.Seen, Function(t) t.Contains("Record Saved"))
+                                End Using
+                                Assert.Equal("UT terms " & s, FtpText(enqID, terms))
+
+                                For Each screen As String In {"tsmMyEnquiry", "tsmOrg_Enquiry"}
+                                    Dim main As Form = OpenMainWindow()
+                                    Dim f As Form = If(screen = "tsmMyEnquiry", CType(Open(Of frmMyNewEnquiry)(main, screen), Form), Open(Of frmNewEnquiry)(main, screen))
+                                    Dim offer As String = data.File("offer " & screen)
+                                    Using dlg As New DialogAnswerer, held As New FileStream(offer, FileMode.Open, FileAccess.Read, FileShare.Read)
+                                        Box(f, "txtName").Text = "UT Open " & screen & " " & s
+                                        AddFile(dlg, f, "btnAddFTP", offer, data.DocType, "notes")
+                                        Press(f, "btnSave")
+                                    End Using
+                                    Dim saved As DataTable = wf_FillStatement("SELECT enqID FROM Enquiry WHERE enqName = ?", "UT Open " & screen & " " & s)
+                                    Assert.Equal(1, saved.Rows.Count)
+                                    Assert.Equal("UT offer " & screen & " " & s, FtpText(CInt(saved.Rows(0)(0)), offer))
+                                Next
+                                Forget()
+                            End Sub)
+                    End Sub)
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub EnquirySave_RefusedWithoutName_AndAtTheTrialLimit_LineRefusedWithoutProduct()
         Dim s As String = Stamp()
@@ -597,7 +647,7 @@ Public Class EnquiryJobTests
         ''' <summary>Removes what the test made (the enquiries named with the stamp and their rows).</summary>
         Public Sub Remove()
             For Each r As DataRow In wf_FillStatement("SELECT enqID FROM Enquiry WHERE enqName LIKE ?", "UT % " & S).Rows
-                For Each t As String In New String() {"Followup", "EnquiryProduct", "EnquiryAttachment", "EnquiryLink", "Enquiry"}
+                For Each t As String In New String() {"Followup", "EnquiryProduct", "EnquiryAttachment", "EnquiryFTP", "EnquiryLink", "Enquiry"}
                     wf_ExecuteStatement("DELETE FROM " & t & " WHERE enqID = ?", r(0))
                 Next
             Next
