@@ -459,7 +459,7 @@ Public Class frmSQLSettings
     End Sub
 
     ''' <summary>
-    ''' Returns True when a working-directory request on DirPath succeeds with the FTP credentials
+    ''' Returns True when a ListDirectory request on DirPath succeeds with the FTP credentials
     ''' read from the settings file. Any failure returns False.
     ''' </summary>
     Private Function wf_CheckDirectoryOnFTP(ByVal DirPath As String) As Boolean
@@ -476,7 +476,7 @@ Public Class frmSQLSettings
 
             Dim request As FtpWebRequest = WebRequest.Create(DirPath)
             request.Credentials = New NetworkCredential(strUserName, strPass)
-            request.Method = WebRequestMethods.Ftp.PrintWorkingDirectory
+            request.Method = WebRequestMethods.Ftp.ListDirectory
             response = request.GetResponse()
 
         Catch ex As Exception
