@@ -6,8 +6,10 @@ Partial Public Class frmMainPremium
 
     Private Sub tsmOrg_MIS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            ' A new window is built only while ObjectForm holds no reference to one. Otherwise the
-            ' existing instance is reused, so at most one MIS window comes from this menu item.
+            ' A new window is built only while ObjectForm holds no reference to one. The My and
+            ' Team MIS items share that reference, so an MIS window open in another kind is closed
+            ' first. An open organisation MIS window is reused.
+            If Not IsNothing(ObjectForm.ObjFrmMyMIS) AndAlso ObjectForm.ObjFrmMyMIS.LoadMIS <> MIS.Full_Report Then ObjectForm.ObjFrmMyMIS.Close()
             If IsNothing(ObjectForm.ObjFrmMyMIS) Then
                 ObjectForm.ObjFrmMyMIS = New frmMyMIS
                 ' MdiParent is set before Show so the window opens as a child inside the main
@@ -54,9 +56,11 @@ Partial Public Class frmMainPremium
     End Sub
     Private Sub tsmiMyMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            ' The report kind is set only when the window is first created. If a monthly report
-            ' window is already open, it is brought forward with whatever kind it was opened with,
-            ' because all three monthly menu items share this one ObjectForm reference.
+            ' All three monthly menu items share this one ObjectForm reference, and the report
+            ' kind is read only when the window loads. A monthly report window open in another
+            ' kind is closed (its FormClosed clears the reference), so a new one opens in this
+            ' kind. One already in this kind is brought forward.
+            If Not IsNothing(ObjectForm.objfrmMonthlyReport) AndAlso ObjectForm.objfrmMonthlyReport.LoadMonthlyReport <> SchedulerType.MonthlyReport Then ObjectForm.objfrmMonthlyReport.Close()
             If IsNothing(ObjectForm.objfrmMonthlyReport) Then
                 ObjectForm.objfrmMonthlyReport = New frmMonthlyReport
                 ObjectForm.objfrmMonthlyReport.MdiParent = Me
@@ -71,8 +75,9 @@ Partial Public Class frmMainPremium
     End Sub
     Private Sub tsmiTeamMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            ' This shares the same window reference as the other monthly report items, so the
-            ' TeamMonthlyReport kind applies only if no monthly report window is open yet.
+            ' This shares the same window reference as the other monthly report items. A window
+            ' open in another kind is closed first, so the TeamMonthlyReport kind is shown.
+            If Not IsNothing(ObjectForm.objfrmMonthlyReport) AndAlso ObjectForm.objfrmMonthlyReport.LoadMonthlyReport <> SchedulerType.TeamMonthlyReport Then ObjectForm.objfrmMonthlyReport.Close()
             If IsNothing(ObjectForm.objfrmMonthlyReport) Then
                 ObjectForm.objfrmMonthlyReport = New frmMonthlyReport
                 ObjectForm.objfrmMonthlyReport.MdiParent = Me
@@ -87,8 +92,9 @@ Partial Public Class frmMainPremium
     End Sub
     Private Sub tsmiOrgMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            ' This shares the same window reference as the other monthly report items, so the
-            ' OrgMonthlyReport kind applies only if no monthly report window is open yet.
+            ' This shares the same window reference as the other monthly report items. A window
+            ' open in another kind is closed first, so the OrgMonthlyReport kind is shown.
+            If Not IsNothing(ObjectForm.objfrmMonthlyReport) AndAlso ObjectForm.objfrmMonthlyReport.LoadMonthlyReport <> SchedulerType.OrgMonthlyReport Then ObjectForm.objfrmMonthlyReport.Close()
             If IsNothing(ObjectForm.objfrmMonthlyReport) Then
                 ObjectForm.objfrmMonthlyReport = New frmMonthlyReport
                 ObjectForm.objfrmMonthlyReport.MdiParent = Me
