@@ -401,10 +401,12 @@ Partial Public Class frmMainPremium
         End Try
     End Sub
     ''' <summary>
-    ''' The My and TM MIS menus share ObjFrmMyMIS, and LoadMIS is applied only on creation.
+    ''' The My, TM and Org MIS menus share ObjFrmMyMIS, and LoadMIS is applied only on creation,
+    ''' so an MIS window open in another kind is closed first and a new one opens in this kind.
     ''' </summary>
     Private Sub tsmMy_MIS_Click(ByVal sender As Object, ByVal e As EventArgs)
         Try
+            If Not IsNothing(ObjectForm.ObjFrmMyMIS) AndAlso ObjectForm.ObjFrmMyMIS.LoadMIS <> enumObject.My_MIS Then ObjectForm.ObjFrmMyMIS.Close()
             If IsNothing(ObjectForm.ObjFrmMyMIS) Then
                 ObjectForm.ObjFrmMyMIS = New frmMyMIS
                 ObjectForm.ObjFrmMyMIS.MdiParent = Me
@@ -475,6 +477,7 @@ Partial Public Class frmMainPremium
     End Sub
     Private Sub tsmTM_TeamMIS_Click(ByVal sender As Object, ByVal e As EventArgs)
         Try
+            If Not IsNothing(ObjectForm.ObjFrmMyMIS) AndAlso ObjectForm.ObjFrmMyMIS.LoadMIS <> enumObject.TM_TeamMIS Then ObjectForm.ObjFrmMyMIS.Close()
             If IsNothing(ObjectForm.ObjFrmMyMIS) Then
                 ObjectForm.ObjFrmMyMIS = New frmMyMIS
                 ObjectForm.ObjFrmMyMIS.MdiParent = Me
