@@ -859,12 +859,13 @@ Partial Public Class frmMainPremium
     ''' </summary>
     Private Sub tsmMy_Closure_Click(sender As Object, e As EventArgs)
          Try
+            ' ObjFrmEnquiryStatus serves the My, TeamManager and Org closure entries, and
+            ' LoadClosure is read only when the window loads. A closure window open in another
+            ' mode is closed (its Closing clears the field), so a new one opens in this mode.
+            If Not IsNothing(ObjectForm.ObjFrmEnquiryStatus) AndAlso ObjectForm.ObjFrmEnquiryStatus.LoadClosure <> ModuleRights.My_Closure Then ObjectForm.ObjFrmEnquiryStatus.Close()
             If IsNothing(ObjectForm.ObjFrmEnquiryStatus) Then
                 ObjectForm.ObjFrmEnquiryStatus = New frmEnquiryStatus
                 ObjectForm.ObjFrmEnquiryStatus.MdiParent = Me
-                ' ObjFrmEnquiryStatus serves the My, TeamManager and Org closure entries.
-                ' LoadClosure is set only when the window is created, so the first of the three
-                ' items clicked fixes the mode for as long as the field stays set.
                 ObjectForm.ObjFrmEnquiryStatus.LoadClosure = ModuleRights.My_Closure
                 ' Show comes after LoadClosure, so the mode is set before the window first
                 ' displays.
@@ -884,11 +885,12 @@ Partial Public Class frmMainPremium
     ''' </summary>
     Private Sub tsmTM_Closure_Click(sender As Object, e As EventArgs)
         Try
+            ' The TeamManager mode applies only when the window is created, so a closure window open
+            ' in another mode is closed first. One open in this mode is reused as it is.
+            If Not IsNothing(ObjectForm.ObjFrmEnquiryStatus) AndAlso ObjectForm.ObjFrmEnquiryStatus.LoadClosure <> ModuleRights.TeamManager_Closure Then ObjectForm.ObjFrmEnquiryStatus.Close()
             If IsNothing(ObjectForm.ObjFrmEnquiryStatus) Then
                 ObjectForm.ObjFrmEnquiryStatus = New frmEnquiryStatus
                 ObjectForm.ObjFrmEnquiryStatus.MdiParent = Me
-                ' The TeamManager mode applies only when the window is created. An open closure
-                ' window is reused as it is.
                 ObjectForm.ObjFrmEnquiryStatus.LoadClosure = ModuleRights.TeamManager_Closure
                 ObjectForm.ObjFrmEnquiryStatus.Show()
             Else
@@ -906,11 +908,12 @@ Partial Public Class frmMainPremium
    ''' </summary>
    Private Sub tsmOrg_EnquiryStatus_Click(sender As Object, e As EventArgs)
         Try
+            ' The Org mode applies only when the window is created, so a closure window open
+            ' in another mode is closed first. One open in this mode is reused as it is.
+            If Not IsNothing(ObjectForm.ObjFrmEnquiryStatus) AndAlso ObjectForm.ObjFrmEnquiryStatus.LoadClosure <> ModuleRights.Org_EnquiryStatus Then ObjectForm.ObjFrmEnquiryStatus.Close()
             If IsNothing(ObjectForm.ObjFrmEnquiryStatus) Then
                 ObjectForm.ObjFrmEnquiryStatus = New frmEnquiryStatus
                 ObjectForm.ObjFrmEnquiryStatus.MdiParent = Me
-                ' The Org mode applies only when the window is created. An open closure window is
-                ' reused as it is.
                 ObjectForm.ObjFrmEnquiryStatus.LoadClosure = ModuleRights.Org_EnquiryStatus
                 ObjectForm.ObjFrmEnquiryStatus.Show()
             Else
