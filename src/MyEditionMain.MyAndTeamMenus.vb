@@ -11,7 +11,8 @@ Partial Public Class MyEditionMain
     ''' Every menu handler here follows one pattern. The child form lives in a shared ObjectForm
     ''' field and is created only when that field is Nothing, then shown inside this MDI frame.
     ''' Otherwise the existing window is focused and its state set. Reuse depends on the field being
-    ''' Nothing whenever no window exists.
+    ''' Nothing whenever no window exists. The closure and MIS items first close a window that
+    ''' another item opened in another mode.
     ''' </summary>
     Private Sub tsmMyEnquiry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmMyEnquiry.Click
         Try
@@ -57,14 +58,15 @@ Partial Public Class MyEditionMain
 
     Private Sub tsmMy_Closure_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmMy_Closure.Click
         Try
+            ' The same frmEnquiryStatus field also serves the team closure item with 46 and the
+            ' organisation status item with 11. LoadClosure is read only when the form loads, so
+            ' a window open in another mode is closed (its Closing clears the field) and a new
+            ' one opens in this mode. One already open in this mode is brought forward.
+            If Not IsNothing(ObjectForm.ObjFrmEnquiryStatus) AndAlso ObjectForm.ObjFrmEnquiryStatus.LoadClosure <> 39 Then ObjectForm.ObjFrmEnquiryStatus.Close()
             If IsNothing(ObjectForm.ObjFrmEnquiryStatus) Then
                 ObjectForm.ObjFrmEnquiryStatus = New frmEnquiryStatus
 
                 ObjectForm.ObjFrmEnquiryStatus.MdiParent = Me
-                ' The same frmEnquiryStatus instance also serves the team closure item with 46 and
-                ' the organisation status item with 11. LoadClosure is set only when the form is
-                ' created, so whichever item opens it first fixes the mode. A later click from
-                ' another item just brings that window forward unchanged.
                 ObjectForm.ObjFrmEnquiryStatus.LoadClosure = 39
                 ObjectForm.ObjFrmEnquiryStatus.Show()
             Else
@@ -132,6 +134,9 @@ Partial Public Class MyEditionMain
 
     Private Sub tsmMy_MIS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmMy_MIS.Click
         Try
+            ' The team (51) and organisation (54) MIS items share ObjFrmMyMIS, and LoadMIS is read
+            ' only when the form loads, so a window open in another mode is closed first.
+            If Not IsNothing(ObjectForm.ObjFrmMyMIS) AndAlso ObjectForm.ObjFrmMyMIS.LoadMIS <> 40 Then ObjectForm.ObjFrmMyMIS.Close()
             If IsNothing(ObjectForm.ObjFrmMyMIS) Then
                 ObjectForm.ObjFrmMyMIS = New frmMyMIS
 
@@ -306,6 +311,7 @@ Partial Public Class MyEditionMain
 
     Private Sub tsmTM_Closure_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmTM_Closure.Click
         Try
+            If Not IsNothing(ObjectForm.ObjFrmEnquiryStatus) AndAlso ObjectForm.ObjFrmEnquiryStatus.LoadClosure <> 46 Then ObjectForm.ObjFrmEnquiryStatus.Close()
             If IsNothing(ObjectForm.ObjFrmEnquiryStatus) Then
                 ObjectForm.ObjFrmEnquiryStatus = New frmEnquiryStatus
 
@@ -415,12 +421,14 @@ Partial Public Class MyEditionMain
 
     Private Sub tsmTM_TeamMIS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmTM_TeamMIS.Click
         Try
+            ' ObjFrmMyMIS is shared with the personal MIS item, which passes 40. The value 51
+            ' applies only if this item creates the form, so a window open in another mode is
+            ' closed first.
+            If Not IsNothing(ObjectForm.ObjFrmMyMIS) AndAlso ObjectForm.ObjFrmMyMIS.LoadMIS <> 51 Then ObjectForm.ObjFrmMyMIS.Close()
             If IsNothing(ObjectForm.ObjFrmMyMIS) Then
                 ObjectForm.ObjFrmMyMIS = New frmMyMIS
 
                 ObjectForm.ObjFrmMyMIS.MdiParent = Me
-                ' ObjFrmMyMIS is shared with the personal MIS item, which passes 40. The value 51
-                ' applies only if this item creates the form.
                 ObjectForm.ObjFrmMyMIS.LoadMIS = 51
                 ObjectForm.ObjFrmMyMIS.Show()
             Else
@@ -484,6 +492,7 @@ Partial Public Class MyEditionMain
 
     Private Sub tsmOrg_EnquiryStatus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmOrg_EnquiryStatus.Click
         Try
+            If Not IsNothing(ObjectForm.ObjFrmEnquiryStatus) AndAlso ObjectForm.ObjFrmEnquiryStatus.LoadClosure <> 11 Then ObjectForm.ObjFrmEnquiryStatus.Close()
             If IsNothing(ObjectForm.ObjFrmEnquiryStatus) Then
                 ObjectForm.ObjFrmEnquiryStatus = New frmEnquiryStatus
 
