@@ -8,8 +8,8 @@ Partial Public Class MyEditionMain
     ''' <summary>
     ''' Every menu handler here follows one rule: a screen is created only while its slot in
     ''' ObjectForm is Nothing. A later click reuses and focuses that instance instead of opening a
-    ''' second one. Any error while creating or showing it is reported in a critical message box
-    ''' titled EQMS and is not passed on.
+    ''' second one (MIS first closes a window the My or Team item opened). Any error while creating
+    ''' or showing it is reported in a critical message box titled EQMS and is not passed on.
     ''' </summary>
     Private Sub tsmOrg_ReAssignEnquiry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmOrg_ReAssignEnquiry.Click
         Try
@@ -66,6 +66,9 @@ Partial Public Class MyEditionMain
     End Sub
     Private Sub tsmOrg_MIS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmOrg_MIS.Click
         Try
+            ' The My and Team MIS items share ObjFrmMyMIS, so a window open in their mode is
+            ' closed first.
+            If Not IsNothing(ObjectForm.ObjFrmMyMIS) AndAlso ObjectForm.ObjFrmMyMIS.LoadMIS <> 54 Then ObjectForm.ObjFrmMyMIS.Close()
             If IsNothing(ObjectForm.ObjFrmMyMIS) Then
                 ObjectForm.ObjFrmMyMIS = New frmMyMIS
                 ObjectForm.ObjFrmMyMIS.MdiParent = Me
