@@ -264,6 +264,8 @@ Partial Public Class MyEditionMain
                     End Try
                 Case "Closure"
                     Try
+                        ' The team and organisation closure items share this field in other modes.
+                        If IsNothing(ObjFrmEnquiryStatus) = False AndAlso ObjFrmEnquiryStatus.LoadClosure <> 39 Then ObjFrmEnquiryStatus.Close()
                         If IsNothing(ObjFrmEnquiryStatus) = True Then
                             ObjFrmEnquiryStatus = New frmEnquiryStatus
                             ObjFrmEnquiryStatus.MdiParent = Me
