@@ -187,11 +187,13 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' Single-instance child held in ObjectForm. Unlike most other forms here, an existing SMS
-    ''' window is restored to Normal rather than maximised.
+    ''' window is restored to Normal rather than maximised. A window the My SMS item opened in its
+    ''' mode is closed first.
     ''' </summary>
     Private Sub tsmOrg_SMS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_SMS.Click
         Try
 
+            If IsNothing(ObjectForm.ObjFrmSendSms) = False AndAlso ObjectForm.ObjFrmSendSms.LoadSMS <> EnumDisplay.SendSMS Then ObjectForm.ObjFrmSendSms.Close()
             If IsNothing(ObjectForm.ObjFrmSendSms) = True Then
                 ObjectForm.ObjFrmSendSms = New frmSendSMS
                 ObjectForm.ObjFrmSendSms.MdiParent = Me
@@ -213,6 +215,7 @@ Partial Public Class frmMain
     Private Sub tsmOrg_Email_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_Email.Click
         Try
 
+            If IsNothing(ObjectForm.ObjFrmSendMail) = False AndAlso ObjectForm.ObjFrmSendMail.LoadMail <> EnumDisplay.SendMail Then ObjectForm.ObjFrmSendMail.Close()
             If IsNothing(ObjectForm.ObjFrmSendMail) = True Then
                 ObjectForm.ObjFrmSendMail = New frmSendMail
                 ObjectForm.ObjFrmSendMail.MdiParent = Me

@@ -637,13 +637,14 @@ Partial Public Class frmMain
     '--------------------------------------------
     Private Sub tsmMy_UtilitySMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmMy_UtilitySMS.Click
         Try
-            ' This uses the single-instance rule, held in ObjectForm.ObjFrmSendSms.
+            ' This uses the single-instance rule, held in ObjectForm.ObjFrmSendSms, which the
+            ' organisation SMS item shares with 35. A window open in that mode is closed first.
+            If Not IsNothing(ObjectForm.ObjFrmSendSms) AndAlso ObjectForm.ObjFrmSendSms.LoadSMS <> 43 Then ObjectForm.ObjFrmSendSms.Close()
             If IsNothing(ObjectForm.ObjFrmSendSms) Then
                 ObjectForm.ObjFrmSendSms = New frmSendSMS()
 
                 ObjectForm.ObjFrmSendSms.MdiParent = Me
-                ' LoadSMS is set only on first creation and before Show. Reused instances keep
-                ' their value.
+                ' LoadSMS is set only on first creation and before Show.
                 ObjectForm.ObjFrmSendSms.LoadSMS = 43
                 ObjectForm.ObjFrmSendSms.Show()
             Else
@@ -662,13 +663,14 @@ Partial Public Class frmMain
     ' Description           : My_UtilityEmail Tool Menu Click
     Private Sub tsmMy_UtilityEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmMy_UtilityEmail.Click
         Try
-            ' This uses the single-instance rule, held in ObjectForm.ObjFrmSendMail.
+            ' This uses the single-instance rule, held in ObjectForm.ObjFrmSendMail, which the
+            ' organisation e-mail item shares with 36. A window open in that mode is closed first.
+            If Not IsNothing(ObjectForm.ObjFrmSendMail) AndAlso ObjectForm.ObjFrmSendMail.LoadMail <> 44 Then ObjectForm.ObjFrmSendMail.Close()
             If IsNothing(ObjectForm.ObjFrmSendMail) Then
                 ObjectForm.ObjFrmSendMail = New frmSendMail()
 
                 ObjectForm.ObjFrmSendMail.MdiParent = Me
-                ' LoadMail is set only on first creation and before Show. Reused instances keep
-                ' their value.
+                ' LoadMail is set only on first creation and before Show.
                 ObjectForm.ObjFrmSendMail.LoadMail = 44
                 ObjectForm.ObjFrmSendMail.Show()
             Else
