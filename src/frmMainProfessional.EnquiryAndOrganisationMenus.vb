@@ -193,8 +193,9 @@ Partial Public Class frmMainProfessional
 
     Private Sub tsmMy_UtilitySMS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmMy_UtilitySMS.Click
         Try
-            ' This is the same form instance the organisation SMS menu uses; the open form keeps
-            ' the LoadSMS value of whichever menu created it.
+            ' This is the same form instance the organisation SMS menu uses; a form it opened
+            ' with its own LoadSMS value is closed first, so this menu's value is shown.
+            If Not IsNothing(ObjectForm.ObjFrmSendSms) AndAlso ObjectForm.ObjFrmSendSms.LoadSMS <> 43L Then ObjectForm.ObjFrmSendSms.Close()
             If IsNothing(ObjectForm.ObjFrmSendSms) Then
                 ObjectForm.ObjFrmSendSms = New frmSendSMS()
                 ObjectForm.ObjFrmSendSms.MdiParent = Me
@@ -213,6 +214,7 @@ Partial Public Class frmMainProfessional
 
     Private Sub tsmMy_UtilityEmail_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmMy_UtilityEmail.Click
         Try
+            If Not IsNothing(ObjectForm.ObjFrmSendMail) AndAlso ObjectForm.ObjFrmSendMail.LoadMail <> 44 Then ObjectForm.ObjFrmSendMail.Close()
             If IsNothing(ObjectForm.ObjFrmSendMail) Then
                 ObjectForm.ObjFrmSendMail = New frmSendMail()
                 ObjectForm.ObjFrmSendMail.MdiParent = Me
@@ -337,9 +339,9 @@ Partial Public Class frmMainProfessional
     Private Sub tsmOrg_SMS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_SMS.Click
         Try
             ' This handler shares ObjectForm.ObjFrmSendSms with the My SMS menu, and LoadSMS is
-            ' set only when the form is created. Whichever menu opens it first fixes the value
-            ' (43L or 35L); the other menu then just brings that same form forward without
-            ' changing it.
+            ' set only when the form is created. A form the My SMS menu opened with 43L is closed
+            ' first, so a new one opens with 35L; one already at 35L is brought forward.
+            If Not IsNothing(ObjectForm.ObjFrmSendSms) AndAlso ObjectForm.ObjFrmSendSms.LoadSMS <> 35L Then ObjectForm.ObjFrmSendSms.Close()
             If IsNothing(ObjectForm.ObjFrmSendSms) Then
                 ObjectForm.ObjFrmSendSms = New frmSendSMS()
                 ObjectForm.ObjFrmSendSms.MdiParent = Me
@@ -356,10 +358,11 @@ Partial Public Class frmMainProfessional
 
     Private Sub tsmOrg_Email_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmOrg_Email.Click
         Try
+            If Not IsNothing(ObjectForm.ObjFrmSendMail) AndAlso ObjectForm.ObjFrmSendMail.LoadMail <> 36L Then ObjectForm.ObjFrmSendMail.Close()
             If IsNothing(ObjectForm.ObjFrmSendMail) Then
                 ObjectForm.ObjFrmSendMail = New frmSendMail()
                 ObjectForm.ObjFrmSendMail.MdiParent = Me
-                ' LoadMail is set only on creation; a reused form keeps the value it was created with.
+                ' LoadMail is set only on creation.
                 ObjectForm.ObjFrmSendMail.LoadMail = 36L
                 ObjectForm.ObjFrmSendMail.Show()
             Else
