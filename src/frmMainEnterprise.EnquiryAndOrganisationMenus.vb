@@ -182,8 +182,9 @@ Partial Public Class frmMainEnterprise
 #Region "Utility"
     Private Sub tsmMy_UtilitySMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmMy_UtilitySMS.Click
         Try
-            ' LoadSMS is set only when the form is created. A later click from either SMS item
-            ' reuses the held instance without changing the mode.
+            ' LoadSMS is set only when the form is created. A held instance the other SMS item
+            ' opened in its mode is closed first; one in this mode is reused.
+            If Not IsNothing(ObjFrmSendSms) AndAlso ObjFrmSendSms.LoadSMS <> clsEnumerators.Utility.MyUtilitySMS Then ObjFrmSendSms.Close()
             If IsNothing(ObjFrmSendSms) Then
                 ObjFrmSendSms = New frmSendSMS()
                 ObjFrmSendSms.MdiParent = Me
@@ -205,10 +206,10 @@ Partial Public Class frmMainEnterprise
     End Sub
     Private Sub tsmOrg_SMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmOrg_SMS.Click
         Try
-            ' The Org and My SMS items share ObjFrmSendSms, so only the first click creates the
-            ' form and fixes its LoadSMS mode. While that instance is still held, this branch just
-            ' brings it forward. It stays in whichever mode it was first opened with, even if that
-            ' was MyUtilitySMS.
+            ' The Org and My SMS items share ObjFrmSendSms, and LoadSMS is set only when the form
+            ' is created. A held instance opened as MyUtilitySMS is closed first, so a new one
+            ' opens as OrgDirectory; one already in that mode is brought forward.
+            If Not IsNothing(ObjFrmSendSms) AndAlso ObjFrmSendSms.LoadSMS <> clsEnumerators.Utility.OrgDirectory Then ObjFrmSendSms.Close()
             If IsNothing(ObjFrmSendSms) Then
                 ObjFrmSendSms = New frmSendSMS()
                 ObjFrmSendSms.MdiParent = Me
@@ -225,8 +226,9 @@ Partial Public Class frmMainEnterprise
 
     Private Sub tsmMy_UtilityEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmMy_UtilityEmail.Click
         Try
-            ' LoadMail is assigned only on creation. Reopening from either e-mail item returns the
-            ' existing form with its original mode.
+            ' LoadMail is assigned only on creation. A held form the other e-mail item opened in
+            ' its mode is closed first; one in this mode is brought forward.
+            If Not IsNothing(ObjFrmSendMail) AndAlso ObjFrmSendMail.LoadMail <> clsEnumerators.Utility.MyUtilityMail Then ObjFrmSendMail.Close()
             If IsNothing(ObjFrmSendMail) Then
                 ObjFrmSendMail = New frmSendMail()
                 ObjFrmSendMail.MdiParent = Me
@@ -243,9 +245,10 @@ Partial Public Class frmMainEnterprise
     End Sub
     Private Sub tsmOrg_Email_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmOrg_Email.Click
         Try
-            ' The Org and My e-mail items share ObjFrmSendMail, so the LoadMail mode is fixed by
-            ' whichever item opened the form first. A held instance is only focused, never
-            ' switched to OrgDirectoryMail.
+            ' The Org and My e-mail items share ObjFrmSendMail, and LoadMail is set only when the
+            ' form is created. A held instance opened as MyUtilityMail is closed first, so a new
+            ' one opens as OrgDirectoryMail.
+            If Not IsNothing(ObjFrmSendMail) AndAlso ObjFrmSendMail.LoadMail <> clsEnumerators.Utility.OrgDirectoryMail Then ObjFrmSendMail.Close()
             If IsNothing(ObjFrmSendMail) Then
                 ObjFrmSendMail = New frmSendMail()
                 ObjFrmSendMail.MdiParent = Me
