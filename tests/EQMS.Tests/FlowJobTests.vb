@@ -42,6 +42,48 @@ Public Class FlowJobTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The closure items of My Edition and frmMainPremium share one closure window: an item clicked
+    ''' while another item's closure is open shows its own closure (My Edition's Team and Organisation
+    ''' items are hidden: their handlers run; its explorer bar's Closure is My closure).
+    ''' </summary>
+    <Fact>
+    Public Sub J4_Closure_AnItemWhileAnotherItemsClosureIsOpen_ShowsItsOwnClosure()
+        TestSetup.RunOnUiThread(
+            Sub()
+                Try
+                    Dim main As Form = OpenMainWindow(6)
+                    Dim bar As Control = main.Controls.Find("UExplorerbar", True)(0)
+                    Using dlg As New TestSetup.DialogAnswerer
+                        For Each item As String() In {New String() {"tsmMy_Closure_Click", "My Enquiry Closure"}, New String() {"tsmTM_Closure_Click", "Team Enquiry Closure"},
+                                                      New String() {"tsmOrg_EnquiryStatus_Click", "Organization Enquiry Closure"}, New String() {"", "My Enquiry Closure"}}
+                            If item(0) = "" Then
+                                CType(bar.Controls("Closure"), Button).PerformClick()
+                                Application.DoEvents()
+                            Else
+                                TestSetup.Invoke(main, item(0), main, EventArgs.Empty)
+                            End If
+                            Assert.Equal(item(1), Application.OpenForms.OfType(Of frmEnquiryStatus)().Single().Text)
+                            Assert.Same(ObjectForm.ObjFrmEnquiryStatus, Application.OpenForms.OfType(Of frmEnquiryStatus)().Single())
+                        Next
+                        Dim premium As New frmMainPremium
+                        ' Nothing opens this window and it has no constructor: its designer's InitializeComponent
+                        ' is run as a designer-made constructor would.
+                        TestSetup.Invoke(premium, "InitializeComponent")
+                        premium.Show()
+                        For Each item As String() In {New String() {"tsmOrg_EnquiryStatus_Click", "Organization Enquiry Closure"}, New String() {"tsmMy_Closure_Click", "My Enquiry Closure"},
+                                                      New String() {"tsmTM_Closure_Click", "Team Enquiry Closure"}}
+                            TestSetup.Invoke(premium, item(0), premium, EventArgs.Empty)
+                            Assert.Equal(item(1), Application.OpenForms.OfType(Of frmEnquiryStatus)().Single().Text)
+                        Next
+                        Assert.Empty(dlg.Seen)
+                    End Using
+                Finally
+                    TestSetup.Forget()
+                End Try
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub J5_Assign_AssignsATickedEnquiryFoundBySearch()
         TestSetup.RunOnUiThread(

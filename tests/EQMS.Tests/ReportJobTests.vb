@@ -249,6 +249,54 @@ Public Class ReportJobTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The monthly report and MIS items of one window share one report window: an item clicked
+    ''' while another item's window is open shows its own report (frmMainPremium's monthly reports
+    ''' and MIS, My Edition's MIS, whose Team and Organisation items are hidden: their handlers run).
+    ''' </summary>
+    <Fact>
+    Public Sub J27_MonthlyReportAndMIS_AnItemWhileAnotherItemsWindowIsOpen_ShowsItsOwnReport()
+        RunOnUiThread(
+            Sub()
+                Try
+                    OpenMainWindow()
+                    Dim premium As New frmMainPremium
+                    ' Nothing opens this window and it has no constructor: its designer's InitializeComponent
+                    ' is run as a designer-made constructor would.
+                    TestSetup.Invoke(premium, "InitializeComponent")
+                    premium.Show()
+                    Using dlg As New DialogAnswerer
+                        For Each item As String() In {New String() {"tsmiMyMonthlyReport_Click", "My Monthly Report"},
+                                                      New String() {"tsmiTeamMonthlyReport_Click", "Team Monthly Report"},
+                                                      New String() {"tsmiOrgMonthlyReport_Click", "Organization Monthly Report"},
+                                                      New String() {"tsmiMyMonthlyReport_Click", "My Monthly Report"}}
+                            Invoke(premium, item(0), premium, EventArgs.Empty)
+                            Assert.Equal(item(1), Application.OpenForms.OfType(Of frmMonthlyReport)().Single().Text)
+                            Assert.Same(ObjectForm.objfrmMonthlyReport, Application.OpenForms.OfType(Of frmMonthlyReport)().Single())
+                        Next
+                        For Each item As String() In {New String() {"tsmMy_MIS_Click", "My MIS"}, New String() {"tsmTM_TeamMIS_Click", "Team MIS"},
+                                                      New String() {"tsmOrg_MIS_Click", "Organization MIS"}, New String() {"tsmMy_MIS_Click", "My MIS"}}
+                            Invoke(premium, item(0), premium, EventArgs.Empty)
+                            Assert.Equal(item(1), Application.OpenForms.OfType(Of frmMyMIS)().Single().Text)
+                        Next
+                        Assert.Empty(dlg.Seen)
+                    End Using
+                    Dim myEdition As Form = OpenMainWindow(6)
+                    Using dlg As New DialogAnswerer
+                        For Each item As String() In {New String() {"tsmMy_MIS_Click", "My MIS"}, New String() {"tsmTM_TeamMIS_Click", "Team MIS"},
+                                                      New String() {"tsmOrg_MIS_Click", "Organization MIS"}, New String() {"tsmMy_MIS_Click", "My MIS"}}
+                            Invoke(myEdition, item(0), myEdition, EventArgs.Empty)
+                            Assert.Equal(item(1), Application.OpenForms.OfType(Of frmMyMIS)().Single().Text)
+                            Assert.Same(ObjectForm.ObjFrmMyMIS, Application.OpenForms.OfType(Of frmMyMIS)().Single())
+                        Next
+                        Assert.Empty(dlg.Seen)
+                    End Using
+                Finally
+                    Forget()
+                End Try
+            End Sub)
+    End Sub
+
     ''' <summary>A quick date sets the range the query uses: Last Month shows last month's enquiry
     ''' and not today's; All drops the range, and This Month after it sets one again.</summary>
     <Fact>

@@ -269,6 +269,39 @@ Public Class UtilityJobTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' My and Organisation SMS (and e-mail) share one window: Organisation > SMS while My SMS is
+    ''' open shows the organisation's SMS, and My SMS after it the own one again, in each edition
+    ''' window that offers both.
+    ''' </summary>
+    <Theory>
+    <InlineData(1)>
+    <InlineData(3)>
+    <InlineData(4)>
+    Public Sub SmsAndMail_AnItemWhileTheOtherItemsWindowIsOpen_OpensItsOwnList(ByVal Edition As Integer)
+        RunOnUiThread(
+            Sub()
+                Try
+                    Dim main As Form = OpenMainWindow(Edition)
+                    Using dlg As New DialogAnswerer
+                        For Each item As KeyValuePair(Of String, Long) In {New KeyValuePair(Of String, Long)("tsmMy_UtilitySMS", 43), New KeyValuePair(Of String, Long)("tsmOrg_SMS", 35), New KeyValuePair(Of String, Long)("tsmMy_UtilitySMS", 43)}
+                            Dim sms As frmSendSMS = Open(Of frmSendSMS)(main, item.Key)
+                            Assert.Equal(item.Value, sms.LoadSMS)
+                            Assert.Same(ObjectForm.ObjFrmSendSms, Application.OpenForms.OfType(Of frmSendSMS)().Single())
+                        Next
+                        For Each item As KeyValuePair(Of String, Long) In {New KeyValuePair(Of String, Long)("tsmMy_UtilityEmail", 44), New KeyValuePair(Of String, Long)("tsmOrg_Email", 36), New KeyValuePair(Of String, Long)("tsmMy_UtilityEmail", 44)}
+                            Dim mail As frmSendMail = Open(Of frmSendMail)(main, item.Key)
+                            Assert.Equal(item.Value, mail.LoadMail)
+                            Assert.Same(ObjectForm.ObjFrmSendMail, Application.OpenForms.OfType(Of frmSendMail)().Single())
+                        Next
+                        Assert.Empty(dlg.Seen)
+                    End Using
+                Finally
+                    TestSetup.CloseForms()
+                End Try
+            End Sub)
+    End Sub
+
     ''' <summary>Edition 3's My > Utility > Email lists the signed-in employee's enquiries only.</summary>
     <Fact>
     Public Sub J11_SendMail_FromMyMenuInEdition3_ListsOnlyOwnEnquiries()
