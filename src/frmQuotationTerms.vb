@@ -318,22 +318,20 @@ Public Class frmQuotationTerms
             sw.ShowDialog()
             lc_FilePath = sw.FileName
             If lc_FilePath <> "" Then
-                ' Nothing is written when the chosen file already exists, even if the user accepts
-                ' the overwrite prompt. The ShowDialog result is not checked, so a cancelled
-                ' dialog is caught only by the empty FileName.
-                If Not System.IO.File.Exists(lc_FilePath) Then
-                    ReDim lc_datasave(0)
-                    ' This header must match the marker that wp_UploadFile looks for, or the
-                    ' import finds no terms.
-                    lc_datasave(0) = "<<Terms and Conditions>>"
-                    File.WriteAllLines(lc_FilePath, lc_datasave)
-                    For Each row As DataGridViewRow In grdTerms.Rows
-                        ' Each term is written as one line. The text box is multiline, so a term
-                        ' containing line breaks comes back as several terms on import.
-                        lc_strTempTermsCondition = row.Cells.Item(3).Value + Environment.NewLine
-                        File.AppendAllText(lc_FilePath, lc_strTempTermsCondition)
-                    Next
-                End If
+                ' The ShowDialog result is not checked, so a cancelled dialog is caught only by the
+                ' empty FileName. A file that exists is written over once the dialog's overwrite
+                ' prompt is accepted.
+                ReDim lc_datasave(0)
+                ' This header must match the marker that wp_UploadFile looks for, or the
+                ' import finds no terms.
+                lc_datasave(0) = "<<Terms and Conditions>>"
+                File.WriteAllLines(lc_FilePath, lc_datasave)
+                For Each row As DataGridViewRow In grdTerms.Rows
+                    ' Each term is written as one line. The text box is multiline, so a term
+                    ' containing line breaks comes back as several terms on import.
+                    lc_strTempTermsCondition = row.Cells.Item(3).Value + Environment.NewLine
+                    File.AppendAllText(lc_FilePath, lc_strTempTermsCondition)
+                Next
             End If
 
         Catch ex As Exception

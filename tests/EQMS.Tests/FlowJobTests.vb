@@ -3,6 +3,7 @@
 ' rest on. Each test signs in (TestSetup.OpenMainWindow), makes its own rows, clicks the menu item
 ' and works the screen through its own controls and handlers; modal sub-screens are filled by
 ' DialogAnswerer.Handlers, message boxes answered by the DialogAnswerer.
+Imports System.Linq
 Imports System.Windows.Forms
 Imports EQMS
 Imports Xunit
@@ -294,6 +295,46 @@ Public Class FlowJobTests
                 Assert.Contains("Work at customer's site", report)
                 Assert.Matches("Net Amount\s+1430\.00", report)
             End Sub)
+    End Sub
+
+    ''' <summary>A template loaded, added to and saved over the same file, the overwrite accepted,
+    ''' is written there.</summary>
+    <Fact>
+    Public Sub J8_Quotation_TemplateSavedOverAFile_WritesTheTerms()
+        Dim tac As String = Path.Combine(Path.GetTempPath(), "fj" & Stamp() & ".tac")
+        Try
+            TestSetup.RunOnUiThread(
+                Sub()
+                    Dim main As frmMainEnterprise = OpenMainWindow()
+                    File.WriteAllLines(tac, {"<<Terms and Conditions>>", "Old term"})
+                    Using dlg As New TestSetup.DialogAnswerer
+                        TestSetup.Drive(Of frmQuotationTerms)(dlg,
+                            Sub(t)
+                                t.txtTermsCondition.Text = "Payment in 30 days"
+                                t.btnSave.PerformClick()
+                                dlg.FileName = tac
+                                t.tsbUpload.PerformClick()
+                                dlg.FileName = Nothing
+                                ' Mono's save dialog (it opens in the folder just used) is filled
+                                ' by a handler, so the answerer's timer is free to answer the
+                                ' overwrite prompt its Save raises (OK).
+                                dlg.Handlers(GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)) =
+                                    Sub(f)
+                                        f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = tac
+                                        f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                                    End Sub
+                                t.tsbSAT.PerformClick()
+                                t.btnExit.PerformClick()
+                            End Sub)
+                        Dim q As frmQuotationHeader = Open(Of frmQuotationHeader)(main, "tsmQuotation")
+                        q.btnTermConds.PerformClick()
+                        Assert.Contains(dlg.Seen, Function(t) t.Contains("already exists"))
+                    End Using
+                    Assert.Equal({"<<Terms and Conditions>>", "Payment in 30 days", "Old term"}, File.ReadAllLines(tac))
+                End Sub)
+        Finally
+            File.Delete(tac)
+        End Try
     End Sub
 
     <Fact>
