@@ -632,6 +632,7 @@ Public Class frmQuotationHeader
             dtpQuotationDate.Value = Today
             dt_QuotaionDetail.Clear()
             dt_QuotationTerms.Clear()
+            dt_QuotationTax.Clear()
 
             'Selecting Enquiry Details From Enquiry Table
             ls_SQL = "SELECT enqID, enqName,enqAddress FROM Enquiry  WHERE Enquiry.enqID= " & cboEnquiryNo.SelectedValue

@@ -337,6 +337,44 @@ Public Class FlowJobTests
         End Try
     End Sub
 
+    ''' <summary>A tax added for one enquiry is dropped when another enquiry is picked; the
+    ''' quotation saved for that one has no tax.</summary>
+    <Fact>
+    Public Sub J8_Quotation_AnotherEnquiryPicked_SavesWithoutTheEarlierTax()
+        TestSetup.RunOnUiThread(
+            Sub()
+                Dim main As frmMainEnterprise = OpenMainWindow()
+                Dim s As String = Stamp()
+                Dim firstID As Long = NewEnquiry("FJ QuoteA " & s, 1)
+                Dim secondID As Long = NewEnquiry("FJ QuoteB " & s, 1)
+                Dim part As Long = NewID("Product", "prodID", "INSERT INTO Product (prodName, prodDescription, prodPrice, prodIsActive) VALUES (?, ?, ?, ?)", "FJ Part " & s, "A part", 100, 1)
+                Dim taxID As Long = NewID("Tax", "taxID", "INSERT INTO Tax (taxName, taxPercentage, taxAddDeduct, taxAmount, taxIsActive) VALUES (?, ?, ?, ?, ?)", "FJ GST " & s, 10, 1, 0, 1)
+                wf_ExecuteStatement("INSERT INTO EnquiryProduct (enqID, prodID, epQuantity, epRate, epAmount) VALUES (?, ?, ?, ?, ?)", firstID, part, 1, 100, 100)
+                wf_ExecuteStatement("INSERT INTO EnquiryProduct (enqID, prodID, epQuantity, epRate, epAmount) VALUES (?, ?, ?, ?, ?)", secondID, part, 2, 100, 200)
+                Using dlg As New TestSetup.DialogAnswerer
+                    TestSetup.Drive(Of frmQuotationTax)(dlg,
+                        Sub(t)
+                            PickValue(t.cboTax, taxID)
+                            Invoke(t, "cboTax_SelectionChangeCommitted", t, EventArgs.Empty)
+                            t.btnSave.PerformClick()
+                            t.btnClose.PerformClick()
+                        End Sub)
+                    Dim q As frmQuotationHeader = Open(Of frmQuotationHeader)(main, "tsmQuotation")
+                    PickValue(q.cboEnquiryNo, firstID)
+                    Invoke(q, "cboEnquiryNo_SelectionChangeCommitted", q, EventArgs.Empty)
+                    q.btnAddTax.PerformClick()
+                    Assert.Equal("110", q.txtBilledAmount.Text)
+                    PickValue(q.cboEnquiryNo, secondID)
+                    Invoke(q, "cboEnquiryNo_SelectionChangeCommitted", q, EventArgs.Empty)
+                    Assert.Equal("200", q.txtBilledAmount.Text)
+                    q.btnSave.PerformClick()
+                    Assert.Contains(dlg.Seen, Function(t) t.Contains(" Saved !"))
+                End Using
+                Assert.Equal(200.0, CDbl(Scalar("SELECT qhNetAmount FROM QuotationHeader WHERE enqID = ?", secondID)))
+                Assert.Equal(0L, CLng(Scalar("SELECT COUNT(*) FROM QuotationTax t INNER JOIN QuotationHeader h ON t.qhID = h.qhID WHERE h.enqID = ?", secondID)))
+            End Sub)
+    End Sub
+
     <Fact>
     Public Sub J9_Reminder_RaisedByTheMainTimer_OpensTheEnquiry()
         TestSetup.RunOnUiThread(
