@@ -182,6 +182,9 @@ Public Class frmAdmin
                 Select Case lg_Edition
                     Case 2
                     Case 3
+                    Case 6
+                        ' The backup path is the one row edition 6 shows.
+                        INIReadWrite.INIWrite(sl_INIPath, "App", "BackupPath", Me.txtBkpPath.Text)
                 End Select
 
                 If lg_Edition = 3 Then

@@ -1,6 +1,7 @@
 ' The administration jobs of the Enterprise window (edition 4), each from its menu item as a user
-' runs it: INI / SQL settings (J32), backup and restore (J33), force logout (J37), the data-version
-' steps (J38), Registered To (J39), Help (J40) and Exit (J41); then the branches they rest on.
+' runs it: INI / SQL settings (J32; also edition 6's plain settings form, from its own window),
+' backup and restore (J33), force logout (J37), the data-version steps (J38), Registered To (J39),
+' Help (J40) and Exit (J41); then the branches they rest on.
 ' Create Database (J34) is AdminPiecesTests'.
 Imports System.Linq
 Imports System.Windows.Forms
@@ -37,6 +38,33 @@ Public Class AdminJobTests
                     Assert.Equal("eqms", wf_ReadINI_SQLUserID())
                     Assert.Equal("x", wf_ReadINI_SQLPassword())
                     Assert.Equal("4", wf_ReadINI_Edition())
+                Finally
+                    TestSetup.CloseForms()
+                    TestSetup.WriteIni()
+                End Try
+            End Sub)
+    End Sub
+
+    ''' <summary>Edition 6 without a SQL database name gets the plain settings form, whose one row is
+    ''' the backup path: Save keeps the path typed there.</summary>
+    <Fact>
+    Public Sub J32_IniSettings_Edition6_SaveKeepsTheEditedBackupPath()
+        RunOnUiThread(
+            Sub()
+                Try
+                    Dim main As MyEditionMain = CType(OpenMainWindow(6), MyEditionMain)
+                    INIReadWrite.INIWrite(sl_INIPath, "SqlServer", "DatabaseName", "")
+                    INIReadWrite.INIWrite(sl_INIPath, "App", "BackupPath", "/tmp/old-backups")
+                    Using dlg As New DialogAnswerer
+                        main.tsmINISettings.PerformClick()
+                        Dim settings As frmAdmin = Assert.IsType(Of frmAdmin)(BasCommon.ObjFrmAdmin)
+                        Assert.True(settings.txtBkpPath.Visible)
+                        Assert.Equal("/tmp/old-backups", settings.txtBkpPath.Text)
+                        settings.txtBkpPath.Text = "/tmp/new-backups"
+                        settings.btnSave.PerformClick()
+                        Assert.Contains(dlg.Seen, Function(t) t.Contains("Record Saved !"))
+                    End Using
+                    Assert.Equal("/tmp/new-backups", wf_ReadIni_BackupPath())
                 Finally
                     TestSetup.CloseForms()
                     TestSetup.WriteIni()
