@@ -3,6 +3,7 @@
 ' rest on. Each test signs in (TestSetup.OpenMainWindow), makes its own rows, clicks the menu item
 ' and works the screen through its own controls and handlers; modal sub-screens are filled by
 ' DialogAnswerer.Handlers, message boxes answered by the DialogAnswerer.
+Imports System.Linq
 Imports System.Windows.Forms
 Imports EQMS
 Imports Xunit
@@ -293,6 +294,84 @@ Public Class FlowJobTests
                 Assert.Contains("Delivery within 2 weeks", report)
                 Assert.Contains("Work at customer's site", report)
                 Assert.Matches("Net Amount\s+1430\.00", report)
+            End Sub)
+    End Sub
+
+    ''' <summary>A template loaded, added to and saved over the same file, the overwrite accepted,
+    ''' is written there.</summary>
+    <Fact>
+    Public Sub J8_Quotation_TemplateSavedOverAFile_WritesTheTerms()
+        Dim tac As String = Path.Combine(Path.GetTempPath(), "fj" & Stamp() & ".tac")
+        Try
+            TestSetup.RunOnUiThread(
+                Sub()
+                    Dim main As frmMainEnterprise = OpenMainWindow()
+                    File.WriteAllLines(tac, {"<<Terms and Conditions>>", "Old term"})
+                    Using dlg As New TestSetup.DialogAnswerer
+                        TestSetup.Drive(Of frmQuotationTerms)(dlg,
+                            Sub(t)
+                                t.txtTermsCondition.Text = "Payment in 30 days"
+                                t.btnSave.PerformClick()
+                                dlg.FileName = tac
+                                t.tsbUpload.PerformClick()
+                                dlg.FileName = Nothing
+                                ' Mono's save dialog (it opens in the folder just used) is filled
+                                ' by a handler, so the answerer's timer is free to answer the
+                                ' overwrite prompt its Save raises (OK).
+                                dlg.Handlers(GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)) =
+                                    Sub(f)
+                                        f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = tac
+                                        f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                                    End Sub
+                                t.tsbSAT.PerformClick()
+                                t.btnExit.PerformClick()
+                            End Sub)
+                        Dim q As frmQuotationHeader = Open(Of frmQuotationHeader)(main, "tsmQuotation")
+                        q.btnTermConds.PerformClick()
+                        Assert.Contains(dlg.Seen, Function(t) t.Contains("already exists"))
+                    End Using
+                    Assert.Equal({"<<Terms and Conditions>>", "Payment in 30 days", "Old term"}, File.ReadAllLines(tac))
+                End Sub)
+        Finally
+            File.Delete(tac)
+        End Try
+    End Sub
+
+    ''' <summary>A tax added for one enquiry is dropped when another enquiry is picked; the
+    ''' quotation saved for that one has no tax.</summary>
+    <Fact>
+    Public Sub J8_Quotation_AnotherEnquiryPicked_SavesWithoutTheEarlierTax()
+        TestSetup.RunOnUiThread(
+            Sub()
+                Dim main As frmMainEnterprise = OpenMainWindow()
+                Dim s As String = Stamp()
+                Dim firstID As Long = NewEnquiry("FJ QuoteA " & s, 1)
+                Dim secondID As Long = NewEnquiry("FJ QuoteB " & s, 1)
+                Dim part As Long = NewID("Product", "prodID", "INSERT INTO Product (prodName, prodDescription, prodPrice, prodIsActive) VALUES (?, ?, ?, ?)", "FJ Part " & s, "A part", 100, 1)
+                Dim taxID As Long = NewID("Tax", "taxID", "INSERT INTO Tax (taxName, taxPercentage, taxAddDeduct, taxAmount, taxIsActive) VALUES (?, ?, ?, ?, ?)", "FJ GST " & s, 10, 1, 0, 1)
+                wf_ExecuteStatement("INSERT INTO EnquiryProduct (enqID, prodID, epQuantity, epRate, epAmount) VALUES (?, ?, ?, ?, ?)", firstID, part, 1, 100, 100)
+                wf_ExecuteStatement("INSERT INTO EnquiryProduct (enqID, prodID, epQuantity, epRate, epAmount) VALUES (?, ?, ?, ?, ?)", secondID, part, 2, 100, 200)
+                Using dlg As New TestSetup.DialogAnswerer
+                    TestSetup.Drive(Of frmQuotationTax)(dlg,
+                        Sub(t)
+                            PickValue(t.cboTax, taxID)
+                            Invoke(t, "cboTax_SelectionChangeCommitted", t, EventArgs.Empty)
+                            t.btnSave.PerformClick()
+                            t.btnClose.PerformClick()
+                        End Sub)
+                    Dim q As frmQuotationHeader = Open(Of frmQuotationHeader)(main, "tsmQuotation")
+                    PickValue(q.cboEnquiryNo, firstID)
+                    Invoke(q, "cboEnquiryNo_SelectionChangeCommitted", q, EventArgs.Empty)
+                    q.btnAddTax.PerformClick()
+                    Assert.Equal("110", q.txtBilledAmount.Text)
+                    PickValue(q.cboEnquiryNo, secondID)
+                    Invoke(q, "cboEnquiryNo_SelectionChangeCommitted", q, EventArgs.Empty)
+                    Assert.Equal("200", q.txtBilledAmount.Text)
+                    q.btnSave.PerformClick()
+                    Assert.Contains(dlg.Seen, Function(t) t.Contains(" Saved !"))
+                End Using
+                Assert.Equal(200.0, CDbl(Scalar("SELECT qhNetAmount FROM QuotationHeader WHERE enqID = ?", secondID)))
+                Assert.Equal(0L, CLng(Scalar("SELECT COUNT(*) FROM QuotationTax t INNER JOIN QuotationHeader h ON t.qhID = h.qhID WHERE h.enqID = ?", secondID)))
             End Sub)
     End Sub
 
